@@ -1,0 +1,454 @@
+Imports System.ComponentModel
+Imports System.IO
+Imports DevComponents.AdvTree
+
+''' <summary>
+''' Dialog that scans for PC saves and lists them by date. PCSavesSorted and PCSavesSorted2 each
+''' hold one kind of save file, keyed by save date. Keys must be unique, which is why
+''' AddAppInitialization shifts colliding dates.
+''' </summary>
+Public NotInheritable Class DeviceProvider
+    Dim PCSavesSorted As New SortedDictionary(Of Date, Node)
+    Dim PCSavesSorted2 As New SortedDictionary(Of Date, Node)
+    Public ajh As String = ConfigAttributeSelectionSite.lastCaption
+    Private allSavedGames As New List(Of MemoryType)
+    Private reg As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
+
+    Public Sub New(ByVal packageOptions As RegistryQueue)
+        InitializeComponent()
+
+        Dim iconSource As BuilderSettings.SymbolConverter = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(58781)))
+        Dim iconSize As Size
+        ConfigListSelectionSite.ProcessProject(iconSize)
+        PartitionAttribute.ProcessProject(Me, ServerToken.ProcessProject(AssistantDictionarySelectionSite.ProcessProject(iconSource.ProcessProject(iconSize, TemplateProvider.ProcessProject(65428)))))
+
+        ' reg must be assigned before DeployPackage, which calls reg.ProcessProject at its start
+        ' and end.
+        reg = packageOptions
+
+        DeployPackage()
+    End Sub
+
+    Public Sub DeployPackage()
+        ' ClearSaves must run before the dictionaries are replaced on the next two lines, because
+        ' it walks PCSavesSorted and PCSavesSorted2 to release their nodes; once they are replaced
+        ' it would only see the new, empty ones.
+        Me.ClearSaves()
+        PCSavesSorted = DatabaseTokenRegistryOptions.ProcessProject()
+        PCSavesSorted2 = DatabaseTokenRegistryOptions.ProcessProject()
+        DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)))
+        BitmapStreamRegistryOptions.ProcessProject(PCSavesSorted)
+        BitmapStreamRegistryOptions.ProcessProject(PCSavesSorted2)
+
+        reg.ProcessProject(AspectResolver.ProcessProject(58467), CType(TemplateProvider.ProcessProject(65196), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(65200), IconProvider.AssistantInvoker))
+
+        ServerToken.cis()
+        ' An exception anywhere in this block is swallowed. The tree keeps whatever nodes were
+        ' added before the failure.
+        Try
+            ' Both folders feed the same two dictionaries, so their saves are merged and ordered
+            ' together by date.
+            AddAppInitialization(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65204), Environment.SpecialFolder)), AspectResolver.ProcessProject(58518))
+            AddAppInitialization(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65208), Environment.SpecialFolder)), AspectResolver.ProcessProject(58518))
+            ' The second dictionary is only listed inside this branch, so its saves show only when
+            ' the first dictionary passes this count check.
+            If OutlineStreamRegistryOptions.ProcessProject(PCSavesSorted) > TemplateProvider.ProcessProject(65212) Then
+                Dim savedGames3 As List(Of Node) = TreeNodeHelper.ProcessProject()
+                ComponentProvider.ProcessProject(savedGames3, DatabaseHelperRegistryOptions.ProcessProject(PCSavesSorted).ToArray())
+                RegistryEditorRegistryOptions.ProcessProject(savedGames3)
+
+                DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)))
+
+                LineCollection.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)), FileSerializer.ProcessProject(savedGames3))
+
+                If OutlineStreamRegistryOptions.ProcessProject(PCSavesSorted2) > TemplateProvider.ProcessProject(65216) Then
+                    ' savedGames3 is reused for the second batch, so it is emptied before
+                    ' PCSavesSorted2 is copied in.
+                    DiskSettings.ProcessProject(savedGames3)
+
+                    ComponentProvider.ProcessProject(savedGames3, DatabaseHelperRegistryOptions.ProcessProject(PCSavesSorted2).ToArray())
+                    RegistryEditorRegistryOptions.ProcessProject(savedGames3)
+                    LineCollection.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)), FileSerializer.ProcessProject(savedGames3))
+                End If
+
+                DiskSettings.ProcessProject(savedGames3)
+                savedGames3 = ServerHelperSelectionSite.lastCaption
+            End If
+
+        Catch ex As Exception
+        End Try
+
+        ' The label and MainPanel both fill the form, so this chooses which one is seen. It runs
+        ' after the Try, so a failed scan still updates it.
+        If DirectoryDesigner.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(65220) Then
+            AssemblyManager.ProcessProject(SelectionRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(65224) <> 0)
+        Else
+            AssemblyManager.ProcessProject(SelectionRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(65228) <> 0)
+        End If
+
+        reg.ProcessProject(AspectResolver.ProcessProject(1571), CType(TemplateProvider.ProcessProject(65232), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(65236), IconProvider.AssistantInvoker))
+    End Sub
+
+    ''' <summary>
+    ''' Walks folder, then person, player, game directory, save folder and file. Each level stops at
+    ''' its first matching directory (the Exit For statements), so only that one is scanned.
+    ''' </summary>
+    Private Sub AddAppInitialization(ByVal folder As String, ByVal clientKey As String)
+        Try
+            If Not TemplateManager.ProcessProject(folder) Then
+                Dim amountOfPFSaves As Integer = TemplateProvider.ProcessProject(65240)
+                For Each person As DirectoryInfo In PartitionEventArgsRegistryOptions.DeployPackage(MemoryHelperRegistryOptions.ProcessProject(folder))
+                    If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(person), AspectResolver.ProcessProject(58561), TemplateProvider.ProcessProject(65248) <> 0) = 0 Then
+                        For Each player As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(person)
+                            If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(player), clientKey, TemplateProvider.ProcessProject(65256) <> 0) = 0 Then
+                                For Each gameDir As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(player)
+                                    If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(gameDir), AspectResolver.ProcessProject(58590), TemplateProvider.ProcessProject(65264) <> 0) = TemplateProvider.ProcessProject(65268) Or PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(gameDir), AspectResolver.ProcessProject(58607), TemplateProvider.ProcessProject(65272) <> 0) = TemplateProvider.ProcessProject(65276) Then
+
+                                        reg.ProcessProject(AspectResolver.ProcessProject(58626), CType(TemplateProvider.ProcessProject(65280), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(65284), IconProvider.AssistantInvoker))
+
+                                        For Each saveFolder As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(gameDir)
+                                            For Each gamerSave As FileInfo In ToolboxTreeRegistryOptions.ProcessProject(saveFolder)
+                                                ' The two file kinds go to separate dictionaries.
+                                                ' Only the first kind must also pass the equality
+                                                ' check against amountOfPFSaves; the second is
+                                                ' accepted without it.
+                                                If NetworkQueue.ProcessProject(LineQueue.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave)), AspectResolver.ProcessProject(58665)) Then
+                                                    If WindowScope.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave)) = amountOfPFSaves Then
+                                                        If TemplateManager.ProcessProject(DialogTableRegistryOptions.ProcessProject(gamerSave)) Then
+                                                            Dim pattern As New NetworkInfo(DialogQueueRegistryOptions.ProcessProject(gamerSave), ActivatorLayout.ProcessProject(LineQueue.ProcessProject(ControlRegistryOptions.ProcessProject(saveFolder)), AspectResolver.ProcessProject(58676), ""), TemplateProvider.ProcessProject(65296) <> 0)
+                                                            If pattern.IsValid Then
+                                                                Dim savedGame As New MemoryType(pattern, Me)
+                                                                ' The save is added to allSavedGames before its date
+                                                                ' key is placed, so ClearSaves can reach every valid
+                                                                ' save even when no free key was found.
+                                                                NetworkTableRegistryOptions.ProcessProject(allSavedGames, savedGame)
+                                                                ' A SortedDictionary allows only one entry per key,
+                                                                ' so when this save's date is already taken, the
+                                                                ' date shifted by Times is tried over the loop's
+                                                                ' range and the first free key is used. If every
+                                                                ' shifted key is taken, the save stays in
+                                                                ' allSavedGames but gets no entry in the tree.
+                                                                If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted, savedGame.cho()) Then
+                                                                    For Times As Integer = TemplateProvider.ProcessProject(65300) To TemplateProvider.ProcessProject(65308)
+                                                                        If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.cho(), Times)) = False Then
+                                                                            SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.cho(), Times), savedGame.chp())
+                                                                            Exit For
+                                                                        End If
+                                                                        ServerToken.cis()
+                                                                    Next
+                                                                Else
+                                                                    SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted, savedGame.cho(), savedGame.chp())
+                                                                End If
+                                                            End If
+                                                        End If
+                                                    End If
+                                                ElseIf NetworkQueue.ProcessProject(LineQueue.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave)), AspectResolver.ProcessProject(57985)) Then
+                                                    If TemplateManager.ProcessProject(DialogTableRegistryOptions.ProcessProject(gamerSave)) Then
+                                                        Dim pattern As New NetworkInfo(DialogQueueRegistryOptions.ProcessProject(gamerSave), ActivatorLayout.ProcessProject(LineQueue.ProcessProject(ControlRegistryOptions.ProcessProject(saveFolder)), AspectResolver.ProcessProject(58676), ""), TemplateProvider.ProcessProject(65312) <> 0)
+                                                        If pattern.IsValid Then
+                                                            Dim savedGame As New MemoryType(pattern, Me)
+                                                            NetworkTableRegistryOptions.ProcessProject(allSavedGames, savedGame)
+                                                            If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted2, savedGame.cho()) Then
+                                                                For Times As Integer = TemplateProvider.ProcessProject(65316) To TemplateProvider.ProcessProject(65324)
+                                                                    If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted2, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.cho(), Times)) = False Then
+                                                                        SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted2, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.cho(), Times), savedGame.chp())
+                                                                        Exit For
+                                                                    End If
+                                                                    ServerToken.cis()
+                                                                Next
+                                                            Else
+                                                                SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted2, savedGame.cho(), savedGame.chp())
+                                                            End If
+                                                        End If
+                                                    End If
+                                                End If
+                                                ServerToken.cis()
+                                            Next
+                                            ServerToken.cis()
+                                        Next
+
+                                        Exit For
+                                    End If
+                                    ServerToken.cis()
+                                Next
+
+                                Exit For
+                            End If
+                            ServerToken.cis()
+                        Next
+                        Exit For
+                    End If
+                    ServerToken.cis()
+                Next
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The constructor has already run DeployPackage. This second run starts with ClearSaves, so
+    ''' nodes from the first scan are released rather than listed twice.
+    ''' </summary>
+    Private Sub DeviceProvider_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        DeployPackage()
+    End Sub
+
+    Private Function FoundProfileFolder() As String
+        Try
+            Dim profiles As List(Of String) = PackageRegistryOptions.ProcessProject()
+
+            For Each person As DirectoryInfo In PartitionEventArgsRegistryOptions.DeployPackage(MemoryHelperRegistryOptions.ProcessProject(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65348), Environment.SpecialFolder))))
+                If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(person), AspectResolver.ProcessProject(58561), TemplateProvider.ProcessProject(65356) <> 0) = 0 Then
+                    For Each profileDir As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(person)
+
+                        If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(profileDir), AspectResolver.ProcessProject(58687), TemplateProvider.ProcessProject(65364) <> 0) = 0 Then
+                            For Each gamerSave As FileInfo In ToolboxTreeRegistryOptions.ProcessProject(profileDir)
+
+                                If NetworkQueue.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave), AspectResolver.ProcessProject(58710)) Then
+                                    ' A file that fails to read is skipped without ending the scan
+                                    ' of the other files and folders.
+                                    Try
+                                        For Each line As String In FormSerializerRegistryOptions.ProcessProject(DialogQueueRegistryOptions.ProcessProject(gamerSave), ConnectionSetRegistryOptions.ProcessProject())
+                                            If DomainLoader.ProcessProject(StoreCollection.ProcessProject(line), AspectResolver.ProcessProject(58731)) Then
+                                                Dim data As String = DockingPaneType.ProcessProject(line, TemplateProvider.ProcessProject(65376), ProjectInfoRegistryOptions.ProcessProject(line, AspectResolver.ProcessProject(58731)) + TemplateProvider.ProcessProject(65380))
+
+                                                If TemplateManager.ProcessProject(data) = False Then
+                                                    If PcitureSerializer.ProcessProject(profiles, data) = False Then
+                                                        QueueManager.ProcessProject(profiles, data)
+                                                    End If
+                                                End If
+                                            ElseIf DomainLoader.ProcessProject(StoreCollection.ProcessProject(line), AspectResolver.ProcessProject(58756)) Then
+                                                Dim data As String = DockingPaneType.ProcessProject(line, TemplateProvider.ProcessProject(65384), ProjectInfoRegistryOptions.ProcessProject(line, AspectResolver.ProcessProject(58756)) + TemplateProvider.ProcessProject(65388))
+
+                                                If TemplateManager.ProcessProject(data) = False Then
+                                                    If PcitureSerializer.ProcessProject(profiles, data) = False Then
+                                                        QueueManager.ProcessProject(profiles, data)
+                                                    End If
+                                                End If
+                                            End If
+                                            ServerToken.cis()
+                                        Next
+                                    Catch ex As Exception
+                                    End Try
+                                End If
+                                ServerToken.cis()
+                            Next
+
+                            Exit For
+                        End If
+                        ServerToken.cis()
+                    Next
+
+                    Exit For
+                End If
+                ServerToken.cis()
+            Next
+
+            If ConnectionManagerRegistryOptions.ProcessProject(profiles) > TemplateProvider.ProcessProject(65408) Then
+                Return ActivatorListRegistryOptions.ProcessProject(profiles, TemplateProvider.ProcessProject(65412))
+            End If
+        Catch ex As Exception
+        End Try
+
+        Return ConfigAttributeSelectionSite.lastCaption
+    End Function
+
+    ''' <summary>
+    ''' Each release has its own Try, so one node that fails does not stop the rest from being
+    ''' released.
+    ''' </summary>
+    Private Sub ClearSaves()
+        DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)))
+        For i As Integer = TemplateProvider.ProcessProject(65420) To SymbolAttributeRegistryOptions.ProcessProject(allSavedGames) - TemplateProvider.ProcessProject(65416)
+            Try
+                PcitureQueueRegistryOptions.ProcessProject(allSavedGames, i).CloneTreeNode()
+            Catch ex As Exception
+            End Try
+        Next
+        For Each gameSeconds As KeyValuePair(Of Date, Node) In PCSavesSorted
+            Try
+                PaneSettings.ProcessProject(BookmarkDictionaryRegistryOptions.ProcessProject(gameSeconds))
+            Catch ex As Exception
+            End Try
+        Next
+        For Each gameSeconds As KeyValuePair(Of Date, Node) In PCSavesSorted2
+            Try
+                PaneSettings.ProcessProject(BookmarkDictionaryRegistryOptions.ProcessProject(gameSeconds))
+            Catch ex As Exception
+            End Try
+        Next
+    End Sub
+    Public Sub SearchPage()
+        Me.ClearSaves()
+        PaneSettings.DeployPackage(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Holds one save's fields in the values array; the read-only properties index into it. The
+    ''' preview is loaded on demand by GetPreviewImage, not in the constructor.
+    ''' </summary>
+    Public NotInheritable Class NetworkInfo
+
+        Private values As String()
+        Private valid As Boolean
+        Private skipPreviewFlag As Boolean
+        Private previewImage As Image
+        Private previewBytes As Byte()
+
+#Region "Constructors"
+        Public Sub New(ByVal savePath As String, ByVal folderName As String, ByVal noPreview As Boolean)
+            Dim initialValues As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(120532))
+            initialValues(TemplateProvider.ProcessProject(120536)) = ""
+            initialValues(TemplateProvider.ProcessProject(120540)) = ""
+            initialValues(TemplateProvider.ProcessProject(120544)) = ""
+            initialValues(TemplateProvider.ProcessProject(120548)) = ""
+            Me.values = initialValues
+            valid = TemplateProvider.ProcessProject(120552) <> 0
+            Me.skipPreviewFlag = TemplateProvider.ProcessProject(120556) <> 0
+            previewImage = PcitureServiceSelectionSite.lastCaption
+            previewBytes = ClientManagerSelectionSite.lastCaption
+
+            Me.values(TemplateProvider.ProcessProject(120560)) = savePath
+            valid = TemplateProvider.ProcessProject(120564) <> 0
+            Me.skipPreviewFlag = noPreview
+            Try
+
+                ' When savePath fails this check, only the path field is set and the other fields
+                ' keep their empty strings.
+                If Not TemplateManager.ProcessProject(savePath) Then
+                    Me.values(TemplateProvider.ProcessProject(120568)) = SelectionContext.ShowNode(savePath)
+                    If DomainLoader.ProcessProject(Me.values(TemplateProvider.ProcessProject(120572)), AspectResolver.ProcessProject(19403)) Then
+
+                        Dim fileNameOnly As String = Me.values(TemplateProvider.ProcessProject(120576))
+                        Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(120580))
+                        separators(TemplateProvider.ProcessProject(120584)) = ChrW(TemplateProvider.ProcessProject(120588))
+                        Dim ea As String() = AssemblyCollection.DeployPackage(fileNameOnly, separators)
+
+                        ' The piece is counted back from the end of the split, so extra separators
+                        ' earlier in the name do not move it.
+                        Me.values(TemplateProvider.ProcessProject(120592)) = DockingPaneType.ProcessProject(ea(System.Linq.Enumerable.Count(Of String)(ea) - TemplateProvider.ProcessProject(120596)), TemplateProvider.ProcessProject(120600), TemplateProvider.ProcessProject(120604))
+
+                        Me.values(TemplateProvider.ProcessProject(120608)) = ActivatorLayout.ProcessProject(Me.values(TemplateProvider.ProcessProject(120612)), AddinInfo.ProcessProject(AspectResolver.ProcessProject(9956), Me.values(TemplateProvider.ProcessProject(120616))), "") ' save slot
+
+                    Else
+                        Me.values(TemplateProvider.ProcessProject(120620)) = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(XmlFileManager.ProcessProject(FormTreeSelectionSite.ProcessProject(New FileInfo(savePath))), AspectResolver.ProcessProject(110810), ""), AspectResolver.ProcessProject(110817), "") ' save slot
+                    End If
+
+                    Me.values(TemplateProvider.ProcessProject(120624)) = LineQueue.ProcessProject(folderName)
+                    valid = TemplateProvider.ProcessProject(120628) <> 0
+
+                    ' This loop only ever assigns one value to valid, so once a field fails the
+                    ' check, a later field cannot restore it.
+                    For i As Integer = TemplateProvider.ProcessProject(120636) To Me.values.Count() - TemplateProvider.ProcessProject(120632)
+                        If TemplateManager.ProcessProject(Me.values(i)) Then
+                            valid = TemplateProvider.ProcessProject(120640) <> 0
+                        End If
+                        ServerToken.cis()
+                    Next
+                End If
+            Catch ex As Exception
+                valid = TemplateProvider.ProcessProject(120648) <> 0
+            End Try
+        End Sub
+#End Region
+
+        ''' <summary>
+        ''' When the stored date cannot be read, the fallback value is returned instead. Saves that
+        ''' all fall back share that date, which is what drives the key-shifting loop in
+        ''' AddAppInitialization.
+        ''' </summary>
+        Public Function GetSaveDate() As Date
+            Try
+                Return AssemblyLayoutSelectionSite.ProcessProject(Me.values(TemplateProvider.ProcessProject(120488)))
+            Catch ex As Exception
+            End Try
+
+            Return DiskInfo.ProcessProject()
+        End Function
+
+#Region "Properties"
+        Public ReadOnly Property IsValid() As Boolean
+            Get
+                Return valid
+            End Get
+        End Property
+
+        Public ReadOnly Property FilePath() As String
+            Get
+                Return Me.values(TemplateProvider.ProcessProject(120492))
+            End Get
+        End Property
+
+        Public ReadOnly Property FileName() As String
+            Get
+                Return Me.values(TemplateProvider.ProcessProject(120496))
+            End Get
+        End Property
+
+        Public ReadOnly Property SaveSlot() As String
+            Get
+                Return Me.values(TemplateProvider.ProcessProject(120500))
+            End Get
+        End Property
+
+        Public ReadOnly Property FolderName() As String
+            Get
+                Return Me.values(TemplateProvider.ProcessProject(120504))
+            End Get
+        End Property
+
+        Public ReadOnly Property SkipPreview() As Boolean
+            Get
+                Return Me.skipPreviewFlag
+            End Get
+        End Property
+
+        Public ReadOnly Property PreviewData() As Byte()
+            Get
+                Return previewBytes
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' A loaded image is cached and returned without reading the file again. If loading yields
+        ''' Nothing, previewImage stays Nothing, so the next call reads the file again and
+        ''' previewBytes is overwritten.
+        ''' </summary>
+        Public Function GetPreviewImage() As Image
+            If previewImage IsNot Nothing Then Return previewImage
+
+            Dim reader As IconToken.DirectoryFactory = Nothing
+
+            If Me.IsValid Then
+                If Not Me.SkipPreview Then
+                    Try
+                        reader = New IconToken.DirectoryFactory(Me.FilePath, TemplateProvider.ProcessProject(120508) <> 0) With {.DeployPackage = TemplateProvider.ProcessProject(120512)}
+
+                        previewBytes = reader.ProcessProject(reader.ProcessProject(CType(TemplateProvider.ProcessProject(120516), IconToken.DirectoryFactory.TreeNodeSite)), CType(TemplateProvider.ProcessProject(120520), IconToken.DirectoryFactory.TreeNodeSite))
+
+                        Dim loadError As Exception = ProjectSettingsSelectionSite.lastCaption
+                        Dim loadStream As MemoryStream = DatabaseTypeSelectionSite.lastCaption
+                        Me.previewImage = ServerToken.ProcessProject(previewBytes, loadError, loadStream)
+                        ' The reader is closed here on the success path. The call after the outer
+                        ' Try repeats it for the paths that fall through.
+                        reader.ProcessProject(TemplateProvider.ProcessProject(120524) <> 0)
+                        If previewImage IsNot Nothing Then Return previewImage
+                    Catch ex As Exception
+                    End Try
+                End If
+            End If
+
+            ' Reaches here when the save is invalid, the preview is skipped or loading failed. In
+            ' the first two cases reader is still Nothing, so this call is wrapped in its own Try.
+            Try
+                reader.ProcessProject(TemplateProvider.ProcessProject(120528) <> 0)
+            Catch ex As Exception
+            End Try
+
+            Return PcitureServiceSelectionSite.lastCaption
+        End Function
+#End Region
+
+    End Class
+
+End Class

@@ -1,0 +1,465 @@
+Partial Public NotInheritable Class Emulator
+
+    Partial Public NotInheritable Class PartitionConverter
+
+        Partial Public NotInheritable Class OutlineEditor
+
+            Public lastCaption As List(Of SelectionStream)
+
+            ''' <summary>
+            ''' Inside this method the parameter lastCaption is the writer and Me.lastCaption is the
+            ''' record list. Me. is what selects the list, so it must stay on every use of the
+            ''' field.
+            ''' </summary>
+            Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
+                ' The count goes out before any record and is followed by a 0. The value passed
+                ' here also bounds the loop below.
+                Dim countWritten As Boolean = lastCaption.ProcessProject(XmlFileInfoSelectionSite.ProcessProject(Me.lastCaption), CType(20, IconToken.VectorDesigner.SelectionSerializer))
+                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(5, IconToken.VectorDesigner.SelectionSerializer))
+
+                ' Writes indices 0 to value minus 2. For example, a value of 5 writes four
+                ' records.
+                For index = 0 To XmlFileInfoSelectionSite.ProcessProject(Me.lastCaption) - 2
+                    IconFactorySelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                    ServerToken.cis()
+                Next
+            End Sub
+
+            ''' <summary>
+            ''' One record of six values: two Unknowns, resolution X and Y, start time and the
+            ''' custom message flag. The constructor reads them in declaration order, each followed
+            ''' by a call with 0.
+            ''' </summary>
+            Public NotInheritable Class SelectionStream
+                Public lastCaption As Integer 'Unknown
+                Public firstGenerator As Integer 'Unknown
+                Public firstOutput As Integer 'Resolution X
+                Public propStoreAvailable As Integer 'Resolution Y
+                Public wrapperMap As Integer 'Start Time
+                Public cem As Boolean 'Is Custom Message
+
+                Sub New(lastCaption As IconToken.DirectoryFactory)
+                    Me.lastCaption = 50 'NONE
+                    firstGenerator = 204 'NONE
+                    firstOutput = 150 'NONE
+                    propStoreAvailable = 150 'NONE
+                    wrapperMap = 20 'NONE
+                    cem = False 'NONE
+
+                    ' Read order must stay the same as the write order in ProcessProject. Each
+                    ' field read is followed by a call with 0, matching the 0 written after each
+                    ' value.
+                    Me.lastCaption = lastCaption.ProcessProject(CType(75, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    firstGenerator = lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    firstOutput = lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    wrapperMap = lastCaption.ProcessProject(CType(125, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    ' Only a stored -1 sets the flag. A stored 1, 0 or any other value leaves it
+                    ' False, which matches True being -1 as a Visual Basic integer.
+                    cem = lastCaption.ProcessProject(CType(131, IconToken.DirectoryFactory.TreeNodeSite)) = -1
+                    lastCaption.ProcessProject(52)
+                End Sub
+
+                ''' <summary>
+                ''' Here lastCaption is the writer and Me.lastCaption the first Unknown field. Each
+                ''' value below is followed by a write of 0, in declaration order.
+                ''' </summary>
+                Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
+                    Dim firstUnknownWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(78, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim firstPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(22, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim secondUnknownWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(46, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim secondPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(45, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim resolutionXWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(154, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim thirdPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(22, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim resolutionYWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(8, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim fourthPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(74, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim startTimeWritten As Boolean = lastCaption.ProcessProject(wrapperMap, CType(62, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim fifthPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(50, IconToken.VectorDesigner.SelectionSerializer))
+                    ' cem itself is never passed to a write; its state shows only in which pair of
+                    ' calls below runs. Both pairs pass 0 as the value and differ only in the
+                    ' second argument.
+                    If cem Then
+                        Dim customMessageWritten As Boolean = lastCaption.ProcessProject(0, CType(6, IconToken.VectorDesigner.SelectionSerializer))
+                        Dim customPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(151, IconToken.VectorDesigner.SelectionSerializer))
+                    Else
+                        Dim plainMessageWritten As Boolean = lastCaption.ProcessProject(0, CType(116, IconToken.VectorDesigner.SelectionSerializer))
+                        Dim plainPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(93, IconToken.VectorDesigner.SelectionSerializer))
+                    End If
+                End Sub
+            End Class
+        End Class
+
+        Public NotInheritable Class ConditionService
+
+            Public lastCaption As List(Of DomainAttribute)
+
+            Sub New(lastCaption As IconToken.DirectoryFactory)
+                ' The list is created before the loop. If the count is 1 or less, the section
+                ' leaves an empty list rather than Nothing.
+                Me.lastCaption = New List(Of DomainAttribute)
+
+                ' Record count is the read value minus 1. The call with 36 is made only before the
+                ' first record, so it is skipped when no record is read.
+                For index = 0 To lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite)) - 2
+
+                    If index = 0 Then
+                        lastCaption.ProcessProject(36)
+                    End If
+
+                    FunctionQueueSelectionSite.ProcessProject(Me.lastCaption, New DomainAttribute(lastCaption))
+                    ServerToken.cis()
+                Next
+            End Sub
+
+            Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
+                ' The count is written first, as the constructor reads the count before any record
+                ' to bound its loop.
+                Dim countWritten As Boolean = lastCaption.ProcessProject(TextFileDictionarySelectionSite.ProcessProject(Me.lastCaption), CType(12, IconToken.VectorDesigner.SelectionSerializer))
+                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(4, IconToken.VectorDesigner.SelectionSerializer))
+
+                ' Writes indices 0 to value minus 2. For example, a value of 3 writes two records.
+                For index = 0 To TextFileDictionarySelectionSite.ProcessProject(Me.lastCaption) - 2
+                    AspectCollectionSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                    ServerToken.cis()
+                Next
+            End Sub
+
+
+            ''' <summary>
+            ''' Four pear counters: bar, darksari, house and stables. They are read in that order,
+            ''' each followed by a call with 0, and written back in the same order by
+            ''' ProcessProject.
+            ''' </summary>
+            Public NotInheritable Class DomainAttribute
+                Public lastCaption As Integer 'Pears in bar
+                Public firstGenerator As Integer 'Pears in darksari
+                Public firstOutput As Integer 'Pears in house
+                Public propStoreAvailable As Integer 'Pears In Stables
+
+                Sub New(lastCaption As IconToken.DirectoryFactory)
+                    Me.lastCaption = 54 'NONE
+                    firstGenerator = 26 'NONE
+                    firstOutput = 159 'NONE
+                    propStoreAvailable = 101 'NONE
+
+                    Me.lastCaption = lastCaption.ProcessProject(CType(50, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    firstGenerator = lastCaption.ProcessProject(CType(78, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    firstOutput = lastCaption.ProcessProject(CType(153, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(157, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+
+                End Sub
+
+                Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
+
+                    ' Each counter is followed by a write of 0, mirroring the call with 0 after
+                    ' each read in the constructor.
+                    Dim barWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(123, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim barPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(93, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim darksariWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(37, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim darksariPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(72, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim houseWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(70, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim housePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(4, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim stablesWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(224, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim stablesPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(4, IconToken.VectorDesigner.SelectionSerializer))
+
+                End Sub
+
+            End Class
+
+        End Class
+
+        Public NotInheritable Class BuilderDictionary
+
+            Public lastCaption As List(Of StoreStream)
+
+            Public bzx As List(Of Integer)
+
+            Public firstGenerator As List(Of Integer)
+            Public bzy As Integer
+            Public bzz As Integer
+
+            Public firstOutput As Integer
+            Public propStoreAvailable As Integer
+            Public wrapperMap As Integer
+            Public lineDisposed As Integer
+
+            Sub New(lastCaption As IconToken.DirectoryFactory)
+                ' All three lists are created before any read. If a section yields no items, its
+                ' list is left empty rather than Nothing.
+                Me.lastCaption = New List(Of StoreStream)
+
+                bzx = New List(Of Integer)
+
+                firstGenerator = New List(Of Integer)
+
+                bzy = 12560
+                bzz = 14051
+
+                firstOutput = 97
+                propStoreAvailable = 213
+                wrapperMap = 68
+                lineDisposed = 115
+
+                ' Record count is the read value minus 1. For example, 5 reads four StoreStream
+                ' records. A value of 1 or less reads none, and the call with 10 below is then
+                ' never made.
+                For index = 0 To lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite)) - 2
+
+                    ' The call with 10 happens once, after the count is read and before the first
+                    ' record, not between records.
+                    If index = 0 Then
+                        lastCaption.ProcessProject(10)
+                    End If
+
+                    ReferenceContextSelectionSite.ProcessProject(Me.lastCaption, New StoreStream(lastCaption))
+                    ServerToken.cis()
+                Next
+
+                ' Item count is the read value minus 17. For example, 20 reads indices 0 to 2,
+                ' which is three items. A value of 17 or less reads none, and the skip of 54 never
+                ' happens.
+                For index = 0 To lastCaption.ProcessProject(CType(85, IconToken.DirectoryFactory.TreeNodeSite)) - 18
+
+                    If index = 0 Then
+                        lastCaption.ProcessProject(54)
+                    End If
+
+                    ' Each item is read and then followed by a call with 28, in the same way for
+                    ' every item.
+                    RegistryList.ProcessProject(bzx, lastCaption.ProcessProject(CType(80, IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.ProcessProject(28)
+                    ServerToken.cis()
+                Next
+
+                ' Item count is the read value minus 10. For example, 12 reads two items. A value
+                ' of 10 or less reads none, and the skip of 192 never happens.
+                For index = 0 To lastCaption.ProcessProject(CType(86, IconToken.DirectoryFactory.TreeNodeSite)) - 11
+
+                    If index = 0 Then
+                        lastCaption.ProcessProject(192)
+                    End If
+
+                    ' Same pattern as the first list, with 28 after every item.
+                    RegistryList.ProcessProject(Me.firstGenerator, lastCaption.ProcessProject(CType(73, IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.ProcessProject(28)
+                    ServerToken.cis()
+                Next
+
+                ' These six values are read only after all three lists, so where they are read
+                ' from depends on the list lengths. ProcessProject likewise writes them after both
+                ' integer lists.
+                bzy = lastCaption.ProcessProject(CType(70, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(0)
+                bzz = lastCaption.ProcessProject(CType(177, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(0)
+                firstOutput = lastCaption.ProcessProject(CType(175, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(73)
+                propStoreAvailable = lastCaption.ProcessProject(CType(225, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(61)
+                wrapperMap = lastCaption.ProcessProject(CType(230, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(32)
+                lineDisposed = lastCaption.ProcessProject(CType(138, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(15)
+
+            End Sub
+
+            Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
+                Dim countWritten As Boolean = lastCaption.ProcessProject(DeviceServiceSelectionSite.ProcessProject(Me.lastCaption), CType(36, IconToken.VectorDesigner.SelectionSerializer))
+                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(60, IconToken.VectorDesigner.SelectionSerializer))
+
+                ' Loop runs to the value minus 3. For example, 5 writes records 0 to 2, which is
+                ' three records.
+                For index = 0 To DeviceServiceSelectionSite.ProcessProject(Me.lastCaption) - 3
+                    ContextConverterSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                    ServerToken.cis()
+                Next
+
+                ' Write order is the first integer list, then the second, then the six values.
+                ' This matches the order in which the constructor reads bzx, firstGenerator and
+                ' then bzy through lineDisposed.
+                Dim firstListCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(bzx), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim firstListPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+
+                ' Writes indices 0 to value minus 2. For example, a value of 4 writes three items,
+                ' each value followed by a 0.
+                For index = 0 To OptionsDesigner.ProcessProject(bzx) - 2
+                    Dim firstListItemWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(bzx, index), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim firstListItemPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    ServerToken.cis()
+                Next
+
+                Dim secondListCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.firstGenerator), CType(5, IconToken.VectorDesigner.SelectionSerializer))
+                Dim secondListPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+
+                ' This loop runs to value minus 1. For example, a value of 4 writes all four
+                ' items, indices 0 to 3.
+                For index = 0 To OptionsDesigner.ProcessProject(Me.firstGenerator) - 1
+                    Dim secondListItemWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(Me.firstGenerator, index), CType(4, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim secondListItemPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    ServerToken.cis()
+                Next
+
+                Dim firstValueWritten As Boolean = lastCaption.ProcessProject(bzy, CType(3, IconToken.VectorDesigner.SelectionSerializer))
+                Dim firstValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim secondValueWritten As Boolean = lastCaption.ProcessProject(bzz, CType(3, IconToken.VectorDesigner.SelectionSerializer))
+                Dim secondValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim thirdValueWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(7, IconToken.VectorDesigner.SelectionSerializer))
+                Dim thirdValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim fourthValueWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(5, IconToken.VectorDesigner.SelectionSerializer))
+                Dim fourthValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim fifthValueWritten As Boolean = lastCaption.ProcessProject(wrapperMap, CType(10, IconToken.VectorDesigner.SelectionSerializer))
+                Dim fifthValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim sixthValueWritten As Boolean = lastCaption.ProcessProject(lineDisposed, CType(7, IconToken.VectorDesigner.SelectionSerializer))
+                Dim sixthValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+
+            End Sub
+
+            ''' <summary>
+            ''' Four grazing field pear counters: green, spring, summer and fall. They are read in
+            ''' that order and written back in that order, each value followed by a 0.
+            ''' </summary>
+            Public NotInheritable Class StoreStream
+
+                Public lastCaption As Integer 'Pears in grazing field green
+                Public firstGenerator As Integer 'Pears in grazing field spring
+                Public firstOutput As Integer 'Pears in grazing field summer
+                Public propStoreAvailable As Integer 'Pears in grazing field fall
+
+                Sub New(lastCaption As IconToken.DirectoryFactory)
+                    Me.lastCaption = 200 'NONE
+                    firstGenerator = 193 'NONE
+                    firstOutput = 127 'NONE
+                    propStoreAvailable = 115 'NONE
+
+                    Me.lastCaption = lastCaption.ProcessProject(CType(150, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    firstGenerator = lastCaption.ProcessProject(CType(69, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    firstOutput = lastCaption.ProcessProject(CType(111, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(203, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+
+                End Sub
+
+                Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
+
+                    Dim greenWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(33, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim greenPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(15, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim springWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(38, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim springPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(7, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim summerWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(104, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim summerPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim fallWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(22, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim fallPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+
+                End Sub
+
+            End Class
+
+        End Class
+
+        Partial Public NotInheritable Class ImageSet
+
+            Public lastCaption As List(Of ConnectionQueue)
+
+            Sub New(lastCaption As IconToken.DirectoryFactory)
+                Me.lastCaption = New List(Of ConnectionQueue)
+
+                ' Record count is the read value minus 1. For example, 3 reads two ConnectionQueue
+                ' records. The call with 80 is made only before the first.
+                For index = 0 To lastCaption.ProcessProject(CType(70, IconToken.DirectoryFactory.TreeNodeSite)) - 2
+
+                    If index = 0 Then
+                        lastCaption.ProcessProject(80)
+                    End If
+
+                    EditorInvokerSelectionSite.ProcessProject(Me.lastCaption, New ConnectionQueue(lastCaption))
+                    ServerToken.cis()
+                Next
+            End Sub
+
+            Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
+                ' The count is written before any record, followed by a 0.
+                Dim countWritten As Boolean = lastCaption.ProcessProject(ComponentDesignerSelectionSite.ProcessProject(Me.lastCaption), CType(20, IconToken.VectorDesigner.SelectionSerializer))
+                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(4, IconToken.VectorDesigner.SelectionSerializer))
+
+                ' Writes indices 0 to value minus 2. For example, a value of 3 writes two records.
+                For index = 0 To ComponentDesignerSelectionSite.ProcessProject(Me.lastCaption) - 2
+                    StubTreeSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                    ServerToken.cis()
+                Next
+
+            End Sub
+
+
+            Partial Public NotInheritable Class ConnectionQueue
+
+                ''' <summary>
+                ''' Ten values, read in declaration order. The last four are the scale's red, green
+                ''' and blue components and its strength, as labelled.
+                ''' </summary>
+                Public lastCaption As Integer 'Pears in hypno blend
+                Public firstGenerator As Integer 'Pears in bar
+                Public firstOutput As Integer 'Pears in rodeo
+                Public propStoreAvailable As Integer 'Spring/Summer Intensity
+                Public wrapperMap As Integer 'Horse Thing
+                Public lineDisposed As Integer 'Location Of Scale
+                Public parentQuery As Integer 'Scale Red
+                Public dataList As Integer 'Scale Green
+                Public syncObjectEnabled As Integer 'Scale Blue
+                Public sessionCache As Integer 'Scale Strength
+
+                Sub New(lastCaption As IconToken.DirectoryFactory)
+                    Me.lastCaption = 255 'NONE
+                    firstGenerator = 44 'NONE
+                    firstOutput = 209 'NONE
+                    propStoreAvailable = 180 'NONE
+                    wrapperMap = 88 'NONE
+                    lineDisposed = 104 'NONE
+                    parentQuery = 154 'NONE
+                    dataList = 15 'NONE
+                    syncObjectEnabled = 158 'NONE
+                    sessionCache = 130 'NONE
+
+                    ' Each field read is followed by a call with 0. Reordering these lines shifts
+                    ' every later field.
+                    Me.lastCaption = lastCaption.ProcessProject(CType(200, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    firstGenerator = lastCaption.ProcessProject(CType(59, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    firstOutput = lastCaption.ProcessProject(CType(76, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(152, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    wrapperMap = lastCaption.ProcessProject(CType(60, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    lineDisposed = lastCaption.ProcessProject(CType(120, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    parentQuery = lastCaption.ProcessProject(CType(155, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    dataList = lastCaption.ProcessProject(CType(49, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    syncObjectEnabled = lastCaption.ProcessProject(CType(149, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+                    sessionCache = lastCaption.ProcessProject(CType(123, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(0)
+
+                End Sub
+
+            End Class
+
+        End Class
+
+    End Class
+
+End Class

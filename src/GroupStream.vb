@@ -1,0 +1,342 @@
+Imports RedDeadRedemptionSaveEditor.Attributes
+Imports RedDeadRedemptionSaveEditor.Classes
+Imports RedDeadRedemptionSaveEditor.Classes.Worker
+
+Public NotInheritable Class GroupStream
+    Inherits UserControl
+
+    Private currentTreeNodes As New List(Of ResourceTree)
+    Private currentEditor As TemplateEditor = LineResolverSelectionSite.lastCaption
+    Public ReadOnly Property ProcessProject As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
+
+    Private aspectView As AspectEventArgs = TreeNodeDictionarySelectionSite.lastCaption
+    Private _reciver As LineAttribute = LineServiceSelectionSite.lastCaption
+
+    Public Sub New(registry As RegistryQueue)
+
+        ' This call is required by the designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+
+        Me.ProcessProject = registry
+        ' SearchPage() makes the same call on this list after tearing its entries down.
+        BuilderLoaderRegistryOptions.ProcessProject(currentTreeNodes)
+        Dim agr As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(75248))
+        agr(TemplateProvider.ProcessProject(75252)) = AspectResolver.ProcessProject(67830)
+        agr(TemplateProvider.ProcessProject(75256)) = AspectResolver.ProcessProject(67849)
+        agr(TemplateProvider.ProcessProject(75260)) = AspectResolver.ProcessProject(67870)
+        agr(TemplateProvider.ProcessProject(75264)) = AspectResolver.ProcessProject(67893)
+        agr(TemplateProvider.ProcessProject(75268)) = AspectResolver.ProcessProject(67914)
+        agr(TemplateProvider.ProcessProject(75272)) = AspectResolver.ProcessProject(67933)
+        agr(TemplateProvider.ProcessProject(75276)) = AspectResolver.ProcessProject(67942)
+        agr(TemplateProvider.ProcessProject(75280)) = AspectResolver.ProcessProject(67955)
+        agr(TemplateProvider.ProcessProject(75284)) = AspectResolver.ProcessProject(67974)
+        Dim arrFileText As String() = agr
+        Dim arrFiles As Image() = AssistantContextSelectionSite.ProcessProject(TemplateProvider.ProcessProject(75288))
+        ' arrFileText and actuaalImages are read with the same index i in the loop below,
+        ' whose bound comes from arrFileText, so this image array must hold at least as many
+        ' slots as there are entry texts.
+        Dim actualImages As Image() = arrFiles
+        Dim iconSize As Size
+
+        ConfigListSelectionSite.ProcessProject(iconSize)
+        actualImages(TemplateProvider.ProcessProject(75292)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68005))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75296))
+        ConfigListSelectionSite.ProcessProject(iconSize)
+        actualImages(TemplateProvider.ProcessProject(75300)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68022))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75304))
+        ConfigListSelectionSite.ProcessProject(iconSize)
+        actualImages(TemplateProvider.ProcessProject(75308)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(58781))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75312))
+        ConfigListSelectionSite.ProcessProject(iconSize)
+        actualImages(TemplateProvider.ProcessProject(75316)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68047))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75320))
+        ConfigListSelectionSite.ProcessProject(iconSize)
+        actualImages(TemplateProvider.ProcessProject(75324)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68072))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75328))
+        ConfigListSelectionSite.ProcessProject(iconSize)
+        actualImages(TemplateProvider.ProcessProject(75332)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(32319))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75336))
+        ConfigListSelectionSite.ProcessProject(iconSize)
+        actualImages(TemplateProvider.ProcessProject(75340)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68097))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75344))
+
+        ' This slot uses an explicit Size, and ConfigListSelectionSite is not called before it
+        ' as it is for the slots above.
+        actualImages(TemplateProvider.ProcessProject(75348)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68122))).ProcessProject(New Size(TemplateProvider.ProcessProject(75352), TemplateProvider.ProcessProject(75356)), TemplateProvider.ProcessProject(75360))
+        actualImages(TemplateProvider.ProcessProject(75364)) = BookmarkResolver.ProcessProject()
+        Dim actuaalImages As Image() = actualImages
+        '######################################################
+
+        'Add Parent Nodes
+        '######################################################
+
+        For i As Integer = 0 To arrFileText.Count - 1
+            ' This index gets an entry and the SplitMenuItem handler only when lineDisposed is
+            ' True. When it is not, nothing is added for it, so currentTreeNodes ends up with
+            ' one entry fewer than arrFileText.
+            If i = TemplateProvider.ProcessProject(75376) Then
+                If registry.ProcessProject.lineDisposed = True Then
+
+                    ' Unlike the other entries, the third argument here is the text combined
+                    ' with an extra string rather than the text itself.
+                    DriveLayoutRegistryOptions.ProcessProject(currentTreeNodes, New ResourceTree(arrFileText(i), actuaalImages(i), AddinInfo.ProcessProject(arrFileText(i), AspectResolver.ProcessProject(68147)), False, (i > TemplateProvider.ProcessProject(75384)), TemplateProvider.cfz(75388)))
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf SplitMenuItem))
+                End If
+            Else
+                DriveLayoutRegistryOptions.ProcessProject(currentTreeNodes, New ResourceTree(arrFileText(i), actuaalImages(i), arrFileText(i), False, (i > TemplateProvider.ProcessProject(75396)), TemplateProvider.cfz(75400)))
+                If i = 0 Then
+                    ' EventHandler needs a (sender, e) signature, so AddressOf binds the
+                    ' private two-argument overloads here. The public parameterless
+                    ' DeployPackage, ReduceImage, CloneTreeNode and SearchPage are different
+                    ' methods.
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf DeployPackage))
+                ElseIf i = TemplateProvider.ProcessProject(75404) Then
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf ReduceImage))
+                ElseIf i = TemplateProvider.ProcessProject(75408) Then
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf CloneTreeNode))
+                ElseIf i = TemplateProvider.ProcessProject(75412) Then
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf SearchPage))
+                ElseIf i = TemplateProvider.ProcessProject(75416) Then
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf Items))
+                ElseIf i = TemplateProvider.ProcessProject(75420) Then
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf GenerateConfig))
+                ElseIf i = TemplateProvider.ProcessProject(75424) Then
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf ShowNode))
+                ElseIf i = TemplateProvider.ProcessProject(75428) Then
+                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf PrintForm))
+                End If
+            End If
+
+            ServerToken.cis()
+
+        Next i
+        ' The editor is constructed only after the loop has finished adding entries.
+        currentEditor = New TemplateEditor(FunctionScopeRegistryOptions.ProcessProject(currentTreeNodes), False, False, PcitureServiceSelectionSite.lastCaption)
+        QueueList.ProcessProject(TreeNodeSettings.DeployPackage(ContextFactoryRegistryOptions.ProcessProject(Me)), currentEditor)
+    End Sub
+
+    Public Sub Items(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            ' Each call on the previous _reciver sits in its own Try. A failure, including the
+            ' one on the first call while _reciver still holds its initial value, is
+            ' swallowed, and a new LineAttribute is always created.
+            BitmapSet.DeployPackage(_reciver)
+        Catch ex As Exception
+        End Try
+        Try
+            PaneSettings.ProcessProject(_reciver)
+        Catch ex As Exception
+        End Try
+
+        _reciver = New LineAttribute(Me.ProcessProject)
+        Dim r As DialogResult = AssistantCollection.ProcessProject(_reciver, Me)
+    End Sub
+
+    Public Sub DeployPackage()
+        Try
+            ' Each entry is handled in its own Try, so one failing entry does not stop the
+            ' rest. The outer Try also covers a failure while reading the count.
+            For i As Integer = 0 To ViewLoaderRegistryOptions.ProcessProject(currentTreeNodes) - 1
+                Try
+                    ResourceCollection.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i), True)
+                Catch ex As Exception
+                End Try
+                ServerToken.cis()
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Public Sub CloneTreeNode()
+        Try
+            For i As Integer = 0 To ViewLoaderRegistryOptions.ProcessProject(currentTreeNodes) - 1
+                Try
+                    ' This is the same loop as DeployPackage(), but it passes False instead of
+                    ' True.
+                    ResourceCollection.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i), False)
+                Catch ex As Exception
+                End Try
+                ServerToken.cis()
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Public Sub SelectNode(Optional node As ResourceTree = Nothing)
+        ' node defaults to Nothing, in which case the editor receives a one-element array
+        ' holding Nothing.
+        currentEditor.ProcessProject(New ResourceTree() {node})
+    End Sub
+
+    ''' <summary>
+    ''' Both RemoveXmlFile and the SearchPage handler use this to update the tree.
+    ''' </summary>
+    Public Sub ReduceImage()
+        currentEditor.CloneTreeNode()
+    End Sub
+
+    ''' <summary>
+    ''' This follows the same save, registry call, then tree update order as the device dialog
+    ''' handler, but it has no Try, so an exception here propagates.
+    ''' </summary>
+    Private Sub DeployPackage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        currentEditor.DeployPackage()
+        ProcessProject.CloneTreeNode(ConfigAttributeSelectionSite.lastCaption)
+        currentEditor.CloneTreeNode()
+    End Sub
+
+    ''' <summary>
+    ''' Pending edits are saved before the dialog opens, and the tree is updated afterwards even
+    ''' if the dialog throws, because the Try swallows the exception.
+    ''' </summary>
+    Private Sub CloneTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        'Save any changes
+        currentEditor.DeployPackage()
+
+        Try
+            Dim iform As DeviceProvider
+            iform = New DeviceProvider(ProcessProject)
+            Dim r As DialogResult = AssistantCollection.ProcessProject(iform, ProcessProject)
+
+            ' Only Retry and Cancel reach the registry. Any other dialog result leaves it
+            ' untouched, and ajh is reset only after it has been handed over.
+            If r = System.Windows.Forms.DialogResult.Retry Then
+                ProcessProject.CloneTreeNode(iform.ajh)
+                iform.ajh = ConfigAttributeSelectionSite.lastCaption
+            ElseIf r = System.Windows.Forms.DialogResult.Cancel Then
+                ProcessProject.DeployPackage(iform.ajh)
+                iform.ajh = ConfigAttributeSelectionSite.lastCaption
+            End If
+        Catch ex As Exception
+        End Try
+
+        'Update Tree
+        currentEditor.CloneTreeNode()
+
+    End Sub
+
+    Private Sub ReduceImage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        currentEditor.DeployPackage()
+        ProcessProject.DeployPackage(ConfigAttributeSelectionSite.lastCaption)
+        currentEditor.CloneTreeNode()
+    End Sub
+
+    Private Sub SearchPage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        ' The handler does nothing at all when this check returns False, including saving
+        ' pending edits.
+        If ServerToken.cic(AspectResolver.ProcessProject(3493)) Then
+            'Save any changes
+            currentEditor.DeployPackage()
+
+            Dim tview As New PathEditor(Me.ProcessProject)
+            ' When this event on tview fires, RemoveXmlFile refreshes the tree through
+            ' ReduceImage().
+            DriveProvider.ProcessProject(ResourceResolverRegistryOptions.ProcessProject(tview), New EventHandler(AddressOf RemoveXmlFile))
+            DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)))
+            QueueList.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)), tview)
+            OptionsTree.ProcessProject(tview, CType(TemplateProvider.ProcessProject(75212), System.Windows.Forms.DockStyle))
+            ServerInfo.ProcessProject(tview)
+            ' When the count is below the threshold, the view is finalized and the tree
+            ' refreshed before the warning is shown.
+            If DeviceTypeRegistryOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(tview)) < TemplateProvider.ProcessProject(75216) Then
+                tview.GenerateConfig()
+                ReduceImage()
+                Dim result As DialogResult = GroupProvider.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(67474)), ServerToken.DeployPackage(AspectResolver.ProcessProject(67571)), System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Warning)
+            End If
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' aspectView is created on the first click and reused afterwards. When it already exists
+    ''' and the check returns True, only the second call runs and the view is not hosted again.
+    ''' When the check returns False, the existing view is hosted again without being recreated.
+    ''' </summary>
+    Private Sub GenerateConfig(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not aspectView Is Nothing Then
+            Dim result As Boolean = StoreQueueRegistryOptions.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)), aspectView)
+            If result = True Then
+                DatabaseEventArgsRegistryOptions.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)), aspectView)
+                Exit Sub
+            End If
+        Else
+            aspectView = New AspectEventArgs
+        End If
+        DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)))
+        QueueList.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)), aspectView)
+        OptionsTree.ProcessProject(aspectView, CType(TemplateProvider.ProcessProject(75228), System.Windows.Forms.DockStyle))
+        ServerInfo.ProcessProject(aspectView)
+    End Sub
+
+    Private Sub ShowNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            ' If the start fails, the exception is swallowed, so the click has no visible
+            ' effect.
+            Process.Start(ServerToken.DeployPackage(AspectResolver.ProcessProject(67604)))
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+    Private Sub PrintForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim iform As New EmulatorStream
+
+        PartitionAttribute.DeployPackage(iform, SolutionSerializer.DeployPackage(ProcessProject))
+
+        Dim r As DialogResult = AssistantCollection.ProcessProject(iform, ProcessProject)
+
+        ' This runs once the dialog returns, whatever its result. The same call is applied to
+        ' the previous _reciver in Items and to aspectView in SearchPage().
+        PaneSettings.ProcessProject(iform)
+    End Sub
+
+    Public Sub SplitMenuItem(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Try
+
+            ' This repeats the lineDisposed check made when the entry was added, because this
+            ' handler is Public and can be called directly.
+            If ProcessProject.ProcessProject.lineDisposed = True Then
+
+                ' The target is opened only when the first call returns False and the second
+                ' returns True. Any exception from either call or from Process.Start is
+                ' swallowed.
+                If Not TemplateManager.ProcessProject(ProcessProject.ProcessProject.am) Then
+                    If NetworkQueue.ProcessProject(ProcessProject.ProcessProject.am, AspectResolver.ProcessProject(4763)) Then
+                        Process.Start(ProcessProject.ProcessProject.am)
+                    End If
+                End If
+
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Teardown runs in this order: aspectView, then the editor, then every entry, then the
+    ''' list, then this control. Each entry has its own Try, so one failing entry does not stop
+    ''' the rest.
+    ''' </summary>
+    Public Sub SearchPage()
+        If Not aspectView Is Nothing Then
+            PaneSettings.ProcessProject(aspectView)
+        End If
+        If Not currentEditor Is Nothing Then
+            currentEditor.ReduceImage()
+        End If
+        ' currentEditor goes back to the value its field starts with. The list then gets the
+        ' same call the constructor makes before filling it.
+        currentEditor = LineResolverSelectionSite.lastCaption
+        For i As Integer = 0 To ViewLoaderRegistryOptions.ProcessProject(currentTreeNodes) - 1
+            Try
+                MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i).ReduceImage()
+            Catch ex As Exception
+            End Try
+        Next
+        BuilderLoaderRegistryOptions.ProcessProject(currentTreeNodes)
+        PaneSettings.DeployPackage(Me)
+    End Sub
+
+    Private Sub RemoveXmlFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ReduceImage()
+    End Sub
+End Class

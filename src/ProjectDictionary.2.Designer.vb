@@ -1,0 +1,40 @@
+Partial Public NotInheritable Class ProjectDictionary
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Panel_Main As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Panel_Menu As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents MainPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Label_Acceleration As DevComponents.DotNetBar.LabelX
+    Friend WithEvents PictureBox_ACCELERATION As PictureBox
+    Friend WithEvents PictureBox_MOUNT As PictureBox
+    Friend WithEvents ComboBox_Horse_Breed As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents PictureBox_SPEED As PictureBox
+    Friend WithEvents PictureBox_COURAGE As PictureBox
+    Friend WithEvents PictureBox_HANDLING As PictureBox
+    Friend WithEvents Label_Speed As DevComponents.DotNetBar.LabelX
+    Friend WithEvents Label_Courage As DevComponents.DotNetBar.LabelX
+    Friend WithEvents Label_Handling As DevComponents.DotNetBar.LabelX
+    Friend WithEvents SwitchButton_Sex As DevComponents.DotNetBar.Controls.SwitchButton
+    Friend WithEvents PictureBox_LEVEL As PictureBox
+    Friend WithEvents PictureBox_HEALTH As PictureBox
+    Friend WithEvents PictureBox_STAMINA As PictureBox
+    Friend WithEvents ComboBox_Mount As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents LabelX27 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX24 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX23 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents SuperTabStrip_TackAndServices As DevComponents.DotNetBar.SuperTabStrip
+    Friend WithEvents SuperTabItem_Mane As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabItem_Tale As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabItem_Saddle As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabItem_Saddlebags As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabItem_Stirrups As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabItem_Horns As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabItem_Blanket As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabItem_Bedroll As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents Button_Rename As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents SuperTooltip As DevComponents.DotNetBar.SuperTooltip
+    Friend WithEvents Slider_Cleanliness As DevComponents.DotNetBar.SliderItem
+    Friend WithEvents Label_DLC As DevComponents.DotNetBar.LabelX
+    Friend WithEvents ComboBox_Horse_Coat As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents Button_Settings As DevComponents.DotNetBar.ButtonX
+End Class

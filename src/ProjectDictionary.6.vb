@@ -1,0 +1,187 @@
+Imports System.Drawing.Drawing2D
+Imports DevComponents.AdvTree
+Imports DevComponents.Editors.DateTimeAdv
+
+Partial Public NotInheritable Class ProjectDictionary
+    Inherits System.Windows.Forms.UserControl
+
+    Private invokedFrames As ComponentModel.IContainer
+
+    Private globOptions As RegistryQueue
+
+    Private file_imager As Image
+
+    Private content_imager As Image
+
+    Private maxEmulators As EmulatorSite()
+
+    Private maxPackages As EmulatorLayout()
+
+    Private isMatch As Boolean
+
+    Private manageImageEnumerator As Image()
+
+    Private newDecoder As Emulator.PartitionConverter.PcitureSet
+
+    Private queryDecoder As Integer
+
+    Private isFlip As SortedDictionary(Of WindowStack, SortedDictionary(Of WindowStack, WindowStack()))
+
+    Private activeEncoder As SortedDictionary(Of WindowStack, SortedDictionary(Of WindowStack, Node))
+
+    Private createNext As Boolean
+
+    ''' <summary>
+    ''' Resets the view. Every teardown call sits in its own Try so one failure cannot stop the
+    ''' rest, and DoEvents keeps the UI responsive during long loops.
+    ''' </summary>
+    Public Sub PrintForm()
+        ' 0 <> 0 evaluates to False and 1 = 1 to True.
+        Me.isMatch = 0 <> 0
+
+        Me.createNext = 1 = 1
+
+
+        Me.startDecoder(SelectionHelper.setGrayScale(Me))
+        Me.saveFile(ScaledSize.handleFailure(SelectionHelper.setGrayScale(Me)))
+
+
+        Me.removeForm(UpdateList.drawFragment(SelectionHelper.setGrayScale(Me)))
+        Me.typeImage(SelectionHelper.setGrayScale(Me))
+
+        Me.globOptions = Me.new_options.nextCodeword
+        Me.file_imager = Me.new_options.resultCache
+        Me.content_imager = Me.new_options.resultCache
+
+        Me.manageImageEnumerator = Me.new_options.proceduresList
+        Me.newDecoder = Nothing
+        Me.queryDecoder = 0
+
+        Me.groupEncoders(Me.isFlip)
+
+        ' Each inner entry is torn down before constNode runs on its outer key.
+        For Each last_sorter In Me.activeEncoder
+            For Each with_comparer In last_sorter.Value
+                Try
+                    Me.buildFrame(with_comparer.Value, Me.new_options.resultCache)
+                Catch ex As Exception
+
+                End Try
+
+                Try
+                    Me.saveStory(with_comparer.Value)
+                Catch ex As Exception
+
+                End Try
+
+                Try
+                    with_comparer.Key.constNode()
+                Catch ex As Exception
+
+                End Try
+
+                Application.DoEvents()
+            Next
+
+            Try
+                last_sorter.Key.constNode()
+            Catch ex As Exception
+
+            End Try
+
+            Application.DoEvents()
+        Next
+
+        ' An empty array skips this loop; the array itself must be set for Count to work.
+        For name_mapper = 0 To Me.maxEmulators.Count - 1 Step 1
+            Try
+                Me.maxEmulators(name_mapper).proxies()
+            Catch ex As Exception
+
+            End Try
+
+            Application.DoEvents()
+        Next
+
+        For name_mapper = 0 To Me.maxPackages.Count - 1 Step 1
+            Try
+                Me.maxPackages(name_mapper).anchorTransform()
+            Catch ex As Exception
+
+            End Try
+
+            Application.DoEvents()
+        Next
+
+        Me.createNext = 1 = 1
+
+
+        Me.isMatch = 0 <> 0
+
+        Me.traceInner()
+    End Sub
+
+    ''' <summary>
+    ''' Does nothing unless globOptions, its fuzzyImage and newDecoder are all set.
+    ''' </summary>
+    Private Sub PrintForm(sender As Object, e As System.EventArgs)
+        If Me.globOptions IsNot Nothing Then
+            If Me.globOptions.fuzzyImage IsNot Nothing Then
+                If Me.newDecoder IsNot Nothing Then
+                    If Me.newDecoder IsNot Nothing Then
+                        ' Starts from the shared instance so the cleanup below has an object to
+                        ' call even if the constructor throws.
+                        Dim progress_bar As EmulatorManager = MainForm.progress_bar
+
+                        Try
+                            Me.globOptions.fuzzyImage(0 <> 0, 0 <> 0)
+                            progress_bar = New EmulatorManager(Me.newDecoder)
+                            With progress_bar
+                                .exc_properties(Me.newTraceDirector(Me.newHistoryComparer(Path.barGrayscale(MainResource.PxBUTTON_4551)._XScale(MainResource.PxOPTION_Button74276)._MinimumButtonSize(New Size))))
+
+                                ' Appends the selection's title to the dialog's existing caption.
+                                .Text = .Text & MainResource.PxTITLE_9956 & Me.newDecoder.GetTitle()
+
+                                Me.globOptions.fuzzyImage(0 <> 0, 0 <> 0)
+                                ' Modal, with globOptions as owner, so the call blocks until the
+                                ' dialog closes.
+                                Dim dialog_result As DialogResult = .ShowDialog(Me.globOptions)
+
+                                .startDecoder()
+                                .createQuery()
+                            End With
+                        Catch load_exception As Exception
+
+                            ' Has its own Try so a cleanup failure cannot stop the error message
+                            ' from showing.
+                            Try
+                                progress_bar.createQuery()
+                            Catch ex As Exception
+
+                            End Try
+
+                            progress_bar = MainForm.progress_bar
+
+                            Dim ap_return As DialogResult = MessageBox.Show(MainResource.searchPath(load_exception), MainResource.PxERROR_4230, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
+
+                        ' Runs after both the success and the failure path.
+                        Try
+                            progress_bar.createQuery()
+                        Catch ex As Exception
+
+                        End Try
+
+                        progress_bar = MainForm.progress_bar
+
+                        Me.globOptions.fuzzyImage(0 <> 0, 0 <> 0)
+                    End If
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub SplitMenuItem(sender As Object, e As System.EventArgs)
+        Me.ReduceImage()
+    End Sub
+End Class

@@ -1,0 +1,210 @@
+Imports System.ComponentModel
+Imports System.Windows.Forms
+Imports DevComponents.DotNetBar.SuperGrid
+Imports Emulator
+Imports Emulator.ArraySettings
+Imports Emulator.TypeSettings
+Imports X360.Xbox360
+Imports X360.Other
+
+
+Partial Public NotInheritable Class QueueProvider
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents firstGenerator As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents firstOutput As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents propStoreAvailable As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents wrapperMap As DevComponents.DotNetBar.SuperTabControlPanel
+
+    ''' <summary>
+    ''' Every handler that reaches into ahs.ProcessProject.ProcessProject checks all three levels
+    ''' and does nothing if any of them is Nothing.
+    ''' </summary>
+    Dim ahs As RegistryQueue
+    Dim aie As Emulator.DeviceLoader.IconType
+    Dim aif As Emulator.DeviceLoader.ContextManager
+    Dim aig As Emulator.DeviceLoader.ReferenceFactory
+    ''' <summary>
+    ''' The three aie handlers do nothing while aie is Nothing, so edits to their fields are dropped
+    ''' until it is set.
+    ''' </summary>
+    Private Sub AllocateToolbox(sender As Object, e As EventArgs)
+        If Not aie Is Nothing Then
+            aie.firstOutput = SolutionFactory.ProcessProject(CommandOptionsRegistryOptions.ProcessProject(Me))
+        End If
+
+    End Sub
+    Private Sub ShowMethod(sender As Object, e As EventArgs)
+        If Not aie Is Nothing Then
+            aie.propStoreAvailable = SolutionFactory.ProcessProject(OutlineSiteRegistryOptions.ProcessProject(Me))
+        End If
+    End Sub
+    Private Sub DisposeServer(sender As Object, e As EventArgs)
+        If Not aie Is Nothing Then
+            aie.wrapperMap = SolutionFactory.ProcessProject(ConditionDictionaryRegistryOptions.ProcessProject(Me))
+        End If
+    End Sub
+    ''' <summary>
+    ''' Copies four values from the entry at index projection of bvr into the fields, then makes
+    ''' that same entry the write-back target.
+    ''' </summary>
+    Private Sub ProcessQueue(ByVal projection As Integer)
+
+        ' Cleared before the fields are filled, so the aif handlers below do nothing while this
+        ' runs and the previously selected entry is not overwritten with the new entry's values.
+        ' If any level of the ahs chain is Nothing, aif stays Nothing and later edits to these
+        ' fields are dropped.
+        aif = Nothing
+        If Not ahs Is Nothing Then
+            If Not ahs.ProcessProject Is Nothing Then
+                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
+                    DialogManager.ProcessProject(MethodSettingsRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection).lastCaption)
+                    Action.ProcessProject(ToolboxInfoRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection).cdr)
+                    Action.ProcessProject(EditorQueueRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection).firstGenerator)
+                    Action.ProcessProject(ServerInfoRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection).firstOutput)
+                    ' Assigned only after all four fields hold this entry's values, so write-backs
+                    ' can only reach an entry whose values are showing.
+                    aif = PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection)
+
+
+                End If
+
+            End If
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs on each selection change and reloads the fields from the newly chosen index.
+    ''' </summary>
+    Private Sub EditContext(sender As Object, e As EventArgs)
+        ProcessQueue(LineType.ProcessProject(WindowQueueRegistryOptions.ProcessProject(Me)))
+    End Sub
+
+    Private Sub IncreaseDevice(sender As Object, e As EventArgs)
+        If Not aif Is Nothing Then
+            aif.lastCaption = SolutionFactory.ProcessProject(MethodSettingsRegistryOptions.ProcessProject(Me))
+        End If
+    End Sub
+    ''' <summary>
+    ''' These three handlers store the field value through CSng, so the entry holds a Single and any
+    ''' extra precision in the field is rounded on write-back.
+    ''' </summary>
+    Private Sub DisposeTextFile(sender As Object, e As EventArgs)
+        If Not aif Is Nothing Then
+            aif.cdr = CSng(AspectInvoker.ProcessProject(ToolboxInfoRegistryOptions.ProcessProject(Me)))
+        End If
+    End Sub
+    Private Sub AllocateOutline(sender As Object, e As EventArgs)
+        If Not aif Is Nothing Then
+            aif.firstGenerator = CSng(AspectInvoker.ProcessProject(EditorQueueRegistryOptions.ProcessProject(Me)))
+        End If
+    End Sub
+    Private Sub CopyAssistant(sender As Object, e As EventArgs)
+        If Not aif Is Nothing Then
+            aif.firstOutput = CSng(AspectInvoker.ProcessProject(ServerInfoRegistryOptions.ProcessProject(Me)))
+        End If
+    End Sub
+    ''' <summary>
+    ''' These four handlers write straight into ahs.ProcessProject.ProcessProject rather than into a
+    ''' selected entry, so they do not depend on ProcessQueue or DeployDatabase having run.
+    ''' </summary>
+    Private Sub LoadDatabase(sender As Object, e As EventArgs)
+        If Not ahs Is Nothing Then
+            If Not ahs.ProcessProject Is Nothing Then
+                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
+                    ahs.ProcessProject.ProcessProject.firstOutput = SolutionFactory.ProcessProject(DeviceInvokerRegistryOptions.ProcessProject(Me))
+                End If
+            End If
+        End If
+
+    End Sub
+    Private Sub ListEmulator(sender As Object, e As EventArgs)
+        If Not ahs Is Nothing Then
+            If Not ahs.ProcessProject Is Nothing Then
+                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
+                    ahs.ProcessProject.ProcessProject.wrapperMap = SolutionFactory.ProcessProject(BookmarkAttributeRegistryOptions.ProcessProject(Me))
+                End If
+            End If
+        End If
+    End Sub
+    Private Sub DisposeActivator(sender As Object, e As EventArgs)
+        If Not ahs Is Nothing Then
+            If Not ahs.ProcessProject Is Nothing Then
+                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
+                    ahs.ProcessProject.ProcessProject.firstGenerator = SolutionFactory.ProcessProject(SolutionStreamRegistryOptions.ProcessProject(Me))
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub SearchWindow(sender As Object, e As EventArgs)
+        If Not ahs Is Nothing Then
+            If Not ahs.ProcessProject Is Nothing Then
+                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
+                    ahs.ProcessProject.ProcessProject.propStoreAvailable = SolutionFactory.ProcessProject(MemoryTableRegistryOptions.ProcessProject(Me))
+                End If
+            End If
+        End If
+
+    End Sub
+
+    Private Sub DeployDatabase(ByVal projection As Integer)
+        ' Cleared first for the same reason as aif in ProcessQueue: the aig handlers stay inert
+        ' while the fields are loaded from the entry at index projection of bvp.
+        aig = Nothing
+        If Not ahs Is Nothing Then
+            If Not ahs.ProcessProject Is Nothing Then
+                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
+                    ReferenceEventArgs.ProcessProject(AddinQueueRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection).cdp)
+                    DialogManager.ProcessProject(ActivatorInvokerRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection).firstGenerator)
+                    DialogManager.ProcessProject(FileTreeRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection).lastCaption)
+                    DialogManager.ProcessProject(DiskHelperRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection).firstOutput)
+                    ' Set last, once all four fields show this entry.
+                    aig = StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection)
+                End If
+
+            End If
+
+        End If
+    End Sub
+    Private Sub UpdatePath(sender As Object, e As EventArgs)
+        DeployDatabase(LineType.ProcessProject(BitmapEditorRegistryOptions.ProcessProject(Me)))
+    End Sub
+    ''' <summary>
+    ''' The aig handlers do nothing until DeployDatabase has found a complete ahs chain.
+    ''' </summary>
+    Private Sub ExtractOptions(sender As Object, e As EventArgs)
+        If Not aig Is Nothing Then
+            aig.cdp = DockingPaneStack.ProcessProject(AddinQueueRegistryOptions.ProcessProject(Me))
+        End If
+    End Sub
+    Private Sub DisposeDatabase(sender As Object, e As EventArgs)
+        If Not aig Is Nothing Then
+            aig.firstGenerator = SolutionFactory.ProcessProject(ActivatorInvokerRegistryOptions.ProcessProject(Me))
+        End If
+    End Sub
+
+    Private Sub SaveAction(sender As Object, e As EventArgs)
+        If Not aig Is Nothing Then
+            aig.lastCaption = SolutionFactory.ProcessProject(FileTreeRegistryOptions.ProcessProject(Me))
+        End If
+    End Sub
+
+    Private Sub PrintDrive(sender As Object, e As EventArgs)
+        If Not aig Is Nothing Then
+            aig.firstOutput = SolutionFactory.ProcessProject(DiskHelperRegistryOptions.ProcessProject(Me))
+        End If
+    End Sub
+
+    Public Sub DeployPackage()
+        ReferenceHelperRegistryOptions.ProcessProject(ActivityOptionsRegistryOptions.ProcessProject(Me))
+        ReferenceHelperRegistryOptions.ProcessProject(DockingPaneTreeRegistryOptions.ProcessProject(Me))
+        ReferenceHelperRegistryOptions.ProcessProject(ResourceTableRegistryOptions.ProcessProject(Me))
+        ReferenceHelperRegistryOptions.ProcessProject(TreeNodeFactoryRegistryOptions.ProcessProject(Me))
+        ReferenceHelperRegistryOptions.ProcessProject(ContextManagerRegistryOptions.ProcessProject(Me))
+        PaneSettings.DeployPackage(Me)
+    End Sub
+
+End Class
