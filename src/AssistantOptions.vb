@@ -134,10 +134,10 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Public Shared Function CloneTreeNode() As Boolean
         Dim targetCreated As Boolean = RedDeadRedemptionSaveEditor.AssistantOptions.SearchPage()
-        If Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder())) AndAlso Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder())) Then
-            Dim sourceDirectory As DirectoryInfo = New DirectoryInfo(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
-            Dim sourceFiles As FileInfo() = sourceDirectory.GetFiles()
-            For Each sourceFile As FileInfo In sourceFiles
+        If System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder())) AndAlso System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder())) Then
+            Dim sourceDirectory As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
+            Dim sourceFiles As System.IO.FileInfo() = sourceDirectory.GetFiles()
+            For Each sourceFile As System.IO.FileInfo In sourceFiles
                 sourceFile.CopyTo(PluginAttribute.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder(), AspectResolver.ProcessProject(474), sourceFile.Name))
                 ServerToken.cis()
             Next
@@ -164,7 +164,7 @@ Public NotInheritable Class AssistantOptions
             PackageContext.ProcessProject(targetError)
             VectorProvider.ProcessProject()
         End Try
-        Return Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
+        Return System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
     End Function
     ''' <summary>
     ''' This creates the target folder only when it is missing. It returns False both when the
@@ -172,9 +172,9 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Private Shared Function SearchPage() As Boolean
         Try
-            If Not Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder())) Then
-                Directory.CreateDirectory(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()))
-                Return Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()))
+            If Not System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder())) Then
+                System.IO.Directory.CreateDirectory(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()))
+                Return System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()))
             End If
         Catch createError As Exception
             PackageContext.ProcessProject(createError)
@@ -187,9 +187,9 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Private Shared Function GenerateConfig() As Boolean
         Try
-            If Not Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder())) Then
-                Directory.CreateDirectory(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
-                Return Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
+            If Not System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder())) Then
+                System.IO.Directory.CreateDirectory(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
+                Return System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
             End If
         Catch createError As Exception
             PackageContext.ProcessProject(createError)
@@ -232,7 +232,7 @@ Public NotInheritable Class AssistantOptions
             Dim message As String = LineQueue.ProcessProject(PageOptions.ProcessProject(BuilderDesigner.ProcessProject(WindowType.ProcessProject(errCode, AspectResolver.ProcessProject(11142)), 4, "0"c), 0, 24))
 
             Dim randomGen As Random = ServerManagerRegistryOptions.ProcessProject()
-            Dim di As DirectoryInfo = New DirectoryInfo(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), model))
+            Dim di As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), model))
             ' The script name includes the current file count of the folder plus two values
             ' from the same Random, so a new name does not repeat an earlier script's count.
             ' For example, a folder holding 3 files gives a name containing "3".
@@ -240,7 +240,7 @@ Public NotInheritable Class AssistantOptions
             Dim text As String = String.Concat(arg)
             ' If a file whose name holds the message marker already exists, its path replaces
             ' the new name. Only the first match is used.
-            For Each fileInfo As FileInfo In di.GetFiles()
+            For Each fileInfo As System.IO.FileInfo In di.GetFiles()
                 If DomainLoader.ProcessProject(LineQueue.ProcessProject(fileInfo.Name), AspectResolver.ProcessProject(3868) & message & AspectResolver.ProcessProject(19403)) Then
                     text = DialogQueueRegistryOptions.ProcessProject(fileInfo)
                     Exit For
@@ -275,7 +275,7 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Public Shared Function DeployPackage(lastCaption As String) As Boolean
         Try
-            For Each runningProcess As Process In AssistantTableRegistryOptions.ProcessProject()
+            For Each runningProcess As System.Diagnostics.Process In AssistantTableRegistryOptions.ProcessProject()
                 If DomainLoader.ProcessProject(DiskListRegistryOptions.ProcessProject(PageEditorRegistryOptions.ProcessProject(runningProcess)), ServerToken.DeployPackage(AspectResolver.ProcessProject(80895))) Then Return True
                 ServerToken.cis()
             Next

@@ -69,7 +69,7 @@ Public NotInheritable Class BookmarkManager
 
     Private Sub BookmarkManager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim input As Stream = Nothing
-        Dim output As FileStream = Nothing
+        Dim output As System.IO.FileStream = Nothing
         Me._lastError = Nothing
         Try
             ' A missing name, url or path, or a size of zero or less, skips the download; the
@@ -86,7 +86,7 @@ Public NotInheritable Class BookmarkManager
                         Dim x As Integer = 1
                         Dim size As Integer = 0
                         input = client.OpenRead(Me._url)
-                        output = New FileStream(Me._filePath, FileMode.OpenOrCreate, FileAccess.Write)
+                        output = New System.IO.FileStream(Me._filePath, FileMode.OpenOrCreate, FileAccess.Write)
                         ' OpenOrCreate keeps existing bytes, so truncation is needed if the delete
                         ' above failed; otherwise a shorter download would leave old bytes at the
                         ' end.
@@ -127,7 +127,7 @@ Public NotInheritable Class BookmarkManager
                         If Me._markFile Then
                             Try
                                 If My.Computer.FileSystem.FileExists(Me._filePath) Then
-                                    Dim info As New FileInfo(Me._filePath)
+                                    Dim info As New System.IO.FileInfo(Me._filePath)
                                     info.Attributes = FileAttributes.ReadOnly
                                 End If
                             Catch
@@ -167,7 +167,7 @@ Public NotInheritable Class BookmarkManager
         If Me._markFile Then
             Try
                 If My.Computer.FileSystem.FileExists(Me._filePath) Then
-                    Dim info As New FileInfo(Me._filePath)
+                    Dim info As New System.IO.FileInfo(Me._filePath)
                     info.Attributes = FileAttributes.Hidden
                 End If
             Catch

@@ -62,7 +62,7 @@ Partial Class ComponentTree
         ActivatorAttribute.ProcessProject(NodeStreamSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(109180) <> 0)
         StreamStack.ProcessProject(NodeStreamSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(109184) <> 0)
         GroupInfo.ProcessProject(NodeStreamSelectionSite.ProcessProject(Me), New System.Drawing.Point(TemplateProvider.ProcessProject(109188), TemplateProvider.ProcessProject(109192)))
-        Control.ProcessProject(NodeStreamSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(109196) <> 0)
+        ControlProxy.ProcessProject(NodeStreamSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(109196) <> 0)
         ProjectAttribute.DeployPackage(NodeStreamSelectionSite.ProcessProject(Me), AspectResolver.ProcessProject(59088))
         ActionProvider.ProcessProject(NodeStreamSelectionSite.ProcessProject(Me), ConnectionTokenSelectionSite.ProcessProject(Me))
         PageResolver.ProcessProject(NodeStreamSelectionSite.ProcessProject(Me), ViewContextSelectionSite.ProcessProject(Me))

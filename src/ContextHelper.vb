@@ -1,4 +1,4 @@
-Imports Emulator
+Imports RedDeadRedemptionSaveEditor.Emulator
 Imports RDR2
 
 Public NotInheritable Class ContextHelper

@@ -276,7 +276,7 @@ Public NotInheritable Class DeploymentDictionary
         ' The picker gets the ids already listed. LoadedIcons.Add throws if a name is already a
         ' key.
         Dim dialog As New ProcessLoader(editor, GetItemIds())
-        dialog.Icon = Icon.FromHandle(CType(Button_Add.Image, Bitmap).GetHicon())
+        dialog.Icon = Icon.FromHandle(CType(Button_Add.Image, System.Drawing.Bitmap).GetHicon())
         If dialog.ShowDialog(editor) = DialogResult.OK Then
             ProcessProject(False)
             Dim selectedCount As Integer = 0

@@ -97,17 +97,17 @@ Public NotInheritable Class DeviceProvider
         Try
             If Not TemplateManager.ProcessProject(folder) Then
                 Dim amountOfPFSaves As Integer = TemplateProvider.ProcessProject(65240)
-                For Each person As DirectoryInfo In PartitionEventArgsRegistryOptions.DeployPackage(MemoryHelperRegistryOptions.ProcessProject(folder))
+                For Each person As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.DeployPackage(MemoryHelperRegistryOptions.ProcessProject(folder))
                     If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(person), AspectResolver.ProcessProject(58561), TemplateProvider.ProcessProject(65248) <> 0) = 0 Then
-                        For Each player As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(person)
+                        For Each player As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(person)
                             If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(player), clientKey, TemplateProvider.ProcessProject(65256) <> 0) = 0 Then
-                                For Each gameDir As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(player)
+                                For Each gameDir As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(player)
                                     If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(gameDir), AspectResolver.ProcessProject(58590), TemplateProvider.ProcessProject(65264) <> 0) = TemplateProvider.ProcessProject(65268) Or PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(gameDir), AspectResolver.ProcessProject(58607), TemplateProvider.ProcessProject(65272) <> 0) = TemplateProvider.ProcessProject(65276) Then
 
                                         reg.ProcessProject(AspectResolver.ProcessProject(58626), CType(TemplateProvider.ProcessProject(65280), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(65284), IconProvider.AssistantInvoker))
 
-                                        For Each saveFolder As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(gameDir)
-                                            For Each gamerSave As FileInfo In ToolboxTreeRegistryOptions.ProcessProject(saveFolder)
+                                        For Each saveFolder As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(gameDir)
+                                            For Each gamerSave As System.IO.FileInfo In ToolboxTreeRegistryOptions.ProcessProject(saveFolder)
                                                 ' The two file kinds go to separate dictionaries.
                                                 ' Only the first kind must also pass the equality
                                                 ' check against amountOfPFSaves; the second is
@@ -197,12 +197,12 @@ Public NotInheritable Class DeviceProvider
         Try
             Dim profiles As List(Of String) = PackageRegistryOptions.ProcessProject()
 
-            For Each person As DirectoryInfo In PartitionEventArgsRegistryOptions.DeployPackage(MemoryHelperRegistryOptions.ProcessProject(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65348), Environment.SpecialFolder))))
+            For Each person As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.DeployPackage(MemoryHelperRegistryOptions.ProcessProject(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65348), Environment.SpecialFolder))))
                 If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(person), AspectResolver.ProcessProject(58561), TemplateProvider.ProcessProject(65356) <> 0) = 0 Then
-                    For Each profileDir As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(person)
+                    For Each profileDir As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(person)
 
                         If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(profileDir), AspectResolver.ProcessProject(58687), TemplateProvider.ProcessProject(65364) <> 0) = 0 Then
-                            For Each gamerSave As FileInfo In ToolboxTreeRegistryOptions.ProcessProject(profileDir)
+                            For Each gamerSave As System.IO.FileInfo In ToolboxTreeRegistryOptions.ProcessProject(profileDir)
 
                                 If NetworkQueue.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave), AspectResolver.ProcessProject(58710)) Then
                                     ' A file that fails to read is skipped without ending the scan
@@ -331,7 +331,7 @@ Public NotInheritable Class DeviceProvider
                         Me.values(TemplateProvider.ProcessProject(120608)) = ActivatorLayout.ProcessProject(Me.values(TemplateProvider.ProcessProject(120612)), AddinInfo.ProcessProject(AspectResolver.ProcessProject(9956), Me.values(TemplateProvider.ProcessProject(120616))), "") ' save slot
 
                     Else
-                        Me.values(TemplateProvider.ProcessProject(120620)) = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(XmlFileManager.ProcessProject(FormTreeSelectionSite.ProcessProject(New FileInfo(savePath))), AspectResolver.ProcessProject(110810), ""), AspectResolver.ProcessProject(110817), "") ' save slot
+                        Me.values(TemplateProvider.ProcessProject(120620)) = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(XmlFileManager.ProcessProject(FormTreeSelectionSite.ProcessProject(New System.IO.FileInfo(savePath))), AspectResolver.ProcessProject(110810), ""), AspectResolver.ProcessProject(110817), "") ' save slot
                     End If
 
                     Me.values(TemplateProvider.ProcessProject(120624)) = LineQueue.ProcessProject(folderName)

@@ -10,6 +10,9 @@ Friend NotInheritable Class EditorAttribute
     ''' set it.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As EditorAttribute
+    Friend Shared Function ProcessProject(ByVal text As String) As Long
+        Return Microsoft.VisualBasic.CompilerServices.Conversions.ToLong(text)
+    End Function
 End Class
 
 Friend NotInheritable Class EditorAttributeRegistryOptions

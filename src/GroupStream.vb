@@ -269,7 +269,7 @@ Public NotInheritable Class GroupStream
         Try
             ' If the start fails, the exception is swallowed, so the click has no visible
             ' effect.
-            Process.Start(ServerToken.DeployPackage(AspectResolver.ProcessProject(67604)))
+            System.Diagnostics.Process.Start(ServerToken.DeployPackage(AspectResolver.ProcessProject(67604)))
         Catch ex As Exception
         End Try
 
@@ -300,7 +300,7 @@ Public NotInheritable Class GroupStream
                 ' swallowed.
                 If Not TemplateManager.ProcessProject(ProcessProject.ProcessProject.am) Then
                     If NetworkQueue.ProcessProject(ProcessProject.ProcessProject.am, AspectResolver.ProcessProject(4763)) Then
-                        Process.Start(ProcessProject.ProcessProject.am)
+                        System.Diagnostics.Process.Start(ProcessProject.ProcessProject.am)
                     End If
                 End If
 

@@ -55,9 +55,9 @@ Public NotInheritable Class IconToken
             filePath = fileName
             Try
                 If readWrite Then
-                    baseStream = New FileStream(fileName, CType(TemplateProvider.ProcessProject(121444), FileMode), CType(TemplateProvider.ProcessProject(121448), FileAccess))
+                    baseStream = New System.IO.FileStream(fileName, CType(TemplateProvider.ProcessProject(121444), FileMode), CType(TemplateProvider.ProcessProject(121448), FileAccess))
                 Else
-                    baseStream = New FileStream(fileName, CType(TemplateProvider.ProcessProject(121452), FileMode), CType(TemplateProvider.ProcessProject(121456), FileAccess))
+                    baseStream = New System.IO.FileStream(fileName, CType(TemplateProvider.ProcessProject(121452), FileMode), CType(TemplateProvider.ProcessProject(121456), FileAccess))
                 End If
                 reader = New BinaryReader(baseStream)
                 ' Position is set before closed gets its final value. The setter is skipped
@@ -811,6 +811,74 @@ Public NotInheritable Class IconToken
             Return ActivatorLayout.ProcessProject(SymbolProviderSelectionSite.ProcessProject(data), AspectResolver.ProcessProject(19403), "")
         End Function
 
+        ' The names the obfuscated callers use for the members above.
+        Public Property DeployPackage As Long
+            Get
+                Return Position
+            End Get
+            Set(ByVal value As Long)
+                Position = value
+            End Set
+        End Property
+
+        Public ReadOnly Property DeployPackage(ByVal count As Integer, Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.LittleEndian) As String
+            Get
+                Return ReadString(count, endian)
+            End Get
+        End Property
+
+        Public Function ProcessProject() As Long
+            Return Length
+        End Function
+
+        Public Function ProcessProject(ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As Integer
+            Return ReadInt32(endian)
+        End Function
+
+        Public Function ProcessProject(ByVal count As Integer, ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As Byte()
+            Return ReadBytes(count, endian)
+        End Function
+
+        Public Sub ProcessProject(ByVal resetErrors As Boolean)
+            Close(resetErrors)
+        End Sub
+
+        Public Sub ProcessProject(ByVal count As Integer)
+            Skip(count)
+        End Sub
+
+        Public Function clu(ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As UInteger
+            Return ReadUInt32(endian)
+        End Function
+
+        Public Function clv(ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As Short
+            Return ReadInt16(endian)
+        End Function
+
+        Public Function clw(ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As UShort
+            Return ReadUInt16(endian)
+        End Function
+
+        Public Function clx(ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As Single
+            Return ReadSingle(endian)
+        End Function
+
+        Public Function cly(ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As Long
+            Return ReadInt64(endian)
+        End Function
+
+        Public Function clz(ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As ULong
+            Return ReadUInt64(endian)
+        End Function
+
+        Public Function clr() As Byte
+            Return ReadByte()
+        End Function
+
+        Public Function clt(ByVal count As Integer, ByVal endian As IconToken.DirectoryFactory.TreeNodeSite) As String
+            Return ReadHexString(count, endian)
+        End Function
+
         ''' <summary>
         ''' Kind of storage behind the reader.
         ''' </summary>
@@ -896,7 +964,7 @@ Public NotInheritable Class IconToken
             Try
                 ' This is the only FileStream in the file opened with an explicit FileShare
                 ' value.
-                baseStream = New FileStream(filePath, CType(TemplateProvider.ProcessProject(121892), FileMode), CType(TemplateProvider.ProcessProject(121896), FileAccess), CType(TemplateProvider.ProcessProject(121900), FileShare))
+                baseStream = New System.IO.FileStream(filePath, CType(TemplateProvider.ProcessProject(121892), FileMode), CType(TemplateProvider.ProcessProject(121896), FileAccess), CType(TemplateProvider.ProcessProject(121900), FileShare))
                 ' Seeks the raw stream before the BinaryWriter exists; Position is then set
                 ' again through the writer.
                 PackageScopeSelectionSite.ProcessProject(baseStream, TemplateProvider.ProcessProject(121904))
@@ -929,7 +997,7 @@ Public NotInheritable Class IconToken
             filePath = fileName
             deleteOnClose = TemplateProvider.ProcessProject(121936) <> 0
             Try
-                baseStream = New FileStream(fileName, CType(TemplateProvider.ProcessProject(121940), FileMode), CType(TemplateProvider.ProcessProject(121944), FileAccess))
+                baseStream = New System.IO.FileStream(fileName, CType(TemplateProvider.ProcessProject(121940), FileMode), CType(TemplateProvider.ProcessProject(121944), FileAccess))
                 writer = New BinaryWriter(baseStream)
                 Position = TemplateProvider.ProcessProject(121948)
                 closed = TemplateProvider.ProcessProject(121952) <> 0
@@ -1465,6 +1533,75 @@ Public NotInheritable Class IconToken
                 index += TemplateProvider.ProcessProject(121844)
             End While
             Return data
+        End Function
+
+        ' The names the obfuscated callers use for the members above. The value overloads of
+        ' ProcessProject pick the write by the value's type.
+        Public Property DeployPackage As Long
+            Get
+                Return Position
+            End Get
+            Set(ByVal value As Long)
+                Position = value
+            End Set
+        End Property
+
+        Public ReadOnly Property DeployPackage(ByVal text As String, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.LittleEndian) As Boolean
+            Get
+                Return WriteString(text, endian)
+            End Get
+        End Property
+
+        Public Function ProcessProject() As Long
+            Return Length
+        End Function
+
+        Public Function ProcessProject(ByVal resetErrors As Boolean) As Boolean
+            Return Close(resetErrors)
+        End Function
+
+        Public Function ProcessProject(ByVal value As Byte) As Boolean
+            Return WriteByte(value)
+        End Function
+
+        Public Function ProcessProject(ByVal value As Byte(), ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+            Return WriteBytes(value, endian)
+        End Function
+
+        Public Function ProcessProject(ByVal value As Integer, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+            Return WriteInt32(value, endian)
+        End Function
+
+        Public Function ProcessProject(ByVal value As UInteger, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+            Return WriteUInt32(value, endian)
+        End Function
+
+        Public Function ProcessProject(ByVal value As Short, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+            Return WriteInt16(value, endian)
+        End Function
+
+        Public Function ProcessProject(ByVal value As UShort, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+            Return WriteUInt16(value, endian)
+        End Function
+
+        Public Function ProcessProject(ByVal value As Single, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+            Return WriteSingle(value, endian)
+        End Function
+
+        Public Function ProcessProject(ByVal value As Long, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+            Return WriteInt64(value, endian)
+        End Function
+
+        Public Function ProcessProject(ByVal value As ULong, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+            Return WriteUInt64(value, endian)
+        End Function
+
+        Public Function cmb() As Byte()
+            Return GetBytes()
+        End Function
+
+        Public Function cmd(ByVal count As Integer) As Boolean
+            Return WritePadding(count)
         End Function
 
         ''' <summary>

@@ -113,8 +113,8 @@ Public NotInheritable Class LineAttribute
             AdvTree1.Nodes.Clear()
             Dim nodes As New List(Of Node)
             ' A missing folder throws here. The outer Try then leaves the tree empty.
-            Dim files As FileInfo() = New DirectoryInfo(GameSaveDirectory).GetFiles()
-            For Each attributeFile As FileInfo In files
+            Dim files As System.IO.FileInfo() = New System.IO.DirectoryInfo(GameSaveDirectory).GetFiles()
+            For Each attributeFile As System.IO.FileInfo In files
                 ' A failure on one file skips only that file.
                 Try
                     If attributeFile.Name.ToLower().Contains(".attr") Then
@@ -289,14 +289,14 @@ Public NotInheritable Class LineAttribute
     ' Writes the decrypted content of a line attribute to a file
     Private Function ExportNode(attributeNode As Node, fileName As String) As Boolean
         Try
-            Dim attributeFile As FileInfo = TryCast(attributeNode.Tag, FileInfo)
+            Dim attributeFile As System.IO.FileInfo = TryCast(attributeNode.Tag, System.IO.FileInfo)
             If attributeFile IsNot Nothing Then
                 If attributeFile.Exists Then
                     If attributeFile.Name.ToLower().EndsWith(".attr") Then
                         ' Export reads the partner data file, not the .attr file. It decrypts
                         ' first and then decompresses, and any failed step returns False with
                         ' nothing written.
-                        Dim dataFile As New FileInfo(attributeFile.FullName.Replace(".attr", ""))
+                        Dim dataFile As New System.IO.FileInfo(attributeFile.FullName.Replace(".attr", ""))
                         If dataFile IsNot Nothing Then
                             If dataFile.Exists Then
                                 Dim data As Byte() = Nothing
@@ -342,11 +342,11 @@ Public NotInheritable Class LineAttribute
     ' Removes both files of a line attribute after confirmation
     Private Function DeleteNode(attributeNode As Node) As Boolean
         Try
-            Dim attributeFile As FileInfo = TryCast(attributeNode.Tag, FileInfo)
+            Dim attributeFile As System.IO.FileInfo = TryCast(attributeNode.Tag, System.IO.FileInfo)
             If attributeFile IsNot Nothing Then
                 If attributeFile.Exists Then
                     If attributeFile.Name.ToLower().EndsWith(".attr") Then
-                        Dim dataFile As New FileInfo(attributeFile.FullName.Replace(".attr", ""))
+                        Dim dataFile As New System.IO.FileInfo(attributeFile.FullName.Replace(".attr", ""))
                         If dataFile IsNot Nothing Then
                             If dataFile.Exists Then
                                 ' Defaults to No, so pressing Enter does not delete.

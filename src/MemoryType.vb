@@ -158,7 +158,7 @@ Public NotInheritable Class MemoryType
             DeployPackage()
             If PInfo IsNot Nothing Then
                 Dim dial = New DialogScope(Trim(PInfo.ReduceImage))
-                dial.Icon = ServerToken.ProcessProject(New Bitmap(Me.ProfileEditButton.Image))
+                dial.Icon = ServerToken.ProcessProject(New System.Drawing.Bitmap(Me.ProfileEditButton.Image))
                 ' PMain.DeployPackage runs only when the dialog returns OK.
                 If dial.ShowDialog(PMain) = DialogResult.OK Then
                     PMain.DeployPackage()
@@ -287,7 +287,7 @@ Public NotInheritable Class MemoryType
             If PInfo.ProcessProject Then
                 ' Stripping the file name leaves the folder, for example "C:\s\a.sav" becomes
                 ' "C:\s\".
-                Dim PConfig = Process.Start("explorer.exe", Replace(PInfo.ProcessProject, IO.Path.GetFileName(PInfo.ProcessProject), ""))
+                Dim PConfig = System.Diagnostics.Process.Start("explorer.exe", Replace(PInfo.ProcessProject, IO.Path.GetFileName(PInfo.ProcessProject), ""))
             End If
         End If
     End Sub

@@ -116,11 +116,11 @@ Public NotInheritable Class PackageDictionary
     ''' Builds a group from a folder. Each file becomes an item named from the file, and each
     ''' subfolder becomes a nested group, built by recursion with no depth limit.
     ''' </summary>
-    Private Function GetGroup(ByVal folder As DirectoryInfo) As GroupAttribute
+    Private Function GetGroup(ByVal folder As System.IO.DirectoryInfo) As GroupAttribute
         Dim result As New GroupAttribute(ControlRegistryOptions.ProcessProject(folder), Labels)
-        Dim files As FileInfo() = ToolboxTreeRegistryOptions.ProcessProject(folder)
+        Dim files As System.IO.FileInfo() = ToolboxTreeRegistryOptions.ProcessProject(folder)
         Dim buffer As Byte()
-        For Each item As FileInfo In files
+        For Each item As System.IO.FileInfo In files
             ' Reset for every file, so each read starts from the same initial value rather
             ' than the previous file's bytes.
             buffer = ClientManagerSelectionSite.lastCaption
@@ -131,7 +131,7 @@ Public NotInheritable Class PackageDictionary
             End If
             ServerToken.cis()
         Next
-        For Each subFolder As DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(folder)
+        For Each subFolder As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(folder)
             Dim added As Boolean = result.AddGroup(GetGroup(subFolder))
             ServerToken.cis()
         Next

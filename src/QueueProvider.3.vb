@@ -1,9 +1,9 @@
 Imports System.ComponentModel
 Imports System.Windows.Forms
 Imports DevComponents.DotNetBar.SuperGrid
-Imports Emulator
-Imports Emulator.ArraySettings
-Imports Emulator.TypeSettings
+Imports RedDeadRedemptionSaveEditor.Emulator
+Imports RedDeadRedemptionSaveEditor.Emulator.ArraySettings
+Imports RedDeadRedemptionSaveEditor.Emulator.TypeSettings
 Imports X360.Xbox360
 Imports X360.Other
 

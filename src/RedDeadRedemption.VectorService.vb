@@ -1159,7 +1159,7 @@ Partial Public NotInheritable Class VectorService
             If setInsCustom Then
                 If Not TemplateManager.ProcessProject(customUserPath) Then
                     If NetworkQueue.ProcessProject(customUserPath, AspectResolver.ProcessProject(4763)) Then
-                        Dim openedLink As Process = RegistryProvider.ProcessProject(customUserPath)
+                        Dim openedLink As System.Diagnostics.Process = RegistryProvider.ProcessProject(customUserPath)
                     End If
                 End If
             End If

@@ -20,6 +20,9 @@ End Class
 
 Friend NotInheritable Class ReferenceConverter
     Friend Shared ReadOnly lastCaption As ReferenceConverter
+    Friend Shared Function ProcessProject() As DevComponents.DotNetBar.SuperTooltipInfo
+        Return New DevComponents.DotNetBar.SuperTooltipInfo()
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceConverterSelectionSite

@@ -224,6 +224,9 @@ End Class
 
 Friend NotInheritable Class FileStream
     Protected Friend Shared ReadOnly lastCaption As FileStream
+    Friend Shared Sub ProcessProject(ByVal info As DevComponents.DotNetBar.SuperTooltipInfo, ByVal text As String)
+        info.FooterText = text
+    End Sub
 End Class
 
 Friend NotInheritable Class FileTable

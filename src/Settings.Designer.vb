@@ -1368,12 +1368,6 @@ Friend NotInheritable Class StreamTypeSelectionSite
 
 End Class
 
-Friend NotInheritable Class Stub
-
-    Friend Shared ReadOnly lastCaption As Stub
-
-End Class
-
 Friend NotInheritable Class StubAttribute
 
     Protected Friend Shared ReadOnly lastCaption As StubAttribute

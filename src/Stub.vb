@@ -1,4 +1,4 @@
-Imports IconToken
+Imports RedDeadRedemptionSaveEditor.IconToken
 
 Public NotInheritable Class Stub
 

@@ -1,6 +1,6 @@
 Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.Rendering
-Imports Emulator.BitmapEditor
+Imports RedDeadRedemptionSaveEditor.Emulator.BitmapEditor
 Imports RedDeadRedemptionSaveEditor.ServerContext
 
 Public NotInheritable Class XmlFileDictionary

@@ -13,7 +13,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.RedDeadRedemptionSaveEditor.MainForm
+            Me.MainForm = Global.RedDeadRedemptionSaveEditor.VectorService
         End Sub
 
     End Class

@@ -1,0 +1,88 @@
+' Typed placeholder fields that the obfuscated files read (never assigned: each is Nothing).
+Friend NotInheritable Class ConfigAttributeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As String
+End Class
+
+Friend NotInheritable Class PcitureServiceSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Image
+End Class
+
+Friend NotInheritable Class DatabaseTypeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Global.System.IO.MemoryStream
+End Class
+
+Friend NotInheritable Class TemplateConverterSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As WindowStack
+End Class
+
+Friend NotInheritable Class TreeNodeTableSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As EventArgs
+End Class
+
+Friend NotInheritable Class WindowContextSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Global.System.IO.Stream
+End Class
+
+Friend NotInheritable Class ServerHelperSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As List(Of DevComponents.AdvTree.Node)
+End Class
+
+Friend NotInheritable Class LineResolverSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As TemplateEditor
+End Class
+
+Friend NotInheritable Class PcitureDictionarySelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Global.System.IO.BinaryWriter
+End Class
+
+Friend NotInheritable Class ToolbarSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Global.System.Security.Cryptography.CryptoStream
+End Class
+
+Friend NotInheritable Class SymbolTokenSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Icon
+End Class
+
+Friend NotInheritable Class ConfigConverterSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Global.System.IO.BinaryReader
+End Class
+
+Friend NotInheritable Class CommandInvokerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As BuilderSettings
+End Class
+
+Friend NotInheritable Class MenuResolverSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As String
+End Class
+
+Friend NotInheritable Class GroupResolverSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As WindowStack()
+End Class
+
+Friend NotInheritable Class TreeNodeSetSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Global.System.Security.Cryptography.ICryptoTransform
+End Class
+
+Friend NotInheritable Class DatabaseLayoutSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DevComponents.DotNetBar.MetroTileItem
+End Class
+
+Friend NotInheritable Class TreeNodeDictionarySelectionSite
+    Protected Friend Shared ReadOnly lastCaption As AspectEventArgs
+End Class
+
+Friend NotInheritable Class LineServiceSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As LineAttribute
+End Class
+
+Friend NotInheritable Class CommandTypeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As Dictionary(Of String, WindowStack())
+End Class
+
+Friend NotInheritable Class NodeTypeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DevComponents.AdvTree.Node
+End Class
+
+Friend NotInheritable Class ViewServiceSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As IconProvider
+End Class
