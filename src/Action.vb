@@ -1,5 +1,96 @@
 #Region " Classes "
 
+Friend NotInheritable Class ActionAttributeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ActionAttributeRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+
+Friend NotInheritable Class ActionCollection
+    Protected Friend Shared ReadOnly lastCaption As ActionCollection
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.ElementStyle)
+        form.ElementStyle2 = value
+    End Sub
+End Class
+
+Friend NotInheritable Class ActionContextRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ActionContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Shops_Main_6
+    End Function
+End Class
+
+Friend NotInheritable Class ActionHelperSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ActionHelperSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue)) As Dictionary(Of TKey, TValue).Enumerator
+        Return dictionary.GetEnumerator()
+    End Function
+End Class
+
+Friend NotInheritable Class ActionInfo
+    Protected Friend Shared ReadOnly lastCaption As ActionInfo
+    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.SymmetricAlgorithm, ByVal value As Integer)
+        algorithm.BlockSize = value
+    End Sub
+End Class
+
+Friend NotInheritable Class ActionInvokerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ActionInvokerSelectionSite
+    Friend Shared Function ProcessProject() As Dictionary(Of UInteger, Dictionary(Of UInteger, Integer))
+        Return New Dictionary(Of UInteger, Dictionary(Of UInteger, Integer))()
+    End Function
+End Class
+
+Friend NotInheritable Class ActionListSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ActionListSelectionSite
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SliderItem, ByVal value As Integer)
+        item.Value = value
+    End Sub
+End Class
+
+Friend NotInheritable Class ActionLoader
+    Protected Friend Shared ReadOnly lastCaption As ActionLoader
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Global.System.IO.BinaryReader
+        Return New Global.System.IO.BinaryReader(stream)
+    End Function
+End Class
+
+Friend NotInheritable Class ActionProvider
+    Protected Friend Shared ReadOnly lastCaption As ActionProvider
+    Friend Shared Sub ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal connector As DevComponents.AdvTree.NodeConnector)
+        tree.NodesConnector = connector
+    End Sub
+End Class
+
+Friend NotInheritable Class ActionScopeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ActionScopeSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
+        Return form.LikesLabel
+    End Function
+End Class
+
+Friend NotInheritable Class ActionSerializerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ActionSerializerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal totalWidth As Integer, ByVal paddingChar As Char) As String
+        Return text.PadRight(totalWidth, paddingChar)
+    End Function
+End Class
+
+Friend NotInheritable Class ActionSet
+    Protected Friend Shared ReadOnly lastCaption As ActionSet
+    Friend Shared Sub ProcessProject(ByVal input As DevComponents.Editors.DoubleInput, ByVal value As Double)
+        input.MinValue = value
+    End Sub
+End Class
+
+Friend NotInheritable Class ActionSettingsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ActionSettingsRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream)
+        stream.Close()
+    End Sub
+End Class
+
 ''' <summary>
 ''' Every class in this file is NotInheritable and holds one Shared ReadOnly field typed as the
 ''' class itself. Only the declaration initializer or a Shared Sub New may assign such a field.
@@ -11,6 +102,9 @@ End Class
 
 Friend NotInheritable Class ActionStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActionStackRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
+        Return form.TabItem_Gangs
+    End Function
 End Class
 
 Friend NotInheritable Class ActionStreamRegistryOptions
@@ -19,10 +113,16 @@ End Class
 
 Friend NotInheritable Class ActionStreamSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ActionStreamSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SliderItem
+        Return form.Slider_Cleanliness
+    End Function
 End Class
 
 Friend NotInheritable Class ActionTable
     Protected Friend Shared ReadOnly lastCaption As ActionTable
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Global.System.Drawing.Color)
+        control.ForeColor = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActionTableRegistryOptions
@@ -39,6 +139,9 @@ End Class
 
 Friend NotInheritable Class ActionTokenSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ActionTokenSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.ButtonX
+        Return form.Button_Rename
+    End Function
 End Class
 
 Friend NotInheritable Class ActionTreeRegistryOptions
@@ -56,6 +159,9 @@ Friend NotInheritable Class ActionType
     ''' caller.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As ActionType
+    Friend Shared Function ProcessProject(ByVal point As Global.System.Drawing.Point) As Integer
+        Return point.Y
+    End Function
 End Class
 
 Friend NotInheritable Class ActionTypeRegistryOptions

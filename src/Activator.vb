@@ -19,6 +19,9 @@ Friend NotInheritable Class ActivatorAttribute
     ''' which is anywhere in this assembly.
     ''' </summary>
     Protected Friend Shared ReadOnly lastCaption As ActivatorAttribute
+    Friend Shared Sub ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal value As Boolean)
+        tree.DragDropEnabled = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorAttributeRegistryOptions
@@ -52,6 +55,9 @@ End Class
 
 Friend NotInheritable Class ActivatorContext
     Protected Friend Shared ReadOnly lastCaption As ActivatorContext
+    Friend Shared Sub ProcessProject(ByVal column As Global.System.Windows.Forms.DataGridViewColumn, ByVal value As Global.System.Windows.Forms.DataGridViewAutoSizeColumnMode)
+        column.AutoSizeMode = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorContextRegistryOptions
@@ -64,6 +70,9 @@ End Class
 
 Friend NotInheritable Class ActivatorConverterSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ActivatorConverterSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As Global.System.Windows.Forms.PictureBox
+        Return form.PictureBox_HANDLING
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorDesigner
@@ -88,6 +97,9 @@ End Class
 
 Friend NotInheritable Class ActivatorEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorEditorRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As DriveStream, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.MainPanel = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorEditorSelectionSite
@@ -104,6 +116,9 @@ End Class
 
 Friend NotInheritable Class ActivatorEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorEventArgsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX131
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorEventArgsSelectionSite
@@ -112,6 +127,9 @@ End Class
 
 Friend NotInheritable Class ActivatorFactory
     Protected Friend Shared ReadOnly lastCaption As ActivatorFactory
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal value As String)
+        item.Text = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorFactoryRegistryOptions
@@ -128,6 +146,9 @@ End Class
 
 Friend NotInheritable Class ActivatorInfo
     Protected Friend Shared ReadOnly lastCaption As ActivatorInfo
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabItem)
+        form.SuperTabItem1 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorInfoRegistryOptions
@@ -144,6 +165,9 @@ End Class
 
 Friend NotInheritable Class ActivatorInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Vignettas_Ambient_1
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorInvokerSelectionSite
@@ -152,22 +176,37 @@ End Class
 
 Friend NotInheritable Class ActivatorLayout
     Protected Friend Shared ReadOnly lastCaption As ActivatorLayout
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal oldValue As String, ByVal newValue As String) As String
+        Return text.Replace(oldValue, newValue)
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorLayoutRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX112
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorLayoutSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ActivatorLayoutSelectionSite
+    Friend Shared Sub ProcessProject(ByVal form As ComponentTree, ByVal value As DevComponents.AdvTree.AdvTree)
+        form.AdvTree_Settings = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorList
     Protected Friend Shared ReadOnly lastCaption As ActivatorList
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.NodeConnector
+        Return form.NodeConnector3
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As List(Of String), ByVal index As Integer) As String
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorListSelectionSite
@@ -176,10 +215,20 @@ End Class
 
 Friend NotInheritable Class ActivatorLoader
     Protected Friend Shared ReadOnly lastCaption As ActivatorLoader
+    Friend Shared Sub ProcessProject(ByVal image As Global.System.Drawing.Image)
+        image.Dispose()
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorLoaderRegistryOptions
+End Class
+
+Friend NotInheritable Class ActivatorLoaderSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ActivatorLoaderSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As Global.System.Windows.Forms.DataGridViewCell()
+        Return New Global.System.Windows.Forms.DataGridViewCell(length - 1) {}
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorManager
@@ -200,6 +249,9 @@ End Class
 
 Friend NotInheritable Class ActivatorProvider
     Protected Friend Shared ReadOnly lastCaption As ActivatorProvider
+    Friend Shared Sub ProcessProject(ByVal connector As DevComponents.AdvTree.NodeConnector, ByVal value As Global.System.Drawing.Color)
+        connector.LineColor = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorProviderRegistryOptions
@@ -229,10 +281,16 @@ End Class
 
 Friend NotInheritable Class ActivatorResolver
     Protected Friend Shared ReadOnly lastCaption As ActivatorResolver
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DeviceProvider) As DevComponents.AdvTree.AdvTree
+        Return form.PCAdvTree
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorResolverSelectionSite
@@ -241,6 +299,9 @@ End Class
 
 Friend NotInheritable Class ActivatorScope
     Protected Friend Shared ReadOnly lastCaption As ActivatorScope
+    Friend Shared Function ProcessProject(ByVal e As Global.System.ComponentModel.RunWorkerCompletedEventArgs) As Object
+        Return e.Result
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorScopeRegistryOptions
@@ -253,6 +314,9 @@ End Class
 
 Friend NotInheritable Class ActivatorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ActivatorSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Mane
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorSerializer
@@ -289,10 +353,16 @@ End Class
 
 Friend NotInheritable Class ActivatorSettings
     Protected Friend Shared ReadOnly lastCaption As ActivatorSettings
+    Friend Shared Sub ProcessProject(ByVal panel As DevComponents.DotNetBar.SuperTabControlPanel, ByVal item As DevComponents.DotNetBar.SuperTabItem)
+        panel.TabItem = item
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorSettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As String
+        Return file.Name
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorSettingsSelectionSite
@@ -305,6 +375,9 @@ End Class
 
 Friend NotInheritable Class ActivatorSiteSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ActivatorSiteSelectionSite
+    Friend Shared Sub ProcessProject(ByVal dictionary As Dictionary(Of String, WindowStack()), ByVal key As String, ByVal value As WindowStack())
+        dictionary.Add(key, value)
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorStack
@@ -325,6 +398,9 @@ End Class
 ''' </summary>
 Friend NotInheritable Class ActivatorStream
     Protected Friend Shared ReadOnly lastCaption As ActivatorStream
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As String)
+        control.Text = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorStreamRegistryOptions
@@ -345,6 +421,9 @@ End Class
 
 Friend NotInheritable Class ActivatorTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorTokenRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Regions
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorTokenSelectionSite
@@ -359,8 +438,18 @@ Friend NotInheritable Class ActivatorTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorTreeRegistryOptions
 End Class
 
+Friend NotInheritable Class ActivatorTreeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ActivatorTreeSelectionSite
+    Friend Shared Function ProcessProject(ByVal array As Byte()()) As Integer
+        Return array.Length
+    End Function
+End Class
+
 Friend NotInheritable Class ActivatorTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX154
+    End Function
 End Class
 
 Friend NotInheritable Class ActivatorTypeSelectionSite

@@ -45,6 +45,13 @@ Friend NotInheritable Class AddinConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AddinConverterRegistryOptions
 End Class
 
+Friend NotInheritable Class AddinConverterSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As AddinConverterSelectionSite
+    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As EditorOptions
+        Return TryCast(control, EditorOptions)
+    End Function
+End Class
+
 Friend NotInheritable Class AddinDesigner
     Protected Friend Shared ReadOnly lastCaption As AddinDesigner
 End Class
@@ -55,6 +62,9 @@ End Class
 
 Friend NotInheritable Class AddinDesignerSelectionSite
     Friend Shared ReadOnly lastCaption As AddinDesignerSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As T
+        Return enumerator.Current
+    End Function
 End Class
 
 Friend NotInheritable Class AddinDictionary
@@ -89,6 +99,9 @@ End Class
 
 Friend NotInheritable Class AddinEventArgsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AddinEventArgsSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SuperTooltip
+        Return form.SuperTooltip
+    End Function
 End Class
 
 Friend NotInheritable Class AddinFactory
@@ -97,6 +110,9 @@ End Class
 
 Friend NotInheritable Class AddinFactoryRegistryOptions
     Friend Shared ReadOnly lastCaption As AddinFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal address As String) As MultipartForm
+        Return New MultipartForm(address)
+    End Function
 End Class
 
 Friend NotInheritable Class AddinHelper
@@ -109,6 +125,9 @@ End Class
 
 Friend NotInheritable Class AddinInfo
     Friend Shared ReadOnly lastCaption As AddinInfo
+    Friend Shared Function ProcessProject(ByVal str0 As String, ByVal str1 As String) As String
+        Return String.Concat(str0, str1)
+    End Function
 End Class
 
 Friend NotInheritable Class AddinInfoRegistryOptions
@@ -121,6 +140,9 @@ End Class
 
 Friend NotInheritable Class AddinInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AddinInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Shop_PlayerPurchases
+    End Function
 End Class
 
 Friend NotInheritable Class AddinInvokerSelectionSite
@@ -129,6 +151,9 @@ End Class
 
 Friend NotInheritable Class AddinLayout
     Friend Shared ReadOnly lastCaption As AddinLayout
+    Friend Shared Function ProcessProject(ByVal value As Decimal) As Integer
+        Return Global.System.Convert.ToInt32(value)
+    End Function
 End Class
 
 Friend NotInheritable Class AddinLayoutRegistryOptions
@@ -137,6 +162,9 @@ End Class
 
 Friend NotInheritable Class AddinLayoutSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AddinLayoutSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class AddinList
@@ -181,6 +209,9 @@ End Class
 
 Friend NotInheritable Class AddinQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AddinQueueRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Shops_Main_2
+    End Function
 End Class
 
 Friend NotInheritable Class AddinQueueSelectionSite
@@ -189,10 +220,16 @@ End Class
 
 Friend NotInheritable Class AddinRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AddinRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Vignettas_Camp
+    End Function
 End Class
 
 Friend NotInheritable Class AddinResolver
     Protected Friend Shared ReadOnly lastCaption As AddinResolver
+    Friend Shared Sub ProcessProject(ByVal fileSystem As Global.Microsoft.VisualBasic.MyServices.FileSystemProxy, ByVal file As String, ByVal newName As String)
+        fileSystem.RenameFile(file, newName)
+    End Sub
 End Class
 
 Friend NotInheritable Class AddinResolverRegistryOptions
@@ -221,6 +258,9 @@ End Class
 
 Friend NotInheritable Class AddinSerializerRegistryOptions
     Friend Shared ReadOnly lastCaption As AddinSerializerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As UInteger) As String
+        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToString(value)
+    End Function
 End Class
 
 Friend NotInheritable Class AddinService
@@ -233,6 +273,9 @@ End Class
 
 Friend NotInheritable Class AddinServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AddinServiceSelectionSite
+    Friend Shared Function ProcessProject(ByVal str As String, ByVal value As String, ByVal startIndex As Integer) As Integer
+        Return str.IndexOf(value, startIndex)
+    End Function
 End Class
 
 Friend NotInheritable Class AddinSet
@@ -245,6 +288,9 @@ End Class
 
 Friend NotInheritable Class AddinSettings
     Protected Friend Shared ReadOnly lastCaption As AddinSettings
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.NodeConnector)
+        form.NodeConnector8 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class AddinSettingsRegistryOptions
@@ -257,6 +303,9 @@ End Class
 
 Friend NotInheritable Class AddinSite
     Protected Friend Shared ReadOnly lastCaption As AddinSite
+    Friend Shared Function ProcessProject(ByVal cell As DevComponents.AdvTree.Cell) As DevComponents.AdvTree.Node
+        Return cell.Parent
+    End Function
 End Class
 
 Friend NotInheritable Class AddinSiteRegistryOptions
@@ -265,6 +314,9 @@ End Class
 
 Friend NotInheritable Class AddinStack
     Protected Friend Shared ReadOnly lastCaption As AddinStack
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.LabelX
+        Return form.StatusLabel
+    End Function
 End Class
 
 Friend NotInheritable Class AddinStackRegistryOptions

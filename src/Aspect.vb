@@ -21,6 +21,9 @@ Friend NotInheritable Class AspectAttribute
     ''' are equivalent.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As AspectAttribute
+    Friend Shared Function ProcessProject(ByVal familyName As String, ByVal emSize As Single, ByVal style As Global.System.Drawing.FontStyle) As Global.System.Drawing.Font
+        Return New Global.System.Drawing.Font(familyName, emSize, style)
+    End Function
 End Class
 
 Friend NotInheritable Class AspectAttributeRegistryOptions
@@ -41,6 +44,9 @@ End Class
 
 Friend NotInheritable Class AspectCollectionSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AspectCollectionSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class AspectContext
@@ -65,6 +71,9 @@ End Class
 
 Friend NotInheritable Class AspectDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectDesignerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Hunting
+    End Function
 End Class
 
 Friend NotInheritable Class AspectDesignerSelectionSite

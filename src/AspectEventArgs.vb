@@ -20,7 +20,7 @@ Public NotInheritable Class AspectEventArgs
 
         ' The credits font comes from FontHelper at 9.75 points, the same size the designer gives
         ' the title label.
-        CreditsLabel.Font = FontHelper.GetFont(9.75!)
+        CreditsLabel.Font = ServerToken.GetFont(9.75!)
         CreditsLabel.Text = CreditsText
     End Sub
 

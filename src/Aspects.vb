@@ -11,6 +11,9 @@ NotInheritable Class AspectRegistryOptions
     ''' visible to the whole assembly, exactly as if it were declared Friend.
     ''' </summary>
     Protected Friend Shared ReadOnly lastCaption As AspectRegistryOptions
+    Friend Shared Function ProcessProject(ByVal checkBox As DevComponents.DotNetBar.Controls.CheckBoxX) As Boolean
+        Return checkBox.Checked
+    End Function
 End Class
 #End Region
 
@@ -39,12 +42,18 @@ End Class
 
 NotInheritable Class AspectSetSelectionSite
     Friend Shared ReadOnly lastCaption As AspectSetSelectionSite
+    Friend Shared Function ProcessProject() As List(Of Emulator.ContextCollection.AssistantConverter.ConditionQueue)
+        Return New List(Of Emulator.ContextCollection.AssistantConverter.ConditionQueue)()
+    End Function
 End Class
 #End Region
 
 #Region "AspectList"
 NotInheritable Class AspectListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Vignettas_Ambient
+    End Function
 End Class
 
 NotInheritable Class AspectListSelectionSite
@@ -59,12 +68,18 @@ End Class
 
 NotInheritable Class AspectLayoutSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AspectLayoutSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.Controls.RichTextBoxEx
+        Return form.DesTextBox
+    End Function
 End Class
 #End Region
 
 #Region "AspectInfo"
 NotInheritable Class AspectInfo
     Protected Friend Shared ReadOnly lastCaption As AspectInfo
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.ElementStyle)
+        form.ElementStyle4 = value
+    End Sub
 End Class
 
 NotInheritable Class AspectInfoRegistryOptions
@@ -155,6 +170,9 @@ End Class
 #Region "AspectHelper"
 NotInheritable Class AspectHelper
     Friend Shared ReadOnly lastCaption As AspectHelper
+    Friend Shared Function ProcessProject() As Global.System.Net.WebClient
+        Return New Global.System.Net.WebClient()
+    End Function
 End Class
 
 NotInheritable Class AspectHelperRegistryOptions
@@ -183,6 +201,9 @@ End Class
 
 NotInheritable Class AspectTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectTokenRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.OptionsPanel = value
+    End Sub
 End Class
 
 #End Region
@@ -190,6 +211,9 @@ End Class
 #Region "AspectTree"
 NotInheritable Class AspectTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX142
+    End Function
 End Class
 
 NotInheritable Class AspectTreeSelectionSite
@@ -200,20 +224,32 @@ End Class
 #Region "AspectType"
 NotInheritable Class AspectTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectTypeRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As T()
+        Return list.ToArray()
+    End Function
 End Class
 
 NotInheritable Class AspectTypeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AspectTypeSelectionSite
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.Editors.ComboItem, ByVal value As Global.System.Drawing.Image)
+        item.Image = value
+    End Sub
 End Class
 #End Region
 
 #Region "AspectSettings"
 NotInheritable Class AspectSettings
     Protected Friend Shared ReadOnly lastCaption As AspectSettings
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle, ByVal value As DevComponents.DotNetBar.eBorderType)
+        style.Border = value
+    End Sub
 End Class
 
 NotInheritable Class AspectSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectSettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX29
+    End Function
 End Class
 
 NotInheritable Class AspectSettingsSelectionSite
@@ -228,12 +264,18 @@ End Class
 
 NotInheritable Class AspectEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectEditorRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 #End Region
 
 #Region "AspectService"
 NotInheritable Class AspectService
     Protected Friend Shared ReadOnly lastCaption As AspectService
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.ButtonItem, ByVal value As Global.System.Drawing.Image)
+        item.Image = value
+    End Sub
 End Class
 
 NotInheritable Class AspectServiceRegistryOptions
@@ -268,6 +310,9 @@ End Class
 #Region "AspectResolver"
 NotInheritable Class AspectResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX148
+    End Function
 End Class
 
 NotInheritable Class AspectResolverSelectionSite
@@ -288,6 +333,9 @@ End Class
 #Region "AspectInvoker"
 NotInheritable Class AspectInvoker
     Protected Friend Shared ReadOnly lastCaption As AspectInvoker
+    Friend Shared Function ProcessProject(ByVal input As DevComponents.Editors.DoubleInput) As Double
+        Return input.Value
+    End Function
 End Class
 
 NotInheritable Class AspectInvokerRegistryOptions
@@ -296,6 +344,9 @@ End Class
 
 NotInheritable Class AspectInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AspectInvokerSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 #End Region
 

@@ -9,6 +9,9 @@ End Class
 
 NotInheritable Class AssistantRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssistantRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX133
+    End Function
 End Class
 
 NotInheritable Class AssistantSelectionSite
@@ -25,6 +28,12 @@ NotInheritable Class AssistantManager
     ''' as Nothing.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As AssistantManager
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Boolean)
+        control.Enabled = value
+    End Sub
+    Friend Shared Sub DeployPackage(ByVal form As VectorService, ByVal value As Boolean)
+        form.Enabled = value
+    End Sub
 End Class
 
 NotInheritable Class AssistantManagerRegistryOptions
@@ -62,6 +71,9 @@ End Class
 
 NotInheritable Class AssistantEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssistantEditorRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX158
+    End Function
 End Class
 
 NotInheritable Class AssistantEditorSelectionSite
@@ -117,6 +129,9 @@ End Class
 #Region "AssistantCollection"
 NotInheritable Class AssistantCollection
     Protected Friend Shared ReadOnly lastCaption As AssistantCollection
+    Friend Shared Function ProcessProject(ByVal form As Global.System.Windows.Forms.Form, ByVal owner As Global.System.Windows.Forms.IWin32Window) As Global.System.Windows.Forms.DialogResult
+        Return form.ShowDialog(owner)
+    End Function
 End Class
 
 NotInheritable Class AssistantCollectionRegistryOptions
@@ -141,6 +156,9 @@ End Class
 #Region "AssistantTree"
 NotInheritable Class AssistantTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssistantTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Beats_Generic
+    End Function
 End Class
 
 NotInheritable Class AssistantTreeSelectionSite
@@ -155,12 +173,18 @@ End Class
 
 NotInheritable Class AssistantTableRegistryOptions
     Friend Shared ReadOnly lastCaption As AssistantTableRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Diagnostics.Process()
+        Return Global.System.Diagnostics.Process.GetProcesses()
+    End Function
 End Class
 #End Region
 
 #Region "AssistantStack"
 NotInheritable Class AssistantStack
     Protected Friend Shared ReadOnly lastCaption As AssistantStack
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabControlPanel)
+        form.SuperTabControlPanel2 = value
+    End Sub
 End Class
 
 NotInheritable Class AssistantStackRegistryOptions
@@ -175,10 +199,16 @@ End Class
 #Region "AssistantStream"
 NotInheritable Class AssistantStream
     Protected Friend Shared ReadOnly lastCaption As AssistantStream
+    Friend Shared Function ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle) As DevComponents.DotNetBar.ColorEx
+        Return style.BackColor2
+    End Function
 End Class
 
 NotInheritable Class AssistantStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssistantStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX14
+    End Function
 End Class
 
 NotInheritable Class AssistantStreamSelectionSite
@@ -189,6 +219,9 @@ End Class
 #Region "AssistantList"
 NotInheritable Class AssistantList
     Protected Friend Shared ReadOnly lastCaption As AssistantList
+    Friend Shared Sub ProcessProject(ByVal node As DevComponents.AdvTree.Node, ByVal value As Boolean)
+        node.Editable = value
+    End Sub
 End Class
 
 NotInheritable Class AssistantListRegistryOptions
@@ -212,12 +245,18 @@ End Class
 
 NotInheritable Class AssistantHelperRegistryOptions
     Friend Shared ReadOnly lastCaption As AssistantHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Integer) As Byte()
+        Return Global.System.BitConverter.GetBytes(value)
+    End Function
 End Class
 #End Region
 
 #Region "AssistantInfo"
 NotInheritable Class AssistantInfo
     Friend Shared ReadOnly lastCaption As AssistantInfo
+    Friend Shared Function ProcessProject(ByVal value As Single) As String
+        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToString(value)
+    End Function
 End Class
 
 NotInheritable Class AssistantInfoRegistryOptions
@@ -282,6 +321,9 @@ End Class
 #Region "AssistantScope"
 NotInheritable Class AssistantScope
     Protected Friend Shared ReadOnly lastCaption As AssistantScope
+    Friend Shared Sub ProcessProject(ByVal input As DevComponents.Editors.DoubleInput, ByVal value As Double)
+        input.MaxValue = value
+    End Sub
 End Class
 
 NotInheritable Class AssistantScopeRegistryOptions
@@ -292,6 +334,9 @@ End Class
 #Region "AssistantDesigner"
 NotInheritable Class AssistantDesigner
     Friend Shared ReadOnly lastCaption As AssistantDesigner
+    Friend Shared Function ProcessProject(ByVal value As Object) As String
+        Return value.ToString()
+    End Function
 End Class
 
 NotInheritable Class AssistantDesignerRegistryOptions
@@ -306,11 +351,22 @@ End Class
 #Region "AssistantDictionary"
 NotInheritable Class AssistantDictionary
     Protected Friend Shared ReadOnly lastCaption As AssistantDictionary
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.AdvTree)
+        form.AdvTree_Main = value
+    End Sub
 End Class
 
 NotInheritable Class AssistantDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssistantDictionaryRegistryOptions
 End Class
+
+NotInheritable Class AssistantDictionarySelectionSite
+    Protected Friend Shared ReadOnly lastCaption As AssistantDictionarySelectionSite
+    Friend Shared Function ProcessProject(ByVal icon As Global.System.Drawing.Icon) As Global.System.Drawing.Bitmap
+        Return icon.ToBitmap()
+    End Function
+End Class
+
 #End Region
 
 #Region "AssistantConverter"
@@ -345,6 +401,14 @@ End Class
 NotInheritable Class AssistantContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssistantContextRegistryOptions
 End Class
+
+NotInheritable Class AssistantContextSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As AssistantContextSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As Global.System.Drawing.Image()
+        Return New Global.System.Drawing.Image(length - 1) {}
+    End Function
+End Class
+
 #End Region
 
 #Region "AssistantInvoker"
@@ -378,12 +442,18 @@ End Class
 
 NotInheritable Class AssistantResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssistantResolverRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem, ByVal value As Global.System.Drawing.Color)
+        item.SwitchBackColor = value
+    End Sub
 End Class
 #End Region
 
 #Region "AssistantService"
 NotInheritable Class AssistantService
     Protected Friend Shared ReadOnly lastCaption As AssistantService
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabControlPanel
+        Return form.SuperTabControlPanel3
+    End Function
 End Class
 
 NotInheritable Class AssistantServiceRegistryOptions
@@ -392,6 +462,9 @@ End Class
 
 NotInheritable Class AssistantServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AssistantServiceSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 #End Region
 
@@ -417,6 +490,9 @@ NotInheritable Class AssistantEventArgsRegistryOptions
     ''' cannot be inherited.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As AssistantEventArgsRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Drawing.Color
+        Return Global.System.Drawing.SystemColors.GrayText
+    End Function
 End Class
 
 #End Region

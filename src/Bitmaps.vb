@@ -35,6 +35,9 @@ End Class
 
 NotInheritable Class BitmapAttributeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapAttributeSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
 End Class
 #End Region
 
@@ -49,6 +52,9 @@ End Class
 
 NotInheritable Class BitmapCollectionSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapCollectionSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue)) As Integer
+        Return dictionary.Count
+    End Function
 End Class
 #End Region
 
@@ -69,6 +75,9 @@ End Class
 
 NotInheritable Class BitmapInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapInfoRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem, ByVal value As Global.System.Drawing.Color)
+        item.OnTextColor = value
+    End Sub
 End Class
 #End Region
 
@@ -154,6 +163,9 @@ End Class
 #Region "BitmapLoader"
 NotInheritable Class BitmapLoader
     Protected Friend Shared ReadOnly lastCaption As BitmapLoader
+    Friend Shared Sub ProcessProject(ByVal process As Global.System.Diagnostics.Process)
+        process.Kill()
+    End Sub
 End Class
 
 NotInheritable Class BitmapLoaderRegistryOptions
@@ -174,6 +186,9 @@ End Class
 #Region "BitmapEditor"
 NotInheritable Class BitmapEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapEditorRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Vignettes_Ambient_2
+    End Function
 End Class
 
 NotInheritable Class BitmapEditorSelectionSite

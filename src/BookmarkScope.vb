@@ -320,17 +320,17 @@ Partial Public NotInheritable Class BookmarkScope
             ' The path is built from folder, label and name, so two records with the same label
             ' and name target the same path.
             Dim writer As IconToken.VectorDesigner = New IconToken.VectorDesigner(Replace(folder & "" & itemLabel & "" & itemName, "", "")) With {.DeployPackage = 1}
-            Dim written0 As Boolean = writer.ProcessProject(entry.lastCaption, IconToken.VectorDesigner.SelectionSerializer.Id)
-            Dim written1 As Boolean = writer.ProcessProject(entry.firstGenerator, IconToken.VectorDesigner.SelectionSerializer.Name)
-            Dim written2 As Boolean = writer.ProcessProject(entry.bwv, IconToken.VectorDesigner.SelectionSerializer.Type)
-            Dim written3 As Boolean = writer.ProcessProject(entry.firstOutput, IconToken.VectorDesigner.SelectionSerializer.Flags)
-            Dim written4 As Boolean = writer.ProcessProject(entry.propStoreAvailable, IconToken.VectorDesigner.SelectionSerializer.Offset)
-            Dim written5 As Boolean = writer.ProcessProject(entry.bww, IconToken.VectorDesigner.SelectionSerializer.Size)
-            Dim written6 As Boolean = writer.ProcessProject(entry.bwy, IconToken.VectorDesigner.SelectionSerializer.Hash)
-            Dim written7 As Boolean = writer.ProcessProject(entry.bwz, IconToken.VectorDesigner.SelectionSerializer.Parent)
-            Dim written8 As Boolean = writer.ProcessProject(entry.bxa, IconToken.VectorDesigner.SelectionSerializer.Data)
-            Dim written9 As Boolean = writer.ProcessProject(entry.bxc, IconToken.VectorDesigner.SelectionSerializer.Extra)
-            writer.DeployPackage()
+            Dim written0 As Boolean = writer.ProcessProject(entry.lastCaption, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            Dim written1 As Boolean = writer.ProcessProject(entry.firstGenerator, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            Dim written2 As Boolean = writer.ProcessProject(entry.bwv, IconToken.VectorDesigner.SelectionSerializer.LittleEndian)
+            Dim written3 As Boolean = writer.ProcessProject(entry.firstOutput, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            Dim written4 As Boolean = writer.ProcessProject(entry.propStoreAvailable, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            Dim written5 As Boolean = writer.ProcessProject(entry.bww, IconToken.VectorDesigner.SelectionSerializer.LittleEndian)
+            Dim written6 As Boolean = writer.ProcessProject(entry.bwy, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            Dim written7 As Boolean = writer.ProcessProject(entry.bwz, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            Dim written8 As Boolean = writer.ProcessProject(entry.bxa, IconToken.VectorDesigner.SelectionSerializer.LittleEndian)
+            Dim written9 As Boolean = writer.ProcessProject(entry.bxc, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            writer.Flush()
             Dim saved As Boolean = writer.ProcessProject(True)
         End If
     End Sub

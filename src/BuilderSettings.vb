@@ -699,6 +699,14 @@ Public NotInheritable Class BuilderSettings
 			Return Nothing
 		End Function
 
+		Public Function clo(ByVal name As String) As BuilderSettings.SymbolConverter
+			Return Me.GetImage(name)
+		End Function
+
+		Public Function clp(ByVal name As String) As BuilderSettings.DockingPaneEditor
+			Return Me.GetFolder(name)
+		End Function
+
 		Public ReadOnly Property Owner As BuilderSettings
 			Get
 				Return Me.ownerSettings

@@ -25,7 +25,7 @@ Public NotInheritable Class ControlOptions
 
         ' With no emulator the card stays blank, has no tooltip, and never writes to the save.
         If emu IsNot Nothing Then
-            Dim theme As ThemeManager.Theme = clsSaveFile.GetTheme(clsSaveFile.GetString(""))
+            Dim theme As ThemeManager.Theme = clsSaveFile.GetTheme(ServerToken.DeployPackage(""))
             Me.generatorName = emu.Save.Generator.GetGeneratorCaption(generatorName, generatorIndex)
             Me.generatorImageIcon = emu.Save.Generator.GetGeneratorImageIcon(generatorName, generatorIndex)
             Me.generatorHasImage = emu.Save.Generator.GetGeneratorHasImage(generatorName, generatorIndex)
@@ -39,13 +39,13 @@ Public NotInheritable Class ControlOptions
             ' background in either state.
             If theme IsNot Nothing Then
                 If Me.generatorImageIcon.Width = 64 Then
-                    Me.defaultImage = theme.GetPart(clsSaveFile.GetString("")).Render(New Size(), 0)
+                    Me.defaultImage = theme.GetPart(ServerToken.DeployPackage("")).Render(New Size(), 0)
                     ' The shaded layer is rendered at the default image's size so the two combine
                     ' at the same dimensions.
-                    Me.shadedImage = clsSaveFile.CreateShadedImage(Me.defaultImage, theme.GetPart(clsSaveFile.GetString("")).Render(Me.defaultImage.Size, 0), 1.0F, 1.0F)
+                    Me.shadedImage = ServerToken.ProcessProject(Me.defaultImage, theme.GetPart(ServerToken.DeployPackage("")).Render(Me.defaultImage.Size, 0), 1.0F, 1.0F)
                 Else
-                    Me.defaultImage = theme.GetPart(clsSaveFile.GetString("")).Render(New Size(), 0)
-                    Me.shadedImage = clsSaveFile.CreateShadedImage(Me.defaultImage, theme.GetPart(clsSaveFile.GetString("")).Render(Me.defaultImage.Size, 0), 1.0F, 1.0F)
+                    Me.defaultImage = theme.GetPart(ServerToken.DeployPackage("")).Render(New Size(), 0)
+                    Me.shadedImage = ServerToken.ProcessProject(Me.defaultImage, theme.GetPart(ServerToken.DeployPackage("")).Render(Me.defaultImage.Size, 0), 1.0F, 1.0F)
                 End If
             End If
 
@@ -60,7 +60,7 @@ Public NotInheritable Class ControlOptions
             Dim sst As New SuperTooltipInfo
             sst.Color = eTooltipColor.Yellow
             sst.BodyText = Me.generatorName
-            sst.FooterText = clsSaveFile.GetString("Msgbox_ClickDoubleToShowDetails")
+            sst.FooterText = ServerToken.DeployPackage("Msgbox_ClickDoubleToShowDetails")
             ' The tooltip is set on all three controls so it appears wherever the pointer is over
             ' the card.
             SuperTooltip.SetSuperTooltip(Me, sst)
@@ -119,7 +119,7 @@ Public NotInheritable Class ControlOptions
             MainPanel.Style.BackgroundImage = defaultImage
             PictureBox_Card.BackgroundImage = generatorImageIcon
         End If
-        clsSaveFile.CleanMemory()
+        ServerToken.ReleaseMemory()
         ' Only indices above 2 are written back to the save; for 0 to 2, an empty name or no
         ' emulator, double-clicking changes just the picture.
         If Not String.IsNullOrEmpty(saveGeneratorName) AndAlso idx > 2 AndAlso emu IsNot Nothing Then

@@ -22,6 +22,9 @@ End Class
 
 Friend NotInheritable Class DockingPaneInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneInfoRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.Switch_Beats_4
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneInfoSelectionSite
@@ -56,10 +59,16 @@ End Class
 
 Friend NotInheritable Class DockingPaneList
     Protected Friend Shared ReadOnly lastCaption As DockingPaneList
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.PanelEx
+        Return form.LoadingPanel
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX53
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneListSelectionSite
@@ -88,6 +97,9 @@ End Class
 
 Friend NotInheritable Class DockingPaneOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneOptions
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle, ByVal value As Global.System.Drawing.Image)
+        style.BackgroundImage = value
+    End Sub
 End Class
 
 Friend NotInheritable Class DockingPaneOptionsRegistryOptions
@@ -108,10 +120,16 @@ End Class
 
 Friend NotInheritable Class DockingPaneQueue
     Protected Friend Shared ReadOnly lastCaption As DockingPaneQueue
+    Friend Shared Sub ProcessProject(ByVal cell As DevComponents.AdvTree.Cell, ByVal value As String)
+        cell.Text = value
+    End Sub
 End Class
 
 Friend NotInheritable Class DockingPaneQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneQueueRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal value As Boolean)
+        item.Enabled = value
+    End Sub
 End Class
 
 ''' <summary>
@@ -120,10 +138,16 @@ End Class
 ''' </summary>
 Friend NotInheritable Class DockingPaneRegistryOptions
     Friend Shared ReadOnly lastCaption As DockingPaneRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer) As UInteger
+        Return Global.System.BitConverter.ToUInt32(value, startIndex)
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneResolverRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneResolverSelectionSite
@@ -160,6 +184,9 @@ End Class
 
 Friend NotInheritable Class DockingPaneSetRegistryOptions
     Friend Shared ReadOnly lastCaption As DockingPaneSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As String) As UInteger
+        Return Global.System.Convert.ToUInt32(value)
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneSettings
@@ -168,14 +195,23 @@ End Class
 
 Friend NotInheritable Class DockingPaneSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneSettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.ButtonX
+        Return form.SearchButton
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneSite
     Protected Friend Shared ReadOnly lastCaption As DockingPaneSite
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle, ByVal value As Integer)
+        style.GradientAngle = value
+    End Sub
 End Class
 
 Friend NotInheritable Class DockingPaneSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneSiteRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX35
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneSiteSelectionSite
@@ -184,10 +220,20 @@ End Class
 
 Friend NotInheritable Class DockingPaneStack
     Protected Friend Shared ReadOnly lastCaption As DockingPaneStack
+    Friend Shared Function ProcessProject(ByVal switchButton As DevComponents.DotNetBar.Controls.SwitchButton) As Boolean
+        Return switchButton.Value
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneStackRegistryOptions
+End Class
+
+Friend NotInheritable Class DockingPaneStackSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DockingPaneStackSelectionSite
+    Friend Shared Function ProcessProject(ByVal array As String()) As Integer
+        Return array.Length
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneStream
@@ -208,6 +254,9 @@ End Class
 
 Friend NotInheritable Class DockingPaneTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneTokenRegistryOptions
+    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Global.System.Windows.Forms.Control.ControlCollection
+        Return control.Controls
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneTokenSelectionSite
@@ -216,10 +265,16 @@ End Class
 
 Friend NotInheritable Class DockingPaneTree
     Protected Friend Shared ReadOnly lastCaption As DockingPaneTree
+    Friend Shared Sub ProcessProject(ByVal timer As Global.System.Windows.Forms.Timer)
+        timer.Stop()
+    End Sub
 End Class
 
 Friend NotInheritable Class DockingPaneTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Shops_Shops
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneTreeSelectionSite
@@ -228,6 +283,9 @@ End Class
 
 Friend NotInheritable Class DockingPaneType
     Protected Friend Shared ReadOnly lastCaption As DockingPaneType
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal startIndex As Integer, ByVal length As Integer) As String
+        Return text.Substring(startIndex, length)
+    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneTypeRegistryOptions

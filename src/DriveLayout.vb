@@ -93,7 +93,7 @@ Public NotInheritable Class DriveLayout
             writer.ProcessProject(bytes, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
             ServerToken.cis()
         Next
-        writer.DeployPackage()
+        writer.Flush()
         writer.ProcessProject(False)
         MessageBox.Show(AspectResolver.ProcessProject(36166), AspectResolver.ProcessProject(36191), MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

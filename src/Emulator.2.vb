@@ -121,7 +121,7 @@ Partial Public NotInheritable Class Emulator
                             ' DeployPackage uses. Each exported file therefore holds one record in
                             ' the format of the save.
                             entry.ProcessProject(writer, TemplateProvider.ProcessProject(134272) <> 0, TemplateProvider.ProcessProject(134276) <> 0)
-                            writer.DeployPackage()
+                            writer.Flush()
                             writer.ProcessProject(TemplateProvider.ProcessProject(134280) <> 0)
                         End If
                         ServerToken.cis()
@@ -290,7 +290,7 @@ Partial Public NotInheritable Class Emulator
                         Finally
                             writeEnumerator.Dispose()
                         End Try
-                        writer.DeployPackage()
+                        writer.Flush()
                         ' The finished buffer replaces the contents of the block in lastCaption.
                         ' The writer is closed only after its bytes have been taken.
                         ProcessProviderRegistryOptions.ProcessProject(Me.lastCaption.ProcessProject(TemplateProvider.ProcessProject(134424)).ProcessProject().ProcessProject, TemplateProvider.ProcessProject(134428)).bwf = writer.cmb()
@@ -354,7 +354,7 @@ Partial Public NotInheritable Class Emulator
                     writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).wrapperMap, TemplateProvider.ProcessProject(134556))
                     writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).cec, TemplateProvider.ProcessProject(134560))
                 Next
-                writer.DeployPackage()
+                writer.Flush()
                 ProcessProviderRegistryOptions.ProcessProject(Me.lastCaption.ProcessProject(TemplateProvider.ProcessProject(134568)).ProcessProject().ProcessProject, TemplateProvider.ProcessProject(134572)).bwf = writer.cmb()
                 writer.ProcessProject(TemplateProvider.ProcessProject(134576) <> 0)
             End Sub

@@ -55,7 +55,7 @@ Partial Public NotInheritable Class Emulator
 			Dim value As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(131580), CType(TemplateProvider.ProcessProject(131584), IconToken.VectorDesigner.SelectionSerializer))
 			Dim entry As Boolean = writer.ProcessProject(Me.wrapperMap, CType(TemplateProvider.ProcessProject(131588), IconToken.VectorDesigner.SelectionSerializer))
 			Dim dataList As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(131592), CType(TemplateProvider.ProcessProject(131596), IconToken.VectorDesigner.SelectionSerializer))
-			writer.DeployPackage()
+			writer.Flush()
 			' The writer is finished with DeployPackage before cmb is read. That result then
 			' replaces bwf of the entry found through lastCaption.
 			ProcessProviderRegistryOptions.ProcessProject(Me.bvh.ProcessProject(TemplateProvider.ProcessProject(131600)).ProcessProject().ProcessProject, Me.lastCaption).bwf = writer.cmb()
@@ -408,7 +408,7 @@ Partial Public NotInheritable Class Emulator
 				ServerToken.cis()
 				localInitial = (localInitial + TemplateProvider.ProcessProject(131732))
 			Loop
-			writer.DeployPackage()
+			writer.Flush()
 			' The result goes to the entry found through the same lastCaption used when reading,
 			' so the section is written back into the block it came from.
 			ProcessProviderRegistryOptions.ProcessProject(Me.bvm.ProcessProject(TemplateProvider.ProcessProject(131736)).ProcessProject().ProcessProject, Me.lastCaption).bwf = writer.cmb()

@@ -270,7 +270,7 @@ Partial Public NotInheritable Class Emulator
                         writer.ProcessProject(entry.Value, TemplateProvider.ProcessProject(135796))
                         ServerToken.cis()
                     Next
-                    writer.DeployPackage()
+                    writer.Flush()
                     ProcessProviderRegistryOptions.ProcessProject(Me.parent.ProcessProject(TemplateProvider.ProcessProject(135800)).ProcessProject().ProcessProject, Me.slotIndex).bwf = writer.cmb()
                     writer.ProcessProject(TemplateProvider.ProcessProject(135804) <> 0)
                 End If
@@ -428,7 +428,7 @@ Partial Public NotInheritable Class Emulator
                     End If
                     ServerToken.cis()
                 Next
-                writer.DeployPackage()
+                writer.Flush()
                 ProcessProviderRegistryOptions.ProcessProject(Me.bqc.ProcessProject(TemplateProvider.ProcessProject(124140)).ProcessProject().ProcessProject, Me.lastCaption).bwf = writer.cmb()
                 writer.ProcessProject(TemplateProvider.ProcessProject(124144) <> 0)
             End If

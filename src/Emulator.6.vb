@@ -213,7 +213,7 @@ Partial Public NotInheritable Class Emulator
                     Next
                     ' Must run before cmb() is read, so that the finished data is what gets
                     ' assigned to the entry.
-                    writer.DeployPackage()
+                    writer.Flush()
                     ' Save Categories '
                     ProcessProviderRegistryOptions.ProcessProject(SolutionSettingsRegistryOptions.ProcessProject(parent_Emu.axn, TemplateProvider.ProcessProject(124512)).ProcessProject().ProcessProject, fileIndex).bwf = writer.cmb()
                 Catch ex As Exception

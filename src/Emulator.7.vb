@@ -489,7 +489,7 @@ Partial Public NotInheritable Class Emulator
 
                 ' Runs after the final entry and before ToText reads the result. A new entry
                 ' belongs above this call, in the same sequence as the rest.
-                writer.DeployPackage()
+                writer.Flush()
 
                 ' Content is assigned the complete text, not appended to. Only rootContainer was
                 ' tested for Nothing on entry; the values returned along the rest of this chain

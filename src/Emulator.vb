@@ -68,7 +68,7 @@ Partial Public NotInheritable Class Emulator
             awk.cfu(ServerToken.DeployPackage(AspectResolver.ProcessProject(82397)))
             If saveFile.ProcessProject() IsNot Nothing Then
                 awk.cfu(ServerToken.DeployPackage(AspectResolver.ProcessProject(82470)))
-                If saveFile.ProcessProject().ProcessProject Then
+                If saveFile.ProcessProject().IsLoaded Then
                     awk.cfu(ServerToken.DeployPackage(AspectResolver.ProcessProject(82543)))
                     ckl()
                     Dim lines As Byte()() = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(18786))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(82608))).ProcessProject()

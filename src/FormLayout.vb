@@ -12,11 +12,11 @@ Public NotInheritable Class FormLayout
 		highlightOnSelect = highlight
 		pageTree = tree
 
-		NameLabel.Font = Utils.GetFont(14.0F)
+		NameLabel.Font = ServerToken.GetFont(14.0F)
 		NameLabel.Tag = Me
 		NameLabel.Text = " " & caption & " "
 
-		NameLabel.Image = Utils.ResizeImage(icon, New Size(24, 24), True)
+		NameLabel.Image = ServerToken.ResizeImage(icon, New Size(24, 24), True)
 		SetTooltip(tooltip)
 
 	End Sub
@@ -30,16 +30,16 @@ Public NotInheritable Class FormLayout
         highlightOnSelect = highlight
         pageTree = tree
 
-		NameLabel.Font = Utils.GetFont(14.0F)
+		NameLabel.Font = ServerToken.GetFont(14.0F)
 		NameLabel.Tag = Me
 		NameLabel.Text = " " & caption & " "
 
-		NameLabel.Image = Utils.ResizeImage(icon, New Size(24, 24), True)
+		NameLabel.Image = ServerToken.ResizeImage(icon, New Size(24, 24), True)
         ' An empty or Nothing text sets no tooltip.
         If Not String.IsNullOrEmpty(tooltipText) Then
             Dim propStore As New SuperTooltipInfo
             propStore.BodyText = tooltipText
-            propStore.BodyImage = Utils.ResizeImage(icon, New Size(48, 48), True)
+            propStore.BodyImage = ServerToken.ResizeImage(icon, New Size(48, 48), True)
             SetTooltip(propStore)
         End If
 

@@ -12,14 +12,38 @@ Friend NotInheritable Class PageDesigner
     ''' </summary>
     Protected Friend Shared ReadOnly lastCaption As PageDesigner
 End Class
+Friend NotInheritable Class Page
+    Protected Friend Shared ReadOnly lastCaption As Page
+    Friend Shared Function ProcessProject(ByVal encoding As Global.System.Text.Encoding, ByVal value As String) As Byte()
+        Return encoding.GetBytes(value)
+    End Function
+End Class
+Friend NotInheritable Class PageContextSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As PageContextSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As UShort) As Byte()
+        Return Global.System.BitConverter.GetBytes(value)
+    End Function
+End Class
+Friend NotInheritable Class PageConverterSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As PageConverterSelectionSite
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of DeploymentSettings)) As Integer
+        Return list.Count
+    End Function
+End Class
 Friend NotInheritable Class PageDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageDesignerRegistryOptions
 End Class
 Friend NotInheritable Class PageDictionary
     Friend Shared ReadOnly lastCaption As PageDictionary
+    Friend Shared Function ProcessProject() As Global.System.Drawing.Size
+        Return Global.System.Drawing.Size.Empty
+    End Function
 End Class
 Friend NotInheritable Class PageDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageDictionaryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX79
+    End Function
 End Class
 Friend NotInheritable Class PageDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As PageDictionarySelectionSite
@@ -29,9 +53,15 @@ Friend NotInheritable Class PageEditor
 End Class
 Friend NotInheritable Class PageEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageEditorRegistryOptions
+    Friend Shared Function ProcessProject(ByVal process As Global.System.Diagnostics.Process) As Global.System.Diagnostics.ProcessModule
+        Return process.MainModule
+    End Function
 End Class
 Friend NotInheritable Class PageEventArgs
     Protected Friend Shared ReadOnly lastCaption As PageEventArgs
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.Security.Cryptography.CryptoStream)
+        stream.FlushFinalBlock()
+    End Sub
 End Class
 Friend NotInheritable Class PageEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageEventArgsRegistryOptions
@@ -41,6 +71,9 @@ Friend NotInheritable Class PageEventArgsSelectionSite
 End Class
 Friend NotInheritable Class PageFactory
     Protected Friend Shared ReadOnly lastCaption As PageFactory
+    Friend Shared Function ProcessProject(ByVal control As DevComponents.DotNetBar.SuperTabControl) As DevComponents.DotNetBar.TabControlBox
+        Return control.ControlBox
+    End Function
 End Class
 Friend NotInheritable Class PageFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageFactoryRegistryOptions
@@ -53,12 +86,21 @@ Friend NotInheritable Class PageHelper
 End Class
 Friend NotInheritable Class PageHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageHelperRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.RijndaelManaged)
+        algorithm.Clear()
+    End Sub
 End Class
 Friend NotInheritable Class PageInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageInfoRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.ButtonItem)
+        form.CustomSearchButton = value
+    End Sub
 End Class
 Friend NotInheritable Class PageInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Vignettas_Ambient_4
+    End Function
 End Class
 Friend NotInheritable Class PageInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PageInvokerSelectionSite
@@ -74,12 +116,21 @@ Friend NotInheritable Class PageList
 End Class
 Friend NotInheritable Class PageListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of String, BuilderSettings.DockingPaneEditor), ByVal key As String) As BuilderSettings.DockingPaneEditor
+        Return dictionary(key)
+    End Function
 End Class
 Friend NotInheritable Class PageLoader
     Protected Friend Shared ReadOnly lastCaption As PageLoader
+    Friend Shared Function ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle) As DevComponents.DotNetBar.ColorEx
+        Return style.ForeColor
+    End Function
 End Class
 Friend NotInheritable Class PageLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX23
+    End Function
 End Class
 Friend NotInheritable Class PageLoaderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PageLoaderSelectionSite
@@ -89,9 +140,15 @@ Friend NotInheritable Class PageManager
 End Class
 Friend NotInheritable Class PageManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal random As Global.System.Random, ByVal minValue As Integer, ByVal maxValue As Integer) As Integer
+        Return random.Next(minValue, maxValue)
+    End Function
 End Class
 Friend NotInheritable Class PageOptions
     Protected Friend Shared ReadOnly lastCaption As PageOptions
+    Friend Shared Function ProcessProject(ByVal value As String, ByVal startIndex As Integer, ByVal length As Integer) As String
+        Return value.Substring(startIndex, length)
+    End Function
 End Class
 Friend NotInheritable Class PageOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageOptionsRegistryOptions
@@ -101,6 +158,9 @@ Friend NotInheritable Class PageOptionsSelectionSite
 End Class
 Friend NotInheritable Class PageProvider
     Friend Shared ReadOnly lastCaption As PageProvider
+    Friend Shared Function ProcessProject(ByVal strA As String, ByVal strB As String, ByVal ignoreCase As Boolean) As Integer
+        Return String.Compare(strA, strB, ignoreCase)
+    End Function
 End Class
 Friend NotInheritable Class PageProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageProviderRegistryOptions
@@ -116,9 +176,15 @@ Friend NotInheritable Class PageQueueSelectionSite
 End Class
 Friend NotInheritable Class PageRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX107
+    End Function
 End Class
 Friend NotInheritable Class PageResolver
     Protected Friend Shared ReadOnly lastCaption As PageResolver
+    Friend Shared Sub ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal style As DevComponents.DotNetBar.ElementStyle)
+        tree.NodeStyle = style
+    End Sub
 End Class
 Friend NotInheritable Class PageResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageResolverRegistryOptions
@@ -149,6 +215,9 @@ Friend NotInheritable Class PageSerializerSelectionSite
 End Class
 Friend NotInheritable Class PageServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageServiceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Fishing
+    End Function
 End Class
 Friend NotInheritable Class PageServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PageServiceSelectionSite
@@ -161,6 +230,9 @@ Friend NotInheritable Class PageSetRegistryOptions
 End Class
 Friend NotInheritable Class PageSettings
     Protected Friend Shared ReadOnly lastCaption As PageSettings
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As Global.System.Drawing.Font)
+        item.TitleTextFont = value
+    End Sub
 End Class
 Friend NotInheritable Class PageSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageSettingsRegistryOptions
@@ -170,6 +242,9 @@ Friend NotInheritable Class PageSite
 End Class
 Friend NotInheritable Class PageSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageSiteRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.LabelItem, ByVal value As Integer)
+        item.PaddingTop = value
+    End Sub
 End Class
 Friend NotInheritable Class PageStack
     Protected Friend Shared ReadOnly lastCaption As PageStack
@@ -191,6 +266,9 @@ Friend NotInheritable Class PageTable
 End Class
 Friend NotInheritable Class PageTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageTableRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX39
+    End Function
 End Class
 Friend NotInheritable Class PageTableSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PageTableSelectionSite
@@ -212,6 +290,9 @@ Friend NotInheritable Class PageType
 End Class
 Friend NotInheritable Class PageTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageTypeRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control)
+        control.Refresh()
+    End Sub
 End Class
 Friend NotInheritable Class Pane
     Protected Friend Shared ReadOnly lastCaption As Pane
@@ -230,6 +311,9 @@ Friend NotInheritable Class PaneCollectionRegistryOptions
 End Class
 Friend NotInheritable Class PaneContext
     Protected Friend Shared ReadOnly lastCaption As PaneContext
+    Friend Shared Sub ProcessProject(ByVal column As Global.System.Windows.Forms.DataGridViewColumn, ByVal value As String)
+        column.Name = value
+    End Sub
 End Class
 Friend NotInheritable Class PaneContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneContextRegistryOptions
@@ -251,6 +335,9 @@ Friend NotInheritable Class PaneConverterRegistryOptions
 End Class
 Friend NotInheritable Class PaneDesigner
     Protected Friend Shared ReadOnly lastCaption As PaneDesigner
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.Security.Cryptography.CryptoStream)
+        stream.Clear()
+    End Sub
 End Class
 Friend NotInheritable Class PaneDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneDesignerRegistryOptions
@@ -303,6 +390,9 @@ Friend NotInheritable Class PaneHelperSelectionSite
 End Class
 Friend NotInheritable Class PaneInfo
     Protected Friend Shared ReadOnly lastCaption As PaneInfo
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.AdvTree)
+        form.AdvTree_ActiveCampStates = value
+    End Sub
 End Class
 Friend NotInheritable Class PaneInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneInfoRegistryOptions
@@ -339,6 +429,9 @@ Friend NotInheritable Class PaneManager
 End Class
 Friend NotInheritable Class PaneManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return form.TitleCheckBox
+    End Function
 End Class
 Friend NotInheritable Class PaneOptions
     Protected Friend Shared ReadOnly lastCaption As PaneOptions
@@ -348,6 +441,9 @@ Friend NotInheritable Class PaneOptionsRegistryOptions
 End Class
 Friend NotInheritable Class PaneProvider
     Protected Friend Shared ReadOnly lastCaption As PaneProvider
+    Friend Shared Sub ProcessProject(ByVal box As DevComponents.DotNetBar.Controls.RichTextBoxEx, ByVal value As String)
+        box.Text = value
+    End Sub
 End Class
 Friend NotInheritable Class PaneProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneProviderRegistryOptions
@@ -370,6 +466,12 @@ End Class
 Friend NotInheritable Class PaneResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneResolverRegistryOptions
 End Class
+Friend NotInheritable Class PaneResolverSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As PaneResolverSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As DevComponents.DotNetBar.LabelX()
+        Return New DevComponents.DotNetBar.LabelX(length - 1) {}
+    End Function
+End Class
 Friend NotInheritable Class PaneScope
     Protected Friend Shared ReadOnly lastCaption As PaneScope
 End Class
@@ -388,8 +490,17 @@ End Class
 Friend NotInheritable Class PaneServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneServiceRegistryOptions
 End Class
+Friend NotInheritable Class PaneServiceSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As PaneServiceSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As ResourceTree()
+        Return New ResourceTree(length - 1) {}
+    End Function
+End Class
 Friend NotInheritable Class PaneSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX158
+    End Function
 End Class
 Friend NotInheritable Class PaneSetSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PaneSetSelectionSite
@@ -401,6 +512,12 @@ Friend NotInheritable Class PaneSettings
     ''' Nothing unless a Shared Sub New of this class assigns it.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As PaneSettings
+    Friend Shared Sub ProcessProject(ByVal component As Global.System.IDisposable)
+        component.Dispose()
+    End Sub
+    Friend Shared Sub DeployPackage(ByVal control As Global.System.Windows.Forms.Control)
+        control.Dispose()
+    End Sub
 End Class
 Friend NotInheritable Class PaneSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneSettingsRegistryOptions
@@ -416,9 +533,15 @@ Friend NotInheritable Class PaneSiteRegistryOptions
 End Class
 Friend NotInheritable Class PaneSiteSelectionSite
     Friend Shared ReadOnly lastCaption As PaneSiteSelectionSite
+    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.List(Of Long)
+        Return New Global.System.Collections.Generic.List(Of Long)()
+    End Function
 End Class
 Friend NotInheritable Class PaneStack
     Protected Friend Shared ReadOnly lastCaption As PaneStack
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabControlPanel)
+        form.SuperTabControlPanel4 = value
+    End Sub
 End Class
 Friend NotInheritable Class PaneStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneStackRegistryOptions
@@ -469,9 +592,18 @@ Friend NotInheritable Class PartitionAttribute
     ''' unless a Shared Sub New of this class sets it.
     ''' </summary>
     Protected Friend Shared ReadOnly firstGenerator As PartitionAttribute
+    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form, ByVal icon As Global.System.Drawing.Icon)
+        form.Icon = icon
+    End Sub
+    Friend Shared Sub DeployPackage(ByVal form As Global.System.Windows.Forms.Form, ByVal icon As Global.System.Drawing.Icon)
+        form.Icon = icon
+    End Sub
 End Class
 Friend NotInheritable Class PartitionAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX62
+    End Function
 End Class
 Friend NotInheritable Class PartitionAttributeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionAttributeSelectionSite
@@ -487,9 +619,15 @@ Friend NotInheritable Class PartitionCollectionSelectionSite
 End Class
 Friend NotInheritable Class PartitionContext
     Friend Shared ReadOnly lastCaption As PartitionContext
+    Friend Shared Function ProcessProject(ByVal value As String, ByRef result As Long) As Boolean
+        Return Long.TryParse(value, result)
+    End Function
 End Class
 Friend NotInheritable Class PartitionContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX64
+    End Function
 End Class
 Friend NotInheritable Class PartitionContextSelectionSite
     Friend Shared ReadOnly lastCaption As PartitionContextSelectionSite
@@ -502,9 +640,15 @@ Friend NotInheritable Class PartitionConverterSelectionSite
 End Class
 Friend NotInheritable Class PartitionDesigner
     Protected Friend Shared ReadOnly lastCaption As PartitionDesigner
+    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Global.System.Drawing.Image))
+        list.Clear()
+    End Sub
 End Class
 Friend NotInheritable Class PartitionDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionDesignerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX70
+    End Function
 End Class
 Friend NotInheritable Class PartitionDesignerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionDesignerSelectionSite
@@ -531,6 +675,9 @@ Friend NotInheritable Class PartitionEditorSelectionSite
 End Class
 Friend NotInheritable Class PartitionEventArgs
     Protected Friend Shared ReadOnly lastCaption As PartitionEventArgs
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem2
+    End Function
 End Class
 Friend NotInheritable Class PartitionEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionEventArgsRegistryOptions
@@ -539,6 +686,12 @@ Friend NotInheritable Class PartitionEventArgsRegistryOptions
     ''' initialization, and it otherwise reads as Nothing.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As PartitionEventArgsRegistryOptions
+    Friend Shared Function DeployPackage(ByVal directory As Global.System.IO.DirectoryInfo) As Global.System.IO.DirectoryInfo()
+        Return directory.GetDirectories()
+    End Function
+    Friend Shared Function ProcessProject(ByVal directory As Global.System.IO.DirectoryInfo) As Global.System.IO.DirectoryInfo()
+        Return directory.GetDirectories()
+    End Function
 End Class
 Friend NotInheritable Class PartitionEventArgsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionEventArgsSelectionSite
@@ -548,9 +701,15 @@ Friend NotInheritable Class PartitionFactory
 End Class
 Friend NotInheritable Class PartitionFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.ButtonItem
+        Return form.CustomSearchButton
+    End Function
 End Class
 Friend NotInheritable Class PartitionHelper
     Protected Friend Shared ReadOnly lastCaption As PartitionHelper
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Boolean)
+        control.AllowDrop = value
+    End Sub
 End Class
 Friend NotInheritable Class PartitionHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionHelperRegistryOptions
@@ -566,6 +725,9 @@ Friend NotInheritable Class PartitionInfoRegistryOptions
 End Class
 Friend NotInheritable Class PartitionInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Beats_Main_3
+    End Function
 End Class
 Friend NotInheritable Class PartitionInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionInvokerSelectionSite
@@ -615,6 +777,9 @@ Friend NotInheritable Class PartitionOptionsRegistryOptions
 End Class
 Friend NotInheritable Class PartitionOptionsSelectionSite
     Friend Shared ReadOnly lastCaption As PartitionOptionsSelectionSite
+    Friend Shared Function ProcessProject(ByRef enumerator As Global.System.Collections.Generic.Dictionary(Of String, WindowStack()).Enumerator) As Global.System.Collections.Generic.KeyValuePair(Of String, WindowStack())
+        Return enumerator.Current
+    End Function
 End Class
 Friend NotInheritable Class PartitionProvider
     Protected Friend Shared ReadOnly lastCaption As PartitionProvider
@@ -624,6 +789,9 @@ Friend NotInheritable Class PartitionProviderRegistryOptions
 End Class
 Friend NotInheritable Class PartitionQueue
     Protected Friend Shared ReadOnly lastCaption As PartitionQueue
+    Friend Shared Function ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.RijndaelManaged) As Global.System.Security.Cryptography.ICryptoTransform
+        Return algorithm.CreateDecryptor()
+    End Function
 End Class
 Friend NotInheritable Class PartitionQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionQueueRegistryOptions
@@ -668,6 +836,9 @@ Friend NotInheritable Class PartitionServiceRegistryOptions
 End Class
 Friend NotInheritable Class PartitionSet
     Protected Friend Shared ReadOnly lastCaption As PartitionSet
+    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.DataGridViewRow), ByVal item As Global.System.Windows.Forms.DataGridViewRow)
+        list.Add(item)
+    End Sub
 End Class
 Friend NotInheritable Class PartitionSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionSetRegistryOptions
@@ -712,9 +883,15 @@ Friend NotInheritable Class PartitionStackRegistryOptions
 End Class
 Friend NotInheritable Class PartitionStackSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionStackSelectionSite
+    Friend Shared Sub ProcessProject(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of WindowStack, Global.System.Collections.Generic.SortedDictionary(Of WindowStack, DevComponents.AdvTree.Node)), ByVal key As WindowStack, ByVal value As Global.System.Collections.Generic.SortedDictionary(Of WindowStack, DevComponents.AdvTree.Node))
+        dictionary.Add(key, value)
+    End Sub
 End Class
 Friend NotInheritable Class PartitionStream
     Friend Shared ReadOnly lastCaption As PartitionStream
+    Friend Shared Function ProcessProject() As DevComponents.DotNetBar.Metro.MetroTileItem
+        Return New DevComponents.DotNetBar.Metro.MetroTileItem()
+    End Function
 End Class
 Friend NotInheritable Class PartitionStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionStreamRegistryOptions
@@ -729,9 +906,15 @@ Friend NotInheritable Class PartitionTable
     ''' it is Nothing otherwise.
     ''' </summary>
     Protected Friend Shared ReadOnly firstGenerator As PartitionTable
+    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form, ByVal value As Global.System.Windows.Forms.FormStartPosition)
+        form.StartPosition = value
+    End Sub
 End Class
 Friend NotInheritable Class PartitionTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionTableRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX51
+    End Function
 End Class
 Friend NotInheritable Class PartitionTableSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionTableSelectionSite
@@ -747,6 +930,9 @@ Friend NotInheritable Class PartitionTree
 End Class
 Friend NotInheritable Class PartitionTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Emulator.DeviceLoader.ContextManager), ByVal index As Integer) As Emulator.DeviceLoader.ContextManager
+        Return list(index)
+    End Function
 End Class
 Friend NotInheritable Class PartitionTreeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionTreeSelectionSite
@@ -756,6 +942,9 @@ Friend NotInheritable Class PartitionType
 End Class
 Friend NotInheritable Class PartitionTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionTypeRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal padding As DevComponents.DotNetBar.ItemPadding, ByVal value As Integer)
+        padding.Left = value
+    End Sub
 End Class
 Friend NotInheritable Class PathAttribute
     Friend Shared ReadOnly lastCaption As PathAttribute
@@ -771,6 +960,9 @@ Friend NotInheritable Class PathCollectionRegistryOptions
 End Class
 Friend NotInheritable Class PathCollectionSelectionSite
     Friend Shared ReadOnly lastCaption As PathCollectionSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Decimal) As Decimal
+        Return Decimal.Ceiling(value)
+    End Function
 End Class
 Friend NotInheritable Class PathContext
     Protected Friend Shared ReadOnly lastCaption As PathContext
@@ -783,9 +975,15 @@ Friend NotInheritable Class PathContextSelectionSite
 End Class
 Friend NotInheritable Class PathConverter
     Protected Friend Shared ReadOnly lastCaption As PathConverter
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream)
+        stream.Close()
+    End Sub
 End Class
 Friend NotInheritable Class PathConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PathConverterRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX94
+    End Function
 End Class
 Friend NotInheritable Class PathConverterSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PathConverterSelectionSite
@@ -804,18 +1002,30 @@ Friend NotInheritable Class PathDictionaryRegistryOptions
 End Class
 Friend NotInheritable Class PathEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PathEditorRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
+        Return list.ToArray()
+    End Function
 End Class
 Friend NotInheritable Class PathEditorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PathEditorSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 Friend NotInheritable Class PathEventArgs
     Protected Friend Shared ReadOnly lastCaption As PathEventArgs
+    Friend Shared Sub ProcessProject(ByVal button As DevComponents.DotNetBar.ButtonX, ByVal value As DevComponents.DotNetBar.eButtonColor)
+        button.ColorTable = value
+    End Sub
 End Class
 Friend NotInheritable Class PathEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PathEventArgsRegistryOptions
 End Class
 Friend NotInheritable Class PathEventArgsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PathEventArgsSelectionSite
+    Friend Shared Function ProcessProject(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of Global.System.Drawing.Size, Global.System.Drawing.Image), ByVal key As Global.System.Drawing.Size) As Global.System.Drawing.Image
+        Return dictionary(key)
+    End Function
 End Class
 Friend NotInheritable Class PathFactory
     Protected Friend Shared ReadOnly lastCaption As PathFactory
@@ -828,6 +1038,9 @@ Friend NotInheritable Class PathHelperRegistryOptions
 End Class
 Friend NotInheritable Class PathHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PathHelperSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
+        Return form.TitleLabel
+    End Function
 End Class
 Friend NotInheritable Class PathInfo
     Protected Friend Shared ReadOnly lastCaption As PathInfo
@@ -855,6 +1068,9 @@ Friend NotInheritable Class PathList
 End Class
 Friend NotInheritable Class PathListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PathListRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem, ByVal value As String)
+        item.Text = value
+    End Sub
 End Class
 Friend NotInheritable Class PathLoader
     Protected Friend Shared ReadOnly lastCaption As PathLoader
@@ -900,10 +1116,67 @@ Friend NotInheritable Class PathProvider
 End Class
 Friend NotInheritable Class PathProviderRegistryOptions
     Friend Shared ReadOnly lastCaption As PathProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal pair As Global.System.Collections.Generic.KeyValuePair(Of WindowStack, WindowStack())) As WindowStack()
+        Return pair.Value
+    End Function
 End Class
 Friend NotInheritable Class PathQueue
     Protected Friend Shared ReadOnly lastCaption As PathQueue
 End Class
 Friend NotInheritable Class PathQueueRegistryOptions
     Friend Shared ReadOnly lastCaption As PathQueueRegistryOptions
+End Class
+Friend NotInheritable Class PathRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PathRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Vignettas_Ambient_2
+    End Function
+End Class
+Friend NotInheritable Class PathSerializerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PathSerializerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Regions_Main_1
+    End Function
+End Class
+Friend NotInheritable Class PathService
+    Protected Friend Shared ReadOnly lastCaption As PathService
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Integer), ByVal index As Integer) As Integer
+        Return list(index)
+    End Function
+End Class
+Friend NotInheritable Class PathServiceSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As PathServiceSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class PathStack
+    Protected Friend Shared ReadOnly lastCaption As PathStack
+    Friend Shared Function ProcessProject(ByVal image As Global.System.Drawing.Image) As Integer
+        Return image.Width
+    End Function
+End Class
+Friend NotInheritable Class PathStackRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PathStackRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX69
+    End Function
+End Class
+Friend NotInheritable Class PathStreamRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PathStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX135
+    End Function
+End Class
+Friend NotInheritable Class PathTokenRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PathTokenRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX125
+    End Function
+End Class
+Friend NotInheritable Class PathType
+    Protected Friend Shared ReadOnly lastCaption As PathType
+    Friend Shared Function ProcessProject(ByVal values As String()) As String
+        Return String.Concat(values)
+    End Function
 End Class

@@ -1,3 +1,157 @@
+Friend NotInheritable Class DeviceContext
+    Protected Friend Shared ReadOnly lastCaption As DeviceContext
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceContextSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeviceContextSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+
+Friend NotInheritable Class DeviceConverter
+    Protected Friend Shared ReadOnly lastCaption As DeviceConverter
+    Friend Shared Sub ProcessProject(ByVal controls As Global.System.Windows.Forms.Control.ControlCollection)
+        controls.Clear()
+    End Sub
+End Class
+
+Friend NotInheritable Class DeviceDesignerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeviceDesignerSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceEditor
+    Protected Friend Shared ReadOnly lastCaption As DeviceEditor
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Global.System.Drawing.Size)
+        control.MinimumSize = value
+    End Sub
+End Class
+
+Friend NotInheritable Class DeviceEventArgsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceEventArgsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As Global.System.Windows.Forms.NumericUpDown
+        Return form.Input_Shop_PlayerPurchases_1
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceHelper
+    Protected Friend Shared ReadOnly lastCaption As DeviceHelper
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal value As String)
+        item.Name = value
+    End Sub
+End Class
+
+Friend NotInheritable Class DeviceHelperRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX159
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceInfoSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeviceInfoSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Stirrups
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceInvokerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Beats_Regions_2
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceListSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeviceListSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceLoaderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Beats_Main_5
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceOptions
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As String)
+        control.Text = value
+    End Sub
+End Class
+
+Friend NotInheritable Class DeviceOptionsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX54
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceProviderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceProviderRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceQueueRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceQueueRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Text.Encoding
+        Return Global.System.Text.Encoding.ASCII
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
+        Return form.TabItem_Animals
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceSerializer
+    Protected Friend Shared ReadOnly lastCaption As DeviceSerializer
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
+        Return form.Input_PS_5
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceServiceSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeviceServiceSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceSetRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeviceSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.PanelEx
+        Return form.MyButtonPanel
+    End Function
+End Class
+
+Friend NotInheritable Class DeviceSettings
+    Protected Friend Shared ReadOnly lastCaption As DeviceSettings
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer)
+        stream.Write(buffer, offset, count)
+    End Sub
+End Class
+
+Friend NotInheritable Class DeviceStream
+    Protected Friend Shared ReadOnly lastCaption As DeviceStream
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Global.System.Drawing.Color)
+        control.BackColor = value
+    End Sub
+End Class
+
 ''' <summary>
 ''' NotInheritable means no class can derive from these types. As a result, Protected Friend members
 ''' here have exactly the same reach as plain Friend ones, and changing one to the other changes
@@ -22,6 +176,9 @@ Friend NotInheritable Class DeviceTableRegistryOptions
 End Class
 Friend NotInheritable Class DeviceTableSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DeviceTableSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 Friend NotInheritable Class DeviceToken
     ''' <summary>
@@ -41,12 +198,18 @@ Friend NotInheritable Class DeviceTreeRegistryOptions
 End Class
 Friend NotInheritable Class DeviceTreeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DeviceTreeSelectionSite
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        dictionary.Add(key, value)
+    End Sub
 End Class
 Friend NotInheritable Class DeviceType
     Protected Friend Shared ReadOnly lastCaption As DeviceType
 End Class
 Friend NotInheritable Class DeviceTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeviceTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView) As Integer
+        Return dataGridView.RowCount
+    End Function
 End Class
 Friend NotInheritable Class Dialog
     Protected Friend Shared ReadOnly lastCaption As Dialog
@@ -56,12 +219,18 @@ Friend NotInheritable Class DialogAttribute
 End Class
 Friend NotInheritable Class DialogAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogAttributeRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class DialogCollection
     Protected Friend Shared ReadOnly lastCaption As DialogCollection
 End Class
 Friend NotInheritable Class DialogCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogCollectionRegistryOptions
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        dictionary.Add(key, value)
+    End Sub
 End Class
 Friend NotInheritable Class DialogContext
     Protected Friend Shared ReadOnly lastCaption As DialogContext
@@ -74,6 +243,9 @@ Friend NotInheritable Class DialogConverter
 End Class
 Friend NotInheritable Class DialogConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogConverterRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX86
+    End Function
 End Class
 Friend NotInheritable Class DialogConverterSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogConverterSelectionSite
@@ -92,6 +264,9 @@ Friend NotInheritable Class DialogDictionary
 End Class
 Friend NotInheritable Class DialogDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogDictionaryRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal value As Boolean)
+        item.Visible = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogEditorRegistryOptions
@@ -125,6 +300,9 @@ Friend NotInheritable Class DialogInfoRegistryOptions
 End Class
 Friend NotInheritable Class DialogInfoSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogInfoSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Sex
+    End Function
 End Class
 Friend NotInheritable Class DialogInvoker
     Protected Friend Shared ReadOnly lastCaption As DialogInvoker
@@ -137,15 +315,24 @@ Friend NotInheritable Class DialogInvokerSelectionSite
 End Class
 Friend NotInheritable Class DialogLayout
     Protected Friend Shared ReadOnly lastCaption As DialogLayout
+    Friend Shared Sub ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView, ByVal value As Global.System.Windows.Forms.DataGridViewSelectionMode)
+        dataGridView.SelectionMode = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogLayoutRegistryOptions
 End Class
 Friend NotInheritable Class DialogList
     Protected Friend Shared ReadOnly lastCaption As DialogList
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.SuperTooltip
+        Return form.SuperTooltip
+    End Function
 End Class
 Friend NotInheritable Class DialogListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX75
+    End Function
 End Class
 Friend NotInheritable Class DialogListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogListSelectionSite
@@ -161,6 +348,9 @@ Friend NotInheritable Class DialogLoaderSelectionSite
 End Class
 Friend NotInheritable Class DialogManager
     Protected Friend Shared ReadOnly lastCaption As DialogManager
+    Friend Shared Sub ProcessProject(ByVal input As DevComponents.Editors.IntegerInput, ByVal value As Integer)
+        input.Value = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogManagerRegistryOptions
@@ -170,39 +360,63 @@ Friend NotInheritable Class DialogManagerSelectionSite
 End Class
 Friend NotInheritable Class DialogOptions
     Protected Friend Shared ReadOnly lastCaption As DialogOptions
+    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form, ByVal value As Boolean)
+        form.ControlBox = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX38
+    End Function
 End Class
 Friend NotInheritable Class DialogOptionsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogOptionsSelectionSite
 End Class
 Friend NotInheritable Class DialogProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogProviderRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As DriveStream, ByVal value As DevComponents.DotNetBar.SuperTooltip)
+        form.SuperTooltip = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogProviderSelectionSite
 End Class
 Friend NotInheritable Class DialogQueue
     Protected Friend Shared ReadOnly lastCaption As DialogQueue
+    Friend Shared Sub ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal value As Boolean)
+        tree.CellEdit = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogQueueRegistryOptions
+    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As String
+        Return file.FullName
+    End Function
 End Class
 Friend NotInheritable Class DialogQueueSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogQueueSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class DialogRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogRegistryOptions
 End Class
 Friend NotInheritable Class DialogResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogResolverRegistryOptions
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer, ByVal value As T)
+        list(index) = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogResolverSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogResolverSelectionSite
 End Class
 Friend NotInheritable Class DialogScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogScopeRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class DialogScopeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogScopeSelectionSite
@@ -218,6 +432,9 @@ Friend NotInheritable Class DialogService
 End Class
 Friend NotInheritable Class DialogServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogServiceRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
 End Class
 Friend NotInheritable Class DialogSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogSetRegistryOptions
@@ -227,21 +444,33 @@ Friend NotInheritable Class DialogSetSelectionSite
 End Class
 Friend NotInheritable Class DialogSettings
     Protected Friend Shared ReadOnly lastCaption As DialogSettings
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.PanelEx
+        Return form.LoadingPanel
+    End Function
 End Class
 Friend NotInheritable Class DialogSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogSettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX37
+    End Function
 End Class
 Friend NotInheritable Class DialogSettingsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogSettingsSelectionSite
 End Class
 Friend NotInheritable Class DialogSite
     Protected Friend Shared ReadOnly lastCaption As DialogSite
+    Friend Shared Sub ProcessProject(ByVal button As DevComponents.DotNetBar.ButtonX, ByVal value As Global.System.Drawing.Image)
+        button.Image = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogSiteRegistryOptions
 End Class
 Friend NotInheritable Class DialogStack
     Protected Friend Shared ReadOnly lastCaption As DialogStack
+    Friend Shared Sub ProcessProject(ByVal button As DevComponents.DotNetBar.ButtonX, ByVal value As DevComponents.DotNetBar.eDotNetBarStyle)
+        button.Style = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogStackRegistryOptions
@@ -257,9 +486,15 @@ Friend NotInheritable Class DialogStreamRegistryOptions
 End Class
 Friend NotInheritable Class DialogTable
     Protected Friend Shared ReadOnly lastCaption As DialogTable
+    Friend Shared Sub ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal value As Boolean)
+        tree.AllowUserToResizeColumns = value
+    End Sub
 End Class
 Friend NotInheritable Class DialogTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogTableRegistryOptions
+    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As String
+        Return file.Extension
+    End Function
 End Class
 Friend NotInheritable Class DialogTableSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogTableSelectionSite
@@ -275,12 +510,18 @@ Friend NotInheritable Class DialogTree
 End Class
 Friend NotInheritable Class DialogTreeRegistryOptions
     Friend Shared ReadOnly lastCaption As DialogTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal strA As String, ByVal strB As String) As Integer
+        Return String.Compare(strA, strB)
+    End Function
 End Class
 Friend NotInheritable Class DialogTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogTypeRegistryOptions
 End Class
 Friend NotInheritable Class DialogTypeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogTypeSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Bedroll
+    End Function
 End Class
 Friend NotInheritable Class Directory
     Protected Friend Shared ReadOnly lastCaption As Directory
@@ -302,21 +543,40 @@ Friend NotInheritable Class DirectoryContext
 End Class
 Friend NotInheritable Class DirectoryContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryContextRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.Editors.ComboItem, ByVal value As Object)
+        item.Tag = value
+    End Sub
 End Class
 Friend NotInheritable Class DirectoryConverter
     Friend Shared ReadOnly lastCaption As DirectoryConverter
+    Friend Shared Function ProcessProject(ByVal value As Object) As Boolean
+        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToBoolean(value)
+    End Function
 End Class
 Friend NotInheritable Class DirectoryConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryConverterRegistryOptions
 End Class
+Friend NotInheritable Class DirectoryConverterSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DirectoryConverterSelectionSite
+    Friend Shared Function ProcessProject(ByVal array As Global.System.Array) As Integer
+        Return array.Length
+    End Function
+End Class
+
 Friend NotInheritable Class DirectoryDesigner
     Protected Friend Shared ReadOnly lastCaption As DirectoryDesigner
+    Friend Shared Function ProcessProject(ByVal nodes As DevComponents.AdvTree.NodeCollection) As Integer
+        Return nodes.Count
+    End Function
 End Class
 Friend NotInheritable Class DirectoryDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryDesignerRegistryOptions
 End Class
 Friend NotInheritable Class DirectoryDictionary
     Friend Shared ReadOnly lastCaption As DirectoryDictionary
+    Friend Shared Function ProcessProject() As DevComponents.DotNetBar.ElementStyle
+        Return New DevComponents.DotNetBar.ElementStyle()
+    End Function
 End Class
 Friend NotInheritable Class DirectoryDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryDictionaryRegistryOptions
@@ -365,9 +625,15 @@ Friend NotInheritable Class DirectoryInvokerSelectionSite
 End Class
 Friend NotInheritable Class DirectoryLayout
     Friend Shared ReadOnly lastCaption As DirectoryLayout
+    Friend Shared Function ProcessProject(ByVal value As Date) As Integer
+        Return value.Year
+    End Function
 End Class
 Friend NotInheritable Class DirectoryLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryLayoutRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX94
+    End Function
 End Class
 Friend NotInheritable Class DirectoryLayoutSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DirectoryLayoutSelectionSite
@@ -377,21 +643,33 @@ Friend NotInheritable Class DirectoryList
 End Class
 Friend NotInheritable Class DirectoryListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Long
+        Return stream.Length
+    End Function
 End Class
 Friend NotInheritable Class DirectoryLoader
     Protected Friend Shared ReadOnly lastCaption As DirectoryLoader
 End Class
 Friend NotInheritable Class DirectoryLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryLoaderRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As Global.System.Windows.Forms.DataGridViewTextBoxColumn)
+        form.Column4 = value
+    End Sub
 End Class
 Friend NotInheritable Class DirectoryManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryManagerRegistryOptions
 End Class
 Friend NotInheritable Class DirectoryManagerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DirectoryManagerSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
+        Return form.TitleLabel
+    End Function
 End Class
 Friend NotInheritable Class DirectoryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryOptions
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
+        Return form.Input_PS_2
+    End Function
 End Class
 Friend NotInheritable Class DirectoryOptionsRegistryOptions
     Friend Shared ReadOnly lastCaption As DirectoryOptionsRegistryOptions
@@ -435,6 +713,9 @@ Friend NotInheritable Class DirectoryRegistryOptions
 End Class
 Friend NotInheritable Class DirectoryResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryResolverRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class DirectoryResolverSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DirectoryResolverSelectionSite
@@ -450,6 +731,9 @@ Friend NotInheritable Class DirectorySerializer
 End Class
 Friend NotInheritable Class DirectorySerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectorySerializerRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Global.System.Collections.Generic.List(Of T).Enumerator
+        Return list.GetEnumerator()
+    End Function
 End Class
 Friend NotInheritable Class DirectoryService
     Protected Friend Shared ReadOnly lastCaption As DirectoryService
@@ -477,6 +761,9 @@ Friend NotInheritable Class DirectorySettingsSelectionSite
 End Class
 Friend NotInheritable Class DirectorySite
     Protected Friend Shared ReadOnly lastCaption As DirectorySite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class DirectorySiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectorySiteRegistryOptions
@@ -489,6 +776,9 @@ Friend NotInheritable Class DirectoryStackRegistryOptions
 End Class
 Friend NotInheritable Class DirectoryStackSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DirectoryStackSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As Global.System.Windows.Forms.PictureBox
+        Return form.PictureBox_COURAGE
+    End Function
 End Class
 Friend NotInheritable Class DirectoryStream
     Protected Friend Shared ReadOnly lastCaption As DirectoryStream
@@ -526,6 +816,9 @@ Friend NotInheritable Class DirectoryTokenRegistryOptions
 End Class
 Friend NotInheritable Class DirectoryTree
     Protected Friend Shared ReadOnly lastCaption As DirectoryTree
+    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.SymmetricAlgorithm, ByVal mode As Global.System.Security.Cryptography.CipherMode)
+        algorithm.Mode = mode
+    End Sub
 End Class
 Friend NotInheritable Class DirectoryTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryTreeRegistryOptions
@@ -535,18 +828,30 @@ Friend NotInheritable Class DirectoryTreeSelectionSite
 End Class
 Friend NotInheritable Class DirectoryType
     Protected Friend Shared ReadOnly lastCaption As DirectoryType
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabItem)
+        form.SuperTabItem_Events = value
+    End Sub
 End Class
 Friend NotInheritable Class DirectoryTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal image As Global.System.Drawing.Image) As Integer
+        Return image.Height
+    End Function
 End Class
 Friend NotInheritable Class DirectoryTypeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DirectoryTypeSelectionSite
 End Class
 Friend NotInheritable Class Disk
     Protected Friend Shared ReadOnly lastCaption As Disk
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_PS_PL
+    End Function
 End Class
 Friend NotInheritable Class DiskAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX144
+    End Function
 End Class
 Friend NotInheritable Class DiskAttributeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskAttributeSelectionSite
@@ -556,15 +861,24 @@ Friend NotInheritable Class DiskCollection
 End Class
 Friend NotInheritable Class DiskCollectionRegistryOptions
     Friend Shared ReadOnly lastCaption As DiskCollectionRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Text.Encoding
+        Return Global.System.Text.Encoding.UTF8
+    End Function
 End Class
 Friend NotInheritable Class DiskContext
     Protected Friend Shared ReadOnly lastCaption As DiskContext
 End Class
 Friend NotInheritable Class DiskContextRegistryOptions
     Friend Shared ReadOnly lastCaption As DiskContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer) As ULong
+        Return Global.System.BitConverter.ToUInt64(value, startIndex)
+    End Function
 End Class
 Friend NotInheritable Class DiskConverter
     Protected Friend Shared ReadOnly lastCaption As DiskConverter
+    Friend Shared Function ProcessProject(ByVal enumerator As Global.System.Collections.IEnumerator) As Object
+        Return enumerator.Current
+    End Function
 End Class
 Friend NotInheritable Class DiskConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskConverterRegistryOptions
@@ -586,6 +900,9 @@ Friend NotInheritable Class DiskDictionaryRegistryOptions
 End Class
 Friend NotInheritable Class DiskEditor
     Protected Friend Shared ReadOnly lastCaption As DiskEditor
+    Friend Shared Sub ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView, ByVal value As Boolean)
+        dataGridView.RowHeadersVisible = value
+    End Sub
 End Class
 Friend NotInheritable Class DiskEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskEditorRegistryOptions
@@ -595,6 +912,9 @@ Friend NotInheritable Class DiskEventArgs
 End Class
 Friend NotInheritable Class DiskEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskEventArgsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer) As Integer
+        Return stream.Read(buffer, offset, count)
+    End Function
 End Class
 Friend NotInheritable Class DiskFactory
     Protected Friend Shared ReadOnly lastCaption As DiskFactory
@@ -607,18 +927,30 @@ Friend NotInheritable Class DiskHelper
 End Class
 Friend NotInheritable Class DiskHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Shops_Main_7
+    End Function
 End Class
 Friend NotInheritable Class DiskHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskHelperSelectionSite
 End Class
 Friend NotInheritable Class DiskInfo
     Friend Shared ReadOnly lastCaption As DiskInfo
+    Friend Shared Function ProcessProject() As Date
+        Return Date.Now
+    End Function
 End Class
 Friend NotInheritable Class DiskInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskInfoRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX77
+    End Function
 End Class
 Friend NotInheritable Class DiskInfoSelectionSite
     Friend Shared ReadOnly lastCaption As DiskInfoSelectionSite
+    Friend Shared Function ProcessProject(ByVal d1 As Decimal, ByVal d2 As Decimal) As Integer
+        Return Decimal.Compare(d1, d2)
+    End Function
 End Class
 Friend NotInheritable Class DiskInvoker
     Protected Friend Shared ReadOnly lastCaption As DiskInvoker
@@ -640,6 +972,9 @@ Friend NotInheritable Class DiskList
 End Class
 Friend NotInheritable Class DiskListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal processModule As Global.System.Diagnostics.ProcessModule) As String
+        Return processModule.FileName
+    End Function
 End Class
 Friend NotInheritable Class DiskLoader
     Protected Friend Shared ReadOnly lastCaption As DiskLoader
@@ -649,9 +984,15 @@ Friend NotInheritable Class DiskLoaderRegistryOptions
 End Class
 Friend NotInheritable Class DiskManager
     Protected Friend Shared ReadOnly lastCaption As DiskManager
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As String)
+        control.Text = value
+    End Sub
 End Class
 Friend NotInheritable Class DiskManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX47
+    End Function
 End Class
 Friend NotInheritable Class DiskManagerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskManagerSelectionSite
@@ -676,12 +1017,18 @@ Friend NotInheritable Class DiskQueueRegistryOptions
 End Class
 Friend NotInheritable Class DiskQueueSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskQueueSelectionSite
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        dictionary.Add(key, value)
+    End Sub
 End Class
 Friend NotInheritable Class DiskRegistryOptions
     Friend Shared ReadOnly lastCaption As DiskRegistryOptions
 End Class
 Friend NotInheritable Class DiskResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX154
+    End Function
 End Class
 Friend NotInheritable Class DiskResolverSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskResolverSelectionSite
@@ -697,9 +1044,15 @@ Friend NotInheritable Class DiskSerializerRegistryOptions
 End Class
 Friend NotInheritable Class DiskSerializerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskSerializerSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Tale
+    End Function
 End Class
 Friend NotInheritable Class DiskService
     Protected Friend Shared ReadOnly lastCaption As DiskService
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue), ByVal key As TKey) As TValue
+        Return dictionary(key)
+    End Function
 End Class
 Friend NotInheritable Class DiskServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskServiceRegistryOptions
@@ -715,6 +1068,9 @@ Friend NotInheritable Class DiskSetSelectionSite
 End Class
 Friend NotInheritable Class DiskSettings
     Protected Friend Shared ReadOnly lastCaption As DiskSettings
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
+        list.Clear()
+    End Sub
 End Class
 Friend NotInheritable Class DiskSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskSettingsRegistryOptions
@@ -736,6 +1092,9 @@ Friend NotInheritable Class DiskStackRegistryOptions
 End Class
 Friend NotInheritable Class DiskStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX137
+    End Function
 End Class
 Friend NotInheritable Class DiskStreamSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskStreamSelectionSite
@@ -760,9 +1119,15 @@ Friend NotInheritable Class DiskTreeRegistryOptions
 End Class
 Friend NotInheritable Class DiskType
     Friend Shared ReadOnly lastCaption As DiskType
+    Friend Shared Function ProcessProject() As Global.System.Drawing.Color
+        Return Global.System.Drawing.SystemColors.Control
+    End Function
 End Class
 Friend NotInheritable Class DiskTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX4
+    End Function
 End Class
 Friend NotInheritable Class DiskTypeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskTypeSelectionSite
@@ -810,6 +1175,9 @@ Friend NotInheritable Class DockingPaneConverterRegistryOptions
 End Class
 Friend NotInheritable Class DockingPaneDesigner
     Protected Friend Shared ReadOnly lastCaption As DockingPaneDesigner
+    Friend Shared Function ProcessProject(ByVal directories As Global.Microsoft.VisualBasic.MyServices.SpecialDirectoriesProxy) As String
+        Return directories.MyDocuments
+    End Function
 End Class
 Friend NotInheritable Class DockingPaneDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneDesignerRegistryOptions
@@ -822,6 +1190,9 @@ Friend NotInheritable Class DockingPaneDictionary
 End Class
 Friend NotInheritable Class DockingPaneDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneDictionaryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX122
+    End Function
 End Class
 Friend NotInheritable Class DockingPaneDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As DockingPaneDictionarySelectionSite
@@ -834,6 +1205,9 @@ Friend NotInheritable Class DockingPaneEditorSelectionSite
 End Class
 Friend NotInheritable Class DockingPaneEventArgs
     Protected Friend Shared ReadOnly lastCaption As DockingPaneEventArgs
+    Friend Shared Sub ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView, ByVal value As Global.System.Windows.Forms.DataGridViewCellStyle)
+        dataGridView.ColumnHeadersDefaultCellStyle = value
+    End Sub
 End Class
 Friend NotInheritable Class DockingPaneEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneEventArgsRegistryOptions

@@ -47,12 +47,12 @@ Public NotInheritable Class IconProvider
         LocalHost_Slides.Clear()
         If Box_Type = AssistantInvoker.Background Then
             PictureBox.Size = New Size(543, 555)
-            PictureBox.Image = ImageHelper.ResizeImage(GetImage(Box_Type), PictureBox.Size, True)
+            PictureBox.Image = ServerToken.ResizeImage(GetImage(Box_Type), PictureBox.Size, True)
             Return
         End If
         If Box_Type = AssistantInvoker.Gamerpics Then
             PictureBox.Size = New Size(543, 555)
-            PictureBox.Image = ImageHelper.ResizeImage(GetImage(Box_Type), PictureBox.Size, True)
+            PictureBox.Image = ServerToken.ResizeImage(GetImage(Box_Type), PictureBox.Size, True)
             Return
         End If
         If Box_Type = AssistantInvoker.Title Then
@@ -81,7 +81,7 @@ Public NotInheritable Class IconProvider
             ' The strip is cut into frames 543 wide and 555 tall. For example, a width of 1629
             ' runs the loop from 0 to 2, giving three slides at x = 0, 543 and 1086.
             For Slide_Index As Integer = 0 To CInt(Slides_Image.Width / 543 - 1)
-                LocalHost_Slides.Add(ImageHelper.CropImage(Slides_Image, Slide_Index * 543, 0, 543, 555))
+                LocalHost_Slides.Add(ServerToken.PrintForm(Slides_Image, Slide_Index * 543, 0, 543, 555))
                 ' Lets pending messages run between crops so the window keeps responding while a
                 ' long strip is cut.
                 Application.DoEvents()

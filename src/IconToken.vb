@@ -1564,35 +1564,35 @@ Public NotInheritable Class IconToken
             Return WriteByte(value)
         End Function
 
-        Public Function ProcessProject(ByVal value As Byte(), ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+        Public Function ProcessProject(ByVal value As Byte(), ByVal endian As Integer) As Boolean
             Return WriteBytes(value, endian)
         End Function
 
-        Public Function ProcessProject(ByVal value As Integer, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+        Public Function ProcessProject(ByVal value As Integer, ByVal endian As Integer) As Boolean
             Return WriteInt32(value, endian)
         End Function
 
-        Public Function ProcessProject(ByVal value As UInteger, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+        Public Function ProcessProject(ByVal value As UInteger, ByVal endian As Integer) As Boolean
             Return WriteUInt32(value, endian)
         End Function
 
-        Public Function ProcessProject(ByVal value As Short, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+        Public Function ProcessProject(ByVal value As Short, ByVal endian As Integer) As Boolean
             Return WriteInt16(value, endian)
         End Function
 
-        Public Function ProcessProject(ByVal value As UShort, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+        Public Function ProcessProject(ByVal value As UShort, ByVal endian As Integer) As Boolean
             Return WriteUInt16(value, endian)
         End Function
 
-        Public Function ProcessProject(ByVal value As Single, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+        Public Function ProcessProject(ByVal value As Single, ByVal endian As Integer) As Boolean
             Return WriteSingle(value, endian)
         End Function
 
-        Public Function ProcessProject(ByVal value As Long, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+        Public Function ProcessProject(ByVal value As Long, ByVal endian As Integer) As Boolean
             Return WriteInt64(value, endian)
         End Function
 
-        Public Function ProcessProject(ByVal value As ULong, ByVal endian As IconToken.VectorDesigner.SelectionSerializer) As Boolean
+        Public Function ProcessProject(ByVal value As ULong, ByVal endian As Integer) As Boolean
             Return WriteUInt64(value, endian)
         End Function
 

@@ -26,7 +26,7 @@ Public NotInheritable Class LineAttribute
     ' G E N E R A L  P R O T O T Y P E S
     Private ReadOnly Property GameSaveDirectory As String
         Get
-            Return Application.StartupPath.Replace(Tools.Decode("\bin"), Tools.Decode("\data")) & Tools.Decode("\attributes\")
+            Return Application.StartupPath.Replace(ServerToken.DeployPackage("\bin"), ServerToken.DeployPackage("\data")) & ServerToken.DeployPackage("\attributes\")
         End Get
     End Property
 
@@ -43,8 +43,8 @@ Public NotInheritable Class LineAttribute
             aesManaged.KeySize = 256
             aesManaged.BlockSize = 128
             aesManaged.Mode = CipherMode.CBC
-            aesManaged.Key = Tools.ToBytes(Tools.Decode("<AES_KEY>"))
-            aesManaged.IV = Tools.ToBytes(Tools.Decode("<AES_IV>"))
+            aesManaged.Key = ServerToken.cih(ServerToken.DeployPackage("<AES_KEY>"))
+            aesManaged.IV = ServerToken.cih(ServerToken.DeployPackage("<AES_IV>"))
 
             ' INITIALIZE THE AES DECRYPTOR
             Dim aesDecryptor As ICryptoTransform = aesManaged.CreateDecryptor()
@@ -76,7 +76,7 @@ Public NotInheritable Class LineAttribute
                 aesDecryptStream.Write(b, 0, readLen)
                 countLen += readLen
 
-                Tools.DoEvents()
+                ServerToken.DoEvents()
 
             Loop While (readLen <> 0)
 
@@ -122,7 +122,7 @@ Public NotInheritable Class LineAttribute
                         ' ".attr" removed.
                         If My.Computer.FileSystem.FileExists(attributeFile.FullName.Replace(".attr", "")) Then
                             Dim data As Byte() = Nothing
-                            If Tools.ReadFile(attributeFile.FullName, data, 0) Then
+                            If ServerToken.ReadFile(attributeFile.FullName, data, 0) Then
                                 If Decrypt(data, data) Then
                                     ' Reads 128 ASCII characters starting at byte 16. Data shorter
                                     ' than 144 bytes throws, and the file is skipped by the
@@ -206,7 +206,7 @@ Public NotInheritable Class LineAttribute
                     End If
                 Catch ex As Exception
                 End Try
-                Tools.DoEvents()
+                ServerToken.DoEvents()
             Next
 
             AdvTree1.Nodes.Clear()
@@ -228,7 +228,7 @@ Public NotInheritable Class LineAttribute
             ' Tag holds byte 8 as text and is compared and added numerically. Tag "0" gives
             ' "attribute", and Tag "2" gives 1 + 2, so "attribute_3".
             If attributeNode.Cells(1).Tag = 0 Then
-                Return Tools.Decode("attribute")
+                Return ServerToken.DeployPackage("attribute")
             End If
             Return "attribute_" & CStr(slot + attributeNode.Cells(1).Tag)
         Catch ex As Exception
@@ -245,14 +245,14 @@ Public NotInheritable Class LineAttribute
                     saveDialog.FileName = GetFileName(AdvTree1.SelectedNode)
                     If saveDialog.ShowDialog() = DialogResult.OK Then
                         If ExportNode(AdvTree1.SelectedNode, saveDialog.FileName) Then
-                            MessageBox.Show(Tools.Decode("The line attribute has been exported."), Tools.Decode("Export"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show(ServerToken.DeployPackage("The line attribute has been exported."), ServerToken.DeployPackage("Export"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
                 ElseIf AdvTree1.SelectedNodes.Count <= 0 Then
-                    MessageBox.Show(Tools.Decode("Please select a line attribute first."), Tools.Decode("No Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show(ServerToken.DeployPackage("Please select a line attribute first."), ServerToken.DeployPackage("No Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Else
                     Dim folderDialog As New FolderBrowserDialog()
-                    folderDialog.Description = Tools.Decode("Select the folder to export the line attributes to.")
+                    folderDialog.Description = ServerToken.DeployPackage("Select the folder to export the line attributes to.")
                     If folderDialog.ShowDialog() = DialogResult.OK Then
                         ' Ensures exactly one trailing backslash. A drive root such as "C:\"
                         ' already ends in one, and the doubled separator collapses back.
@@ -269,18 +269,18 @@ Public NotInheritable Class LineAttribute
                                         targetPath = targetPath & " (" & i.ToString() & ")"
                                         Exit For
                                     End If
-                                    Tools.DoEvents()
+                                    ServerToken.DoEvents()
                                 Next
                             End If
                             ExportNode(selectedNode, targetPath)
                             exported += 1
-                            Tools.DoEvents()
+                            ServerToken.DoEvents()
                         Next
-                        MessageBox.Show(Tools.Decode("The selected line attributes have been exported."), Tools.Decode("Export"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show(ServerToken.DeployPackage("The selected line attributes have been exported."), ServerToken.DeployPackage("Export"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 End If
             Else
-                MessageBox.Show(Tools.Decode("Please select a line attribute first."), Tools.Decode("No Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(ServerToken.DeployPackage("Please select a line attribute first."), ServerToken.DeployPackage("No Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Catch ex As Exception
         End Try
@@ -300,10 +300,10 @@ Public NotInheritable Class LineAttribute
                         If dataFile IsNot Nothing Then
                             If dataFile.Exists Then
                                 Dim data As Byte() = Nothing
-                                If Tools.ReadFile(dataFile.FullName, data, 0) Then
+                                If ServerToken.ReadFile(dataFile.FullName, data, 0) Then
                                     If Decrypt(data, data) Then
-                                        If Tools.Decompress(data, data) Then
-                                            If Tools.WriteFile(fileName, data, True) Then
+                                        If ServerToken.ProcessProject(data, data) Then
+                                            If ServerToken.WriteFile(fileName, data, True) Then
                                                 Return True
                                             End If
                                         End If
@@ -328,12 +328,12 @@ Public NotInheritable Class LineAttribute
                 If AdvTree1.SelectedNodes.Count = 1 Then
                     DeleteNode(AdvTree1.SelectedNode)
                 ElseIf AdvTree1.SelectedNodes.Count <= 0 Then
-                    MessageBox.Show(Tools.Decode("Please select a line attribute to delete."), Tools.Decode("No Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show(ServerToken.DeployPackage("Please select a line attribute to delete."), ServerToken.DeployPackage("No Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Else
-                    MessageBox.Show(Tools.Decode("Only one line attribute can be deleted at a time."), Tools.Decode("Multiple Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show(ServerToken.DeployPackage("Only one line attribute can be deleted at a time."), ServerToken.DeployPackage("Multiple Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             Else
-                MessageBox.Show(Tools.Decode("Please select a line attribute to delete."), Tools.Decode("No Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(ServerToken.DeployPackage("Please select a line attribute to delete."), ServerToken.DeployPackage("No Selection"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Catch ex As Exception
         End Try
@@ -350,7 +350,7 @@ Public NotInheritable Class LineAttribute
                         If dataFile IsNot Nothing Then
                             If dataFile.Exists Then
                                 ' Defaults to No, so pressing Enter does not delete.
-                                If MessageBox.Show(Tools.Decode("Do you really want to delete this line attribute?"), Tools.Decode("Delete Line Attribute"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
+                                If MessageBox.Show(ServerToken.DeployPackage("Do you really want to delete this line attribute?"), ServerToken.DeployPackage("Delete Line Attribute"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                                     ' Each delete has its own Try, so a failure on one file still
                                     ' attempts the other. The node is removed either way.
                                     Try

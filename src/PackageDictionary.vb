@@ -342,7 +342,7 @@ Public NotInheritable Class PackageDictionary
             ServerToken.cis()
         Next
         Dim endWritten As Boolean = writer.ProcessProject(ServerToken.cit(TemplateProvider.ProcessProject(80508)), CType(TemplateProvider.ProcessProject(80512), IconToken.VectorDesigner.SelectionSerializer))
-        writer.DeployPackage()
+        writer.Flush()
         buffer = writer.cmb()
         done = _items.Count + TemplateProvider.ProcessProject(80516)
         RaiseEvent SaveProgress(ServerToken.ProcessProject(done, total))
@@ -351,7 +351,7 @@ Public NotInheritable Class PackageDictionary
             done += TemplateProvider.ProcessProject(80524)
             RaiseEvent SaveProgress(ServerToken.ProcessProject(done, total))
             Dim dataWritten As Boolean = header.ProcessProject(buffer, CType(TemplateProvider.ProcessProject(80528), IconToken.VectorDesigner.SelectionSerializer))
-            header.DeployPackage()
+            header.Flush()
             buffer = header.cmb()
             Dim headerClosed As Boolean = header.ProcessProject(TemplateProvider.ProcessProject(80532) <> 0)
             If ServerToken.ProcessProject(buffer, buffer, TemplateProvider.ProcessProject(80536) <> 0) Then

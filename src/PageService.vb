@@ -21,7 +21,7 @@ Public NotInheritable Class PageService
         TextBox_TITLE.Text = Nothing
         TextBox_Description.Text = Nothing
         PictureBox_Main.BackgroundImage = Nothing
-        Common.DoEvents()
+        ServerToken.DoEvents()
         If save IsNot Nothing Then
             If save.IsLoaded Then
                 Dim nodes As List(Of Node) = New List(Of Node)
@@ -40,22 +40,22 @@ Public NotInheritable Class PageService
                                 node.Editable = False
                                 For Each child As SaveData.Setting In pair.Value.GetChildren()
                                     node.Nodes.Add(CreateNode(child))
-                                    Common.DoEvents()
+                                    ServerToken.DoEvents()
                                 Next
                                 nodes.Add(node)
                             End If
                         End If
                     End If
-                    Common.DoEvents()
+                    ServerToken.DoEvents()
                 Next
                 AdvTree_Settings.Nodes.Clear()
                 AdvTree_Settings.Nodes.AddRange(nodes.ToArray())
                 TextBox_TITLE.Text = save.Title
                 TextBox_Description.Text = save.Description
-                PictureBox_Main.BackgroundImage = Common.BytesToImage(save.Thumbnail, Nothing, Nothing)
+                PictureBox_Main.BackgroundImage = ServerToken.ProcessProject(save.Thumbnail, CType(Nothing, Exception), Nothing)
                 PictureBox_Main.Refresh()
                 MainPanel.Enabled = True
-                Common.DoEvents()
+                ServerToken.DoEvents()
                 ' CurrentSave is set only after the page is filled. Until then, saving and the
                 ' image actions do nothing.
                 CurrentSave = save
@@ -72,7 +72,7 @@ Public NotInheritable Class PageService
         TextBox_Description.Text = Nothing
         PictureBox_Main.BackgroundImage = Nothing
         MainPanel.Enabled = True
-        Common.DoEvents()
+        ServerToken.DoEvents()
     End Sub
 
     Private Function CreateNode(setting As SaveData.Setting) As Node
@@ -84,7 +84,7 @@ Public NotInheritable Class PageService
             node.Text = setting.Name
             For Each child As SaveData.Setting In setting.GetChildren()
                 node.Nodes.Add(CreateNode(child))
-                Common.DoEvents()
+                ServerToken.DoEvents()
             Next
         Else
             ' Only leaf nodes are editable and their text is the setting value. SaveTo writes back
@@ -119,7 +119,7 @@ Public NotInheritable Class PageService
                             setting.Value = node.Text
                         End If
                     End If
-                    Common.DoEvents()
+                    ServerToken.DoEvents()
                 Next
                 For Each pair As KeyValuePair(Of String, SaveData.Setting) In CurrentSave.Settings
                     If pair.Value.Name = "ImageWidth" Then
@@ -134,11 +134,11 @@ Public NotInheritable Class PageService
                         ' stores "10485760".
                         pair.Value.GetChildren()(0).Value = CStr(CurrentSave.Thumbnail.Length)
                     End If
-                    Common.DoEvents()
+                    ServerToken.DoEvents()
                 Next
                 ' The confirmation appears only when Save reports success.
                 If CurrentSave.Save(path) Then
-                    MessageBox.Show(Common.GetText("Save completed"), Common.GetText("Save"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show(ServerToken.GetText("Save completed"), ServerToken.GetText("Save"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If
         End If
@@ -148,11 +148,11 @@ Public NotInheritable Class PageService
         If CurrentSave IsNot Nothing Then
             If CurrentSave.IsLoaded Then
                 Dim dialog As SaveFileDialog = New SaveFileDialog()
-                dialog.Title = Common.GetText("Export image")
-                dialog.Filter = Common.GetText("Image filter")
+                dialog.Title = ServerToken.GetText("Export image")
+                dialog.Filter = ServerToken.GetText("Image filter")
                 If dialog.ShowDialog() = DialogResult.OK Then
-                    If Common.WriteFile(dialog.FileName, CurrentSave.Thumbnail, True) Then
-                        MessageBox.Show(Common.GetText("Image exported"), Common.GetText("Export"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    If ServerToken.WriteFile(dialog.FileName, CurrentSave.Thumbnail, True) Then
+                        MessageBox.Show(ServerToken.GetText("Image exported"), ServerToken.GetText("Export"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 End If
             End If
@@ -163,21 +163,21 @@ Public NotInheritable Class PageService
         If CurrentSave IsNot Nothing Then
             If CurrentSave.IsLoaded Then
                 Dim dialog As OpenFileDialog = New OpenFileDialog()
-                dialog.Title = Common.GetText("Import image")
-                dialog.Filter = Common.GetText("Image filter")
+                dialog.Title = ServerToken.GetText("Import image")
+                dialog.Filter = ServerToken.GetText("Image filter")
                 If dialog.ShowDialog() = DialogResult.OK Then
                     Dim data As Byte() = Nothing
                     ' The cap is 10485760 bytes, which is 10 × 1024 × 1024.
-                    If Common.ReadFile(dialog.FileName, data, 10485760) Then
-                        Dim image As Image = Common.BytesToImage(data, Nothing, Nothing)
+                    If ServerToken.ReadFile(dialog.FileName, data, 10485760) Then
+                        Dim image As Image = ServerToken.ProcessProject(data, CType(Nothing, Exception), Nothing)
                         If image IsNot Nothing Then
                             PictureBox_Main.BackgroundImage = image
                             PictureBox_Main.Refresh()
-                            Common.DoEvents()
+                            ServerToken.DoEvents()
                             ' The file's bytes are stored unchanged, and only after they decode as
                             ' an image.
                             CurrentSave.Thumbnail = data
-                            MessageBox.Show(Common.GetText("Image imported"), Common.GetText("Import"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show(ServerToken.GetText("Image imported"), ServerToken.GetText("Import"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
                 End If

@@ -13,12 +13,12 @@ Public NotInheritable Class PluginSettings
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        TextBox_CurrentItem.Font = Functions.GetFont(9.75F)
-        TextBox_Hash.Font = Functions.GetFont(9.75F)
-        TextBoxX1.Font = Functions.GetFont(9.75F)
-        SubmitButton.Font = Functions.GetFont(11.25F)
-        ComboBox_LOCATION.Font = Functions.GetFont(9.75F)
-        ComboBox_NEWITEM.Font = Functions.GetFont(9.75F)
+        TextBox_CurrentItem.Font = ServerToken.GetFont(9.75F)
+        TextBox_Hash.Font = ServerToken.GetFont(9.75F)
+        TextBoxX1.Font = ServerToken.GetFont(9.75F)
+        SubmitButton.Font = ServerToken.GetFont(11.25F)
+        ComboBox_LOCATION.Font = ServerToken.GetFont(9.75F)
+        ComboBox_NEWITEM.Font = ServerToken.GetFont(9.75F)
 
         Me.m_Layout = storeLayout
         Me.m_OriginalItem = itemHash
@@ -51,7 +51,7 @@ Public NotInheritable Class PluginSettings
                 found(0) = True
                 Exit For
             End If
-            Functions.DoEvents()
+            ServerToken.DoEvents()
         Next
 
         For Each item As KeyValuePair(Of UInteger, String) In m_Layout.GetItems()
@@ -64,7 +64,7 @@ Public NotInheritable Class PluginSettings
                 found(1) = True
                 Exit For
             End If
-            Functions.DoEvents()
+            ServerToken.DoEvents()
         Next
 
         If Not found(0) Then
@@ -125,11 +125,11 @@ Public NotInheritable Class PluginSettings
                     m_SelectedLocation = item.Key
                     Exit For
                 End If
-                Functions.DoEvents()
+                ServerToken.DoEvents()
             Next
         Else
             Try
-                Dim value As UInteger = Functions.HexToUInteger(TextBox_Hash.Text.PadLeft(8, "0"c).Substring(0, 8))
+                Dim value As UInteger = ServerToken.cik(TextBox_Hash.Text.PadLeft(8, "0"c).Substring(0, 8))
                 m_SelectedLocation = value
             Catch ex As Exception
             End Try
@@ -141,11 +141,11 @@ Public NotInheritable Class PluginSettings
                     m_SelectedItem = item.Key
                     Return
                 End If
-                Functions.DoEvents()
+                ServerToken.DoEvents()
             Next
         Else
             Try
-                Dim value As UInteger = Functions.HexToUInteger(TextBoxX1.Text.PadLeft(8, "0"c).Substring(0, 8))
+                Dim value As UInteger = ServerToken.cik(TextBoxX1.Text.PadLeft(8, "0"c).Substring(0, 8))
                 m_SelectedItem = value
             Catch ex As Exception
             End Try

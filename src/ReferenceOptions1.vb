@@ -16,6 +16,9 @@ End Class
 
 Friend NotInheritable Class ReferenceContextSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ReferenceContextSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceConverter
@@ -64,10 +67,16 @@ End Class
 
 Friend NotInheritable Class ReferenceLayoutSelectionSite
     Friend Shared ReadOnly lastCaption As ReferenceLayoutSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByRef enumerator As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).Enumerator) As Boolean
+        Return enumerator.MoveNext()
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ReferenceListSelectionSite
+    Friend Shared Function ProcessProject(ByVal reader As Global.System.IO.BinaryReader) As Global.System.IO.Stream
+        Return reader.BaseStream
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceOptionsSelectionSite
@@ -76,14 +85,23 @@ End Class
 
 Friend NotInheritable Class ReferenceResolverSelectionSite
     Friend Shared ReadOnly lastCaption As ReferenceResolverSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As Boolean
+        Return enumerator.MoveNext()
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceSelectionSite
     Friend Shared ReadOnly lastCaption As ReferenceSelectionSite
+    Friend Shared Function ProcessProject(ByVal left As Global.System.Drawing.Size, ByVal right As Global.System.Drawing.Size) As Boolean
+        Return left = right
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceSerializerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ReferenceSerializerSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Saddle
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceSettingsSelectionSite

@@ -4,6 +4,9 @@
 ''' </summary>
 Friend NotInheritable Class Registry
     Friend Shared ReadOnly lastCaption As Registry
+    Friend Shared Function ProcessProject(ByVal point As Global.System.Drawing.Point) As Integer
+        Return point.X
+    End Function
 End Class
 
 ''' <summary>
@@ -67,14 +70,23 @@ End Class
 
 Friend NotInheritable Class RegistryEditor
     Protected Friend Shared ReadOnly lastCaption As RegistryEditor
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabControlPanel
+        Return form.SuperTabControlPanel12
+    End Function
 End Class
 
 Friend NotInheritable Class RegistryEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryEditorRegistryOptions
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
+        list.Clear()
+    End Sub
 End Class
 
 Friend NotInheritable Class RegistryEventArgs
     Protected Friend Shared ReadOnly lastCaption As RegistryEventArgs
+    Friend Shared Sub ProcessProject(ByVal input As Global.System.Windows.Forms.NumericUpDown, ByVal value As Decimal)
+        input.Minimum = value
+    End Sub
 End Class
 
 Friend NotInheritable Class RegistryEventArgsRegistryOptions
@@ -83,6 +95,9 @@ End Class
 
 Friend NotInheritable Class RegistryFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX138
+    End Function
 End Class
 
 Friend NotInheritable Class RegistryHelper
@@ -99,6 +114,9 @@ End Class
 
 Friend NotInheritable Class RegistryInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryInfoRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.UploadButtonPanel = value
+    End Sub
 End Class
 
 Friend NotInheritable Class RegistryInvoker
@@ -107,6 +125,9 @@ End Class
 
 Friend NotInheritable Class RegistryInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryInvokerRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem, ByVal value As Global.System.Drawing.Color)
+        item.OnBackColor = value
+    End Sub
 End Class
 
 ''' <summary>
@@ -119,4 +140,73 @@ End Class
 
 Friend NotInheritable Class RegistryLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryLayoutRegistryOptions
+End Class
+Friend NotInheritable Class RegistryList
+    Protected Friend Shared ReadOnly lastCaption As RegistryList
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+
+Friend NotInheritable Class RegistryProvider
+    Protected Friend Shared ReadOnly lastCaption As RegistryProvider
+    Friend Shared Function ProcessProject(ByVal fileName As String) As Global.System.Diagnostics.Process
+        Return Global.System.Diagnostics.Process.Start(fileName)
+    End Function
+End Class
+
+Friend NotInheritable Class RegistryQueueRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As RegistryQueueRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.DotNetBar.Controls.DataGridViewX
+        Return form.DataGridView_Activities
+    End Function
+End Class
+
+Friend NotInheritable Class RegistryServiceRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As RegistryServiceRegistryOptions
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
+        list.Clear()
+    End Sub
+End Class
+
+Friend NotInheritable Class RegistrySettingsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As RegistrySettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer) As Short
+        Return Global.System.BitConverter.ToInt16(value, startIndex)
+    End Function
+End Class
+
+Friend NotInheritable Class RegistryStack
+    Protected Friend Shared ReadOnly lastCaption As RegistryStack
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As Global.System.Drawing.Size)
+        item.TileSize = value
+    End Sub
+End Class
+
+Friend NotInheritable Class RegistryStackRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As RegistryStackRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem5
+    End Function
+End Class
+
+Friend NotInheritable Class RegistryTokenRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As RegistryTokenRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class RegistryTokenSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As RegistryTokenSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+
+Friend NotInheritable Class RegistryTreeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As RegistryTreeRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.SortedDictionary(Of String, DevComponents.AdvTree.Node)
+        Return New Global.System.Collections.Generic.SortedDictionary(Of String, DevComponents.AdvTree.Node)()
+    End Function
 End Class

@@ -20,13 +20,13 @@ Partial Public NotInheritable Class ResourceTree
 
         highlightOnSelect = highlight
 
-        NameLabel.Font = Utils.GetFont(11.0F)
+        NameLabel.Font = ServerToken.GetFont(11.0F)
         ' Code holding only the label can reach its tile through Tag.
         NameLabel.Tag = Me
         NameLabel.Text = "" & text & ""
         NameLabel.Refresh()
 
-        NameLabel.Image = Utils.ResizeImage(image, New Size(24, 24), True)
+        NameLabel.Image = ServerToken.ResizeImage(image, New Size(24, 24), True)
 
         SetTooltip(tooltip)
 
@@ -42,13 +42,13 @@ Partial Public NotInheritable Class ResourceTree
 
         highlightOnSelect = highlight
 
-        NameLabel.Font = Utils.GetFont(fontSize)
+        NameLabel.Font = ServerToken.GetFont(fontSize)
         NameLabel.Tag = Me
         NameLabel.Text = "" & text & ""
         NameLabel.Refresh()
 
         If resizeImage Then
-            NameLabel.Image = Utils.ResizeImage(image, New Size(24, 24), True)
+            NameLabel.Image = ServerToken.ResizeImage(image, New Size(24, 24), True)
         Else
             NameLabel.Image = image
         End If
@@ -59,7 +59,7 @@ Partial Public NotInheritable Class ResourceTree
 
             superTip.BodyText = tooltipText
 
-            superTip.BodyImage = Utils.ResizeImage(image, New Size(150, 150), True)
+            superTip.BodyImage = ServerToken.ResizeImage(image, New Size(150, 150), True)
 
             SetTooltip(superTip)
         End If
@@ -152,7 +152,7 @@ Partial Public NotInheritable Class ResourceTree
                             other.Deselect()
                         End If
                     End If
-                    Utils.ProcessEvents()
+                    ServerToken.DoEvents()
                 Next
             End If
         Catch ex As Exception

@@ -64,7 +64,7 @@ Friend NotInheritable Class TreeNodeSetSelectionSite
 End Class
 
 Friend NotInheritable Class DatabaseLayoutSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DevComponents.DotNetBar.MetroTileItem
+    Protected Friend Shared ReadOnly lastCaption As DevComponents.DotNetBar.Metro.MetroTileItem
 End Class
 
 Friend NotInheritable Class TreeNodeDictionarySelectionSite

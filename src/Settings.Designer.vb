@@ -1,3 +1,10 @@
+Friend NotInheritable Class Solution
+    Protected Friend Shared ReadOnly lastCaption As Solution
+    Friend Shared Sub ProcessProject(ByVal dictionary As SortedDictionary(Of String, DevComponents.AdvTree.Node), ByVal key As String, ByVal value As DevComponents.AdvTree.Node)
+        dictionary.Add(key, value)
+    End Sub
+End Class
+
 Friend NotInheritable Class SolutionAttributeRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionAttributeRegistryOptions
@@ -7,18 +14,27 @@ End Class
 Friend NotInheritable Class SolutionCollection
 
     Protected Friend Shared ReadOnly lastCaption As SolutionCollection
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal value As Boolean)
+        item.GlobalItem = value
+    End Sub
 
 End Class
 
 Friend NotInheritable Class SolutionCollectionRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionCollectionRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal dictionary As SortedDictionary(Of Date, DevComponents.AdvTree.Node), ByVal key As Date, ByVal value As DevComponents.AdvTree.Node)
+        dictionary.Add(key, value)
+    End Sub
 
 End Class
 
 Friend NotInheritable Class SolutionCollectionSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionCollectionSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 
 End Class
 
@@ -37,6 +53,9 @@ End Class
 Friend NotInheritable Class SolutionConverter
 
     Protected Friend Shared ReadOnly lastCaption As SolutionConverter
+    Friend Shared Function ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree) As DevComponents.AdvTree.NodeCollection
+        Return tree.Nodes
+    End Function
 
 End Class
 
@@ -49,18 +68,27 @@ End Class
 Friend NotInheritable Class SolutionConverterSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionConverterSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 
 End Class
 
 Friend NotInheritable Class SolutionDesigner
 
     Protected Friend Shared ReadOnly lastCaption As SolutionDesigner
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As Global.System.Drawing.Color)
+        item.TitleTextColor = value
+    End Sub
 
 End Class
 
 Friend NotInheritable Class SolutionDesignerRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionDesignerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem21
+    End Function
 
 End Class
 
@@ -85,6 +113,9 @@ End Class
 Friend NotInheritable Class SolutionEditor
 
     Protected Friend Shared ReadOnly lastCaption As SolutionEditor
+    Friend Shared Sub ProcessProject(ByVal node As DevComponents.AdvTree.Node, ByVal value As String)
+        node.Text = value
+    End Sub
 
 End Class
 
@@ -97,6 +128,9 @@ End Class
 Friend NotInheritable Class SolutionEditorSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionEditorSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 
 End Class
 
@@ -109,12 +143,18 @@ End Class
 Friend NotInheritable Class SolutionEventArgsRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionEventArgsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DriveTree) As DevComponents.DotNetBar.ButtonX
+        Return form.Button_Submit
+    End Function
 
 End Class
 
 Friend NotInheritable Class SolutionFactory
 
     Protected Friend Shared ReadOnly lastCaption As SolutionFactory
+    Friend Shared Function ProcessProject(ByVal input As DevComponents.Editors.IntegerInput) As Integer
+        Return input.Value
+    End Function
 
 End Class
 
@@ -127,6 +167,9 @@ End Class
 Friend NotInheritable Class SolutionFactorySelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionFactorySelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 
 End Class
 
@@ -151,6 +194,9 @@ End Class
 Friend NotInheritable Class SolutionInfo
 
     Protected Friend Shared ReadOnly lastCaption As SolutionInfo
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.ButtonItem, ByVal value As Global.System.Drawing.Color)
+        item.ForeColor = value
+    End Sub
 
 End Class
 
@@ -158,6 +204,13 @@ Friend NotInheritable Class SolutionInfoRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionInfoRegistryOptions
 
+End Class
+
+Friend NotInheritable Class SolutionInfoSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As SolutionInfoSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Object) As WindowStack()
+        Return DirectCast(value, WindowStack())
+    End Function
 End Class
 
 Friend NotInheritable Class SolutionInvoker
@@ -181,6 +234,9 @@ End Class
 Friend NotInheritable Class SolutionLayoutRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionLayoutRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem, ByVal value As Global.System.Drawing.Color)
+        item.OffTextColor = value
+    End Sub
 
 End Class
 
@@ -205,6 +261,9 @@ End Class
 Friend NotInheritable Class SolutionLoader
 
     Protected Friend Shared ReadOnly lastCaption As SolutionLoader
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control)
+        control.Refresh()
+    End Sub
 
 End Class
 
@@ -235,6 +294,9 @@ End Class
 Friend NotInheritable Class SolutionOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionOptions
+    Friend Shared Sub ProcessProject(ByVal items As Global.System.Windows.Forms.ComboBox.ObjectCollection, ByVal values As Object())
+        items.AddRange(values)
+    End Sub
 
 End Class
 
@@ -247,6 +309,9 @@ End Class
 Friend NotInheritable Class SolutionOptionsSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionOptionsSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As T()
+        Return list.ToArray()
+    End Function
 
 End Class
 
@@ -289,6 +354,9 @@ End Class
 Friend NotInheritable Class SolutionResolverRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As List(Of Emulator.PartitionConverter.StreamList.WindowSet), ByVal index As Integer) As Emulator.PartitionConverter.StreamList.WindowSet
+        Return list(index)
+    End Function
 
 End Class
 
@@ -313,6 +381,12 @@ End Class
 Friend NotInheritable Class SolutionSerializer
 
     Friend Shared ReadOnly lastCaption As SolutionSerializer
+    Friend Shared Function DeployPackage(ByVal form As Global.System.Windows.Forms.Form) As Global.System.Drawing.Icon
+        Return form.Icon
+    End Function
+    Friend Shared Function ProcessProject(ByVal form As Global.System.Windows.Forms.Form) As Global.System.Drawing.Icon
+        Return form.Icon
+    End Function
 
     Protected Friend Shared ReadOnly firstGenerator As SolutionSerializer
 
@@ -339,18 +413,27 @@ End Class
 Friend NotInheritable Class SolutionServiceRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionServiceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.ButtonItem
+        Return form.MostDownloadedButton
+    End Function
 
 End Class
 
 Friend NotInheritable Class SolutionSet
 
     Protected Friend Shared ReadOnly lastCaption As SolutionSet
+    Friend Shared Sub ProcessProject(ByVal panel As DevComponents.DotNetBar.PanelEx, ByVal value As Global.System.Drawing.Color)
+        panel.CanvasColor = value
+    End Sub
 
 End Class
 
 Friend NotInheritable Class SolutionSetRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX1
+    End Function
 
 End Class
 
@@ -363,12 +446,18 @@ End Class
 Friend NotInheritable Class SolutionSettings
 
     Protected Friend Shared ReadOnly lastCaption As SolutionSettings
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
+    End Function
 
 End Class
 
 Friend NotInheritable Class SolutionSettingsRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionSettingsRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 
 End Class
 
@@ -399,6 +488,9 @@ End Class
 Friend NotInheritable Class SolutionStreamRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Herb_2
+    End Function
 
 End Class
 
@@ -417,18 +509,27 @@ End Class
 Friend NotInheritable Class SolutionTableRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionTableRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.PanelEx
+        Return form.RecentFilesButtonPanel
+    End Function
 
 End Class
 
 Friend NotInheritable Class SolutionToken
 
     Protected Friend Shared ReadOnly lastCaption As SolutionToken
+    Friend Shared Function ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle) As DevComponents.DotNetBar.ColorEx
+        Return style.BorderColor
+    End Function
 
 End Class
 
 Friend NotInheritable Class SolutionTokenRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionTokenRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX27
+    End Function
 
 End Class
 
@@ -483,12 +584,18 @@ End Class
 Friend NotInheritable Class StoreCollection
 
     Protected Friend Shared ReadOnly lastCaption As StoreCollection
+    Friend Shared Function ProcessProject(ByVal text As String) As String
+        Return text.ToLower()
+    End Function
 
 End Class
 
 Friend NotInheritable Class StoreCollectionRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreCollectionRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX75
+    End Function
 
 End Class
 
@@ -501,6 +608,9 @@ End Class
 Friend NotInheritable Class StoreContextRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Shops_PurchaseLists
+    End Function
 
 End Class
 
@@ -537,6 +647,9 @@ End Class
 Friend NotInheritable Class StoreDictionary
 
     Protected Friend Shared ReadOnly lastCaption As StoreDictionary
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabItem)
+        form.SuperTabItem3 = value
+    End Sub
 
 End Class
 
@@ -555,6 +668,9 @@ End Class
 Friend NotInheritable Class StoreEditor
 
     Protected Friend Shared ReadOnly lastCaption As StoreEditor
+    Friend Shared Sub ProcessProject(ByVal grid As Global.System.Windows.Forms.DataGridView, ByVal value As Boolean)
+        grid.MultiSelect = value
+    End Sub
 
 End Class
 
@@ -591,6 +707,9 @@ End Class
 Friend NotInheritable Class StoreHelperRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Beats_Track_1
+    End Function
 
 End Class
 
@@ -615,12 +734,18 @@ End Class
 Friend NotInheritable Class StoreInvoker
 
     Protected Friend Shared ReadOnly lastCaption As StoreInvoker
+    Friend Shared Function ProcessProject(ByVal dictionary As SortedDictionary(Of String, DevComponents.AdvTree.Node)) As SortedDictionary(Of String, DevComponents.AdvTree.Node).ValueCollection
+        Return dictionary.Values
+    End Function
 
 End Class
 
 Friend NotInheritable Class StoreInvokerRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+        Return form.Column1
+    End Function
 
 End Class
 
@@ -639,12 +764,18 @@ End Class
 Friend NotInheritable Class StoreList
 
     Protected Friend Shared ReadOnly lastCaption As StoreList
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Integer)
+        control.TabIndex = value
+    End Sub
 
 End Class
 
 Friend NotInheritable Class StoreListRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX34
+    End Function
 
 End Class
 
@@ -681,6 +812,9 @@ End Class
 Friend NotInheritable Class StoreOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreOptions
+    Friend Shared Sub ProcessProject(ByVal dialog As Global.System.Windows.Forms.FileDialog, ByVal value As String)
+        dialog.FileName = value
+    End Sub
 
 End Class
 
@@ -705,12 +839,18 @@ End Class
 Friend NotInheritable Class StoreProviderRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX113
+    End Function
 
 End Class
 
 Friend NotInheritable Class StoreProviderSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StoreProviderSelectionSite
+    Friend Shared Sub ProcessProject(ByVal form As ComponentTree, ByVal value As DevComponents.AdvTree.NodeConnector)
+        form.NodeConnector1 = value
+    End Sub
 
 End Class
 
@@ -723,6 +863,9 @@ End Class
 Friend NotInheritable Class StoreQueueRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreQueueRegistryOptions
+    Friend Shared Function ProcessProject(ByVal controls As Global.System.Windows.Forms.Control.ControlCollection, ByVal control As Global.System.Windows.Forms.Control) As Boolean
+        Return controls.Contains(control)
+    End Function
 
 End Class
 
@@ -753,6 +896,9 @@ End Class
 Friend NotInheritable Class StoreScope
 
     Protected Friend Shared ReadOnly lastCaption As StoreScope
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Global.System.Drawing.Image)
+        control.BackgroundImage = value
+    End Sub
 
 End Class
 
@@ -807,12 +953,18 @@ End Class
 Friend NotInheritable Class StoreSettings
 
     Friend Shared ReadOnly lastCaption As StoreSettings
+    Friend Shared Function ProcessProject(ByVal pair As KeyValuePair(Of WindowStack, DevComponents.AdvTree.Node)) As DevComponents.AdvTree.Node
+        Return pair.Value
+    End Function
 
 End Class
 
 Friend NotInheritable Class StoreSettingsRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreSettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.SymmetricAlgorithm) As Global.System.Security.Cryptography.ICryptoTransform
+        Return algorithm.CreateEncryptor()
+    End Function
 
 End Class
 
@@ -855,6 +1007,9 @@ End Class
 Friend NotInheritable Class StoreStreamSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StoreStreamSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Mount
+    End Function
 
 End Class
 
@@ -927,12 +1082,18 @@ End Class
 Friend NotInheritable Class StreamCollectionSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StreamCollectionSelectionSite
+    Friend Shared Sub ProcessProject(ByVal list As List(Of String), ByVal index As Integer, ByVal value As String)
+        list(index) = value
+    End Sub
 
 End Class
 
 Friend NotInheritable Class StreamContext
 
     Protected Friend Shared ReadOnly lastCaption As StreamContext
+    Friend Shared Function ProcessProject(ByVal dialog As Global.System.Windows.Forms.CommonDialog) As Global.System.Windows.Forms.DialogResult
+        Return dialog.ShowDialog()
+    End Function
 
 End Class
 
@@ -951,6 +1112,9 @@ End Class
 Friend NotInheritable Class StreamConverter
 
     Friend Shared ReadOnly lastCaption As StreamConverter
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.UserControl, ByVal disposing As Boolean)
+        DirectCast(Global.System.Activator.CreateInstance(GetType(Global.System.Action(Of Boolean)), control, GetType(Global.System.Windows.Forms.ContainerControl).GetMethod("Dispose", Global.System.Reflection.BindingFlags.Instance Or Global.System.Reflection.BindingFlags.NonPublic, Nothing, New Global.System.Type() {GetType(Boolean)}, Nothing).MethodHandle.GetFunctionPointer()), Global.System.Action(Of Boolean))(disposing)
+    End Sub
 
 End Class
 
@@ -975,6 +1139,9 @@ End Class
 Friend NotInheritable Class StreamDesignerRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamDesignerRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal node As DevComponents.AdvTree.Node, ByVal value As Boolean)
+        node.Expanded = value
+    End Sub
 
 End Class
 
@@ -987,6 +1154,9 @@ End Class
 Friend NotInheritable Class StreamDictionarySelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StreamDictionarySelectionSite
+    Friend Shared Function ProcessProject(ByVal dictionary As Dictionary(Of String, WindowStack()), ByVal key As String) As WindowStack()
+        Return dictionary(key)
+    End Function
 
 End Class
 
@@ -1023,6 +1193,9 @@ End Class
 Friend NotInheritable Class StreamFactorySelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StreamFactorySelectionSite
+    Friend Shared Function ProcessProject(ByVal dictionary As Dictionary(Of String, WindowStack()), ByVal key As String) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
 
 End Class
 
@@ -1041,6 +1214,9 @@ End Class
 Friend NotInheritable Class StreamInfo
 
     Protected Friend Shared ReadOnly lastCaption As StreamInfo
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.NodeConnector
+        Return form.NodeConnector9
+    End Function
 
 End Class
 
@@ -1089,6 +1265,9 @@ End Class
 Friend NotInheritable Class StreamListSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StreamListSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.ButtonX
+        Return form.Button_Settings
+    End Function
 
 End Class
 
@@ -1131,6 +1310,9 @@ End Class
 Friend NotInheritable Class StreamOptionsRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Shops_Main_4
+    End Function
 
 End Class
 
@@ -1143,6 +1325,9 @@ End Class
 Friend NotInheritable Class StreamProviderRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamProviderRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
+    End Function
 
 End Class
 
@@ -1191,6 +1376,9 @@ End Class
 Friend NotInheritable Class StreamScopeRegistryOptions
 
     Friend Shared ReadOnly lastCaption As StreamScopeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Byte) As String
+        Return value.ToString()
+    End Function
 
 End Class
 
@@ -1209,6 +1397,9 @@ End Class
 Friend NotInheritable Class StreamSerializerRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamSerializerRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue)) As Dictionary(Of TKey, TValue).ValueCollection
+        Return dictionary.Values
+    End Function
 
 End Class
 
@@ -1221,6 +1412,9 @@ End Class
 Friend NotInheritable Class StreamServiceRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamServiceRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 
 End Class
 
@@ -1281,6 +1475,9 @@ End Class
 Friend NotInheritable Class StreamStack
 
     Protected Friend Shared ReadOnly lastCaption As StreamStack
+    Friend Shared Sub ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal value As Boolean)
+        tree.DragDropNodeCopyEnabled = value
+    End Sub
 
 End Class
 
@@ -1293,6 +1490,9 @@ End Class
 Friend NotInheritable Class StreamStackSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StreamStackSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue)) As Dictionary(Of TKey, TValue).ValueCollection
+        Return dictionary.Values
+    End Function
 
 End Class
 
@@ -1335,12 +1535,18 @@ End Class
 Friend NotInheritable Class StreamTree
 
     Protected Friend Shared ReadOnly lastCaption As StreamTree
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As DevComponents.DotNetBar.Metro.eMetroTileColor)
+        item.TileColor = value
+    End Sub
 
 End Class
 
 Friend NotInheritable Class StreamTreeRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem3
+    End Function
 
 End Class
 
@@ -1461,12 +1667,18 @@ End Class
 Friend NotInheritable Class StubEditorRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StubEditorRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.MyButtonPanel = value
+    End Sub
 
 End Class
 
 Friend NotInheritable Class StubEventArgs
 
     Protected Friend Shared ReadOnly lastCaption As StubEventArgs
+    Friend Shared Function ProcessProject(ByVal dialog As Global.System.Windows.Forms.FileDialog) As String
+        Return dialog.FileName
+    End Function
 
 End Class
 
@@ -1509,6 +1721,9 @@ End Class
 Friend NotInheritable Class StubHelperSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StubHelperSelectionSite
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        dictionary.Add(key, value)
+    End Sub
 
 End Class
 
@@ -1563,6 +1778,9 @@ End Class
 Friend NotInheritable Class StubLayoutSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StubLayoutSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
+    End Function
 
 End Class
 
@@ -1605,6 +1823,9 @@ End Class
 Friend NotInheritable Class StubManagerRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StubManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal dictionary As Dictionary(Of String, BuilderSettings.SymbolConverter), ByVal key As String) As BuilderSettings.SymbolConverter
+        Return dictionary(key)
+    End Function
 
 End Class
 
@@ -1624,4 +1845,74 @@ Friend NotInheritable Class StubProvider
 
     Protected Friend Shared ReadOnly lastCaption As StubProvider
 
+End Class
+
+Friend NotInheritable Class StubProviderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As StubProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX90
+    End Function
+End Class
+
+Friend NotInheritable Class StubRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As StubRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX132
+    End Function
+End Class
+
+Friend NotInheritable Class StubResolver
+    Protected Friend Shared ReadOnly lastCaption As StubResolver
+    Friend Shared Sub ProcessProject(ByVal color As DevComponents.DotNetBar.ColorEx, ByVal value As Global.System.Drawing.Color)
+        color.Color = value
+    End Sub
+End Class
+
+Friend NotInheritable Class StubResolverRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As StubResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX22
+    End Function
+End Class
+
+Friend NotInheritable Class StubStream
+    Protected Friend Shared ReadOnly lastCaption As StubStream
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabControlPanel
+        Return form.SuperTabControlPanel2
+    End Function
+End Class
+
+Friend NotInheritable Class StubTable
+    Protected Friend Shared ReadOnly lastCaption As StubTable
+    Friend Shared Function ProcessProject(ByVal value As Double) As Double
+        Return Global.System.Math.Round(value)
+    End Function
+End Class
+
+Friend NotInheritable Class StubTableRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As StubTableRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX68
+    End Function
+End Class
+
+Friend NotInheritable Class StubTokenRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As StubTokenRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.PanelEx
+        Return form.Panel_Host
+    End Function
+End Class
+
+Friend NotInheritable Class StubTreeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As StubTreeSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class StubTypeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As StubTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Shops_Main_7
+    End Function
 End Class

@@ -264,16 +264,16 @@ Partial Public NotInheritable Class Emulator
 
                             ' get required data
                             Dim slot As New SolutionScope
-                            slot.lastCaption = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.SteamID)
-                            slot.firstGenerator = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.ProfileGamerWidth)
-                            slot.bwv = reader.ProcessProject(0, IconToken.DirectoryFactory.TreeNodeSite.binBlob)
-                            slot.firstOutput = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.profileBestSlotFlags)
-                            slot.propStoreAvailable = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.profileFlags)
-                            slot.bww = reader.ProcessProject(0, IconToken.DirectoryFactory.TreeNodeSite.profileLastKnownLocation)
-                            slot.bwy = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.reservedByMachine)
-                            slot.bwz = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.lastSignedInUser)
-                            slot.bxa = reader.ProcessProject(0, IconToken.DirectoryFactory.TreeNodeSite.xuid)
-                            slot.bxc = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.platformCreated)
+                            slot.lastCaption = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                            slot.firstGenerator = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                            slot.bwv = reader.ProcessProject(0, IconToken.DirectoryFactory.TreeNodeSite.LittleEndian)
+                            slot.firstOutput = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                            slot.propStoreAvailable = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                            slot.bww = reader.ProcessProject(0, IconToken.DirectoryFactory.TreeNodeSite.LittleEndian)
+                            slot.bwy = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                            slot.bwz = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                            slot.bxa = reader.ProcessProject(0, IconToken.DirectoryFactory.TreeNodeSite.LittleEndian)
+                            slot.bxc = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
                             slot.bxb = 0
                             reader.ProcessProject(False)
 

@@ -18,10 +18,10 @@ Public NotInheritable Class StoreType
         Me._count = countValue
         Me._maximum = maximumValue
         Me._available = isAvailable
-        Me.MainPanel.Style.BackgroundImage = ResourceHelper.OpenArchive(ResourceHelper.GetPath("")).GetFile(ResourceHelper.GetPath("")).GetImage(New Size(), 0)
-        Me.Label_Increase.Image = ResourceHelper.OpenArchive(ResourceHelper.GetPath("")).GetFile(ResourceHelper.GetPath("")).GetImage(New Size(), 0)
-        Me.Label_Decrease.Image = ResourceHelper.OpenArchive(ResourceHelper.GetPath("")).GetFile(ResourceHelper.GetPath("")).GetImage(New Size(), 0)
-        Me.Label_Count.Font = ResourceHelper.GetFont(29.0F)
+        Me.MainPanel.Style.BackgroundImage = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Increase.Image = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Decrease.Image = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Count.Font = ServerToken.GetFont(29.0F)
         ' Without a name there is no tooltip, and hovering shows nothing.
         If Not String.IsNullOrEmpty(Me.ItemName) Then
             Dim tooltipInfo As SuperTooltipInfo = New DevComponents.DotNetBar.SuperTooltipInfo()
@@ -48,10 +48,10 @@ Public NotInheritable Class StoreType
         Me._id = idValue
         Me._itemName = nameText
         Me._maximum = maximumValue
-        Me.MainPanel.Style.BackgroundImage = ResourceHelper.OpenArchive(ResourceHelper.GetPath("")).GetFile(ResourceHelper.GetPath("")).GetImage(New Size(), 0)
-        Me.Label_Increase.Image = ResourceHelper.OpenArchive(ResourceHelper.GetPath("")).GetFile(ResourceHelper.GetPath("")).GetImage(New Size(), 0)
-        Me.Label_Decrease.Image = ResourceHelper.OpenArchive(ResourceHelper.GetPath("")).GetFile(ResourceHelper.GetPath("")).GetImage(New Size(), 0)
-        Me.Label_Count.Font = ResourceHelper.GetFont(29.0F)
+        Me.MainPanel.Style.BackgroundImage = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Increase.Image = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Decrease.Image = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Count.Font = ServerToken.GetFont(29.0F)
         If Not String.IsNullOrEmpty(Me.ItemName) Then
             Dim tooltipInfo As SuperTooltipInfo = New DevComponents.DotNetBar.SuperTooltipInfo()
             tooltipInfo.Color = eTooltipColor.Default

@@ -1,7 +1,7 @@
 Public NotInheritable Class StreamStream
     Public Sub New()
         InitializeComponent()
-        TextBox_Hash.Font = FontHelper.GetFont(9.75!)
+        TextBox_Hash.Font = ServerToken.GetFont(9.75!)
         Button_Submit.Font = TextBox_Hash.Font
     End Sub
 

@@ -138,7 +138,7 @@ Public NotInheritable Class Stub
             bw.ProcessProject(descriptionBytes, VectorDesigner.SelectionSerializer.BigEndian)
             bw.ProcessProject(0UI, VectorDesigner.SelectionSerializer.BigEndian)
             Dim totalSize As UInteger = CUInt(bw.DeployPackage)
-            bw.DeployPackage()
+            bw.Flush()
             ' Back-filling can only happen after every section is written, because the offsets are
             ' known only then. It must also finish before cmb takes the buffer.
             bw.DeployPackage = 4
@@ -160,7 +160,7 @@ Public NotInheritable Class Stub
             bw.ProcessProject(headerBytes, VectorDesigner.SelectionSerializer.BigEndian)
             bw.ProcessProject(headerExtra, VectorDesigner.SelectionSerializer.BigEndian)
             bw.ProcessProject(fileBuffer, VectorDesigner.SelectionSerializer.BigEndian)
-            bw.DeployPackage()
+            bw.Flush()
             bw.ProcessProject(True)
             fileBuffer = Nothing
             Return True

@@ -11,7 +11,7 @@ Public NotInheritable Class XmlFileDictionary
         InitializeComponent()
         nodeTable = lastCaption
         queueList = firstOutput
-        Label_Title.Font = FontManager.GetFont(12.0!)
+        Label_Title.Font = ServerToken.GetFont(12.0!)
         Label_Count.Font = Label_Title.Font
         Label_Title.Text = firstGenerator
     End Sub

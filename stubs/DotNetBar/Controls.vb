@@ -353,6 +353,7 @@ Namespace DevComponents.DotNetBar
         Public Shared Property ToastBackColor As Color = Color.FromArgb(64, 64, 64)
         Public Shared Property ToastForeColor As Color = Color.White
         Public Shared Property CustomGlowColor As Color
+        Public Shared Property DefaultToastGlowColor As eToastGlowColor
 
         Public Shared Sub Show(ByVal parent As Control, ByVal message As String, ByVal image As Image, ByVal timeoutInterval As Integer, ByVal glowColor As eToastGlowColor, ByVal position As eToastPosition)
             If parent Is Nothing OrElse parent.IsDisposed Then Return
@@ -446,6 +447,9 @@ Namespace DevComponents.DotNetBar.Controls
 
     Public Class ProgressBarX
         Inherits ProgressBar
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        End Sub
         Public Property BackgroundStyle As New ElementStyle()
         Public Shadows Property Style As eDotNetBarStyle
     End Class

@@ -190,6 +190,7 @@ Namespace DevComponents.DotNetBar
         Inherits BaseItem
         Private _fore As Color = Color.Empty
         Public Property ColorTable As eButtonColor
+        Public Property ButtonStyle As eButtonStyle
         Public Property AutoExpandOnClick As Boolean
         Public Property ImageFixedSize As Size
         Public Property HotForeColor As Color
@@ -223,6 +224,7 @@ Namespace DevComponents.DotNetBar
         Public Property BorderSide As eBorderSide
         Public Property BorderType As eBorderType
         Public Property SingleLineColor As Color
+        Public Property PaddingTop As Integer
 
         Friend Overrides Function CreateMenuItem() As ToolStripItem
             Dim item As New ToolStripLabel(Text, Image)
@@ -323,13 +325,16 @@ Namespace DevComponents.DotNetBar
         End Function
     End Class
 
+    ''' <summary>Text box in a menu; ControlText is its content.</summary>
     Public Class TextBoxItem
         Inherits BaseItem
         Public Event KeyDown As KeyEventHandler
+        Public Property ControlText As String = ""
+        Public Property MaxLength As Integer = 32767
 
         Friend Overrides Function CreateMenuItem() As ToolStripItem
-            Dim box As New ToolStripTextBox() With {.Text = Text}
-            AddHandler box.TextChanged, Sub(s, e) Text = box.Text
+            Dim box As New ToolStripTextBox() With {.Text = ControlText, .MaxLength = Math.Max(1, MaxLength)}
+            AddHandler box.TextChanged, Sub(s, e) ControlText = box.Text
             AddHandler box.KeyDown, Sub(s, e) RaiseEvent KeyDown(Me, e)
             Return box
         End Function

@@ -34,6 +34,11 @@ Namespace DevComponents.DotNetBar
         MagentaWithBackground
     End Enum
 
+    ' Only reached through hidden integer casts; the member name is a placeholder.
+    Public Enum eButtonStyle
+        [Default]
+    End Enum
+
     Public Enum eColorSchemePart
         PanelText
         PanelBorder

@@ -1,0 +1,145 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class ConditionAttributeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.DoubleInput
+        Return form.Input_Beats_UsedLocations_4
+    End Function
+End Class
+Friend NotInheritable Class ConditionCollectionRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionCollectionRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream)
+        stream.Flush()
+    End Sub
+End Class
+Friend NotInheritable Class ConditionContextSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConditionContextSelectionSite
+    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of DeploymentSettings), ByVal item As DeploymentSettings)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class ConditionDictionary
+    Protected Friend Shared ReadOnly lastCaption As ConditionDictionary
+    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form)
+        form.Show()
+    End Sub
+End Class
+Friend NotInheritable Class ConditionDictionaryRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionDictionaryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Vignettas_Camp_2
+    End Function
+End Class
+Friend NotInheritable Class ConditionEventArgs
+    Protected Friend Shared ReadOnly lastCaption As ConditionEventArgs
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.ButtonItem, ByVal value As DevComponents.DotNetBar.eButtonStyle)
+        item.ButtonStyle = value
+    End Sub
+End Class
+Friend NotInheritable Class ConditionEventArgsSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConditionEventArgsSelectionSite
+    Friend Shared Function ProcessProject(ByVal array As Global.System.Array) As Integer
+        Return array.Length
+    End Function
+End Class
+Friend NotInheritable Class ConditionFactory
+    Protected Friend Shared ReadOnly lastCaption As ConditionFactory
+    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Global.System.Drawing.Image), ByVal item As Global.System.Drawing.Image)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class ConditionFactoryRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX67
+    End Function
+End Class
+Friend NotInheritable Class ConditionInfo
+    Protected Friend Shared ReadOnly lastCaption As ConditionInfo
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.LabelItem
+        Return form.LabelItem3
+    End Function
+End Class
+Friend NotInheritable Class ConditionInfoRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionInfoRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX83
+    End Function
+End Class
+Friend NotInheritable Class ConditionListRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX91
+    End Function
+End Class
+Friend NotInheritable Class ConditionLoaderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionLoaderRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.TextBoxItem, ByVal value As String)
+        item.ControlText = value
+    End Sub
+End Class
+Friend NotInheritable Class ConditionManager
+    Protected Friend Shared ReadOnly lastCaption As ConditionManager
+    Friend Shared Sub ProcessProject(ByVal style As Global.System.Windows.Forms.DataGridViewCellStyle, ByVal value As Global.System.Drawing.Color)
+        style.SelectionForeColor = value
+    End Sub
+End Class
+Friend NotInheritable Class ConditionOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionOptions
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabControlPanel)
+        form.SuperTabControlPanel1 = value
+    End Sub
+End Class
+Friend NotInheritable Class ConditionRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return form.DescriptionCheckBox
+    End Function
+End Class
+Friend NotInheritable Class ConditionResolverSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConditionResolverSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class ConditionSerializerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConditionSerializerRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.TextBoxItem, ByVal value As Integer)
+        item.MaxLength = value
+    End Sub
+End Class
+Friend NotInheritable Class ConditionServiceSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConditionServiceSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Sex
+    End Function
+End Class
+Friend NotInheritable Class ConditionSet
+    Protected Friend Shared ReadOnly lastCaption As ConditionSet
+    Friend Shared Sub ProcessProject(ByVal control As DevComponents.DotNetBar.SuperTabControl, ByVal value As Global.System.Drawing.Font)
+        control.SelectedTabFont = value
+    End Sub
+End Class
+Friend NotInheritable Class ConditionSettingsSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConditionSettingsSelectionSite
+    Friend Shared Sub ProcessProject(ByVal writer As Global.System.IO.BinaryWriter)
+        writer.Flush()
+    End Sub
+End Class
+Friend NotInheritable Class ConditionSite
+    Protected Friend Shared ReadOnly lastCaption As ConditionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+Friend NotInheritable Class ConditionSiteSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConditionSiteSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class ConditionTypeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConditionTypeSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As Boolean
+        Return enumerator.MoveNext()
+    End Function
+End Class

@@ -1,0 +1,103 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class ConfigAttribute
+    Protected Friend Shared ReadOnly lastCaption As ConfigAttribute
+    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Integer), ByVal index As Integer, ByVal value As Integer)
+        list(index) = value
+    End Sub
+End Class
+Friend NotInheritable Class ConfigCollectionSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConfigCollectionSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.PanelEx
+        Return form.PanelEx1
+    End Function
+End Class
+Friend NotInheritable Class ConfigConverter
+    Protected Friend Shared ReadOnly lastCaption As ConfigConverter
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.DataGridViewRow)) As Global.System.Windows.Forms.DataGridViewRow()
+        Return list.ToArray()
+    End Function
+End Class
+Friend NotInheritable Class ConfigFactory
+    Protected Friend Shared ReadOnly lastCaption As ConfigFactory
+    Friend Shared Function ProcessProject(ByVal value As Char) As String
+        Return value.ToString()
+    End Function
+End Class
+Friend NotInheritable Class ConfigHelperRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConfigHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX129
+    End Function
+End Class
+Friend NotInheritable Class ConfigInvokerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConfigInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Vignettes_Camp
+    End Function
+End Class
+Friend NotInheritable Class ConfigLayout
+    Protected Friend Shared ReadOnly lastCaption As ConfigLayout
+    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.RijndaelManaged, ByVal value As Byte())
+        algorithm.IV = value
+    End Sub
+End Class
+Friend NotInheritable Class ConfigListSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConfigListSelectionSite
+    Friend Shared Sub ProcessProject(ByRef size As Global.System.Drawing.Size)
+        size = New Global.System.Drawing.Size()
+    End Sub
+End Class
+Friend NotInheritable Class ConfigOptions
+    Protected Friend Shared ReadOnly lastCaption As ConfigOptions
+    Friend Shared Function ProcessProject() As DevComponents.AdvTree.NodeConnector
+        Return New DevComponents.AdvTree.NodeConnector()
+    End Function
+End Class
+Friend NotInheritable Class ConfigProviderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConfigProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
+        Return form.TabItem_Plants
+    End Function
+End Class
+Friend NotInheritable Class ConfigSerializer
+    Protected Friend Shared ReadOnly lastCaption As ConfigSerializer
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle, ByVal value As DevComponents.DotNetBar.eBackgroundImagePosition)
+        style.BackgroundImagePosition = value
+    End Sub
+End Class
+Friend NotInheritable Class ConfigSerializerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConfigSerializerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX30
+    End Function
+End Class
+Friend NotInheritable Class ConfigSetRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ConfigSetRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem, ByVal value As String)
+        item.OnText = value
+    End Sub
+End Class
+Friend NotInheritable Class ConfigSettingsSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConfigSettingsSelectionSite
+    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Single()), ByVal item As Single())
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class ConfigTable
+    Protected Friend Shared ReadOnly lastCaption As ConfigTable
+    Friend Shared Function ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem) As Object
+        Return item.Tag
+    End Function
+End Class
+Friend NotInheritable Class ConfigTreeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ConfigTreeSelectionSite
+    Friend Shared Sub ProcessProject(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of UInteger, UInteger), ByVal key As UInteger, ByVal value As UInteger)
+        dictionary.Add(key, value)
+    End Sub
+End Class
+Friend NotInheritable Class ConfigType
+    Protected Friend Shared ReadOnly lastCaption As ConfigType
+    Friend Shared Function ProcessProject(ByVal value As String, ByVal fromBase As Integer) As Byte
+        Return Global.System.Convert.ToByte(value, fromBase)
+    End Function
+End Class

@@ -1,0 +1,109 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class ControlCollectionRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ControlCollectionRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.ButtonItem
+        Return form.TopPostersButton
+    End Function
+End Class
+Friend NotInheritable Class ControlContext
+    Protected Friend Shared ReadOnly lastCaption As ControlContext
+    Friend Shared Function ProcessProject(ByVal items As Global.System.Windows.Forms.ComboBox.ObjectCollection, ByVal index As Integer) As Object
+        Return items(index)
+    End Function
+End Class
+Friend NotInheritable Class ControlConverterRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ControlConverterRegistryOptions
+    Friend Shared Function ProcessProject(ByVal nodes As DevComponents.AdvTree.NodeCollection, ByVal index As Integer) As DevComponents.AdvTree.Node
+        Return nodes(index)
+    End Function
+End Class
+Friend NotInheritable Class ControlFactory
+    Protected Friend Shared ReadOnly lastCaption As ControlFactory
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal caption As String, ByVal buttons As Global.System.Windows.Forms.MessageBoxButtons, ByVal icon As Global.System.Windows.Forms.MessageBoxIcon, ByVal defaultButton As Global.System.Windows.Forms.MessageBoxDefaultButton) As Global.System.Windows.Forms.DialogResult
+        Return Global.System.Windows.Forms.MessageBox.Show(text, caption, buttons, icon, defaultButton)
+    End Function
+End Class
+Friend NotInheritable Class ControlHelperRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ControlHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Global.System.TimeSpan) As Integer
+        Return value.Hours
+    End Function
+End Class
+Friend NotInheritable Class ControlInfo
+    Protected Friend Shared ReadOnly lastCaption As ControlInfo
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem11
+    End Function
+End Class
+Friend NotInheritable Class ControlInvokerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ControlInvokerSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Long) As Byte()
+        Return Global.System.BitConverter.GetBytes(value)
+    End Function
+End Class
+Friend NotInheritable Class ControlList
+    Protected Friend Shared ReadOnly lastCaption As ControlList
+    Friend Shared Sub ProcessProject(ByVal row As Global.System.Windows.Forms.DataGridViewRow, ByVal value As Object)
+        row.Tag = value
+    End Sub
+End Class
+Friend NotInheritable Class ControlManagerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ControlManagerSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class ControlOptionsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ControlOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DriveStream) As DevComponents.DotNetBar.SuperTooltip
+        Return form.SuperTooltip
+    End Function
+End Class
+Friend NotInheritable Class ControlRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ControlRegistryOptions
+    Friend Shared Function ProcessProject(ByVal directory As Global.System.IO.DirectoryInfo) As String
+        Return directory.Name
+    End Function
+End Class
+Friend NotInheritable Class ControlSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ControlSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+Friend NotInheritable Class ControlServiceRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ControlServiceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX122
+    End Function
+End Class
+Friend NotInheritable Class ControlSet
+    Protected Friend Shared ReadOnly lastCaption As ControlSet
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
+        Return form.Input_PS_1
+    End Function
+End Class
+Friend NotInheritable Class ControlSettingsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ControlSettingsRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As DriveTree, ByVal value As DevComponents.DotNetBar.ButtonX)
+        form.Button_Submit = value
+    End Sub
+End Class
+Friend NotInheritable Class ControlSite
+    Protected Friend Shared ReadOnly lastCaption As ControlSite
+    Friend Shared Sub ProcessProject(ByVal items As Global.System.Windows.Forms.ComboBox.ObjectCollection)
+        items.Clear()
+    End Sub
+End Class
+Friend NotInheritable Class ControlSiteSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ControlSiteSelectionSite
+    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Long), ByVal item As Long)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class ControlStreamRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ControlStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As ULong) As Decimal
+        Return New Decimal(value)
+    End Function
+End Class

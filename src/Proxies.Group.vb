@@ -1,0 +1,113 @@
+' Call proxies of the obfuscated files (one framework operation each).
+
+Friend NotInheritable Class GroupDictionarySelectionSite
+    Protected Friend Shared ReadOnly lastCaption As GroupDictionarySelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+
+Friend NotInheritable Class GroupEventArgsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As GroupEventArgsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal random As Global.System.Random) As Integer
+        Return random.Next()
+    End Function
+End Class
+
+Friend NotInheritable Class GroupInfo
+    Protected Friend Shared ReadOnly lastCaption As GroupInfo
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Global.System.Drawing.Point)
+        control.Location = value
+    End Sub
+End Class
+
+Friend NotInheritable Class GroupInfoRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As GroupInfoRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX12
+    End Function
+End Class
+
+Friend NotInheritable Class GroupManager
+    Protected Friend Shared ReadOnly lastCaption As GroupManager
+    Friend Shared Function ProcessProject(ByVal list As List(Of Global.System.Drawing.Image), ByVal index As Integer) As Global.System.Drawing.Image
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class GroupOptions
+    Protected Friend Shared ReadOnly lastCaption As GroupOptions
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle
+        Return form.ElementStyle4
+    End Function
+End Class
+
+Friend NotInheritable Class GroupOptionsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As GroupOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal dictionary As SortedDictionary(Of Date, DevComponents.AdvTree.Node), ByVal key As Date) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
+End Class
+
+Friend NotInheritable Class GroupOptionsSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As GroupOptionsSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+
+Friend NotInheritable Class GroupProvider
+    Protected Friend Shared ReadOnly lastCaption As GroupProvider
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal caption As String, ByVal buttons As Global.System.Windows.Forms.MessageBoxButtons, ByVal icon As Global.System.Windows.Forms.MessageBoxIcon) As Global.System.Windows.Forms.DialogResult
+        Return Global.System.Windows.Forms.MessageBox.Show(text, caption, buttons, icon)
+    End Function
+End Class
+
+Friend NotInheritable Class GroupQueue
+    Protected Friend Shared ReadOnly lastCaption As GroupQueue
+    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.Cursor
+        Return Global.System.Windows.Forms.Cursors.Hand
+    End Function
+End Class
+
+Friend NotInheritable Class GroupQueueRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As GroupQueueRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Shop_PlayerPurchases
+    End Function
+End Class
+
+Friend NotInheritable Class GroupScopeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As GroupScopeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal dictionary As Dictionary(Of String, List(Of PaneLoader)), ByVal key As String) As List(Of PaneLoader)
+        Return dictionary(key)
+    End Function
+End Class
+
+Friend NotInheritable Class GroupSerializer
+    Protected Friend Shared ReadOnly lastCaption As GroupSerializer
+    Friend Shared Function ProcessProject() As DevComponents.DotNetBar.Controls.DataGridViewX
+        Return New DevComponents.DotNetBar.Controls.DataGridViewX()
+    End Function
+End Class
+
+Friend NotInheritable Class GroupService
+    Protected Friend Shared ReadOnly lastCaption As GroupService
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream)
+        stream.Dispose()
+    End Sub
+End Class
+
+Friend NotInheritable Class GroupStreamRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As GroupStreamRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class GroupTypeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As GroupTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Double) As Double
+        Return Global.System.Math.Floor(value)
+    End Function
+End Class

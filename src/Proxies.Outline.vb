@@ -1,0 +1,115 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class OutlineCollection
+    Protected Friend Shared ReadOnly lastCaption As OutlineCollection
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.NodeConnector)
+        form.NodeConnector4 = value
+    End Sub
+End Class
+Friend NotInheritable Class OutlineContextRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As OutlineContextRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.CustomSearchButtonPanel = value
+    End Sub
+End Class
+Friend NotInheritable Class OutlineConverterRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As OutlineConverterRegistryOptions
+    Friend Shared Function ProcessProject(ByVal baseOutputStream As Global.System.IO.Stream) As ICSharpCode.SharpZipLib.GZip.GZipOutputStream
+        Return New ICSharpCode.SharpZipLib.GZip.GZipOutputStream(baseOutputStream)
+    End Function
+End Class
+Friend NotInheritable Class OutlineEditorSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As OutlineEditorSelectionSite
+    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Global.System.Drawing.Font
+        Return control.Font
+    End Function
+End Class
+Friend NotInheritable Class OutlineEventArgs
+    Protected Friend Shared ReadOnly lastCaption As OutlineEventArgs
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabItem)
+        form.SuperTabItem2 = value
+    End Sub
+End Class
+Friend NotInheritable Class OutlineInfo
+    Protected Friend Shared ReadOnly lastCaption As OutlineInfo
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
+        Return form.Input_More_2
+    End Function
+End Class
+Friend NotInheritable Class OutlineInvoker
+    Protected Friend Shared ReadOnly lastCaption As OutlineInvoker
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Global.System.Drawing.Size)
+        control.MinimumSize = value
+    End Sub
+End Class
+Friend NotInheritable Class OutlineManagerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As OutlineManagerSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Object) As Integer
+        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(value)
+    End Function
+End Class
+Friend NotInheritable Class OutlineProviderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As OutlineProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX52
+    End Function
+End Class
+Friend NotInheritable Class OutlineQueueSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As OutlineQueueSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Object) As DevComponents.DotNetBar.Metro.MetroTileItem
+        Return DirectCast(value, DevComponents.DotNetBar.Metro.MetroTileItem)
+    End Function
+End Class
+Friend NotInheritable Class OutlineRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As OutlineRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Beats_Track_1
+    End Function
+End Class
+Friend NotInheritable Class OutlineResolverSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As OutlineResolverSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Horse_Breed
+    End Function
+End Class
+Friend NotInheritable Class OutlineSerializerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As OutlineSerializerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal message As String) As Global.System.Exception
+        Return New Global.System.Exception(message)
+    End Function
+End Class
+Friend NotInheritable Class OutlineSerializerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As OutlineSerializerSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As WindowStack()
+        Return New WindowStack(length - 1) {}
+    End Function
+End Class
+Friend NotInheritable Class OutlineSetSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As OutlineSetSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As UInteger()()
+        Return New UInteger(length - 1)() {}
+    End Function
+End Class
+Friend NotInheritable Class OutlineSite
+    Protected Friend Shared ReadOnly lastCaption As OutlineSite
+    Friend Shared Function ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem) As Boolean
+        Return tile.Checked
+    End Function
+End Class
+Friend NotInheritable Class OutlineSiteRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As OutlineSiteRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Beats_Track_3
+    End Function
+End Class
+Friend NotInheritable Class OutlineStream
+    Protected Friend Shared ReadOnly lastCaption As OutlineStream
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabControl
+        Return form.SuperTabControl2
+    End Function
+End Class
+Friend NotInheritable Class OutlineStreamRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As OutlineStreamRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue)) As Integer
+        Return dictionary.Count
+    End Function
+End Class

@@ -1,0 +1,97 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class PackageContext
+    Protected Friend Shared ReadOnly lastCaption As PackageContext
+    Friend Shared Sub ProcessProject(ByVal ex As Global.System.Exception)
+        Global.Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+    End Sub
+End Class
+Friend NotInheritable Class PackageContextRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PackageContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX89
+    End Function
+End Class
+Friend NotInheritable Class PackageConverterRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PackageConverterRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_ReginalCharacters
+    End Function
+End Class
+Friend NotInheritable Class PackageDictionarySelectionSite
+    Protected Friend Shared ReadOnly lastCaption As PackageDictionarySelectionSite
+    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As String
+        Return file.FullName
+    End Function
+End Class
+Friend NotInheritable Class PackageInvoker
+    Protected Friend Shared ReadOnly lastCaption As PackageInvoker
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal transform As Global.System.Security.Cryptography.ICryptoTransform, ByVal mode As Global.System.Security.Cryptography.CryptoStreamMode) As Global.System.Security.Cryptography.CryptoStream
+        Return New Global.System.Security.Cryptography.CryptoStream(stream, transform, mode)
+    End Function
+End Class
+Friend NotInheritable Class PackageListRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PackageListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As Global.System.Windows.Forms.NumericUpDown
+        Return form.Input_Shops_Purchases_1
+    End Function
+End Class
+Friend NotInheritable Class PackageLoaderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PackageLoaderRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.MyFavoritesButtonPanel = value
+    End Sub
+End Class
+Friend NotInheritable Class PackageOptions
+    Protected Friend Shared ReadOnly lastCaption As PackageOptions
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal value As String)
+        style.Class = value
+    End Sub
+End Class
+Friend NotInheritable Class PackageOptionsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PackageOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Beats
+    End Function
+End Class
+Friend NotInheritable Class PackageRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PackageRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.List(Of String)
+        Return New Global.System.Collections.Generic.List(Of String)()
+    End Function
+End Class
+Friend NotInheritable Class PackageResolver
+    Protected Friend Shared ReadOnly lastCaption As PackageResolver
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByRef enumerator As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue).Enumerator) As Boolean
+        Return enumerator.MoveNext()
+    End Function
+End Class
+Friend NotInheritable Class PackageScopeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As PackageScopeSelectionSite
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal value As Long)
+        stream.Position = value
+    End Sub
+End Class
+Friend NotInheritable Class PackageSettings
+    Protected Friend Shared ReadOnly lastCaption As PackageSettings
+    Friend Shared Function ProcessProject(ByVal rows As Global.System.Windows.Forms.DataGridViewRowCollection) As Integer
+        Return rows.Count
+    End Function
+End Class
+Friend NotInheritable Class PackageSite
+    Protected Friend Shared ReadOnly lastCaption As PackageSite
+    Friend Shared Sub ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView, ByVal value As Global.System.Windows.Forms.DataGridViewCellStyle)
+        dataGridView.DefaultCellStyle = value
+    End Sub
+End Class
+Friend NotInheritable Class PackageStack
+    Protected Friend Shared ReadOnly lastCaption As PackageStack
+    Friend Shared Function ProcessProject(ByVal node As DevComponents.AdvTree.Node) As Integer
+        Return node.Index
+    End Function
+End Class
+Friend NotInheritable Class PackageTypeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As PackageTypeRegistryOptions
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        dictionary.Add(key, value)
+    End Sub
+End Class

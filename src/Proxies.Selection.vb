@@ -1,0 +1,91 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class Selection
+    Protected Friend Shared ReadOnly lastCaption As Selection
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Events
+    End Function
+End Class
+Friend NotInheritable Class SelectionAttributeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As SelectionAttributeRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.ButtonX)
+        form.SearchButton = value
+    End Sub
+End Class
+Friend NotInheritable Class SelectionContextRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As SelectionContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Global.System.TimeSpan) As Integer
+        Return value.Seconds
+    End Function
+End Class
+Friend NotInheritable Class SelectionDesignerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As SelectionDesignerSelectionSite
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        dictionary.Add(key, value)
+    End Sub
+End Class
+Friend NotInheritable Class SelectionFactory
+    Protected Friend Shared ReadOnly lastCaption As SelectionFactory
+    Friend Shared Function ProcessProject(ByVal comboBox As Global.System.Windows.Forms.ComboBox) As Object
+        Return comboBox.SelectedItem
+    End Function
+End Class
+Friend NotInheritable Class SelectionHelperSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As SelectionHelperSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+Friend NotInheritable Class SelectionLayout
+    Protected Friend Shared ReadOnly lastCaption As SelectionLayout
+    Friend Shared Function ProcessProject() As DevComponents.DotNetBar.SuperTabControl
+        Return New DevComponents.DotNetBar.SuperTabControl()
+    End Function
+End Class
+Friend NotInheritable Class SelectionListRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As SelectionListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As ActivityOptions) As DevComponents.DotNetBar.ButtonX
+        Return form.Button_Cancel
+    End Function
+End Class
+Friend NotInheritable Class SelectionLoaderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As SelectionLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Regions
+    End Function
+End Class
+Friend NotInheritable Class SelectionOptions
+    Protected Friend Shared ReadOnly lastCaption As SelectionOptions
+    Friend Shared Function ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView) As Global.System.Windows.Forms.DataGridViewRowCollection
+        Return dataGridView.Rows
+    End Function
+End Class
+Friend NotInheritable Class SelectionRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As SelectionRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DeviceProvider) As DevComponents.DotNetBar.LabelX
+        Return form.NoSavesFoundLabel
+    End Function
+End Class
+Friend NotInheritable Class SelectionServiceRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As SelectionServiceRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As DriveTree, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.MainPanel = value
+    End Sub
+End Class
+Friend NotInheritable Class SelectionSet
+    Protected Friend Shared ReadOnly lastCaption As SelectionSet
+    Friend Shared Sub ProcessProject(ByVal cells As DevComponents.AdvTree.CellCollection, ByVal cell As DevComponents.AdvTree.Cell)
+        cells.Add(cell)
+    End Sub
+End Class
+Friend NotInheritable Class SelectionSetRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As SelectionSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As Global.System.Windows.Forms.Timer
+        Return form.LoadingPanelTimer
+    End Function
+End Class
+Friend NotInheritable Class SelectionStreamSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As SelectionStreamSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree1
+    End Function
+End Class

@@ -1,0 +1,91 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class Vector
+    Protected Friend Shared ReadOnly lastCaption As Vector
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
+        Return form.Input_PW_3
+    End Function
+End Class
+Friend NotInheritable Class VectorCollection
+    Protected Friend Shared ReadOnly lastCaption As VectorCollection
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.AdvTree)
+        form.AdvTree_Purchases = value
+    End Sub
+End Class
+Friend NotInheritable Class VectorDictionary
+    Protected Friend Shared ReadOnly lastCaption As VectorDictionary
+    Friend Shared Sub ProcessProject(ByVal style As Global.System.Windows.Forms.DataGridViewCellStyle, ByVal value As Global.System.Windows.Forms.DataGridViewTriState)
+        style.WrapMode = value
+    End Sub
+End Class
+Friend NotInheritable Class VectorFactorySelectionSite
+    Protected Friend Shared ReadOnly lastCaption As VectorFactorySelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
+        list.Clear()
+    End Sub
+End Class
+Friend NotInheritable Class VectorInvoker
+    Protected Friend Shared ReadOnly lastCaption As VectorInvoker
+    Friend Shared Function ProcessProject(ByVal pictureBox As Global.System.Windows.Forms.PictureBox) As Global.System.Drawing.Image
+        Return pictureBox.Image
+    End Function
+End Class
+Friend NotInheritable Class VectorLayout
+    Protected Friend Shared ReadOnly lastCaption As VectorLayout
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.PanelEx
+        Return form.PanelMain
+    End Function
+End Class
+Friend NotInheritable Class VectorLayoutRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As VectorLayoutRegistryOptions
+    Friend Shared Function ProcessProject(ByVal folder As Global.System.Environment.SpecialFolder) As String
+        Return Global.System.Environment.GetFolderPath(folder)
+    End Function
+End Class
+Friend NotInheritable Class VectorLayoutSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As VectorLayoutSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+Friend NotInheritable Class VectorProvider
+    Protected Friend Shared ReadOnly lastCaption As VectorProvider
+    Friend Shared Sub ProcessProject()
+        Global.Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
+    End Sub
+End Class
+Friend NotInheritable Class VectorProviderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As VectorProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX90
+    End Function
+End Class
+Friend NotInheritable Class VectorQueue
+    Protected Friend Shared ReadOnly lastCaption As VectorQueue
+    Friend Shared Sub ProcessProject(ByVal column As Global.System.Windows.Forms.DataGridViewColumn, ByVal value As Boolean)
+        column.ReadOnly = value
+    End Sub
+End Class
+Friend NotInheritable Class VectorResolver
+    Protected Friend Shared ReadOnly lastCaption As VectorResolver
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle
+        Return form.ElementStyle7
+    End Function
+End Class
+Friend NotInheritable Class VectorScope
+    Protected Friend Shared ReadOnly lastCaption As VectorScope
+    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.PictureBox
+        Return New Global.System.Windows.Forms.PictureBox()
+    End Function
+End Class
+Friend NotInheritable Class VectorStreamRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As VectorStreamRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal value As DevComponents.DotNetBar.eToastGlowColor)
+        DevComponents.DotNetBar.ToastNotification.DefaultToastGlowColor = value
+    End Sub
+End Class
+Friend NotInheritable Class VectorTypeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As VectorTypeSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
+        Return list.ToArray()
+    End Function
+End Class
