@@ -255,11 +255,11 @@ Partial Public NotInheritable Class Emulator
                     Me.lastCaption = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
                     lastCaption.ProcessProject(24)
                     For handlecount = 0 To cfg.Count - 1
-                        cfg(handlecount) = lastCaption.blueprint(4)
+                        cfg(handlecount) = lastCaption.clx(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
                         lastCaption.ProcessProject(8)
                         DirectoryWatcherEvent()
                     Next
-                    cfh = lastCaption.blueprint(4)
+                    cfh = lastCaption.clx(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
                     lastCaption.ProcessProject(8)
                     firstGenerator = lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
                     lastCaption.ProcessProject(12)

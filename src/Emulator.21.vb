@@ -26,7 +26,7 @@ Partial Public NotInheritable Class Emulator
 		''' Writes the list bvj, then firstGenerator, the blocks bvk and bvl, and then firstOutput,
 		''' propStoreAvailable and wrapperMap. Each value is followed by a fixed write.
 		''' </summary>
-		Public Sub ProcessProject()
+		Public Sub Save()
 			' Without an owner there is no block to write to, so nothing is written.
 			If (Me.bvh Is Nothing) Then
 				Return
@@ -277,8 +277,7 @@ Partial Public NotInheritable Class Emulator
 				''' checks gets a string built from a base text and the position itself, so every
 				''' entry still gets a name even when the list is longer than the known set.
 				''' </summary>
-				Public ReadOnly Property ProcessProject As String
-					Get
+				Public Function ProcessProject() As String
 						If (Me.lastCaption = TemplateProvider.ProcessProject(155400)) Then
 							Return AspectResolver.ProcessProject(125574)
 						End If
@@ -322,8 +321,7 @@ Partial Public NotInheritable Class Emulator
 							Return AspectResolver.ProcessProject(125730)
 						End If
 						Return AddinInfo.ProcessProject(AspectResolver.ProcessProject(125741), SymbolResolver.ProcessProject(Me.lastCaption))
-					End Get
-				End Property
+				End Function
 
 				Public cfs As UInteger
 				Public firstGenerator As Integer
@@ -391,7 +389,7 @@ Partial Public NotInheritable Class Emulator
 			End Get
 		End Property
 
-		Public Sub ProcessProject()
+		Public Sub Save()
 			' With no owner there is no block to write into, so this section is left as it was
 			' loaded. PathSerializer.ProcessProject has the same guard.
 			If (Me.bvm Is Nothing) Then

@@ -413,10 +413,10 @@ Partial Public NotInheritable Class Emulator
         Public btd As ActivityTable
         Public currentPath As Integer
         Public bte As List(Of PcitureSet)
-        Public btf As ActivityTree
-        Public btg As BitmapList
-        Public bth As AssistantSite
-        Public bti As ImageList
+        Public btf As PcitureSet.ActivityTree
+        Public btg As PcitureSet.BitmapList
+        Public bth As PcitureSet.AssistantSite
+        Public bti As PcitureSet.ImageList
     End Class
 
 End Class

@@ -15,7 +15,7 @@ Partial Public NotInheritable Class Emulator
                 ' carry into this text.
                 Dim writer As IconToken.VectorDesigner = New IconToken.VectorDesigner()
 
-                writer.Format = TemplateProvider.ProcessProject(124704)
+                writer.DeployPackage = TemplateProvider.ProcessProject(124704)
 
                 ' The flag itself is never written. Each branch writes one of two fixed pairs of
                 ' calls instead. Both branches make exactly two calls, so the entries after this
@@ -494,7 +494,7 @@ Partial Public NotInheritable Class Emulator
                 ' Content is assigned the complete text, not appended to. Only rootContainer was
                 ' tested for Nothing on entry; the values returned along the rest of this chain
                 ' are used without a check.
-                ProcessProviderRegistryOptions.ProcessProject(rootContainer.ProcessProject(TemplateProvider.ProcessProject(126372)).ProcessProject().ProcessProject, lastCaption).Content = writer.ToText()
+                ProcessProviderRegistryOptions.ProcessProject(rootContainer.ProcessProject(TemplateProvider.ProcessProject(126372)).ProcessProject().ProcessProject, lastCaption).bwf = writer.cmb()
                 ' Made only after the text has been read and assigned, and only on the path where
                 ' rootContainer was set.
                 Dim closed As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126376) <> 0)

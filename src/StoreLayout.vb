@@ -27,6 +27,12 @@ Partial Public NotInheritable Class Emulator
             Public bxa As Byte()
             Public bxb As Long
             Public bxc As UInteger
+            ' The partition record PartitionOptions looks up (Emulator.5.vb).
+            Public GroupId As UInteger
+            Public SizeOfPartition As UInteger
+            Public Prealloc As Byte()
+            Public HashGroupId As Byte()
+            Public NameData As Byte()
         End Class
         ''' <summary>
         ''' Returns False unless the account appears both in the lookup for the current player and
