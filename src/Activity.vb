@@ -16,6 +16,9 @@ Friend NotInheritable Class Activity
     ''' Friend, which is the whole assembly.
     ''' </summary>
     Protected Friend Shared ReadOnly lastCaption As Activity
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabControlPanel)
+        form.SuperTabControlPanel11 = value
+    End Sub
 End Class
 
 ''' <summary>
@@ -80,6 +83,9 @@ End Class
 
 Friend NotInheritable Class ActivityDictionary
     Protected Friend Shared ReadOnly lastCaption As ActivityDictionary
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class ActivityDictionaryRegistryOptions
@@ -88,6 +94,9 @@ End Class
 
 Friend NotInheritable Class ActivityEditor
     Protected Friend Shared ReadOnly lastCaption As ActivityEditor
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer)
+        stream.Write(buffer, offset, count)
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivityEditorRegistryOptions
@@ -104,6 +113,9 @@ End Class
 ''' </summary>
 Friend NotInheritable Class ActivityEventArgs
     Protected Friend Shared ReadOnly lastCaption As ActivityEventArgs
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal value As String) As Integer
+        Return text.IndexOf(value)
+    End Function
 End Class
 
 Friend NotInheritable Class ActivityEventArgsRegistryOptions
@@ -136,6 +148,9 @@ End Class
 
 Friend NotInheritable Class ActivityInfo
     Protected Friend Shared ReadOnly lastCaption As ActivityInfo
+    Friend Shared Sub ProcessProject(ByVal info As DevComponents.DotNetBar.SuperTooltipInfo, ByVal color As DevComponents.DotNetBar.eTooltipColor)
+        info.Color = color
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivityInfoRegistryOptions
@@ -182,6 +197,9 @@ End Class
 
 Friend NotInheritable Class ActivityLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivityLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Robberies_Home
+    End Function
 End Class
 
 Friend NotInheritable Class ActivityLoaderSelectionSite
@@ -194,14 +212,23 @@ End Class
 
 Friend NotInheritable Class ActivityManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivityManagerRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal grid As Global.System.Windows.Forms.DataGridView)
+        grid.ClearSelection()
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivityOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivityOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Beats_Main_CompletedLocations
+    End Function
 End Class
 
 Friend NotInheritable Class ActivityOptionsSelectionSite
     Friend Shared ReadOnly lastCaption As ActivityOptionsSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As T
+        Return enumerator.Current
+    End Function
 End Class
 
 Friend NotInheritable Class ActivityProvider
@@ -262,6 +289,9 @@ End Class
 
 Friend NotInheritable Class ActivityService
     Protected Friend Shared ReadOnly lastCaption As ActivityService
+    Friend Shared Sub ProcessProject(ByVal style As Global.System.Windows.Forms.DataGridViewCellStyle, ByVal alignment As Global.System.Windows.Forms.DataGridViewContentAlignment)
+        style.Alignment = alignment
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivityServiceRegistryOptions
@@ -287,10 +317,16 @@ Friend NotInheritable Class ActivitySettings
     ''' NotInheritable.
     ''' </summary>
     Protected Friend Shared ReadOnly firstGenerator As ActivitySettings
+    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form, ByVal style As Global.System.Windows.Forms.FormBorderStyle)
+        form.FormBorderStyle = style
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivitySettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivitySettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX48
+    End Function
 End Class
 
 Friend NotInheritable Class ActivitySettingsSelectionSite
@@ -317,8 +353,18 @@ End Class
 ''' The class does not derive from System.IO.Stream and cannot be passed to APIs that expect
 ''' one.
 ''' </summary>
+Friend NotInheritable Class ActivityStackSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ActivityStackSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As UInteger()
+        Return New UInteger(length - 1) {}
+    End Function
+End Class
+
 Friend NotInheritable Class ActivityStream
     Protected Friend Shared ReadOnly lastCaption As ActivityStream
+    Friend Shared Sub ProcessProject(ByVal node As DevComponents.AdvTree.Node)
+        node.EnsureVisible()
+    End Sub
 End Class
 
 Friend NotInheritable Class ActivityStreamRegistryOptions

@@ -21,6 +21,9 @@ End Class
 ''' </summary>
 NotInheritable Class AssemblyScope
     Protected Friend Shared ReadOnly lastCaption As AssemblyScope
+    Friend Shared Sub ProcessProject(ByVal e As Global.System.ComponentModel.DoWorkEventArgs, ByVal result As Object)
+        e.Result = result
+    End Sub
 End Class
 
 NotInheritable Class AssemblyScopeRegistryOptions
@@ -35,6 +38,9 @@ End Class
 #Region "AssemblyAttribute"
 NotInheritable Class AssemblyAttribute
     Protected Friend Shared ReadOnly lastCaption As AssemblyAttribute
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control)
+        control.Refresh()
+    End Sub
 End Class
 
 NotInheritable Class AssemblyAttributeRegistryOptions
@@ -106,6 +112,9 @@ End Class
 ''' </summary>
 NotInheritable Class AssemblySettings
     Friend Shared ReadOnly lastCaption As AssemblySettings
+    Friend Shared Function ProcessProject(ByVal value As Double) As Double
+        Return Global.System.Math.Round(value)
+    End Function
 End Class
 
 NotInheritable Class AssemblySettingsRegistryOptions
@@ -130,6 +139,9 @@ End Class
 #Region "AssemblyQueue"
 NotInheritable Class AssemblyQueue
     Protected Friend Shared ReadOnly lastCaption As AssemblyQueue
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.NodeConnector
+        Return form.NodeConnector7
+    End Function
 End Class
 
 NotInheritable Class AssemblyQueueRegistryOptions
@@ -152,6 +164,9 @@ End Class
 
 NotInheritable Class AssemblyLayoutSelectionSite
     Friend Shared ReadOnly lastCaption As AssemblyLayoutSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As String) As Date
+        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToDate(value)
+    End Function
 End Class
 #End Region
 
@@ -164,6 +179,9 @@ NotInheritable Class AssemblyCollection
     ''' the other, so code that wants them equal has to assign both.
     ''' </summary>
     Protected Friend Shared ReadOnly firstGenerator As AssemblyCollection
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal separators As Char()) As String()
+        Return text.Split(separators)
+    End Function
 End Class
 
 NotInheritable Class AssemblyCollectionRegistryOptions
@@ -198,6 +216,9 @@ End Class
 #Region "AssemblyTable"
 NotInheritable Class AssemblyTable
     Protected Friend Shared ReadOnly lastCaption As AssemblyTable
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal color As DevComponents.DotNetBar.ColorEx)
+        style.BackColor = color.Color
+    End Sub
 End Class
 
 NotInheritable Class AssemblyTableRegistryOptions
@@ -234,12 +255,18 @@ End Class
 
 NotInheritable Class AssemblyStreamSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AssemblyStreamSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
 End Class
 #End Region
 
 #Region "AssemblyList"
 NotInheritable Class AssemblyList
     Protected Friend Shared ReadOnly lastCaption As AssemblyList
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
+        Return form.Input_Outfit_2
+    End Function
 End Class
 
 NotInheritable Class AssemblyListRegistryOptions
@@ -380,10 +407,16 @@ End Class
 #Region "AssemblyResolver"
 NotInheritable Class AssemblyResolver
     Protected Friend Shared ReadOnly lastCaption As AssemblyResolver
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal cursor As Global.System.Windows.Forms.Cursor)
+        item.Cursor = cursor
+    End Sub
 End Class
 
 NotInheritable Class AssemblyResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssemblyResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX1
+    End Function
 End Class
 
 NotInheritable Class AssemblyResolverSelectionSite

@@ -25,12 +25,18 @@ Friend NotInheritable Class BitmapOptionsRegistryOptions
 End Class
 Friend NotInheritable Class BitmapProvider
     Protected Friend Shared ReadOnly lastCaption As BitmapProvider
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_PearsonUnlocks
+    End Function
 End Class
 Friend NotInheritable Class BitmapProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapProviderRegistryOptions
 End Class
 Friend NotInheritable Class BitmapProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapProviderSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class BitmapQueue
     Protected Friend Shared ReadOnly lastCaption As BitmapQueue
@@ -52,9 +58,15 @@ Friend NotInheritable Class BitmapResolverRegistryOptions
 End Class
 Friend NotInheritable Class BitmapScope
     Protected Friend Shared ReadOnly lastCaption As BitmapScope
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal text As String)
+        item.Text = text
+    End Sub
 End Class
 Friend NotInheritable Class BitmapScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapScopeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX8
+    End Function
 End Class
 Friend NotInheritable Class BitmapScopeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapScopeSelectionSite
@@ -64,6 +76,9 @@ Friend NotInheritable Class BitmapSelectionSite
 End Class
 Friend NotInheritable Class BitmapSerializer
     Friend Shared ReadOnly lastCaption As BitmapSerializer
+    Friend Shared Function ProcessProject() As Global.System.Diagnostics.Process
+        Return Global.System.Diagnostics.Process.GetCurrentProcess()
+    End Function
 End Class
 Friend NotInheritable Class BitmapSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapSerializerRegistryOptions
@@ -76,6 +91,15 @@ Friend NotInheritable Class BitmapService
 End Class
 Friend NotInheritable Class BitmapServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapServiceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal dialog As Global.System.Windows.Forms.FolderBrowserDialog) As String
+        Return dialog.SelectedPath
+    End Function
+End Class
+Friend NotInheritable Class BitmapServiceSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As BitmapServiceSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As Object()
+        Return New Object(length - 1) {}
+    End Function
 End Class
 Friend NotInheritable Class BitmapSet
     Friend Shared ReadOnly lastCaption As BitmapSet
@@ -85,6 +109,12 @@ Friend NotInheritable Class BitmapSet
     ''' different ones, or to Nothing.
     ''' </summary>
     Protected Friend Shared ReadOnly firstGenerator As BitmapSet
+    Friend Shared Sub DeployPackage(ByVal form As Global.System.Windows.Forms.Form)
+        form.Close()
+    End Sub
+    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form)
+        form.Close()
+    End Sub
 End Class
 Friend NotInheritable Class BitmapSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapSetRegistryOptions
@@ -100,9 +130,15 @@ Friend NotInheritable Class BitmapSettingsRegistryOptions
 End Class
 Friend NotInheritable Class BitmapSite
     Protected Friend Shared ReadOnly lastCaption As BitmapSite
+    Friend Shared Sub ProcessProject(ByVal column As Global.System.Windows.Forms.DataGridViewColumn, ByVal width As Integer)
+        column.Width = width
+    End Sub
 End Class
 Friend NotInheritable Class BitmapSiteRegistryOptions
     Friend Shared ReadOnly lastCaption As BitmapSiteRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.FolderBrowserDialog
+        Return New Global.System.Windows.Forms.FolderBrowserDialog()
+    End Function
 End Class
 Friend NotInheritable Class BitmapSiteSelectionSite
     ''' <summary>
@@ -121,12 +157,21 @@ Friend NotInheritable Class BitmapStackSelectionSite
 End Class
 Friend NotInheritable Class BitmapStream
     Protected Friend Shared ReadOnly lastCaption As BitmapStream
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal text As String)
+        item.Text = text
+    End Sub
 End Class
 Friend NotInheritable Class BitmapStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapStreamRegistryOptions
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue))
+        dictionary.Clear()
+    End Sub
 End Class
 Friend NotInheritable Class BitmapStreamSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapStreamSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class BitmapTable
     Protected Friend Shared ReadOnly lastCaption As BitmapTable
@@ -136,6 +181,9 @@ Friend NotInheritable Class BitmapTableRegistryOptions
 End Class
 Friend NotInheritable Class BitmapToken
     Protected Friend Shared ReadOnly lastCaption As BitmapToken
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal tabStop As Boolean)
+        control.TabStop = tabStop
+    End Sub
 End Class
 Friend NotInheritable Class BitmapTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapTokenRegistryOptions
@@ -148,6 +196,9 @@ Friend NotInheritable Class BitmapTree
 End Class
 Friend NotInheritable Class BitmapTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal switchButton As DevComponents.DotNetBar.Controls.SwitchButton) As Boolean
+        Return switchButton.Value
+    End Function
 End Class
 Friend NotInheritable Class BitmapType
     Protected Friend Shared ReadOnly lastCaption As BitmapType
@@ -157,9 +208,15 @@ Friend NotInheritable Class BitmapTypeRegistryOptions
 End Class
 Friend NotInheritable Class Bookmark
     Protected Friend Shared ReadOnly lastCaption As Bookmark
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
 End Class
 Friend NotInheritable Class BookmarkAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Deed_LastCompletedTime
+    End Function
 End Class
 Friend NotInheritable Class BookmarkAttributeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkAttributeSelectionSite
@@ -184,6 +241,9 @@ Friend NotInheritable Class BookmarkConverterRegistryOptions
 End Class
 Friend NotInheritable Class BookmarkConverterSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkConverterSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 Friend NotInheritable Class BookmarkDesigner
     Protected Friend Shared ReadOnly lastCaption As BookmarkDesigner
@@ -193,18 +253,33 @@ Friend NotInheritable Class BookmarkDesignerRegistryOptions
 End Class
 Friend NotInheritable Class BookmarkDesignerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkDesignerSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
 End Class
 Friend NotInheritable Class BookmarkDictionary
     Protected Friend Shared ReadOnly lastCaption As BookmarkDictionary
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.NodeConnector
+        Return form.NodeConnector1
+    End Function
 End Class
 Friend NotInheritable Class BookmarkDictionaryRegistryOptions
     Friend Shared ReadOnly lastCaption As BookmarkDictionaryRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal pair As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)) As TValue
+        Return pair.Value
+    End Function
 End Class
 Friend NotInheritable Class BookmarkDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkDictionarySelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class BookmarkEditor
     Friend Shared ReadOnly lastCaption As BookmarkEditor
+    Friend Shared Function ProcessProject() As DevComponents.DotNetBar.SuperTabControlPanel
+        Return New DevComponents.DotNetBar.SuperTabControlPanel()
+    End Function
 End Class
 Friend NotInheritable Class BookmarkEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkEditorRegistryOptions
@@ -223,6 +298,9 @@ Friend NotInheritable Class BookmarkEventArgsSelectionSite
 End Class
 Friend NotInheritable Class BookmarkFactory
     Friend Shared ReadOnly lastCaption As BookmarkFactory
+    Friend Shared Sub ProcessProject(ByVal bytes As Byte())
+        Global.System.Array.Reverse(bytes)
+    End Sub
 End Class
 Friend NotInheritable Class BookmarkFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkFactoryRegistryOptions
@@ -232,15 +310,24 @@ Friend NotInheritable Class BookmarkFactorySelectionSite
 End Class
 Friend NotInheritable Class BookmarkHelper
     Protected Friend Shared ReadOnly lastCaption As BookmarkHelper
+    Friend Shared Sub ProcessProject(ByVal tooltip As DevComponents.DotNetBar.SuperTooltip, ByVal info As DevComponents.DotNetBar.SuperTooltipInfo)
+        tooltip.DefaultTooltipSettings = info
+    End Sub
 End Class
 Friend NotInheritable Class BookmarkHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX34
+    End Function
 End Class
 Friend NotInheritable Class BookmarkHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkHelperSelectionSite
 End Class
 Friend NotInheritable Class BookmarkInfo
     Protected Friend Shared ReadOnly lastCaption As BookmarkInfo
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.ElementStyle)
+        form.ElementStyle7 = value
+    End Sub
 End Class
 Friend NotInheritable Class BookmarkInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkInfoRegistryOptions
@@ -250,6 +337,9 @@ Friend NotInheritable Class BookmarkInvoker
 End Class
 Friend NotInheritable Class BookmarkInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkInvokerRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 Friend NotInheritable Class BookmarkInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkInvokerSelectionSite
@@ -283,9 +373,15 @@ Friend NotInheritable Class BookmarkLoader
 End Class
 Friend NotInheritable Class BookmarkLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle) As DevComponents.DotNetBar.ColorEx
+        Return style.BackColor1
+    End Function
 End Class
 Friend NotInheritable Class BookmarkManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.DoubleInput
+        Return form.Input_Beats_UsedLocations_5
+    End Function
 End Class
 Friend NotInheritable Class BookmarkManagerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkManagerSelectionSite
@@ -301,9 +397,15 @@ Friend NotInheritable Class BookmarkProvider
 End Class
 Friend NotInheritable Class BookmarkProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkProviderRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal reader As Global.System.IO.BinaryReader)
+        reader.Dispose()
+    End Sub
 End Class
 Friend NotInheritable Class BookmarkQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkQueueRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX10
+    End Function
 End Class
 Friend NotInheritable Class BookmarkQueueSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkQueueSelectionSite
@@ -313,15 +415,24 @@ Friend NotInheritable Class BookmarkRegistryOptions
 End Class
 Friend NotInheritable Class BookmarkResolver
     Friend Shared ReadOnly lastCaption As BookmarkResolver
+    Friend Shared Function ProcessProject() As Global.System.Drawing.Image
+        Return Nothing
+    End Function
 End Class
 Friend NotInheritable Class BookmarkResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX6
+    End Function
 End Class
 Friend NotInheritable Class BookmarkResolverSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkResolverSelectionSite
 End Class
 Friend NotInheritable Class BookmarkScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkScopeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.Switch_Beats_1
+    End Function
 End Class
 Friend NotInheritable Class BookmarkScopeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkScopeSelectionSite
@@ -337,6 +448,9 @@ Friend NotInheritable Class BookmarkService
 End Class
 Friend NotInheritable Class BookmarkServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkServiceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Deeds
+    End Function
 End Class
 Friend NotInheritable Class BookmarkServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkServiceSelectionSite
@@ -352,6 +466,15 @@ Friend NotInheritable Class BookmarkSettings
 End Class
 Friend NotInheritable Class BookmarkSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkSettingsRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.ButtonItem)
+        form.TopPostersButton = value
+    End Sub
+End Class
+Friend NotInheritable Class BookmarkSite
+    Protected Friend Shared ReadOnly lastCaption As BookmarkSite
+    Friend Shared Function ProcessProject() As Object
+        Return My.Computer
+    End Function
 End Class
 Friend NotInheritable Class BookmarkSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkSiteRegistryOptions
@@ -361,6 +484,9 @@ Friend NotInheritable Class BookmarkSiteSelectionSite
 End Class
 Friend NotInheritable Class BookmarkStack
     Protected Friend Shared ReadOnly lastCaption As BookmarkStack
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.MemoryStream) As Byte()
+        Return stream.ToArray()
+    End Function
 End Class
 Friend NotInheritable Class BookmarkStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkStackRegistryOptions
@@ -421,6 +547,9 @@ Friend NotInheritable Class Builder
 End Class
 Friend NotInheritable Class BuilderAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As Global.System.Windows.Forms.NumericUpDown
+        Return form.Input_Deed_UniqueHashID
+    End Function
 End Class
 Friend NotInheritable Class BuilderAttributeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderAttributeSelectionSite
@@ -436,9 +565,15 @@ Friend NotInheritable Class BuilderContext
 End Class
 Friend NotInheritable Class BuilderContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX119
+    End Function
 End Class
 Friend NotInheritable Class BuilderContextSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderContextSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ComponentTree) As DevComponents.DotNetBar.PanelEx
+        Return form.Panel_Main
+    End Function
 End Class
 Friend NotInheritable Class BuilderConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderConverterRegistryOptions
@@ -448,18 +583,27 @@ Friend NotInheritable Class BuilderConverterSelectionSite
 End Class
 Friend NotInheritable Class BuilderDesigner
     Protected Friend Shared ReadOnly lastCaption As BuilderDesigner
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal totalWidth As Integer, ByVal paddingChar As Char) As String
+        Return text.PadLeft(totalWidth, paddingChar)
+    End Function
 End Class
 Friend NotInheritable Class BuilderDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderDesignerRegistryOptions
 End Class
 Friend NotInheritable Class BuilderDesignerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderDesignerSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 Friend NotInheritable Class BuilderDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderDictionaryRegistryOptions
 End Class
 Friend NotInheritable Class BuilderDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderDictionarySelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Horse_Breed
+    End Function
 End Class
 Friend NotInheritable Class BuilderEditor
     Friend Shared ReadOnly lastCaption As BuilderEditor
@@ -472,6 +616,9 @@ Friend NotInheritable Class BuilderEventArgs
 End Class
 Friend NotInheritable Class BuilderEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderEventArgsRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As Global.System.Windows.Forms.DataGridViewTextBoxColumn)
+        form.Column2 = value
+    End Sub
 End Class
 Friend NotInheritable Class BuilderFactory
     Protected Friend Shared ReadOnly lastCaption As BuilderFactory
@@ -487,6 +634,9 @@ Friend NotInheritable Class BuilderHelper
 End Class
 Friend NotInheritable Class BuilderHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+        Return form.Column4
+    End Function
 End Class
 Friend NotInheritable Class BuilderInfo
     Protected Friend Shared ReadOnly lastCaption As BuilderInfo
@@ -502,6 +652,9 @@ Friend NotInheritable Class BuilderInvokerRegistryOptions
 End Class
 Friend NotInheritable Class BuilderInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderInvokerSelectionSite
+    Friend Shared Function ProcessProject(ByVal writer As Global.System.IO.BinaryWriter) As Global.System.IO.Stream
+        Return writer.BaseStream
+    End Function
 End Class
 Friend NotInheritable Class BuilderLayout
     Protected Friend Shared ReadOnly lastCaption As BuilderLayout
@@ -517,9 +670,15 @@ Friend NotInheritable Class BuilderListRegistryOptions
 End Class
 Friend NotInheritable Class BuilderLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderLoaderRegistryOptions
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
+        list.Clear()
+    End Sub
 End Class
 Friend NotInheritable Class BuilderLoaderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderLoaderSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
+        Return form.UploaderLabel
+    End Function
 End Class
 Friend NotInheritable Class BuilderManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderManagerRegistryOptions
@@ -532,9 +691,15 @@ Friend NotInheritable Class BuilderOptions
 End Class
 Friend NotInheritable Class BuilderOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return form.PlatformCheckBox
+    End Function
 End Class
 Friend NotInheritable Class BuilderProvider
     Protected Friend Shared ReadOnly lastCaption As BuilderProvider
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.AdvTree)
+        form.AdvTree_Events = value
+    End Sub
 End Class
 Friend NotInheritable Class BuilderProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderProviderRegistryOptions
@@ -616,6 +781,9 @@ Friend NotInheritable Class BuilderStreamRegistryOptions
 End Class
 Friend NotInheritable Class BuilderTable
     Protected Friend Shared ReadOnly lastCaption As BuilderTable
+    Friend Shared Function ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree) As DevComponents.DotNetBar.ElementStyleCollection
+        Return tree.Styles
+    End Function
 End Class
 Friend NotInheritable Class BuilderTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderTableRegistryOptions
@@ -658,6 +826,9 @@ Friend NotInheritable Class ClientAttributeSelectionSite
 End Class
 Friend NotInheritable Class ClientCollection
     Friend Shared ReadOnly lastCaption As ClientCollection
+    Friend Shared Sub ProcessProject(ByVal color As Global.System.Drawing.Color)
+        DevComponents.DotNetBar.ToastNotification.ToastBackColor = color
+    End Sub
 End Class
 Friend NotInheritable Class ClientCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientCollectionRegistryOptions
@@ -667,6 +838,9 @@ Friend NotInheritable Class ClientContext
 End Class
 Friend NotInheritable Class ClientContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DriveTree) As DevComponents.DotNetBar.Controls.RichTextBoxEx
+        Return form.TextBox_Message
+    End Function
 End Class
 Friend NotInheritable Class ClientConverter
     Protected Friend Shared ReadOnly lastCaption As ClientConverter
@@ -679,18 +853,27 @@ Friend NotInheritable Class ClientDesignerRegistryOptions
 End Class
 Friend NotInheritable Class ClientDesignerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientDesignerSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
+        Return form.LikesLabel
+    End Function
 End Class
 Friend NotInheritable Class ClientDictionary
     Protected Friend Shared ReadOnly lastCaption As ClientDictionary
 End Class
 Friend NotInheritable Class ClientDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientDictionaryRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
 End Class
 Friend NotInheritable Class ClientEditor
     Protected Friend Shared ReadOnly lastCaption As ClientEditor
 End Class
 Friend NotInheritable Class ClientEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientEditorRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return form.ShareKeyCheckBox
+    End Function
 End Class
 Friend NotInheritable Class ClientEventArgs
     Protected Friend Shared ReadOnly lastCaption As ClientEventArgs
@@ -700,6 +883,9 @@ Friend NotInheritable Class ClientEventArgsRegistryOptions
 End Class
 Friend NotInheritable Class ClientFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class ClientFactorySelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientFactorySelectionSite
@@ -711,9 +897,18 @@ Friend NotInheritable Class ClientHelper
     ''' initialization of this class and reads as Nothing if not set there.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As ClientHelper
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal size As Global.System.Drawing.Size)
+        control.Size = size
+    End Sub
+    Friend Shared Sub DeployPackage(ByVal form As Global.System.Windows.Forms.Control, ByVal size As Global.System.Drawing.Size)
+        form.Size = size
+    End Sub
 End Class
 Friend NotInheritable Class ClientHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX16
+    End Function
 End Class
 Friend NotInheritable Class ClientHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientHelperSelectionSite
@@ -735,6 +930,9 @@ Friend NotInheritable Class ClientInvokerRegistryOptions
 End Class
 Friend NotInheritable Class ClientInvokerSelectionSite
     Friend Shared ReadOnly lastCaption As ClientInvokerSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Decimal) As ULong
+        Return Global.System.Convert.ToUInt64(value)
+    End Function
 End Class
 Friend NotInheritable Class ClientLayout
     Protected Friend Shared ReadOnly lastCaption As ClientLayout
@@ -753,6 +951,9 @@ Friend NotInheritable Class ClientLoader
 End Class
 Friend NotInheritable Class ClientLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.ButtonX
+        Return form.RecentFilesButton
+    End Function
 End Class
 Friend NotInheritable Class ClientManager
     Protected Friend Shared ReadOnly lastCaption As ClientManager
@@ -761,6 +962,9 @@ Friend NotInheritable Class ClientManager
     ''' and they need not refer to the same instance.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As ClientManager
+    Friend Shared Function ProcessProject(ByVal value As Object) As String
+        Return value.ToString()
+    End Function
 End Class
 Friend NotInheritable Class ClientManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientManagerRegistryOptions
@@ -784,9 +988,15 @@ Friend NotInheritable Class ClientOptionsRegistryOptions
 End Class
 Friend NotInheritable Class ClientProvider
     Protected Friend Shared ReadOnly lastCaption As ClientProvider
+    Friend Shared Sub ProcessProject(ByVal tooltip As DevComponents.DotNetBar.SuperTooltip, ByVal control As Global.System.Windows.Forms.Control, ByVal info As DevComponents.DotNetBar.SuperTooltipInfo)
+        tooltip.SetSuperTooltip(control, info)
+    End Sub
 End Class
 Friend NotInheritable Class ClientProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX7
+    End Function
 End Class
 Friend NotInheritable Class ClientProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientProviderSelectionSite
@@ -802,6 +1012,9 @@ Friend NotInheritable Class ClientRegistryOptions
 End Class
 Friend NotInheritable Class ClientResolver
     Protected Friend Shared ReadOnly lastCaption As ClientResolver
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As Global.System.ComponentModel.BackgroundWorker
+        Return form.BackgroundWorker_Update
+    End Function
 End Class
 Friend NotInheritable Class ClientResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientResolverRegistryOptions
@@ -811,9 +1024,15 @@ Friend NotInheritable Class ClientResolverSelectionSite
 End Class
 Friend NotInheritable Class ClientScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientScopeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DriveStream) As DevComponents.DotNetBar.PanelEx
+        Return form.MainPanel
+    End Function
 End Class
 Friend NotInheritable Class ClientScopeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientScopeSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.ButtonX
+        Return form.ThisUsersFilesButton
+    End Function
 End Class
 Friend NotInheritable Class ClientSelectionSite
     ''' <summary>
@@ -828,6 +1047,9 @@ Friend NotInheritable Class ClientSerializer
 End Class
 Friend NotInheritable Class ClientSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientSerializerRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue)) As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).KeyCollection
+        Return dictionary.Keys
+    End Function
 End Class
 Friend NotInheritable Class ClientSerializerSelectionSite
     ''' <summary>
@@ -839,10 +1061,58 @@ Friend NotInheritable Class ClientSerializerSelectionSite
 End Class
 Friend NotInheritable Class ClientServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientServiceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class ClientServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientServiceSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 Friend NotInheritable Class ClientSet
     Friend Shared ReadOnly lastCaption As ClientSet
+End Class
+Friend NotInheritable Class ClientSetRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ClientSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX57
+    End Function
+End Class
+Friend NotInheritable Class ClientSettings
+    Protected Friend Shared ReadOnly lastCaption As ClientSettings
+    Friend Shared Sub ProcessProject(ByVal subItems As DevComponents.DotNetBar.SubItemsCollection, ByVal items As DevComponents.DotNetBar.BaseItem())
+        subItems.AddRange(items)
+    End Sub
+End Class
+Friend NotInheritable Class ClientSettingsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ClientSettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Vignettes
+    End Function
+End Class
+Friend NotInheritable Class ClientSite
+    Protected Friend Shared ReadOnly lastCaption As ClientSite
+    Friend Shared Sub ProcessProject(ByVal grid As Global.System.Windows.Forms.DataGridView, ByVal value As Boolean)
+        grid.AllowUserToResizeRows = value
+    End Sub
+End Class
+Friend NotInheritable Class ClientStack
+    Protected Friend Shared ReadOnly lastCaption As ClientStack
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.NodeConnector)
+        form.NodeConnector9 = value
+    End Sub
+End Class
+Friend NotInheritable Class ClientTableRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ClientTableRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal node As DevComponents.AdvTree.Node, ByVal image As Global.System.Drawing.Image)
+        node.Image = image
+    End Sub
+End Class
+Friend NotInheritable Class ClientTree
+    Protected Friend Shared ReadOnly lastCaption As ClientTree
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle
+        Return form.ElementStyle9
+    End Function
 End Class

@@ -128,16 +128,16 @@ Public NotInheritable Class DeviceProvider
                                                                 ' range and the first free key is used. If every
                                                                 ' shifted key is taken, the save stays in
                                                                 ' allSavedGames but gets no entry in the tree.
-                                                                If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted, savedGame.cho()) Then
+                                                                If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted, savedGame.GetDate()) Then
                                                                     For Times As Integer = TemplateProvider.ProcessProject(65300) To TemplateProvider.ProcessProject(65308)
-                                                                        If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.cho(), Times)) = False Then
-                                                                            SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.cho(), Times), savedGame.chp())
+                                                                        If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.GetDate(), Times)) = False Then
+                                                                            SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.GetDate(), Times), savedGame.OpenNode())
                                                                             Exit For
                                                                         End If
                                                                         ServerToken.cis()
                                                                     Next
                                                                 Else
-                                                                    SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted, savedGame.cho(), savedGame.chp())
+                                                                    SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted, savedGame.GetDate(), savedGame.OpenNode())
                                                                 End If
                                                             End If
                                                         End If
@@ -148,16 +148,16 @@ Public NotInheritable Class DeviceProvider
                                                         If pattern.IsValid Then
                                                             Dim savedGame As New MemoryType(pattern, Me)
                                                             NetworkTableRegistryOptions.ProcessProject(allSavedGames, savedGame)
-                                                            If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted2, savedGame.cho()) Then
+                                                            If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted2, savedGame.GetDate()) Then
                                                                 For Times As Integer = TemplateProvider.ProcessProject(65316) To TemplateProvider.ProcessProject(65324)
-                                                                    If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted2, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.cho(), Times)) = False Then
-                                                                        SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted2, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.cho(), Times), savedGame.chp())
+                                                                    If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted2, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.GetDate(), Times)) = False Then
+                                                                        SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted2, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.GetDate(), Times), savedGame.OpenNode())
                                                                         Exit For
                                                                     End If
                                                                     ServerToken.cis()
                                                                 Next
                                                             Else
-                                                                SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted2, savedGame.cho(), savedGame.chp())
+                                                                SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted2, savedGame.GetDate(), savedGame.OpenNode())
                                                             End If
                                                         End If
                                                     End If
@@ -281,6 +281,18 @@ Public NotInheritable Class DeviceProvider
     Public Sub SearchPage()
         Me.ClearSaves()
         PaneSettings.DeployPackage(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Closes the browser with the chosen path in ajh: Retry opens it as a save, Cancel as the
+    ''' other kind of file.
+    ''' </summary>
+    Public Sub XmlFileSerializer(Optional ByVal isSave As Boolean = False)
+        If isSave Then
+            Me.DialogResult = System.Windows.Forms.DialogResult.Retry
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        End If
     End Sub
 
     ''' <summary>

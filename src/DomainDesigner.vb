@@ -17,6 +17,9 @@ End Class
 
 Friend NotInheritable Class DomainAttributeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DomainAttributeSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SuperTabStrip
+        Return form.SuperTabStrip_TackAndServices
+    End Function
 End Class
 
 Friend NotInheritable Class DomainCollection
@@ -25,6 +28,9 @@ End Class
 
 Friend NotInheritable Class DomainCollectionRegistryOptions
     Friend Shared ReadOnly lastCaption As DomainCollectionRegistryOptions
+    Friend Shared Function ProcessProject(ByVal enumType As Global.System.Type) As Global.System.Array
+        Return Global.System.Enum.GetValues(enumType)
+    End Function
 End Class
 
 Friend NotInheritable Class DomainContext
@@ -33,6 +39,9 @@ End Class
 
 Friend NotInheritable Class DomainContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DomainContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal path As String) As Boolean
+        Return Global.System.IO.File.Exists(path)
+    End Function
 End Class
 
 ''' <summary>
@@ -96,6 +105,9 @@ End Class
 
 Friend NotInheritable Class DomainFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DomainFactoryRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class DomainFactorySelectionSite
@@ -124,6 +136,9 @@ End Class
 
 Friend NotInheritable Class DomainInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DomainInvokerSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As Global.System.Windows.Forms.PictureBox
+        Return form.PictureBox_MOUNT
+    End Function
 End Class
 
 Friend NotInheritable Class DomainLayout
@@ -150,6 +165,9 @@ Friend NotInheritable Class DomainLoader
     ''' ones, so compare them with Is and do not assume either way.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As DomainLoader
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal value As String) As Boolean
+        Return text.Contains(value)
+    End Function
 End Class
 
 Friend NotInheritable Class DomainLoaderRegistryOptions
@@ -166,6 +184,9 @@ End Class
 
 Friend NotInheritable Class DomainManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DomainManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Regions
+    End Function
 End Class
 
 Friend NotInheritable Class DomainManagerSelectionSite
@@ -180,6 +201,9 @@ Friend NotInheritable Class DomainOptions
     ''' checked with Is.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As DomainOptions
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Object)
+        control.Tag = value
+    End Sub
 End Class
 
 Friend NotInheritable Class DomainOptionsRegistryOptions
@@ -188,6 +212,9 @@ End Class
 
 Friend NotInheritable Class DomainOptionsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DomainOptionsSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class DomainProvider
@@ -196,10 +223,16 @@ Friend NotInheritable Class DomainProvider
     ''' on a NotInheritable class.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As DomainProvider
+    Friend Shared Function ProcessProject(ByVal family As String, ByVal size As Single, ByVal style As Global.System.Drawing.FontStyle, ByVal unit As Global.System.Drawing.GraphicsUnit, ByVal gdiCharSet As Byte) As Global.System.Drawing.Font
+        Return New Global.System.Drawing.Font(family, size, style, unit, gdiCharSet)
+    End Function
 End Class
 
 Friend NotInheritable Class DomainProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DomainProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX49
+    End Function
 End Class
 
 Friend NotInheritable Class DomainProviderSelectionSite
@@ -232,6 +265,9 @@ End Class
 
 Friend NotInheritable Class DomainScope
     Protected Friend Shared ReadOnly lastCaption As DomainScope
+    Friend Shared Sub ProcessProject(ByVal component As Global.System.ComponentModel.ISupportInitialize)
+        component.EndInit()
+    End Sub
 End Class
 
 Friend NotInheritable Class DomainScopeRegistryOptions
@@ -256,6 +292,9 @@ End Class
 
 Friend NotInheritable Class DomainService
     Protected Friend Shared ReadOnly lastCaption As DomainService
+    Friend Shared Sub ProcessProject(ByVal button As DevComponents.DotNetBar.ButtonItem, ByVal size As Global.System.Drawing.Size)
+        button.ImageFixedSize = size
+    End Sub
 End Class
 
 Friend NotInheritable Class DomainServiceRegistryOptions
@@ -268,10 +307,16 @@ End Class
 
 Friend NotInheritable Class DomainSetRegistryOptions
     Friend Shared ReadOnly lastCaption As DomainSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal bytes As Byte()) As String
+        Return Global.System.Convert.ToBase64String(bytes)
+    End Function
 End Class
 
 Friend NotInheritable Class DomainSettings
     Friend Shared ReadOnly lastCaption As DomainSettings
+    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+        Return New Global.System.Windows.Forms.DataGridViewTextBoxColumn()
+    End Function
 End Class
 
 Friend NotInheritable Class DomainSettingsRegistryOptions
@@ -293,10 +338,16 @@ End Class
 
 Friend NotInheritable Class DomainSite
     Protected Friend Shared ReadOnly lastCaption As DomainSite
+    Friend Shared Sub ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal alignment As Global.System.Drawing.ContentAlignment)
+        tile.TitleTextAlignment = alignment
+    End Sub
 End Class
 
 Friend NotInheritable Class DomainSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DomainSiteRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem18
+    End Function
 End Class
 
 Friend NotInheritable Class DomainSiteSelectionSite
@@ -349,10 +400,16 @@ End Class
 
 Friend NotInheritable Class DomainType
     Protected Friend Shared ReadOnly lastCaption As DomainType
+    Friend Shared Sub ProcessProject(ByVal panel As DevComponents.DotNetBar.PanelEx, ByVal style As DevComponents.DotNetBar.eDotNetBarStyle)
+        panel.ColorSchemeStyle = style
+    End Sub
 End Class
 
 Friend NotInheritable Class DomainTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DomainTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX11
+    End Function
 End Class
 
 Friend NotInheritable Class DomainTypeSelectionSite

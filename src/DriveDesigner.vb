@@ -15,8 +15,18 @@ Friend NotInheritable Class DriveAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveAttributeRegistryOptions
 End Class
 
+Friend NotInheritable Class DriveAttributeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DriveAttributeSelectionSite
+    Friend Shared Function ProcessProject(ByVal enumerator As Global.System.Collections.IEnumerator) As Global.System.IDisposable
+        Return TryCast(enumerator, Global.System.IDisposable)
+    End Function
+End Class
+
 Friend NotInheritable Class DriveCollection
     Protected Friend Shared ReadOnly lastCaption As DriveCollection
+    Friend Shared Sub ProcessProject(ByVal column As Global.System.Windows.Forms.DataGridViewColumn, ByVal mode As Global.System.Windows.Forms.DataGridViewColumnSortMode)
+        column.SortMode = mode
+    End Sub
 End Class
 
 Friend NotInheritable Class DriveCollectionRegistryOptions
@@ -86,14 +96,23 @@ End Class
 
 Friend NotInheritable Class DriveFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveFactoryRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue)) As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).ValueCollection
+        Return table.Values
+    End Function
 End Class
 
 Friend NotInheritable Class DriveHelper
     Protected Friend Shared ReadOnly lastCaption As DriveHelper
+    Friend Shared Function ProcessProject(ByVal resources As Global.System.ComponentModel.ComponentResourceManager, ByVal name As String) As Object
+        Return resources.GetObject(name)
+    End Function
 End Class
 
 Friend NotInheritable Class DriveHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX10
+    End Function
 End Class
 
 Friend NotInheritable Class DriveHelperSelectionSite
@@ -127,6 +146,9 @@ End Class
 
 Friend NotInheritable Class DriveLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveLayoutRegistryOptions
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 
 Friend NotInheritable Class DriveLayoutSelectionSite
@@ -177,6 +199,12 @@ Friend NotInheritable Class DriveProvider
     ''' the two with Is.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As DriveProvider
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal handler As Global.System.EventHandler)
+        AddHandler item.Click, handler
+    End Sub
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal handler As Global.System.EventHandler)
+        AddHandler control.Click, handler
+    End Sub
 End Class
 
 Friend NotInheritable Class DriveProviderRegistryOptions
@@ -185,6 +213,9 @@ End Class
 
 Friend NotInheritable Class DriveProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DriveProviderSelectionSite
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Long
+        Return stream.Position
+    End Function
 End Class
 
 Friend NotInheritable Class DriveQueueRegistryOptions
@@ -193,6 +224,9 @@ End Class
 
 Friend NotInheritable Class DriveQueueSelectionSite
     Friend Shared ReadOnly lastCaption As DriveQueueSelectionSite
+    Friend Shared Function ProcessProject(ByVal enumerator As Global.System.Collections.IEnumerator) As Boolean
+        Return enumerator.MoveNext()
+    End Function
 End Class
 
 Friend NotInheritable Class DriveRegistryOptions
@@ -205,6 +239,9 @@ Friend NotInheritable Class DriveResolver
     ''' reassignment of the reference only, not changes made through the instance it points to.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As DriveResolver
+    Friend Shared Function ProcessProject(ByVal value As Global.System.IFormattable, ByVal format As String) As String
+        Return value.ToString(format, Nothing)
+    End Function
 End Class
 
 Friend NotInheritable Class DriveResolverRegistryOptions
@@ -213,14 +250,23 @@ End Class
 
 Friend NotInheritable Class DriveResolverSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DriveResolverSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class DriveScope
     Protected Friend Shared ReadOnly lastCaption As DriveScope
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal font As Global.System.Drawing.Font)
+        control.Font = font
+    End Sub
 End Class
 
 Friend NotInheritable Class DriveScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveScopeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX60
+    End Function
 End Class
 
 Friend NotInheritable Class DriveScopeSelectionSite
@@ -229,10 +275,16 @@ End Class
 
 Friend NotInheritable Class DriveSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DriveSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 
 Friend NotInheritable Class DriveSerializer
     Protected Friend Shared ReadOnly lastCaption As DriveSerializer
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return table.ContainsKey(key)
+    End Function
 End Class
 
 Friend NotInheritable Class DriveSerializerRegistryOptions
@@ -253,6 +305,9 @@ End Class
 
 Friend NotInheritable Class DriveSet
     Protected Friend Shared ReadOnly lastCaption As DriveSet
+    Friend Shared Function ProcessProject(ByVal grid As Global.System.Windows.Forms.DataGridView) As Global.System.Windows.Forms.DataGridViewColumnCollection
+        Return grid.Columns
+    End Function
 End Class
 
 Friend NotInheritable Class DriveSetRegistryOptions
@@ -269,6 +324,9 @@ End Class
 
 Friend NotInheritable Class DriveSettingsSelectionSite
     Friend Shared ReadOnly lastCaption As DriveSettingsSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByRef enumerator As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).Enumerator) As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)
+        Return enumerator.Current
+    End Function
 End Class
 
 Friend NotInheritable Class DriveSite
@@ -293,6 +351,9 @@ End Class
 
 Friend NotInheritable Class DriveStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Shows
+    End Function
 End Class
 
 Friend NotInheritable Class DriveStreamSelectionSite
@@ -305,10 +366,16 @@ Friend NotInheritable Class DriveTable
     ''' if any, once per application domain.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As DriveTable
+    Friend Shared Function ProcessProject(ByVal ticks As Long) As Global.System.DateTime
+        Return New Global.System.DateTime(ticks)
+    End Function
 End Class
 
 Friend NotInheritable Class DriveTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveTableRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX73
+    End Function
 End Class
 
 Friend NotInheritable Class DriveTableSelectionSite
@@ -321,14 +388,23 @@ End Class
 
 Friend NotInheritable Class DriveTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveTokenRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.MainPanel = value
+    End Sub
 End Class
 
 Friend NotInheritable Class DriveTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveTreeRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class DriveTreeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DriveTreeSelectionSite
+    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As String
+        Return control.Text
+    End Function
 End Class
 
 Friend NotInheritable Class DriveTypeRegistryOptions

@@ -15,7 +15,7 @@ Partial Class DriveTree
                 End If
             End If
         Finally
-            ClientSet.ProcessProject(Me, disposing)
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 

@@ -12,7 +12,7 @@ Partial Public NotInheritable Class DriveStream
                 End If
             End If
         Finally
-            StreamConverter.ProcessProject(Me, disposing)
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 

@@ -17,6 +17,9 @@ End Class
 
 Friend NotInheritable Class EditorAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX72
+    End Function
 End Class
 
 Friend NotInheritable Class EditorAttributeSelectionSite
@@ -29,6 +32,9 @@ End Class
 
 Friend NotInheritable Class EditorCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorCollectionRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As MultipartForm, ByVal value As String)
+        form.FileContentType = value
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorContext
@@ -64,6 +70,9 @@ End Class
 
 Friend NotInheritable Class EditorDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorDesignerRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As Global.System.Windows.Forms.DataGridViewTextBoxColumn)
+        form.Column1 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorDictionary
@@ -88,6 +97,9 @@ End Class
 
 Friend NotInheritable Class EditorEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorEventArgsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX137
+    End Function
 End Class
 
 Friend NotInheritable Class EditorEventArgsSelectionSite
@@ -96,10 +108,16 @@ End Class
 
 Friend NotInheritable Class EditorFactory
     Protected Friend Shared ReadOnly lastCaption As EditorFactory
+    Friend Shared Sub ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal text As String)
+        tile.Text = text
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorFactoryRegistryOptions
     Friend Shared ReadOnly lastCaption As EditorFactoryRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal pair As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)) As TKey
+        Return pair.Key
+    End Function
 End Class
 
 Friend NotInheritable Class EditorHelper
@@ -124,6 +142,9 @@ End Class
 
 Friend NotInheritable Class EditorInfo
     Protected Friend Shared ReadOnly lastCaption As EditorInfo
+    Friend Shared Sub ProcessProject(ByVal box As Global.System.Windows.Forms.PictureBox, ByVal image As Global.System.Drawing.Image)
+        box.Image = image
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorInfoRegistryOptions
@@ -144,10 +165,16 @@ End Class
 
 Friend NotInheritable Class EditorInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EditorInvokerSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorLayoutRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class EditorLayoutSelectionSite
@@ -156,6 +183,9 @@ End Class
 
 Friend NotInheritable Class EditorList
     Friend Shared ReadOnly lastCaption As EditorList
+    Friend Shared Function ProcessProject() As DevComponents.AdvTree.AdvTree
+        Return New DevComponents.AdvTree.AdvTree()
+    End Function
 End Class
 
 Friend NotInheritable Class EditorListRegistryOptions
@@ -164,6 +194,9 @@ End Class
 
 Friend NotInheritable Class EditorListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EditorListSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorLoader
@@ -172,6 +205,9 @@ End Class
 
 Friend NotInheritable Class EditorLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorLoaderRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal padding As DevComponents.DotNetBar.ItemPadding, ByVal value As Integer)
+        padding.Top = value
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorManager
@@ -184,14 +220,23 @@ End Class
 
 Friend NotInheritable Class EditorOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Deed_UniqueHashID_FAKE
+    End Function
 End Class
 
 Friend NotInheritable Class EditorOptionsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EditorOptionsSelectionSite
+    Friend Shared Function ProcessProject(ByVal slider As DevComponents.DotNetBar.SliderItem) As Integer
+        Return slider.Value
+    End Function
 End Class
 
 Friend NotInheritable Class EditorProvider
     Protected Friend Shared ReadOnly lastCaption As EditorProvider
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class EditorProviderRegistryOptions
@@ -200,14 +245,23 @@ End Class
 
 Friend NotInheritable Class EditorProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EditorProviderSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorQueue
     Protected Friend Shared ReadOnly lastCaption As EditorQueue
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal width As Integer)
+        control.Width = width
+    End Sub
 End Class
 
 Friend NotInheritable Class EditorQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorQueueRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.DoubleInput
+        Return form.Input_Beats_UsedLocations_4
+    End Function
 End Class
 
 Friend NotInheritable Class EditorQueueSelectionSite
@@ -216,6 +270,9 @@ End Class
 
 Friend NotInheritable Class EditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX40
+    End Function
 End Class
 
 Friend NotInheritable Class EditorResolver
@@ -236,6 +293,9 @@ End Class
 
 Friend NotInheritable Class EditorScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorScopeRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return table.ContainsKey(key)
+    End Function
 End Class
 
 ''' <summary>

@@ -11,7 +11,7 @@ Partial Public NotInheritable Class FunctionStream
                 End If
             End If
         Finally
-            StreamConverter.ProcessProject(Me, disposing)
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 

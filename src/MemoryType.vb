@@ -37,22 +37,22 @@ Public NotInheritable Class MemoryType
                 ' The trimmed name is shown only when its MD5 passes IsMemoryUnit; otherwise the
                 ' hash itself becomes the title. If hashing throws, the untrimmed name is shown
                 ' instead.
-                PUID = rdr2.IO.GetMd5(Trim(PInfo.ReduceImage))
+                PUID = rdr2.IO.GetMd5(Trim(PInfo.FilePath))
                 If rdr2.IO.IsMemoryUnit(PUID) Then
-                    Me.SaveTitleLabel.Text = "Title: " & Trim(PInfo.ReduceImage)
+                    Me.SaveTitleLabel.Text = "Title: " & Trim(PInfo.FilePath)
                 Else
                     Me.SaveTitleLabel.Text = "Title: " & PUID
                 End If
             Catch ex As Exception
                 rdr2.Log(ex)
-                Me.SaveTitleLabel.Text = "Title: " & PInfo.ReduceImage
+                Me.SaveTitleLabel.Text = "Title: " & PInfo.FilePath
                 rdr2.Util.SNP()
             End Try
 
             ' The suffix becomes "PlayWithNpcs" when ProcessProject contains "_mp"; otherwise it
             ' stays "Story".
             ImageUID = "Story"
-            If PInfo.ProcessProject.Contains("_mp") Then
+            If PInfo.FilePath.Contains("_mp") Then
                 Selected = True
 
                 ImageUID = "PlayWithNpcs"
@@ -61,24 +61,24 @@ Public NotInheritable Class MemoryType
 
             ' The True branch appends to the designer prefixes with &= and adds an "Open folder"
             ' drop-down item. The False branch replaces the prefixes outright.
-            If PInfo.DeployPackage Then
+            If Not PInfo.SkipPreview Then
                 ButtonItemCVM2.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
                 ButtonItemCVM2.ForeColor = Color.White
                 AddHandler ButtonItemCVM2.Click, AddressOf OpenFolder
                 ButtonItemCVM2.Text = "Open folder"
                 Me.OpenSaveButton.SubItems.Add(ButtonItemCVM2)
 
-                Me.ProfileLabel.Text &= PInfo.DeployPackage
-                Me.FileNameLabel.Text &= IO.Path.GetFileName(PInfo.ProcessProject) & ImageUID
-                Me.LastPlayedLabel.Text &= PInfo.CloneTreeNode
-                Me.SuperTooltip.GetSuperTooltip(Me.FileNameLabel).BodyText = PInfo.ProcessProject
+                Me.ProfileLabel.Text &= PInfo.FolderName
+                Me.FileNameLabel.Text &= IO.Path.GetFileName(PInfo.FilePath) & ImageUID
+                Me.LastPlayedLabel.Text &= PInfo.GetSaveDate()
+                Me.SuperTooltip.GetSuperTooltip(Me.FileNameLabel).BodyText = PInfo.FilePath
             Else
                 Me.OpenSaveButton.Text = "Browse"
-                Me.ProfileLabel.Text &= PInfo.DeployPackage
-                Me.LastPlayedLabel.Text = "Last modified: " & PInfo.CloneTreeNode
+                Me.ProfileLabel.Text &= PInfo.FolderName
+                Me.LastPlayedLabel.Text = "Last modified: " & PInfo.GetSaveDate()
                 ' Replace removes ".sav" wherever it appears in the name, for example "slot1.sav"
                 ' becomes "slot1" before the ImageUID suffix.
-                Me.FileNameLabel.Text = "Folder: " & Replace(IO.Path.GetFileName(PInfo.ProcessProject), ".sav", "") & ImageUID
+                Me.FileNameLabel.Text = "Folder: " & Replace(IO.Path.GetFileName(PInfo.FilePath), ".sav", "") & ImageUID
                 Me.SuperTooltip.GetSuperTooltip(Me.FileNameLabel).BodyText = ""
             End If
 
@@ -89,7 +89,7 @@ Public NotInheritable Class MemoryType
 
 #Region "GetDate"
     Public Function GetDate() As DateTime
-        Return PInfo.ProcessProject()
+        Return PInfo.GetSaveDate()
     End Function
 #End Region
 
@@ -100,12 +100,12 @@ Public NotInheritable Class MemoryType
             ' selection before the action runs.
             DeployPackage()
             If PInfo IsNot Nothing Then
-                Select Case PInfo.DeployPackage() 'If is a save
+                Select Case Not PInfo.SkipPreview 'If is a save
                     Case True
-                        PMain.AssemblySettings = PInfo.ProcessProject
+                        PMain.ajh = PInfo.FilePath
                         PMain.XmlFileSerializer(True)
                     Case False
-                        PMain.AssemblySettings = PInfo.ProcessProject
+                        PMain.ajh = PInfo.FilePath
                         PMain.XmlFileSerializer()
                 End Select
 
@@ -119,12 +119,12 @@ Public NotInheritable Class MemoryType
         If PInfo IsNot Nothing Then
             Me.DeployPackage()
             ' Button2 (No) is the default, so pressing Enter does not delete.
-            If MessageBox.Show("Do you really want to delete " & PInfo.DeployPackage & " ?", "Delete", MessageBoxButtons.YesNo,
+            If MessageBox.Show("Do you really want to delete " & PInfo.FileName & " ?", "Delete", MessageBoxButtons.YesNo,
                                MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                 Try
                     ' The node leaves the tree only when cir returns True; on False the entry
                     ' stays listed and a warning is shown.
-                    If ServerToken.cir(PInfo.ProcessProject) Then
+                    If ServerToken.cir(PInfo.FilePath) Then
                         ' A failure to remove the node is logged on its own, so the success
                         ' message still appears after the save is deleted.
                         Try
@@ -157,7 +157,7 @@ Public NotInheritable Class MemoryType
         Try
             DeployPackage()
             If PInfo IsNot Nothing Then
-                Dim dial = New DialogScope(Trim(PInfo.ReduceImage))
+                Dim dial = New DialogScope(Trim(PInfo.FilePath))
                 dial.Icon = ServerToken.ProcessProject(New System.Drawing.Bitmap(Me.ProfileEditButton.Image))
                 ' PMain.DeployPackage runs only when the dialog returns OK.
                 If dial.ShowDialog(PMain) = DialogResult.OK Then
@@ -179,20 +179,20 @@ Public NotInheritable Class MemoryType
         Try
             DeployPackage()
             If PInfo IsNot Nothing Then
-                Select Case PInfo.DeployPackage
+                Select Case Not PInfo.SkipPreview
                     Case False
-                        If PInfo.ProcessProject IsNot Nothing Then
-                            If Len(PInfo.ProcessProject) > 0 Then
+                        If PInfo.FilePath IsNot Nothing Then
+                            If Len(PInfo.FilePath) > 0 Then
                                 Dim sFD As New SaveFileDialog()
 
-                                sFD.FileName = Replace(IO.Path.GetFileName(PInfo.ProcessProject), ".sav", "") & ".bin"
+                                sFD.FileName = Replace(IO.Path.GetFileName(PInfo.FilePath), ".sav", "") & ".bin"
 
 
                                 If sFD.ShowDialog() = DialogResult.OK Then
                                     Try
                                         Dim nC As New IconToken.VectorDesigner(sFD.FileName) With {.DeployPackage = 1}
-                                        Dim added = nC.ProcessProject(PInfo.ProcessProject, IconToken.VectorDesigner.SelectionSerializer.PlayWithNpcs)
-                                        nC.DeployPackage()
+                                        Dim added = nC.DeployPackage(PInfo.FilePath, IconToken.VectorDesigner.SelectionSerializer.LittleEndian)
+                                        Dim position = nC.DeployPackage
 
                                         Dim saved = nC.ProcessProject(False)
 
@@ -284,10 +284,10 @@ Public NotInheritable Class MemoryType
     Private Sub OpenFolder(ByVal sender As Object, ByVal e As EventArgs)
         DeployPackage()
         If PInfo IsNot Nothing Then
-            If PInfo.ProcessProject Then
+            If PInfo.IsValid Then
                 ' Stripping the file name leaves the folder, for example "C:\s\a.sav" becomes
                 ' "C:\s\".
-                Dim PConfig = System.Diagnostics.Process.Start("explorer.exe", Replace(PInfo.ProcessProject, IO.Path.GetFileName(PInfo.ProcessProject), ""))
+                Dim PConfig = System.Diagnostics.Process.Start("explorer.exe", Replace(PInfo.FilePath, IO.Path.GetFileName(PInfo.FilePath), ""))
             End If
         End If
     End Sub

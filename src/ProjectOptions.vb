@@ -2,12 +2,32 @@
 ''' The field is Shared, so there is one value per application domain. Read it through the class
 ''' name; reading it through an instance compiles but gives a warning.
 ''' </summary>
+Friend NotInheritable Class ProjectAttribute
+    Protected Friend Shared ReadOnly lastCaption As ProjectAttribute
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal name As String)
+        control.Name = name
+    End Sub
+    Friend Shared Sub DeployPackage(ByVal control As Global.System.Windows.Forms.Control, ByVal name As String)
+        control.Name = name
+    End Sub
+End Class
+
+Friend NotInheritable Class ProjectAttributeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ProjectAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX45
+    End Function
+End Class
+
 Friend NotInheritable Class ProjectCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectCollectionRegistryOptions
 End Class
 
 Friend NotInheritable Class ProjectContext
     Protected Friend Shared ReadOnly lastCaption As ProjectContext
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabControlPanel)
+        form.SuperTabControlPanel3 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ProjectContextRegistryOptions
@@ -32,6 +52,9 @@ End Class
 
 Friend NotInheritable Class ProjectDesigner
     Friend Shared ReadOnly lastCaption As ProjectDesigner
+    Friend Shared Function ProcessProject() As Global.System.ComponentModel.IContainer
+        Return New Global.System.ComponentModel.Container()
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectDesignerRegistryOptions
@@ -44,10 +67,16 @@ End Class
 
 Friend NotInheritable Class ProjectDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectDictionaryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Deed_Status
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProjectDictionarySelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectEditor
@@ -60,6 +89,9 @@ End Class
 
 Friend NotInheritable Class ProjectEditorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProjectEditorSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
+        list.Clear()
+    End Sub
 End Class
 
 Friend NotInheritable Class ProjectEventArgs
@@ -68,6 +100,9 @@ End Class
 
 Friend NotInheritable Class ProjectEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectEventArgsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.PanelEx
+        Return form.SubPanelHost
+    End Function
 End Class
 
 ''' <summary>
@@ -80,6 +115,9 @@ End Class
 
 Friend NotInheritable Class ProjectFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.PanelEx
+        Return form.LoadingPanel
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectHelperRegistryOptions
@@ -92,14 +130,23 @@ End Class
 
 Friend NotInheritable Class ProjectInfo
     Protected Friend Shared ReadOnly lastCaption As ProjectInfo
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle
+        Return form.ElementStyle2
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectInfoRegistryOptions
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal value As String) As Integer
+        Return text.IndexOf(value)
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectInfoSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProjectInfoSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
 End Class
 
 Friend NotInheritable Class ProjectInvoker
@@ -116,6 +163,9 @@ End Class
 
 Friend NotInheritable Class ProjectLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectLayoutRegistryOptions
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer) As Integer
+        Return stream.Read(buffer, offset, count)
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectList
@@ -132,6 +182,9 @@ End Class
 
 Friend NotInheritable Class ProjectLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DriveTree) As DevComponents.DotNetBar.PanelEx
+        Return form.LoadingPanel
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectManager
@@ -144,6 +197,9 @@ End Class
 
 Friend NotInheritable Class ProjectManagerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProjectManagerSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 
 ''' <summary>
@@ -226,6 +282,9 @@ End Class
 
 Friend NotInheritable Class ProjectServiceSelectionSite
     Friend Shared ReadOnly lastCaption As ProjectServiceSelectionSite
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Global.System.IO.BinaryWriter
+        Return New Global.System.IO.BinaryWriter(stream)
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectSet
@@ -242,6 +301,9 @@ End Class
 ''' </summary>
 Friend NotInheritable Class ProjectSettings
     Protected Friend Shared ReadOnly lastCaption As ProjectSettings
+    Friend Shared Sub ProcessProject(ByVal bits As Global.System.Collections.BitArray, ByVal bytes As Byte(), ByVal index As Integer)
+        bits.CopyTo(bytes, index)
+    End Sub
 End Class
 
 Friend NotInheritable Class ProjectSettingsRegistryOptions
@@ -295,10 +357,16 @@ End Class
 
 Friend NotInheritable Class ProjectTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectTableRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal node As DevComponents.AdvTree.Node, ByVal expanded As Boolean)
+        node.Expanded = expanded
+    End Sub
 End Class
 
 Friend NotInheritable Class ProjectToken
     Protected Friend Shared ReadOnly lastCaption As ProjectToken
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabControlPanel)
+        form.SuperTabControlPanel12 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ProjectTokenRegistryOptions
@@ -311,6 +379,9 @@ End Class
 
 Friend NotInheritable Class ProjectTreeRegistryOptions
     Friend Shared ReadOnly lastCaption As ProjectTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal seconds As Double) As Global.System.TimeSpan
+        Return Global.System.TimeSpan.FromSeconds(seconds)
+    End Function
 End Class
 
 Friend NotInheritable Class ProjectTreeSelectionSite

@@ -16,6 +16,9 @@ End Class
 
 Friend NotInheritable Class QueueCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueCollectionRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Beats_Main_8
+    End Function
 End Class
 
 Friend NotInheritable Class QueueCollectionSelectionSite
@@ -28,10 +31,16 @@ End Class
 ''' </summary>
 Friend NotInheritable Class QueueContext
     Protected Friend Shared ReadOnly lastCaption As QueueContext
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle, ByVal alignment As Global.System.Drawing.StringAlignment)
+        style.Alignment = alignment
+    End Sub
 End Class
 
 Friend NotInheritable Class QueueContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueContextRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX17
+    End Function
 End Class
 
 Friend NotInheritable Class QueueContextSelectionSite
@@ -56,6 +65,9 @@ End Class
 
 Friend NotInheritable Class QueueDictionary
     Protected Friend Shared ReadOnly lastCaption As QueueDictionary
+    Friend Shared Function ProcessProject(ByVal bits As Global.System.Collections.BitArray, ByVal index As Integer) As Boolean
+        Return bits.Get(index)
+    End Function
 End Class
 
 Friend NotInheritable Class QueueDictionaryRegistryOptions
@@ -64,6 +76,9 @@ End Class
 
 Friend NotInheritable Class QueueDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As QueueDictionarySelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 ''' <summary>
@@ -72,6 +87,9 @@ End Class
 ''' </summary>
 Friend NotInheritable Class QueueEditor
     Protected Friend Shared ReadOnly lastCaption As QueueEditor
+    Friend Shared Function ProcessProject(ByVal e As Global.System.Windows.Forms.DataGridViewCellEventArgs) As Integer
+        Return e.RowIndex
+    End Function
 End Class
 
 Friend NotInheritable Class QueueEditorRegistryOptions
@@ -84,6 +102,9 @@ End Class
 
 Friend NotInheritable Class QueueEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueEventArgsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
+        Return form.TabItem_Plants
+    End Function
 End Class
 
 Friend NotInheritable Class QueueFactory
@@ -146,10 +167,16 @@ End Class
 
 Friend NotInheritable Class QueueList
     Protected Friend Shared ReadOnly lastCaption As QueueList
+    Friend Shared Sub ProcessProject(ByVal controls As Global.System.Windows.Forms.Control.ControlCollection, ByVal control As Global.System.Windows.Forms.Control)
+        controls.Add(control)
+    End Sub
 End Class
 
 Friend NotInheritable Class QueueListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX43
+    End Function
 End Class
 
 Friend NotInheritable Class QueueListSelectionSite
@@ -182,6 +209,9 @@ End Class
 ''' </summary>
 Friend NotInheritable Class QueueOptions
     Protected Friend Shared ReadOnly lastCaption As QueueOptions
+    Friend Shared Function ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree) As DevComponents.DotNetBar.ElementStyle
+        Return tree.BackgroundStyle
+    End Function
 End Class
 
 Friend NotInheritable Class QueueOptionsRegistryOptions
@@ -194,6 +224,9 @@ End Class
 
 Friend NotInheritable Class QueueProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal index As Integer) As Object
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class QueueProviderSelectionSite
@@ -230,10 +263,16 @@ End Class
 
 Friend NotInheritable Class QueueScope
     Protected Friend Shared ReadOnly lastCaption As QueueScope
+    Friend Shared Function ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem) As DevComponents.DotNetBar.ElementStyle
+        Return tile.TileStyle
+    End Function
 End Class
 
 Friend NotInheritable Class QueueScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueScopeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem6
+    End Function
 End Class
 
 Friend NotInheritable Class QueueScopeSelectionSite
@@ -242,6 +281,9 @@ End Class
 
 Friend NotInheritable Class QueueSerializer
     Protected Friend Shared ReadOnly lastCaption As QueueSerializer
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal index As Integer) As Object
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class QueueSerializerRegistryOptions
@@ -266,6 +308,9 @@ End Class
 ''' </summary>
 Friend NotInheritable Class QueueSet
     Protected Friend Shared ReadOnly lastCaption As QueueSet
+    Friend Shared Sub ProcessProject(ByVal grid As Global.System.Windows.Forms.DataGridView, ByVal color As Global.System.Drawing.Color)
+        grid.BackgroundColor = color
+    End Sub
 End Class
 
 Friend NotInheritable Class QueueSetRegistryOptions
@@ -286,6 +331,9 @@ End Class
 
 Friend NotInheritable Class QueueSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueSiteRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX101
+    End Function
 End Class
 
 Friend NotInheritable Class QueueSiteSelectionSite
@@ -302,6 +350,9 @@ End Class
 
 Friend NotInheritable Class QueueStream
     Protected Friend Shared ReadOnly lastCaption As QueueStream
+    Friend Shared Sub ProcessProject(ByVal style As Global.System.Windows.Forms.DataGridViewCellStyle, ByVal color As Global.System.Drawing.Color)
+        style.ForeColor = color
+    End Sub
 End Class
 
 Friend NotInheritable Class QueueStreamRegistryOptions
@@ -335,6 +386,9 @@ Friend NotInheritable Class QueueToken
     ''' and Is compares them as equal.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As QueueToken
+    Friend Shared Sub ProcessProject(ByVal source As Global.System.Array, ByVal sourceIndex As Integer, ByVal destination As Global.System.Array, ByVal destinationIndex As Integer, ByVal length As Integer)
+        Global.System.Array.Copy(source, sourceIndex, destination, destinationIndex, length)
+    End Sub
 End Class
 
 Friend NotInheritable Class QueueTokenRegistryOptions
@@ -359,6 +413,9 @@ End Class
 ''' </summary>
 Friend NotInheritable Class QueueType
     Protected Friend Shared ReadOnly lastCaption As QueueType
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabControlPanel
+        Return form.SuperTabControlPanel1
+    End Function
 End Class
 
 Friend NotInheritable Class QueueTypeRegistryOptions

@@ -12,6 +12,9 @@ End Class
 ''' </summary>
 Friend NotInheritable Class ReferenceAttribute
     Protected Friend Shared ReadOnly lastCaption As ReferenceAttribute
+    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal position As Long)
+        stream.Position = position
+    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceAttributeRegistryOptions
@@ -44,6 +47,9 @@ End Class
 
 Friend NotInheritable Class ReferenceDictionary
     Protected Friend Shared ReadOnly lastCaption As ReferenceDictionary
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabItem)
+        form.SuperTabItem8 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceDictionaryRegistryOptions
@@ -60,6 +66,9 @@ End Class
 
 Friend NotInheritable Class ReferenceEventArgs
     Protected Friend Shared ReadOnly lastCaption As ReferenceEventArgs
+    Friend Shared Sub ProcessProject(ByVal switchButton As DevComponents.DotNetBar.Controls.SwitchButton, ByVal value As Boolean)
+        switchButton.Value = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceEventArgsRegistryOptions
@@ -68,6 +77,9 @@ End Class
 
 Friend NotInheritable Class ReferenceFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ReferenceFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceHelper
@@ -76,6 +88,9 @@ End Class
 
 Friend NotInheritable Class ReferenceHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ReferenceHelperRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control)
+        control.Refresh()
+    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceInfo
@@ -92,6 +107,9 @@ End Class
 
 Friend NotInheritable Class ReferenceInvoker
     Protected Friend Shared ReadOnly lastCaption As ReferenceInvoker
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceInvokerRegistryOptions
@@ -120,10 +138,16 @@ End Class
 
 Friend NotInheritable Class ReferenceLoader
     Protected Friend Shared ReadOnly lastCaption As ReferenceLoader
+    Friend Shared Sub ProcessProject(ByVal cell As DevComponents.AdvTree.Cell, ByVal editorType As DevComponents.AdvTree.eCellEditorType)
+        cell.EditorType = editorType
+    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ReferenceLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.ButtonX
+        Return form.MyFavoritesButton
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceManager
@@ -132,6 +156,9 @@ End Class
 
 Friend NotInheritable Class ReferenceManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ReferenceManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As Global.System.Windows.Forms.DataGridViewTextBoxColumn
+        Return form.Column2
+    End Function
 End Class
 
 ''' <summary>
@@ -168,6 +195,9 @@ End Class
 
 Friend NotInheritable Class ReferenceResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ReferenceResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceScope
@@ -176,6 +206,9 @@ End Class
 
 Friend NotInheritable Class ReferenceScopeRegistryOptions
     Friend Shared ReadOnly lastCaption As ReferenceScopeRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.List(Of Byte)
+        Return New Global.System.Collections.Generic.List(Of Byte)()
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceSerializerRegistryOptions
@@ -220,10 +253,16 @@ End Class
 
 Friend NotInheritable Class ReferenceStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ReferenceStackRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.Controls.DataGridViewX)
+        form.DataGridView = value
+    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceStream
     Protected Friend Shared ReadOnly lastCaption As ReferenceStream
+    Friend Shared Function ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem) As String
+        Return tile.Text
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceStreamRegistryOptions
@@ -235,6 +274,9 @@ Friend NotInheritable Class ReferenceTable
     ''' ReferenceTable is NotInheritable, so a value stored here is never a subtype.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As ReferenceTable
+    Friend Shared Function ProcessProject() As DevComponents.AdvTree.Node
+        Return New DevComponents.AdvTree.Node()
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceTableRegistryOptions
@@ -243,6 +285,9 @@ End Class
 
 Friend NotInheritable Class ReferenceToken
     Friend Shared ReadOnly lastCaption As ReferenceToken
+    Friend Shared Function ProcessProject() As Global.System.Drawing.Color
+        Return Global.System.Drawing.SystemColors.ControlText
+    End Function
 End Class
 
 Friend NotInheritable Class ReferenceTokenRegistryOptions

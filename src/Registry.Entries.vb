@@ -4,6 +4,9 @@ End Class
 
 Friend NotInheritable Class EditorSettings
     Friend Shared ReadOnly lastCaption As EditorSettings
+    Friend Shared Function ProcessProject() As Global.System.Security.Cryptography.RijndaelManaged
+        Return New Global.System.Security.Cryptography.RijndaelManaged()
+    End Function
 End Class
 
 Friend NotInheritable Class EditorSite
@@ -28,10 +31,16 @@ End Class
 
 Friend NotInheritable Class EditorType
     Protected Friend Shared ReadOnly lastCaption As EditorType
+    Friend Shared Sub ProcessProject(ByVal tab As DevComponents.DotNetBar.SuperTabItem, ByVal font As Global.System.Drawing.Font)
+        tab.SelectedTabFont = font
+    End Sub
 End Class
 
 Friend NotInheritable Class EmulatorAttribute
     Protected Friend Shared ReadOnly lastCaption As EmulatorAttribute
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorCollection
@@ -52,10 +61,16 @@ End Class
 
 Friend NotInheritable Class EmulatorEventArgs
     Protected Friend Shared ReadOnly lastCaption As EmulatorEventArgs
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.LabelX
+        Return form.Label_ProgressBack
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorFactory
     Protected Friend Shared ReadOnly lastCaption As EmulatorFactory
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabControl)
+        form.SuperTabControl2 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class EmulatorHelper
@@ -100,22 +115,37 @@ End Class
 
 Friend NotInheritable Class EmulatorSet
     Protected Friend Shared ReadOnly lastCaption As EmulatorSet
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal color As Global.System.Drawing.Color)
+        control.BackColor = color
+    End Sub
 End Class
 
 Friend NotInheritable Class EmulatorSettings
     Protected Friend Shared ReadOnly lastCaption As EmulatorSettings
+    Friend Shared Function ProcessProject(ByVal node As DevComponents.AdvTree.Node) As Object
+        Return node.Tag
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorStack
     Protected Friend Shared ReadOnly lastCaption As EmulatorStack
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal name As String)
+        style.Name = name
+    End Sub
 End Class
 
 Friend NotInheritable Class EmulatorTable
     Protected Friend Shared ReadOnly lastCaption As EmulatorTable
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Items
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorToken
     Protected Friend Shared ReadOnly lastCaption As EmulatorToken
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.NodeConnector)
+        form.NodeConnector2 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class EmulatorTree
@@ -124,6 +154,9 @@ End Class
 
 Friend NotInheritable Class EmulatorType
     Protected Friend Shared ReadOnly lastCaption As EmulatorType
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.AdvTree)
+        form.AdvTree_PearsonUnlocks = value
+    End Sub
 End Class
 
 Friend NotInheritable Class FileAttribute
@@ -136,6 +169,9 @@ End Class
 
 Friend NotInheritable Class FileConverter
     Protected Friend Shared ReadOnly lastCaption As FileConverter
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
+        Return table(key)
+    End Function
 End Class
 
 Friend NotInheritable Class FileDictionary
@@ -156,6 +192,9 @@ End Class
 
 Friend NotInheritable Class FileHelper
     Protected Friend Shared ReadOnly lastCaption As FileHelper
+    Friend Shared Function ProcessProject(ByVal items As Global.System.Collections.IEnumerable) As Global.System.Collections.IEnumerator
+        Return items.GetEnumerator()
+    End Function
 End Class
 
 Friend NotInheritable Class FileInfo
@@ -164,10 +203,16 @@ End Class
 
 Friend NotInheritable Class FileInvoker
     Protected Friend Shared ReadOnly lastCaption As FileInvoker
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return table.ContainsKey(key)
+    End Function
 End Class
 
 Friend NotInheritable Class FileLayout
     Protected Friend Shared ReadOnly lastCaption As FileLayout
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
+        Return form.Input_More_2
+    End Function
 End Class
 
 Friend NotInheritable Class FileList
@@ -180,6 +225,9 @@ End Class
 
 Friend NotInheritable Class FileManager
     Protected Friend Shared ReadOnly lastCaption As FileManager
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal value As String)
+        style.Class = value
+    End Sub
 End Class
 
 Friend NotInheritable Class FileOptions
@@ -192,6 +240,9 @@ End Class
 
 Friend NotInheritable Class FileResolver
     Friend Shared ReadOnly lastCaption As FileResolver
+    Friend Shared Function ProcessProject() As Global.System.Text.Encoding
+        Return Global.System.Text.Encoding.UTF8
+    End Function
 End Class
 
 Friend NotInheritable Class FileScope
@@ -200,6 +251,9 @@ End Class
 
 Friend NotInheritable Class FileSerializer
     Protected Friend Shared ReadOnly lastCaption As FileSerializer
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of DevComponents.AdvTree.Node)) As DevComponents.AdvTree.Node()
+        Return list.ToArray()
+    End Function
 End Class
 
 Friend NotInheritable Class FileService
@@ -208,6 +262,9 @@ End Class
 
 Friend NotInheritable Class FileSet
     Protected Friend Shared ReadOnly lastCaption As FileSet
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.Metro.MetroTileItem
+        Return form.RDR2MetroTileItem
+    End Function
 End Class
 
 Friend NotInheritable Class FileSettings
@@ -220,6 +277,9 @@ End Class
 
 Friend NotInheritable Class FileStack
     Protected Friend Shared ReadOnly lastCaption As FileStack
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.ElementStyle)
+        form.ElementStyle9 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class FileStream
@@ -235,6 +295,9 @@ End Class
 
 Friend NotInheritable Class FileToken
     Protected Friend Shared ReadOnly lastCaption As FileToken
+    Friend Shared Function ProcessProject(ByVal node As DevComponents.AdvTree.Node) As DevComponents.AdvTree.NodeCollection
+        Return node.Nodes
+    End Function
 End Class
 
 Friend NotInheritable Class FileTree
@@ -251,6 +314,9 @@ End Class
 
 Friend NotInheritable Class FormDesigner
     Friend Shared ReadOnly lastCaption As FormDesigner
+    Friend Shared Function ProcessProject(ByVal text As String, ByRef result As Byte) As Boolean
+        Return Byte.TryParse(text, result)
+    End Function
 End Class
 
 Friend NotInheritable Class FormDictionary
@@ -279,6 +345,9 @@ End Class
 
 Friend NotInheritable Class FormInvoker
     Protected Friend Shared ReadOnly lastCaption As FormInvoker
+    Friend Shared Sub ProcessProject(ByVal combo As DevComponents.DotNetBar.Controls.ComboBoxEx, ByVal index As Integer)
+        combo.SelectedIndex = index
+    End Sub
 End Class
 
 Friend NotInheritable Class FormList
@@ -299,6 +368,9 @@ End Class
 
 Friend NotInheritable Class FormQueue
     Friend Shared ReadOnly lastCaption As FormQueue
+    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.DataGridViewRow)
+        Return New Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.DataGridViewRow)()
+    End Function
 End Class
 
 Friend NotInheritable Class FormResolver
@@ -311,14 +383,23 @@ End Class
 
 Friend NotInheritable Class FormSerializer
     Protected Friend Shared ReadOnly lastCaption As FormSerializer
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.NodeConnector
+        Return form.NodeConnector2
+    End Function
 End Class
 
 Friend NotInheritable Class FormService
     Friend Shared ReadOnly lastCaption As FormService
+    Friend Shared Function ProcessProject(ByVal value As Global.System.DateTime) As Integer
+        Return value.Month
+    End Function
 End Class
 
 Friend NotInheritable Class FormSet
     Protected Friend Shared ReadOnly lastCaption As FormSet
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal color As Global.System.Drawing.Color)
+        style.BackColor2 = color
+    End Sub
 End Class
 
 Friend NotInheritable Class FormSettings
@@ -327,10 +408,16 @@ End Class
 
 Friend NotInheritable Class FormSite
     Protected Friend Shared ReadOnly lastCaption As FormSite
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.Metro.MetroTileItem
+        Return form.RDR1MetroTileItem
+    End Function
 End Class
 
 Friend NotInheritable Class FormStack
     Protected Friend Shared ReadOnly lastCaption As FormStack
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.ElementStyle)
+        form.ElementStyle8 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class FormStream
@@ -344,6 +431,9 @@ End Class
 Friend NotInheritable Class FormToken
     Protected Friend Shared ReadOnly lastCaption As FormToken
     Friend Shared ReadOnly firstGenerator As FormToken
+    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Global.System.Drawing.Point
+        Return control.Location
+    End Function
 End Class
 
 Friend NotInheritable Class FormTree
@@ -380,4 +470,81 @@ End Class
 
 Friend NotInheritable Class FunctionDictionary
     Protected Friend Shared ReadOnly lastCaption As FunctionDictionary
+End Class
+
+Friend NotInheritable Class FunctionLayout
+    Protected Friend Shared ReadOnly lastCaption As FunctionLayout
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.PanelEx)
+        form.PanelMain = value
+    End Sub
+End Class
+
+Friend NotInheritable Class FunctionListRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As FunctionListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As Global.System.Windows.Forms.PictureBox
+        Return form.BackButton
+    End Function
+End Class
+
+Friend NotInheritable Class FunctionManagerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As FunctionManagerRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As Global.System.Windows.Forms.DataGridViewTextBoxColumn)
+        form.Column3 = value
+    End Sub
+End Class
+
+Friend NotInheritable Class FunctionProviderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As FunctionProviderRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal padding As DevComponents.DotNetBar.ItemPadding, ByVal value As Integer)
+        padding.Bottom = value
+    End Sub
+End Class
+
+Friend NotInheritable Class FunctionQueueSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As FunctionQueueSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+
+Friend NotInheritable Class FunctionRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As FunctionRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX17
+    End Function
+End Class
+
+Friend NotInheritable Class FunctionScopeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As FunctionScopeRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
+        Return list.ToArray()
+    End Function
+End Class
+
+Friend NotInheritable Class FunctionSetSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As FunctionSetSelectionSite
+    Friend Shared Function ProcessProject(ByVal length As Integer) As Boolean()
+        Return New Boolean(length - 1) {}
+    End Function
+End Class
+
+Friend NotInheritable Class FunctionStreamSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As FunctionStreamSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
+        Return form.DownloadsLabel
+    End Function
+End Class
+
+Friend NotInheritable Class FunctionTokenSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As FunctionTokenSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T) As Boolean
+        Return list.Contains(item)
+    End Function
+End Class
+
+Friend NotInheritable Class FunctionTreeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As FunctionTreeSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Object) As DevComponents.AdvTree.Node
+        Return DirectCast(value, DevComponents.AdvTree.Node)
+    End Function
 End Class

@@ -4,6 +4,9 @@ End Class
 
 Friend NotInheritable Class EditorServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorServiceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.Label_Deed
+    End Function
 End Class
 
 Friend NotInheritable Class EditorSetRegistryOptions
@@ -36,6 +39,9 @@ End Class
 
 Friend NotInheritable Class EditorTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX148
+    End Function
 End Class
 
 Friend NotInheritable Class EditorTypeRegistryOptions
@@ -64,10 +70,16 @@ End Class
 
 Friend NotInheritable Class EmulatorDictionaryRegistryOptions
     Friend Shared ReadOnly lastCaption As EmulatorDictionaryRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As Boolean
+        Return enumerator.MoveNext()
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EmulatorEditorRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Deed_Status
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorEventArgsRegistryOptions
@@ -92,6 +104,9 @@ End Class
 
 Friend NotInheritable Class EmulatorLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EmulatorLayoutRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Beats_UsedLocations
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorListRegistryOptions
@@ -104,10 +119,16 @@ End Class
 
 Friend NotInheritable Class EmulatorManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EmulatorManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Beats_Main_1
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EmulatorOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorProviderRegistryOptions
@@ -116,10 +137,16 @@ End Class
 
 Friend NotInheritable Class EmulatorQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EmulatorQueueRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem, ByVal width As Integer)
+        item.SwitchWidth = width
+    End Sub
 End Class
 
 Friend NotInheritable Class EmulatorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EmulatorRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Beats_Main_2
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorResolverRegistryOptions
@@ -128,6 +155,9 @@ End Class
 
 Friend NotInheritable Class EmulatorScopeRegistryOptions
     Friend Shared ReadOnly lastCaption As EmulatorScopeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Global.System.TimeSpan) As Integer
+        Return value.Minutes
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorSerializerRegistryOptions
@@ -156,6 +186,9 @@ End Class
 
 Friend NotInheritable Class EmulatorStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EmulatorStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Tutorials
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorTableRegistryOptions
@@ -236,6 +269,9 @@ End Class
 
 Friend NotInheritable Class FileManagerRegistryOptions
     Friend Shared ReadOnly lastCaption As FileManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal bytes As Byte(), ByVal startIndex As Integer) As UShort
+        Return Global.System.BitConverter.ToUInt16(bytes, startIndex)
+    End Function
 End Class
 
 Friend NotInheritable Class FileOptionsRegistryOptions
@@ -252,10 +288,16 @@ End Class
 
 Friend NotInheritable Class FileRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal reader As Global.System.IO.BinaryReader)
+        reader.Close()
+    End Sub
 End Class
 
 Friend NotInheritable Class FileResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX104
+    End Function
 End Class
 
 Friend NotInheritable Class FileScopeRegistryOptions
@@ -268,10 +310,16 @@ End Class
 
 Friend NotInheritable Class FileServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileServiceRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX139
+    End Function
 End Class
 
 Friend NotInheritable Class FileSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem19
+    End Function
 End Class
 
 Friend NotInheritable Class FileSettingsRegistryOptions
@@ -280,6 +328,9 @@ End Class
 
 Friend NotInheritable Class FileSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileSiteRegistryOptions
+    Friend Shared Function ProcessProject(ByVal strip As DevComponents.DotNetBar.SuperTabStrip) As DevComponents.DotNetBar.SuperTabItem
+        Return strip.SelectedTab
+    End Function
 End Class
 
 Friend NotInheritable Class FileStackRegistryOptions
@@ -288,6 +339,9 @@ End Class
 
 Friend NotInheritable Class FileStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX85
+    End Function
 End Class
 
 Friend NotInheritable Class FileTableRegistryOptions
@@ -300,6 +354,9 @@ End Class
 
 Friend NotInheritable Class FileTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileTreeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Deed_GenericInt2
+    End Function
 End Class
 
 Friend NotInheritable Class FileTypeRegistryOptions
@@ -312,6 +369,9 @@ End Class
 
 Friend NotInheritable Class FormCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FormCollectionRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX142
+    End Function
 End Class
 
 Friend NotInheritable Class FormContextRegistryOptions
@@ -344,6 +404,9 @@ End Class
 
 Friend NotInheritable Class FormHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FormHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX90
+    End Function
 End Class
 
 Friend NotInheritable Class FormInfoRegistryOptions
@@ -368,6 +431,9 @@ End Class
 
 Friend NotInheritable Class FormManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FormManagerRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.LabelItem, ByVal padding As Integer)
+        item.PaddingLeft = padding
+    End Sub
 End Class
 
 Friend NotInheritable Class FormOptionsRegistryOptions
@@ -376,6 +442,9 @@ End Class
 
 Friend NotInheritable Class FormProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FormProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal e As Global.System.Windows.Forms.KeyEventArgs) As Global.System.Windows.Forms.Keys
+        Return e.KeyCode
+    End Function
 End Class
 
 Friend NotInheritable Class FormQueueRegistryOptions
@@ -396,6 +465,9 @@ End Class
 
 Friend NotInheritable Class FormSerializerRegistryOptions
     Friend Shared ReadOnly lastCaption As FormSerializerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal path As String, ByVal encoding As Global.System.Text.Encoding) As String()
+        Return Global.System.IO.File.ReadAllLines(path, encoding)
+    End Function
 End Class
 
 Friend NotInheritable Class FormServiceRegistryOptions
@@ -404,6 +476,9 @@ End Class
 
 Friend NotInheritable Class FormSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FormSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem1
+    End Function
 End Class
 
 Friend NotInheritable Class FormSettingsRegistryOptions
@@ -416,6 +491,9 @@ End Class
 
 Friend NotInheritable Class FormStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FormStackRegistryOptions
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        dictionary.Add(key, value)
+    End Sub
 End Class
 
 Friend NotInheritable Class FormStreamRegistryOptions
@@ -440,6 +518,9 @@ End Class
 
 Friend NotInheritable Class FunctionAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FunctionAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX116
+    End Function
 End Class
 
 Friend NotInheritable Class FunctionCollectionRegistryOptions
@@ -452,6 +533,9 @@ End Class
 
 Friend NotInheritable Class FunctionConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FunctionConverterRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX78
+    End Function
 End Class
 
 Friend NotInheritable Class FunctionDesignerRegistryOptions

@@ -16,6 +16,9 @@ End Class
 
 Friend NotInheritable Class EmulatorContextSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EmulatorContextSelectionSite
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue))
+        dictionary.Clear()
+    End Sub
 End Class
 
 Friend NotInheritable Class EmulatorEditorSelectionSite
@@ -36,6 +39,9 @@ End Class
 
 Friend NotInheritable Class EmulatorManagerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EmulatorManagerSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
 End Class
 
 Friend NotInheritable Class EmulatorOptionsSelectionSite
@@ -100,6 +106,9 @@ End Class
 
 Friend NotInheritable Class FileContextSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FileContextSelectionSite
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        dictionary.Add(key, value)
+    End Sub
 End Class
 
 Friend NotInheritable Class FileDesignerSelectionSite
@@ -124,6 +133,9 @@ End Class
 
 Friend NotInheritable Class FileLoaderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FileLoaderSelectionSite
+    Friend Shared Function ProcessProject(ByVal dictionary As Global.System.Collections.IDictionary, ByVal key As Object) As Boolean
+        Return dictionary.Contains(key)
+    End Function
 End Class
 
 Friend NotInheritable Class FileQueueSelectionSite
@@ -140,6 +152,9 @@ End Class
 
 Friend NotInheritable Class FileSerializerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FileSerializerSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class FileServiceSelectionSite
@@ -196,6 +211,9 @@ End Class
 
 Friend NotInheritable Class FormInvokerSelectionSite
     Friend Shared ReadOnly lastCaption As FormInvokerSelectionSite
+    Friend Shared Function ProcessProject(ByVal bytes As Byte(), ByVal startIndex As Integer) As Single
+        Return Global.System.BitConverter.ToSingle(bytes, startIndex)
+    End Function
 End Class
 
 Friend NotInheritable Class FormLayoutSelectionSite
@@ -231,6 +249,9 @@ End Class
 
 Friend NotInheritable Class FormSerializerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FormSerializerSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
 End Class
 
 Friend NotInheritable Class FormServiceSelectionSite
@@ -255,10 +276,16 @@ End Class
 
 Friend NotInheritable Class FormTreeSelectionSite
     Friend Shared ReadOnly lastCaption As FormTreeSelectionSite
+    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As Date
+        Return file.LastWriteTime
+    End Function
 End Class
 
 Friend NotInheritable Class FunctionAttributeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FunctionAttributeSelectionSite
+    Friend Shared Sub ProcessProject(ByVal form As ComponentTree, ByVal value As DevComponents.DotNetBar.ElementStyle)
+        form.ElementStyle1 = value
+    End Sub
 End Class
 
 Friend NotInheritable Class FunctionConverterSelectionSite

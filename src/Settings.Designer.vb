@@ -1112,9 +1112,6 @@ End Class
 Friend NotInheritable Class StreamConverter
 
     Friend Shared ReadOnly lastCaption As StreamConverter
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.UserControl, ByVal disposing As Boolean)
-        DirectCast(Global.System.Activator.CreateInstance(GetType(Global.System.Action(Of Boolean)), control, GetType(Global.System.Windows.Forms.ContainerControl).GetMethod("Dispose", Global.System.Reflection.BindingFlags.Instance Or Global.System.Reflection.BindingFlags.NonPublic, Nothing, New Global.System.Type() {GetType(Boolean)}, Nothing).MethodHandle.GetFunctionPointer()), Global.System.Action(Of Boolean))(disposing)
-    End Sub
 
 End Class
 

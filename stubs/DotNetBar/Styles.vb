@@ -183,6 +183,10 @@ Namespace DevComponents.DotNetBar
 
     Public Class ElementStyleCollection
         Inherits System.Collections.ObjectModel.Collection(Of ElementStyle)
+        Public Shadows Function Add(ByVal style As ElementStyle) As Integer
+            MyBase.Add(style)
+            Return Count - 1
+        End Function
     End Class
 
     Public Class StyleManager

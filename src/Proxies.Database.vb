@@ -1,0 +1,162 @@
+' Call proxies of the obfuscated files (one framework operation each).
+
+Friend NotInheritable Class Database
+    Protected Friend Shared ReadOnly lastCaption As Database
+    Friend Shared Sub ProcessProject(ByVal tooltip As DevComponents.DotNetBar.SuperTooltip, ByVal enabled As Boolean)
+        tooltip.Enabled = enabled
+    End Sub
+End Class
+
+Friend NotInheritable Class DatabaseContext
+    Protected Friend Shared ReadOnly lastCaption As DatabaseContext
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal enabled As Boolean)
+        control.Enabled = enabled
+    End Sub
+End Class
+
+Friend NotInheritable Class DatabaseDesignerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseDesignerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX161
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseEventArgs
+    Protected Friend Shared ReadOnly lastCaption As DatabaseEventArgs
+    Friend Shared Sub ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal text As String)
+        tile.TitleText = text
+    End Sub
+End Class
+
+Friend NotInheritable Class DatabaseEventArgsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseEventArgsRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal controls As Global.System.Windows.Forms.Control.ControlCollection, ByVal control As Global.System.Windows.Forms.Control)
+        controls.Remove(control)
+    End Sub
+End Class
+
+Friend NotInheritable Class DatabaseEventArgsSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DatabaseEventArgsSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Object) As WindowStack
+        Return DirectCast(value, WindowStack)
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseFactoryRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX128
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseHelper
+    Protected Friend Shared ReadOnly lastCaption As DatabaseHelper
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabControlPanel
+        Return form.SuperTabControlPanel8
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseHelperRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseHelperRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue)) As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue).ValueCollection
+        Return table.Values
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseInfoRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseInfoRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.LabelItem, ByVal value As Integer)
+        item.PaddingBottom = value
+    End Sub
+End Class
+
+Friend NotInheritable Class DatabaseManagerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX134
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseProvider
+    Protected Friend Shared ReadOnly lastCaption As DatabaseProvider
+    Friend Shared Sub ProcessProject(ByVal nodes As DevComponents.AdvTree.NodeCollection)
+        nodes.Clear()
+    End Sub
+End Class
+
+Friend NotInheritable Class DatabaseQueueSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DatabaseQueueSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.Controls.SwitchButton
+        Return form.SwitchButton_Sex
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseResolverRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Global.ICSharpCode.SharpZipLib.GZip.GZipInputStream
+        Return New Global.ICSharpCode.SharpZipLib.GZip.GZipInputStream(stream)
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseScopeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseScopeRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseServiceRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseServiceRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseSet
+    Protected Friend Shared ReadOnly lastCaption As DatabaseSet
+    Friend Shared Function ProcessProject(ByVal value As Double) As String
+        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToString(value)
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseSetRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseSetRegistryOptions
+    Friend Shared Function ProcessProject(ByVal parent As Global.System.Windows.Forms.Control, ByVal message As String) As Global.System.IntPtr
+        Return DevComponents.DotNetBar.ToastNotification.Show(parent, message)
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseSiteRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseSiteRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX121
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseStackRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseStackRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
+        Return form.TabItem_Equiment
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseToken
+    Protected Friend Shared ReadOnly lastCaption As DatabaseToken
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem3
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseTokenRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DatabaseTokenRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.SortedDictionary(Of Global.System.DateTime, DevComponents.AdvTree.Node)
+        Return New Global.System.Collections.Generic.SortedDictionary(Of Global.System.DateTime, DevComponents.AdvTree.Node)()
+    End Function
+End Class
+
+Friend NotInheritable Class DatabaseTokenSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DatabaseTokenSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class

@@ -1,0 +1,106 @@
+' Call proxies of the obfuscated files (one framework operation each).
+
+Friend NotInheritable Class DeploymentContextSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeploymentContextSelectionSite
+    Friend Shared Function ProcessProject(ByVal text As String, ByVal index As Integer) As Char
+        Return text.Chars(index)
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentDesignerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeploymentDesignerSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Object) As Global.System.Drawing.Image
+        Return DirectCast(value, Global.System.Drawing.Image)
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentLayoutSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeploymentLayoutSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentLoaderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeploymentLoaderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
+        Return form.TabItem_CigaretteCards
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentProviderRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeploymentProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Deed_GenericInt2
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeploymentRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As Global.System.Windows.Forms.NumericUpDown
+        Return form.Input_Shops_Purchases_List_1
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentSerializer
+    Protected Friend Shared ReadOnly lastCaption As DeploymentSerializer
+    Friend Shared Function ProcessProject(ByVal text As String) As Single
+        Return Single.Parse(text)
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentSerializerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeploymentSerializerSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Object) As String()
+        Return DirectCast(value, String())
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentServiceRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeploymentServiceRegistryOptions
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
+        table.Add(key, value)
+    End Sub
+End Class
+
+Friend NotInheritable Class DeploymentSiteRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeploymentSiteRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.TextBoxItem, ByVal color As Global.System.Drawing.Color)
+        item.WatermarkColor = color
+    End Sub
+End Class
+
+Friend NotInheritable Class DeploymentStackSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeploymentStackSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentTableSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeploymentTableSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal pair As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)) As TValue
+        Return pair.Value
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentToken
+    Protected Friend Shared ReadOnly lastCaption As DeploymentToken
+    Friend Shared Sub ProcessProject(ByVal grid As Global.System.Windows.Forms.DataGridView, ByVal allow As Boolean)
+        grid.AllowUserToAddRows = allow
+    End Sub
+End Class
+
+Friend NotInheritable Class DeploymentTypeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As DeploymentTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_Beats_Generic
+    End Function
+End Class
+
+Friend NotInheritable Class DeploymentTypeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As DeploymentTypeSelectionSite
+    Friend Shared Function ProcessProject(ByVal text As String, ByRef result As Single) As Boolean
+        Return Single.TryParse(text, result)
+    End Function
+End Class

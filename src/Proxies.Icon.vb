@@ -1,0 +1,92 @@
+' Call proxies of the obfuscated files (one framework operation each).
+
+Friend NotInheritable Class IconDesigner
+    Protected Friend Shared ReadOnly lastCaption As IconDesigner
+    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal position As DevComponents.DotNetBar.eStyleBackgroundImage)
+        style.BackgroundImagePosition = position
+    End Sub
+End Class
+
+Friend NotInheritable Class IconEditorRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As IconEditorRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_ReginalCharacters
+    End Function
+End Class
+
+Friend NotInheritable Class IconFactorySelectionSite
+    Protected Friend Shared ReadOnly lastCaption As IconFactorySelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+
+Friend NotInheritable Class IconListSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As IconListSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal pair As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)) As TKey
+        Return pair.Key
+    End Function
+End Class
+
+Friend NotInheritable Class IconOptionsSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As IconOptionsSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As Global.System.Windows.Forms.PictureBox
+        Return form.PictureBox_HEALTH
+    End Function
+End Class
+
+Friend NotInheritable Class IconQueue
+    Protected Friend Shared ReadOnly lastCaption As IconQueue
+    Friend Shared Sub ProcessProject(ByVal column As Global.System.Windows.Forms.DataGridViewColumn, ByVal text As String)
+        column.HeaderText = text
+    End Sub
+End Class
+
+Friend NotInheritable Class IconResolver
+    Protected Friend Shared ReadOnly lastCaption As IconResolver
+    Friend Shared Sub ProcessProject(ByVal button As DevComponents.DotNetBar.ButtonX, ByVal size As Global.System.Drawing.Size)
+        button.ImageFixedSize = size
+    End Sub
+End Class
+
+Friend NotInheritable Class IconResolverSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As IconResolverSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+
+Friend NotInheritable Class IconScope
+    Protected Friend Shared ReadOnly lastCaption As IconScope
+    Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.NodeConnector)
+        form.NodeConnector1 = value
+    End Sub
+End Class
+
+Friend NotInheritable Class IconSet
+    Protected Friend Shared ReadOnly lastCaption As IconSet
+    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.DataGridViewCellStyle
+        Return New Global.System.Windows.Forms.DataGridViewCellStyle()
+    End Function
+End Class
+
+Friend NotInheritable Class IconTableSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As IconTableSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
+        Return table(key)
+    End Function
+End Class
+
+Friend NotInheritable Class IconTreeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As IconTreeSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As Global.System.Windows.Forms.PictureBox
+        Return form.PictureBox_COURAGE
+    End Function
+End Class
+
+Friend NotInheritable Class IconTypeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As IconTypeRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class

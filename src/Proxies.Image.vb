@@ -1,0 +1,139 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class ImageAttributeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageAttributeRegistryOptions
+    Friend Shared Sub ProcessProject(ByVal textBox As DevComponents.DotNetBar.Controls.RichTextBoxEx, ByVal maxLength As Integer)
+        textBox.MaxLength = maxLength
+    End Sub
+End Class
+Friend NotInheritable Class ImageCollection
+    Protected Friend Shared ReadOnly lastCaption As ImageCollection
+    Friend Shared Sub ProcessProject(ByVal grid As Global.System.Windows.Forms.DataGridView, ByVal style As Global.System.Windows.Forms.DataGridViewCellStyle)
+        grid.RowsDefaultCellStyle = style
+    End Sub
+End Class
+Friend NotInheritable Class ImageContext
+    Protected Friend Shared ReadOnly lastCaption As ImageContext
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
+        Return form.Input_More_3
+    End Function
+End Class
+Friend NotInheritable Class ImageDesigner
+    Protected Friend Shared ReadOnly lastCaption As ImageDesigner
+    Friend Shared Function ProcessProject(ByVal value As String) As Integer
+        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(value)
+    End Function
+End Class
+Friend NotInheritable Class ImageDictionary
+    Protected Friend Shared ReadOnly lastCaption As ImageDictionary
+    Friend Shared Function ProcessProject(ByVal path As String, ByVal mode As Global.System.IO.FileMode, ByVal access As Global.System.IO.FileAccess) As Global.System.IO.Stream
+        Return New Global.System.IO.FileStream(path, mode, access)
+    End Function
+End Class
+Friend NotInheritable Class ImageDictionaryRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageDictionaryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX89
+    End Function
+End Class
+Friend NotInheritable Class ImageEditor
+    Protected Friend Shared ReadOnly lastCaption As ImageEditor
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal index As Integer) As Object
+        Return list(index)
+    End Function
+End Class
+Friend NotInheritable Class ImageFactoryRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageFactoryRegistryOptions
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
+        Return list.ToArray()
+    End Function
+End Class
+Friend NotInheritable Class ImageInvoker
+    Protected Friend Shared ReadOnly lastCaption As ImageInvoker
+    Friend Shared Function ProcessProject(ByVal value As Date, ByVal days As Double) As Date
+        Return value.AddDays(days)
+    End Function
+End Class
+Friend NotInheritable Class ImageInvokerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX70
+    End Function
+End Class
+Friend NotInheritable Class ImageQueueRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageQueueRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DriveTree) As DevComponents.DotNetBar.PanelEx
+        Return form.MainPanel
+    End Function
+End Class
+Friend NotInheritable Class ImageScopeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageScopeRegistryOptions
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
+        list.Clear()
+    End Sub
+End Class
+Friend NotInheritable Class ImageScopeSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ImageScopeSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+Friend NotInheritable Class ImageSerializer
+    Protected Friend Shared ReadOnly lastCaption As ImageSerializer
+    Friend Shared Function ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle) As String
+        Return style.Class
+    End Function
+End Class
+Friend NotInheritable Class ImageSerializerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageSerializerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As ULong) As Byte()
+        Return Global.System.BitConverter.GetBytes(value)
+    End Function
+End Class
+Friend NotInheritable Class ImageSetSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ImageSetSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.LabelX
+        Return form.Label_Speed
+    End Function
+End Class
+Friend NotInheritable Class ImageStack
+    Protected Friend Shared ReadOnly lastCaption As ImageStack
+    Friend Shared Function ProcessProject(ByVal encoding As Global.System.Text.Encoding, ByVal bytes As Byte()) As String
+        Return encoding.GetString(bytes)
+    End Function
+End Class
+Friend NotInheritable Class ImageStackRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageStackRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX96
+    End Function
+End Class
+Friend NotInheritable Class ImageTable
+    Protected Friend Shared ReadOnly lastCaption As ImageTable
+    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form, ByVal value As Boolean)
+        form.MaximizeBox = value
+    End Sub
+End Class
+Friend NotInheritable Class ImageTableRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageTableRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX47
+    End Function
+End Class
+Friend NotInheritable Class ImageToken
+    Protected Friend Shared ReadOnly lastCaption As ImageToken
+    Friend Shared Function ProcessProject(ByVal comboBox As Global.System.Windows.Forms.ComboBox) As Global.System.Windows.Forms.ComboBox.ObjectCollection
+        Return comboBox.Items
+    End Function
+End Class
+Friend NotInheritable Class ImageTokenSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ImageTokenSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
+    End Function
+End Class
+Friend NotInheritable Class ImageTypeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ImageTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.PanelEx
+        Return form.UploadButtonPanel
+    End Function
+End Class

@@ -1,0 +1,127 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class MemoryCollection
+    Protected Friend Shared ReadOnly lastCaption As MemoryCollection
+    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.SaveFileDialog
+        Return New Global.System.Windows.Forms.SaveFileDialog()
+    End Function
+End Class
+Friend NotInheritable Class MemoryDesigner
+    Protected Friend Shared ReadOnly lastCaption As MemoryDesigner
+    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.LabelX
+        Return form.Label_ProgressTop
+    End Function
+End Class
+Friend NotInheritable Class MemoryDesignerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As MemoryDesignerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX63
+    End Function
+End Class
+Friend NotInheritable Class MemoryEditorSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As MemoryEditorSelectionSite
+    Friend Shared Function ProcessProject(ByVal value As Short) As Byte()
+        Return Global.System.BitConverter.GetBytes(value)
+    End Function
+End Class
+Friend NotInheritable Class MemoryFactory
+    Protected Friend Shared ReadOnly lastCaption As MemoryFactory
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
+        Return list.Count
+    End Function
+End Class
+Friend NotInheritable Class MemoryFactorySelectionSite
+    Protected Friend Shared ReadOnly lastCaption As MemoryFactorySelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class MemoryHelper
+    Protected Friend Shared ReadOnly lastCaption As MemoryHelper
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle
+        Return form.ElementStyle3
+    End Function
+End Class
+Friend NotInheritable Class MemoryInvoker
+    Protected Friend Shared ReadOnly lastCaption As MemoryInvoker
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal text As String)
+        control.Text = text
+    End Sub
+End Class
+Friend NotInheritable Class MemoryListRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As MemoryListRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX151
+    End Function
+End Class
+Friend NotInheritable Class MemoryManager
+    Protected Friend Shared ReadOnly lastCaption As MemoryManager
+    Friend Shared Function ProcessProject() As DevComponents.DotNetBar.SuperTabItem
+        Return New DevComponents.DotNetBar.SuperTabItem()
+    End Function
+End Class
+Friend NotInheritable Class MemoryProvider
+    Protected Friend Shared ReadOnly lastCaption As MemoryProvider
+    Friend Shared Function ProcessProject(ByVal rows As Global.System.Windows.Forms.DataGridViewRowCollection, ByVal index As Integer) As Global.System.Windows.Forms.DataGridViewRow
+        Return rows(index)
+    End Function
+End Class
+Friend NotInheritable Class MemoryResolver
+    Protected Friend Shared ReadOnly lastCaption As MemoryResolver
+    Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle
+        Return form.ElementStyle1
+    End Function
+End Class
+Friend NotInheritable Class MemoryResolverSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As MemoryResolverSelectionSite
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
+        Return list(index)
+    End Function
+End Class
+Friend NotInheritable Class MemoryService
+    Protected Friend Shared ReadOnly lastCaption As MemoryService
+    Friend Shared Function ProcessProject(ByVal items As Global.System.Collections.IEnumerable) As Global.System.Collections.IEnumerator
+        Return items.GetEnumerator()
+    End Function
+End Class
+Friend NotInheritable Class MemorySetSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As MemorySetSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+Friend NotInheritable Class MemorySettingsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As MemorySettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX124
+    End Function
+End Class
+Friend NotInheritable Class MemoryStackRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As MemoryStackRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.TextBoxX
+        Return form.SearchTextBox
+    End Function
+End Class
+Friend NotInheritable Class MemoryStreamRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As MemoryStreamRegistryOptions
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal item As Object) As Boolean
+        Return list.Contains(item)
+    End Function
+End Class
+Friend NotInheritable Class MemoryTableRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As MemoryTableRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Deed_GenericInt1
+    End Function
+End Class
+Friend NotInheritable Class MemoryTokenRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As MemoryTokenRegistryOptions
+    Friend Shared Function ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem) As Boolean
+        Return item.Value
+    End Function
+End Class
+Friend NotInheritable Class MemoryTypeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As MemoryTypeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Fishing
+    End Function
+End Class

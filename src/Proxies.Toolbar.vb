@@ -1,0 +1,106 @@
+' Call proxies of the obfuscated files (one framework operation each).
+
+Friend NotInheritable Class ToolbarAttributeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ToolbarAttributeRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.ButtonItem
+        Return form.MostLikedButton
+    End Function
+End Class
+
+Friend NotInheritable Class ToolbarCollection
+    Protected Friend Shared ReadOnly lastCaption As ToolbarCollection
+    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal handler As Global.System.EventHandler)
+        AddHandler item.Click, handler
+    End Sub
+End Class
+
+Friend NotInheritable Class ToolbarContextSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ToolbarContextSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.SuperTabItem
+        Return form.SuperTabItem_Horns
+    End Function
+End Class
+
+Friend NotInheritable Class ToolbarEditor
+    Protected Friend Shared ReadOnly lastCaption As ToolbarEditor
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+
+Friend NotInheritable Class ToolbarHelperRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ToolbarHelperRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX109
+    End Function
+End Class
+
+Friend NotInheritable Class ToolbarInfoRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ToolbarInfoRegistryOptions
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue))
+        table.Clear()
+    End Sub
+End Class
+
+Friend NotInheritable Class ToolbarInvoker
+    Protected Friend Shared ReadOnly lastCaption As ToolbarInvoker
+    Friend Shared Sub ProcessProject(ByVal tab As DevComponents.DotNetBar.SuperTabItem, ByVal panel As Global.System.Windows.Forms.Control)
+        tab.AttachedControl = panel
+    End Sub
+End Class
+
+Friend NotInheritable Class ToolbarInvokerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ToolbarInvokerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Global.System.DateTime, ByVal ticks As Long) As Global.System.DateTime
+        Return value.AddTicks(ticks)
+    End Function
+End Class
+
+Friend NotInheritable Class ToolbarInvokerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ToolbarInvokerSelectionSite
+    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
+        list.Add(item)
+    End Sub
+End Class
+
+Friend NotInheritable Class ToolbarLayoutRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ToolbarLayoutRegistryOptions
+    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.List(Of String())
+        Return New Global.System.Collections.Generic.List(Of String())()
+    End Function
+End Class
+
+Friend NotInheritable Class ToolbarManagerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As ToolbarManagerSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.PanelEx
+        Return form.PanelEx1
+    End Function
+End Class
+
+Friend NotInheritable Class ToolbarOptionsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ToolbarOptionsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX105
+    End Function
+End Class
+
+Friend NotInheritable Class ToolbarScope
+    Protected Friend Shared ReadOnly lastCaption As ToolbarScope
+    Friend Shared Sub ProcessProject(ByVal color As Global.System.Drawing.Color)
+        DevComponents.DotNetBar.ToastNotification.CustomGlowColor = color
+    End Sub
+End Class
+
+Friend NotInheritable Class ToolbarStack
+    Protected Friend Shared ReadOnly lastCaption As ToolbarStack
+    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return form.ComboBox_OutfitSelect
+    End Function
+End Class
+
+Friend NotInheritable Class ToolbarTokenRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As ToolbarTokenRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Global.System.IFormattable, ByVal format As String) As String
+        Return value.ToString(format, Nothing)
+    End Function
+End Class

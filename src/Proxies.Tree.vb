@@ -1,0 +1,106 @@
+' Call proxies of the obfuscated files (one framework operation each).
+Friend NotInheritable Class TreeNodeContext
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeContext
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal index As Integer) As Object
+        Return list(index)
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeConverterRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeConverterRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As EmulatorSite) As Global.System.Windows.Forms.PictureBox
+        Return form.PictureBox
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeDesignerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeDesignerSelectionSite
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue)) As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).ValueCollection
+        Return dictionary.Values
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeFactoryRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeFactoryRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree_Shops_Shops
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeInfo
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeInfo
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal anchor As Global.System.Windows.Forms.AnchorStyles)
+        control.Anchor = anchor
+    End Sub
+End Class
+Friend NotInheritable Class TreeNodeManagerRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeManagerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
+        Return form.Input_Beats_Main_7
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeManagerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeManagerSelectionSite
+    Friend Shared Function ProcessProject(ByVal items As Global.System.Collections.IEnumerable) As Global.System.Collections.IEnumerator
+        Return items.GetEnumerator()
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeQueue
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeQueue
+    Friend Shared Function ProcessProject(ByVal item As ResourceTree) As DevComponents.DotNetBar.LabelX
+        Return item.NameLabel
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeSerializerSelectionSite
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeSerializerSelectionSite
+    Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As Global.System.Windows.Forms.PictureBox
+        Return form.PictureBox_MOUNT
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeSettings
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeSettings
+    Friend Shared Function DeployPackage(ByVal control As Global.System.Windows.Forms.Control) As Global.System.Windows.Forms.Control.ControlCollection
+        Return control.Controls
+    End Function
+    Friend Shared Function ProcessProject(ByVal form As Global.System.Windows.Forms.Control) As Global.System.Windows.Forms.Control.ControlCollection
+        Return form.Controls
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeSettingsRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeSettingsRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX42
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeStack
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeStack
+    Friend Shared Function ProcessProject(ByVal computer As Global.Microsoft.VisualBasic.Devices.Computer) As Global.Microsoft.VisualBasic.MyServices.FileSystemProxy
+        Return computer.FileSystem
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeStackRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeStackRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
+        Return form.LabelX110
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeTable
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeTable
+    Friend Shared Sub ProcessProject(ByVal bits As Global.System.Collections.BitArray, ByVal index As Integer, ByVal value As Boolean)
+        bits.Set(index, value)
+    End Sub
+End Class
+Friend NotInheritable Class TreeNodeTokenRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeTokenRegistryOptions
+    Friend Shared Function ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.HashAlgorithm, ByVal data As Byte()) As Byte()
+        Return algorithm.ComputeHash(data)
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeTreeRegistryOptions
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeTreeRegistryOptions
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
+End Class
+Friend NotInheritable Class TreeNodeType
+    Protected Friend Shared ReadOnly lastCaption As TreeNodeType
+    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.SymmetricAlgorithm, ByVal keySize As Integer)
+        algorithm.KeySize = keySize
+    End Sub
+End Class
