@@ -71,7 +71,7 @@ Public NotInheritable Class AspectLayout
             Me.thumbnailImage = ServerToken.ResizeImage(picture, New Size(200, 200), True)
         End If
         Label_Name.Text = caption
-        Me.selectedImage = ServerToken.OpenResource(ServerToken.ResourcePath("Images")).GetEntry(ServerToken.ResourcePath("Selected")).ToImage(New Size, 1752)
+        Me.selectedImage = ServerToken.OpenResource(ServerToken.ResourcePath("Images")).GetImage(ServerToken.ResourcePath("Selected")).GetImage(New Size, 1752)
         PictureBox_Selected.BackgroundImage = Nothing
         SwitchButton_Pomade.Visible = False
         Call Me.RefreshSelection()

@@ -74,7 +74,7 @@ Public NotInheritable Class AssistantTree
 
     Public Delegate Sub ChangeEventHandler(ByVal Value As Integer)
     ''' <summary>设置颗数时触发的事件</summary>
-    Public Event Change As AssistantTree.ChangeEventHandler
+    Public Event ValueChanged As AssistantTree.ChangeEventHandler
 
     ''' <summary>返回当前颗数</summary>
     Public ReadOnly Property Value() As Integer
@@ -170,7 +170,7 @@ Public NotInheritable Class AssistantTree
                     Me.SuperTooltip.GetSuperTooltip(Me.PictureBox_Slider).BodyText = Me.lastCaption & StarCaptions.GetText(Me.lastValue)
 
                     '触发事件
-                    RaiseEvent Change(Me.lastValue)
+                    RaiseEvent ValueChanged(Me.lastValue)
                 End If
                 ClearMemory()
                 Exit For

@@ -362,8 +362,8 @@ End Class
 
 NotInheritable Class AssistantDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As AssistantDictionarySelectionSite
-    Friend Shared Function ProcessProject(ByVal icon As Global.System.Drawing.Icon) As Global.System.Drawing.Bitmap
-        Return icon.ToBitmap()
+    Friend Shared Function ProcessProject(ByVal picture As Global.System.Drawing.Image) As Global.System.Drawing.Bitmap
+        Return New Global.System.Drawing.Bitmap(picture)
     End Function
 End Class
 

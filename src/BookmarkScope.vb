@@ -40,7 +40,7 @@ Partial Public NotInheritable Class BookmarkScope
         ' The first two rows hold the bookmark and checkpoint hashes for saveKey at index 0 and
         ' always come before the record rows.
         bookmarkHash = saveData.ProcessProject(saveKey, 0)
-        checkpointHash = saveData.DeployPackage(saveKey, 0)
+        checkpointHash = saveData.GetDeployPackage(saveKey, 0)
 
         row = New DataGridViewRow()
         cellLabel = New DataGridViewTextBoxCell()
@@ -93,8 +93,8 @@ Partial Public NotInheritable Class BookmarkScope
 
         ' current is compared with Is, by reference, so the lookup must return the same object the
         ' enumeration yields for a match.
-        current = saveData.cmv(currentName)
-        For Each entry As Emulator.StoreLayout.SolutionScope In saveData.cnb()
+        current = saveData.GetPartition(currentName)
+        For Each entry As Emulator.StoreLayout.SolutionScope In saveData.GetPartitions()
             Dim entryRow As DataGridViewRow = New DataGridViewRow()
             Dim entryLabel As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             Dim entryHash As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()

@@ -234,8 +234,8 @@ End Class
 
 Friend NotInheritable Class EditorProvider
     Protected Friend Shared ReadOnly lastCaption As EditorProvider
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
+    Friend Shared Function ProcessProject(ByVal bits As Global.System.Collections.BitArray) As Integer
+        Return bits.Length
     End Function
 End Class
 

@@ -298,25 +298,25 @@ Partial Public NotInheritable Class Emulator
         Private lastCaption As Integer
         Private bqj As Emulator
         Private bqk As Single
-        Public bql As Boolean
+        Public isTitleUpdate As Boolean
         Public firstGenerator As Boolean
-        Public bqm As Single()
-        Public bqn As Single
+        Public detailsList As Single()
+        Public currentDevice As Single
         Public bqo As Single()
-        Public bqp As Integer
-        Public bqq As List(Of Integer)
-        Public bqr As List(Of Integer)
+        Public nameID As Integer
+        Public requestSites As List(Of Integer)
+        Public referralSites As List(Of Integer)
         Public firstOutput As List(Of Integer)
-        Public bqs As Integer
+        Public currentProperty As Integer
         Public propStoreAvailable As List(Of Integer)
         Public wrapperMap As List(Of Integer)
         Public lineDisposed As List(Of Integer)
         Public parentQuery As List(Of Integer)
-        Public bqt As Integer
-        Public bqu As Integer
-        Public bqv As Integer
-        Public bqw As Boolean
-        Public bqx As Integer
+        Public currentEventName As Integer
+        Public renderingHandle As Integer
+        Public classesStack As Integer
+        Public parametersStack As Boolean
+        Public methodsStack As Integer
         Public dataList As Integer
         Public syncObjectEnabled As Integer
         Public sessionCache As Integer
@@ -328,92 +328,92 @@ Partial Public NotInheritable Class Emulator
         Public uriToken As Integer
         Public activeKeywords As Integer
         Public handlerList As Integer
-        Public bqy As List(Of Integer())
+        Public columnsOptions As List(Of Integer())
         Public filterEnabled As Integer
-        Public bqz As Boolean
+        Public colorSetAvailable As Boolean
         Public color As Integer
         Public childUri As Integer
-        Public bra As List(Of Integer)
+        Public prefixes As List(Of Integer)
         Public queryAvailable As Integer
         Public logID As Integer
         Public generatorCache As Integer
         Public versionHandle As Integer
         Public urlID As Integer
-        Public brb As Boolean
-        Public brc As ProcessList
+        Public blocksEnabled As Boolean
+        Public conditionStack As ProcessList
         Public colorSet As Integer
-        Public brd As List(Of Integer)
+        Public pendingRequests As List(Of Integer)
         Public lock As Integer
-        Public bre As List(Of Integer)
-        Public brf As List(Of Integer)
+        Public validSites As List(Of Integer)
+        Public lockSites As List(Of Integer)
         Public generatorHandle As Integer
         Public sessionInitialized As Integer
         Public windowEnabled As Integer
         Public currentCaption As Integer
         Public lockInitialized As Integer
-        Public brg As Boolean
-        Public brh As List(Of Integer)
+        Public blocksAvailable As Boolean
+        Public keySites As List(Of Integer)
         Public timerCache As Integer
         Public syncObjectAvailable As Integer
-        Public bri As List(Of Integer)
+        Public packagesStacks As List(Of Integer)
         Public brj As ActivatorSite
-        Public brk As List(Of Integer())
-        Public brl As CommandProvider
-        Public brm As TemplateAttribute
+        Public getSites As List(Of Integer())
+        Public settingsSites As CommandProvider
+        Public configSites As TemplateAttribute
         Public brn As ActivatorConverter
-        Public bro() As Integer
-        Public brp As List(Of Integer)
-        Public brq As DirectoryStack
+        Public eventSites() As Integer
+        Public groupsStacks As List(Of Integer)
+        Public hasStack As DirectoryStack
         Public brr As PluginCollection
-        Public brs As ToolbarManager
-        Public brt As OutlineEditor
-        Public bru As ConditionService
-        Public brv As BuilderDictionary
-        Public brw As ImageSet
-        Public brx As List(Of Integer)
-        Public bry As TemplateFactory
+        Public rowStack As ToolbarManager
+        Public currentFile As OutlineEditor
+        Public validInitialized As ConditionService
+        Public fileList As BuilderDictionary
+        Public formatProperty As ImageSet
+        Public stacksSites As List(Of Integer)
+        Public ifStack As TemplateFactory
         Public brz As StreamList
-        Public bsa As Boolean
+        Public clearVirtual As Boolean
         Public options As Integer
         Public logHandle As Integer
-        Public bsb As ActionToken
+        Public blockStack As ActionToken
         Public bsc As ConditionDesigner
-        Public bsd As List(Of Integer)
+        Public titleNames As List(Of Integer)
         Public idID As Integer
         Public bse As DomainInvoker
         Public lastCategory As Integer
-        Public bsf As IconOptions
+        Public filterList As IconOptions
         Public bsg As TreeNodeSerializer
         Public bsh As FormContext
-        Public bsi As ProcessService
-        Public bsj As AddinEventArgs
+        Public lengthID As ProcessService
+        Public parameterLength As AddinEventArgs
         Public bsk As FileDesigner
-        Public bsl As ServerStack
-        Public bsm As DatabaseQueue
-        Public bsn As ActionStream
+        Public composite As ServerStack
+        Public callbackID As DatabaseQueue
+        Public sourceCount As ActionStream
         Public currentHandler As Integer
         Public captionID As Integer
         Public url As Integer
         Public activeName As Integer
-        Public bso As Boolean
-        Public bsp As List(Of Integer)
-        Public bsq As List(Of Integer)
+        Public rowsHandle As Boolean
+        Public columnWidths As List(Of Integer)
+        Public definitionsStack As List(Of Integer)
         Public bsr As EditorConverter
         Public bss As PackageTable
-        Public bst As WindowHelper
-        Public bsu As WindowHelper
+        Public connectionsStack As WindowHelper
+        Public rowsStack As WindowHelper
         Public bsv As List(Of ActivitySite)
         Public bsw As List(Of TextFileContext)
-        Public bsx As ToolbarContext
-        Public bsy As ReferenceSerializer
+        Public assemblyRef As ToolbarContext
+        Public sessionSettings As ReferenceSerializer
         Public bsz As DriveDesigner
-        Public bta As NetworkManager
-        Public btb As PcitureHelper
-        Public btc As AssemblyDictionary
-        Public btd As ActivityTable
+        Public eventsHandle As NetworkManager
+        Public containersSize As PcitureHelper
+        Public modulesSize As AssemblyDictionary
+        Public buffersSize As ActivityTable
         Public currentPath As Integer
         Public bte As List(Of PcitureSet)
-        Public btf As PcitureSet.ActivityTree
+        Public sectionsInstance As PcitureSet.ActivityTree
         Public btg As PcitureSet.BitmapList
         Public bth As PcitureSet.AssistantSite
         Public bti As PcitureSet.ImageList

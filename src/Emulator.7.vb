@@ -53,7 +53,7 @@ Partial Public NotInheritable Class Emulator
                 ' Same fixed-range rule as the detailsList loop: charDictionary must have an entry
                 ' for every index the range covers, and no size is written for it.
                 For index As Integer = TemplateProvider.ProcessProject(124808) To TemplateProvider.ProcessProject(124828) Step TemplateProvider.ProcessProject(124824)
-                    Dim itemWritten As Boolean = writer.ProcessProject(charDictionary(index), TemplateProvider.ProcessProject(124812))
+                    Dim itemWritten As Boolean = writer.ProcessProject(bqo(index), TemplateProvider.ProcessProject(124812))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124816), TemplateProvider.ProcessProject(124820))
                     ServerToken.DoEvents()
                 Next
@@ -61,10 +61,10 @@ Partial Public NotInheritable Class Emulator
                 ' uriCache writes straight into the same writer. Whatever it emits lands between
                 ' the charDictionary entries and nameID, so its place in this sequence is part of
                 ' the layout just like the explicit writes.
-                uriCache.ProcessProject(writer)
+                btg.ProcessProject(writer)
                 Dim ok11 As Boolean = writer.ProcessProject(nameID, TemplateProvider.ProcessProject(124832))
                 Dim ok12 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124836), TemplateProvider.ProcessProject(124840))
-                primary.ProcessProject(writer)
+                bth.ProcessProject(writer)
 
                 ' The size is written ahead of the elements, and the same call also sets the
                 ' loop's upper bound. The header therefore matches the number of elements written,
@@ -93,7 +93,7 @@ Partial Public NotInheritable Class Emulator
                     ServerToken.DoEvents()
                 Next
 
-                listenerCache.ProcessProject(writer)
+                bti.ProcessProject(writer)
 
                 Dim ok17 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(firstOutput), TemplateProvider.ProcessProject(124916))
                 Dim ok18 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124920), TemplateProvider.ProcessProject(124924))
@@ -148,12 +148,12 @@ Partial Public NotInheritable Class Emulator
                 ' This list is sized through GroupDictionarySelectionSite rather than
                 ' OptionsDesigner. Its elements write themselves: the loop adds no separator of
                 ' its own, so each element decides how many entries it produces.
-                Dim ok35 As Boolean = writer.ProcessProject(GroupDictionarySelectionSite.ProcessProject(menuColumns), TemplateProvider.ProcessProject(125144))
+                Dim ok35 As Boolean = writer.ProcessProject(GroupDictionarySelectionSite.ProcessProject(bte), TemplateProvider.ProcessProject(125144))
                 Dim ok36 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125148), TemplateProvider.ProcessProject(125152))
-                For index As Integer = TemplateProvider.ProcessProject(125160) To GroupDictionarySelectionSite.ProcessProject(menuColumns) - TemplateProvider.ProcessProject(125156) Step TemplateProvider.ProcessProject(125164)
+                For index As Integer = TemplateProvider.ProcessProject(125160) To GroupDictionarySelectionSite.ProcessProject(bte) - TemplateProvider.ProcessProject(125156) Step TemplateProvider.ProcessProject(125164)
                     ' One element is fetched per index and told to write itself; a shorter list
                     ' than the size read above makes this lookup fail part-way.
-                    ProjectDictionarySelectionSite.ProcessProject(menuColumns, index).ProcessProject(writer)
+                    ProjectDictionarySelectionSite.ProcessProject(bte, index).ProcessProject(writer)
                     ServerToken.DoEvents()
                 Next
 
@@ -164,26 +164,26 @@ Partial Public NotInheritable Class Emulator
                 modulesSize.ProcessProject(writer)
                 containersSize.ProcessProject(writer)
                 eventsHandle.ProcessProject(writer)
-                assemblyIDs.ProcessProject(writer)
+                bsz.ProcessProject(writer)
                 sessionSettings.ProcessProject(writer)
                 assemblyRef.ProcessProject(writer)
 
                 ' Same self-writing pattern as menuColumns. redirectSites is sized through
                 ' EditorLayoutRegistryOptions and its elements are fetched through
                 ' GroupStreamRegistryOptions.
-                Dim ok37 As Boolean = writer.ProcessProject(EditorLayoutRegistryOptions.ProcessProject(redirectSites), TemplateProvider.ProcessProject(125168))
+                Dim ok37 As Boolean = writer.ProcessProject(EditorLayoutRegistryOptions.ProcessProject(bsw), TemplateProvider.ProcessProject(125168))
                 Dim ok38 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125172), TemplateProvider.ProcessProject(125176))
-                For index As Integer = TemplateProvider.ProcessProject(125184) To EditorLayoutRegistryOptions.ProcessProject(redirectSites) - TemplateProvider.ProcessProject(125180) Step TemplateProvider.ProcessProject(125188)
-                    GroupStreamRegistryOptions.ProcessProject(redirectSites, index).ProcessProject(writer)
+                For index As Integer = TemplateProvider.ProcessProject(125184) To EditorLayoutRegistryOptions.ProcessProject(bsw) - TemplateProvider.ProcessProject(125180) Step TemplateProvider.ProcessProject(125188)
+                    GroupStreamRegistryOptions.ProcessProject(bsw, index).ProcessProject(writer)
                     ServerToken.DoEvents()
                 Next
 
                 ' Same self-writing pattern. metadataSites is sized through MenuItemDesigner and
                 ' its elements are fetched through MenuContext.
-                Dim ok39 As Boolean = writer.ProcessProject(MenuItemDesigner.ProcessProject(metadataSites), TemplateProvider.ProcessProject(125192))
+                Dim ok39 As Boolean = writer.ProcessProject(MenuItemDesigner.ProcessProject(bsv), TemplateProvider.ProcessProject(125192))
                 Dim ok40 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125196), TemplateProvider.ProcessProject(125200))
-                For index As Integer = TemplateProvider.ProcessProject(125208) To MenuItemDesigner.ProcessProject(metadataSites) - TemplateProvider.ProcessProject(125204) Step TemplateProvider.ProcessProject(125212)
-                    MenuContext.ProcessProject(metadataSites, index).ProcessProject(writer)
+                For index As Integer = TemplateProvider.ProcessProject(125208) To MenuItemDesigner.ProcessProject(bsv) - TemplateProvider.ProcessProject(125204) Step TemplateProvider.ProcessProject(125212)
+                    MenuContext.ProcessProject(bsv, index).ProcessProject(writer)
                     ServerToken.DoEvents()
                 Next
 
@@ -203,7 +203,7 @@ Partial Public NotInheritable Class Emulator
                     Dim ok46 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125252), TemplateProvider.ProcessProject(125256))
                 End If
 
-                resizeSection.ProcessProject(writer)
+                bss.ProcessProject(writer)
                 Dim ok47 As Boolean = writer.ProcessProject(methodsStack, TemplateProvider.ProcessProject(125260))
                 Dim ok48 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125264), TemplateProvider.ProcessProject(125268))
                 Dim ok49 As Boolean = writer.ProcessProject(dataList, TemplateProvider.ProcessProject(125272))
@@ -219,7 +219,7 @@ Partial Public NotInheritable Class Emulator
                 Dim ok59 As Boolean = writer.ProcessProject(pathLength, TemplateProvider.ProcessProject(125332))
                 Dim ok60 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125336), TemplateProvider.ProcessProject(125340))
 
-                excludesStack.ProcessProject(writer)
+                bsr.ProcessProject(writer)
 
                 ' Same size-then-elements layout as requestSites. The written size bounds the
                 ' loop, so definitionsStack must not change until the loop ends.
@@ -261,16 +261,16 @@ Partial Public NotInheritable Class Emulator
                 sourceCount.ProcessProject(writer)
                 callbackID.ProcessProject(writer)
                 composite.ProcessProject(writer)
-                defineInitialized.ProcessProject(writer)
+                bsk.ProcessProject(writer)
                 parameterLength.ProcessProject(writer)
                 lengthID.ProcessProject(writer)
-                filterName.ProcessProject(writer)
-                containsAvailable.ProcessProject(writer)
+                bsh.ProcessProject(writer)
+                bsg.ProcessProject(writer)
                 filterList.ProcessProject(writer)
 
                 Dim ok77 As Boolean = writer.ProcessProject(lastCategory, TemplateProvider.ProcessProject(125496))
                 Dim ok78 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125500), TemplateProvider.ProcessProject(125504))
-                endHandle.ProcessProject(writer)
+                bse.ProcessProject(writer)
 
                 Dim ok79 As Boolean = writer.ProcessProject(idID, TemplateProvider.ProcessProject(125508))
                 Dim ok80 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125512), TemplateProvider.ProcessProject(125516))
@@ -282,7 +282,7 @@ Partial Public NotInheritable Class Emulator
                     ServerToken.DoEvents()
                 Next
 
-                keyStackProperty.ProcessProject(writer)
+                bsc.ProcessProject(writer)
                 blockStack.ProcessProject(writer)
                 Dim ok83 As Boolean = writer.ProcessProject(logHandle, TemplateProvider.ProcessProject(125556))
                 Dim ok84 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125560), TemplateProvider.ProcessProject(125564))
@@ -298,7 +298,7 @@ Partial Public NotInheritable Class Emulator
                     Dim ok90 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125604), TemplateProvider.ProcessProject(125608))
                 End If
 
-                doContinue.ProcessProject(writer)
+                brz.ProcessProject(writer)
                 ifStack.ProcessProject(writer)
                 Dim ok91 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(stacksSites), TemplateProvider.ProcessProject(125612))
                 Dim ok92 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125616), TemplateProvider.ProcessProject(125620))
@@ -313,7 +313,7 @@ Partial Public NotInheritable Class Emulator
                 validInitialized.ProcessProject(writer)
                 currentFile.ProcessProject(writer)
                 rowStack.ProcessProject(writer)
-                executeStack.ProcessProject(writer)
+                brr.ProcessProject(writer)
                 hasStack.ProcessProject(writer)
                 Dim ok93 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(groupsStacks), TemplateProvider.ProcessProject(125648))
                 Dim ok94 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125652), TemplateProvider.ProcessProject(125656))
@@ -331,7 +331,7 @@ Partial Public NotInheritable Class Emulator
                 Dim ok97 As Boolean = writer.ProcessProject(eventSites(TemplateProvider.ProcessProject(125700)), TemplateProvider.ProcessProject(125704))
                 Dim ok98 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125708), TemplateProvider.ProcessProject(125712))
 
-                queriesSites.ProcessProject(writer)
+                brn.ProcessProject(writer)
                 configSites.ProcessProject(writer)
                 settingsSites.ProcessProject(writer)
 
@@ -348,7 +348,7 @@ Partial Public NotInheritable Class Emulator
                     ServerToken.DoEvents()
                 Next
 
-                propertiesSites.ProcessProject(writer)
+                brj.ProcessProject(writer)
 
                 Dim ok101 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(packagesStacks), TemplateProvider.ProcessProject(125772))
                 Dim ok102 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125776), TemplateProvider.ProcessProject(125780))

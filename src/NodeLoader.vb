@@ -348,7 +348,7 @@ Public NotInheritable Class NodeLoader
                             FailedFiles = "" & "" & FailedFiles
                         End If
 
-                        Dim Report As New PcitureProvider(MainEditor.FindForm(), "", ExtractedFiles & FailedFiles)
+                        Dim Report As New PcitureProvider(MainEditor.FindForm().Icon, "", ExtractedFiles & FailedFiles)
                         MainEditor.SetStatus(Extracted.ToString() & "", RegistryQueue.RegistryService.Success, IconProvider.AssistantInvoker.Information)
                         Report.ShowDialog()
                         Report.Dispose()

@@ -24,7 +24,7 @@ Public NotInheritable Class OptionsDictionary
         _hoverImage = PictureBox1.Image
         PictureBox1.Image = Nothing
 
-        Dim converter As BuilderSettings.SymbolConverter = ServerToken.Load(ServerToken.GetResource("")).Combine(ServerToken.GetResource(""))
+        Dim converter As BuilderSettings.SymbolConverter = ServerToken.Load(ServerToken.GetResource("")).GetImage(ServerToken.GetResource(""))
         Dim tooltipInfo As SuperTooltipInfo
         Dim id As String
         Me._defaultImage = converter.GetImage(New Size(64, 64), 0)
@@ -39,7 +39,7 @@ Public NotInheritable Class OptionsDictionary
         SuperTooltip.SetSuperTooltip(Me, tooltipInfo)
         SuperTooltip.SetSuperTooltip(PictureBox1, tooltipInfo)
 
-        id = item.GetId()
+        id = item.ProcessProject()
         If Not String.IsNullOrEmpty(id) Then
             If id.StartsWith("") Then
                 ' HasValue is fixed at construction and selects the badge variant in UpdateImage.
@@ -78,7 +78,7 @@ Public NotInheritable Class OptionsDictionary
 
     Public Function GetValue() As UInteger
         Try
-            Dim id As String = _item.GetId()
+            Dim id As String = _item.ProcessProject()
             If Not String.IsNullOrEmpty(id) Then
                 id = id.Substring(2, 8)
                 Dim key As UInteger = CUInt("&H" & id)
@@ -99,7 +99,7 @@ Public NotInheritable Class OptionsDictionary
 
     Public Function GetNames() As String()
         Try
-            Dim id As String = _item.GetId()
+            Dim id As String = _item.ProcessProject()
             If Not String.IsNullOrEmpty(id) Then
                 id = id.Substring(2, 8)
                 Dim key As UInteger = CUInt("&H" & id)
@@ -117,7 +117,7 @@ Public NotInheritable Class OptionsDictionary
 
     Public Function SetValue(ByVal value As UInteger) As Boolean
         Try
-            Dim id As String = _item.GetId()
+            Dim id As String = _item.ProcessProject()
             If Not String.IsNullOrEmpty(id) Then
                 id = id.Substring(2, 8)
                 Dim key As UInteger = CUInt("&H" & id)
@@ -183,7 +183,7 @@ Public NotInheritable Class OptionsDictionary
             ' Only an XmlFileDictionary parent is refreshed; any other parent is ignored.
             Dim list As XmlFileDictionary = TryCast(Me.Parent, XmlFileDictionary)
             If list IsNot Nothing Then
-                list.RefreshItems()
+                list.DeployPackage()
             End If
         Catch ex As Exception
         End Try
@@ -191,7 +191,7 @@ Public NotInheritable Class OptionsDictionary
 
     Public Function Apply(ByVal value As Integer) As Boolean
         Try
-            Dim id As String = _item.GetId()
+            Dim id As String = _item.ProcessProject()
             If Not String.IsNullOrEmpty(id) Then
                 id = id.Substring(2, 8)
                 Dim key As UInteger = CUInt("&H" & id)
@@ -210,7 +210,7 @@ Public NotInheritable Class OptionsDictionary
 
     Public Function IsEnabled() As Boolean
         Try
-            Dim id As String = _item.GetId()
+            Dim id As String = _item.ProcessProject()
             If Not String.IsNullOrEmpty(id) Then
                 id = id.Substring(2, 8)
                 Dim key As UInteger = CUInt("&H" & id)
@@ -230,7 +230,7 @@ Public NotInheritable Class OptionsDictionary
 
     Public Sub SetPresent(ByVal present As Boolean)
         Try
-            Dim id As String = _item.GetId()
+            Dim id As String = _item.ProcessProject()
             If Not String.IsNullOrEmpty(id) Then
                 id = id.Substring(2, 8)
                 Dim key As UInteger = CUInt("&H" & id)

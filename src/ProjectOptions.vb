@@ -89,8 +89,8 @@ End Class
 
 Friend NotInheritable Class ProjectEditorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProjectEditorSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
-        list.Clear()
+    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue))
+        table.Clear()
     End Sub
 End Class
 

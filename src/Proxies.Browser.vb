@@ -78,18 +78,6 @@ Partial NotInheritable Class AssemblyManager
     End Sub
 End Class
 
-Partial Friend NotInheritable Class DomainLoader
-    Friend Shared Function ProcessProject(ByVal text As String, ByVal value As String) As Boolean
-        Return text.Contains(value)
-    End Function
-End Class
-
-Partial Friend NotInheritable Class FileSerializer
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
-        Return list.ToArray()
-    End Function
-End Class
-
 Partial Friend NotInheritable Class QueueManager
     Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of String), ByVal item As String)
         list.Add(item)

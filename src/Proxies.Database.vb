@@ -56,13 +56,6 @@ Friend NotInheritable Class DatabaseHelper
     End Function
 End Class
 
-Friend NotInheritable Class DatabaseHelperRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseHelperRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue)) As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue).ValueCollection
-        Return table.Values
-    End Function
-End Class
-
 Friend NotInheritable Class DatabaseInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DatabaseInfoRegistryOptions
     Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.LabelItem, ByVal value As Integer)
@@ -75,13 +68,6 @@ Friend NotInheritable Class DatabaseManagerRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX134
     End Function
-End Class
-
-Friend NotInheritable Class DatabaseProvider
-    Protected Friend Shared ReadOnly lastCaption As DatabaseProvider
-    Friend Shared Sub ProcessProject(ByVal nodes As DevComponents.AdvTree.NodeCollection)
-        nodes.Clear()
-    End Sub
 End Class
 
 Friend NotInheritable Class DatabaseQueueSelectionSite
@@ -144,13 +130,6 @@ Friend NotInheritable Class DatabaseToken
     Protected Friend Shared ReadOnly lastCaption As DatabaseToken
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabItem
         Return form.SuperTabItem3
-    End Function
-End Class
-
-Friend NotInheritable Class DatabaseTokenRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseTokenRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.SortedDictionary(Of Global.System.DateTime, DevComponents.AdvTree.Node)
-        Return New Global.System.Collections.Generic.SortedDictionary(Of Global.System.DateTime, DevComponents.AdvTree.Node)()
     End Function
 End Class
 

@@ -2,7 +2,7 @@
 
 Friend NotInheritable Class OptionsDesigner
     Protected Friend Shared ReadOnly lastCaption As OptionsDesigner
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Integer)) As Integer
         Return list.Count
     End Function
 End Class

@@ -35,13 +35,6 @@ Friend NotInheritable Class ResourceInfo
     End Function
 End Class
 
-Friend NotInheritable Class ResourceInfoSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ResourceInfoSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As String()
-        Return New String(length - 1) {}
-    End Function
-End Class
-
 Friend NotInheritable Class ResourceLayout
     Protected Friend Shared ReadOnly lastCaption As ResourceLayout
     Friend Shared Function ProcessProject() As String
@@ -51,8 +44,8 @@ End Class
 
 Friend NotInheritable Class ResourceList
     Protected Friend Shared ReadOnly lastCaption As ResourceList
-    Friend Shared Function ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem) As DevComponents.DotNetBar.SubItemsCollection
-        Return item.SubItems
+    Friend Shared Function ProcessProject(ByVal button As DevComponents.DotNetBar.ButtonX) As DevComponents.DotNetBar.SubItemsCollection
+        Return button.SubItems
     End Function
 End Class
 
@@ -72,8 +65,8 @@ End Class
 
 Friend NotInheritable Class ResourceProvider
     Protected Friend Shared ReadOnly lastCaption As ResourceProvider
-    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.ButtonItem, ByVal autoExpand As Boolean)
-        item.AutoExpandOnClick = autoExpand
+    Friend Shared Sub ProcessProject(ByVal button As DevComponents.DotNetBar.ButtonX, ByVal autoExpand As Boolean)
+        button.AutoExpandOnClick = autoExpand
     End Sub
 End Class
 
@@ -123,13 +116,6 @@ Friend NotInheritable Class ResourceStack
     Protected Friend Shared ReadOnly lastCaption As ResourceStack
     Friend Shared Function ProcessProject(ByVal text As String, ByVal startIndex As Integer) As String
         Return text.Substring(startIndex)
-    End Function
-End Class
-
-Friend NotInheritable Class ResourceStackSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ResourceStackSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As Char()
-        Return New Char(length - 1) {}
     End Function
 End Class
 

@@ -49,13 +49,6 @@ Friend NotInheritable Class ToolbarInvoker
     End Sub
 End Class
 
-Friend NotInheritable Class ToolbarInvokerRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ToolbarInvokerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Global.System.DateTime, ByVal ticks As Long) As Global.System.DateTime
-        Return value.AddTicks(ticks)
-    End Function
-End Class
-
 Friend NotInheritable Class ToolbarInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ToolbarInvokerSelectionSite
     Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)

@@ -78,7 +78,7 @@ End Class
 Friend NotInheritable Class RegistryEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryEditorRegistryOptions
     Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
-        list.Clear()
+        list.Reverse()
     End Sub
 End Class
 

@@ -30,7 +30,7 @@ Friend NotInheritable Class SelectionContext
     End Function
 
     Friend Shared Function ShowNode(ByVal key As String) As String
-        Return CloneTreeNode(key)
+        Return Path.GetFileName(key)
     End Function
 
     ''' <summary>

@@ -91,11 +91,11 @@ Partial Public NotInheritable Class VectorContext
         ' 0 To 20 loads 21 images per part. Male files sit in one folder and are named by prefix
         ' plus index.
         For i As Integer = 0 To 20
-            OutFitImages.Add(ContentFolder.GetFile(ServerToken.DeployPackage("Male_Clothing") & i.ToString() & ServerToken.DeployPackage(".png")).ProcessProject(Nothing, 0))
-            TopImages.Add(ContentFolder.GetFile(ServerToken.DeployPackage("Male_Torso") & i.ToString() & ServerToken.DeployPackage(".png")).ProcessProject(Nothing, 0))
-            LeftLegImages.Add(ContentFolder.GetFile(ServerToken.DeployPackage("Male_LeftLeg") & i.ToString() & ServerToken.DeployPackage(".png")).ProcessProject(Nothing, 0))
-            RightLegImages.Add(ContentFolder.GetFile(ServerToken.DeployPackage("Male_RightLeg") & i.ToString() & ServerToken.DeployPackage(".png")).ProcessProject(Nothing, 0))
-            OverlayImages.Add(ContentFolder.GetFile(ServerToken.DeployPackage("Male_Overlay") & i.ToString() & ServerToken.DeployPackage(".png")).ProcessProject(Nothing, 0))
+            OutFitImages.Add(ContentFolder.GetImage(ServerToken.DeployPackage("Male_Clothing") & i.ToString() & ServerToken.DeployPackage(".png")).GetImage(Nothing, 0))
+            TopImages.Add(ContentFolder.GetImage(ServerToken.DeployPackage("Male_Torso") & i.ToString() & ServerToken.DeployPackage(".png")).GetImage(Nothing, 0))
+            LeftLegImages.Add(ContentFolder.GetImage(ServerToken.DeployPackage("Male_LeftLeg") & i.ToString() & ServerToken.DeployPackage(".png")).GetImage(Nothing, 0))
+            RightLegImages.Add(ContentFolder.GetImage(ServerToken.DeployPackage("Male_RightLeg") & i.ToString() & ServerToken.DeployPackage(".png")).GetImage(Nothing, 0))
+            OverlayImages.Add(ContentFolder.GetImage(ServerToken.DeployPackage("Male_Overlay") & i.ToString() & ServerToken.DeployPackage(".png")).GetImage(Nothing, 0))
             ServerToken.Pulse()
         Next
 
@@ -139,9 +139,9 @@ Partial Public NotInheritable Class VectorContext
         Dim ContentFolder As BuilderSettings.DockingPaneEditor = ServerToken.OpenFolder(ServerToken.DeployPackage("Content\Peds\Female"))
         For i As Integer = 0 To 20
             ' Female images come from one subfolder per part, with files named by index only.
-            OutFitImages1.Add(ContentFolder.GetFolder(ServerToken.DeployPackage("Female_Clothing")).GetFile(i.ToString() & ServerToken.DeployPackage(".png")).ProcessProject(Nothing, 0))
-            TopImages1.Add(ContentFolder.GetFolder(ServerToken.DeployPackage("Female_Torso")).GetFile(i.ToString() & ServerToken.DeployPackage(".png")).ProcessProject(Nothing, 0))
-            LeftLegImages1.Add(ContentFolder.GetFolder(ServerToken.DeployPackage("Female_LeftLeg")).GetFile(i.ToString() & ServerToken.DeployPackage(".png")).ProcessProject(Nothing, 0))
+            OutFitImages1.Add(ContentFolder.GetFolder(ServerToken.DeployPackage("Female_Clothing")).GetImage(i.ToString() & ServerToken.DeployPackage(".png")).GetImage(Nothing, 0))
+            TopImages1.Add(ContentFolder.GetFolder(ServerToken.DeployPackage("Female_Torso")).GetImage(i.ToString() & ServerToken.DeployPackage(".png")).GetImage(Nothing, 0))
+            LeftLegImages1.Add(ContentFolder.GetFolder(ServerToken.DeployPackage("Female_LeftLeg")).GetImage(i.ToString() & ServerToken.DeployPackage(".png")).GetImage(Nothing, 0))
             ServerToken.Pulse()
         Next
 

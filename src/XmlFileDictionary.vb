@@ -23,7 +23,7 @@ Public NotInheritable Class XmlFileDictionary
             fileTable = XmlFileLists.GetFiles(Me.ParentForm)
             count = 0
             For Each pair As KeyValuePair(Of String, WindowStack) In fileTable
-                Dim name As String = pair.Value.GetPath()
+                Dim name As String = pair.Value.ProcessProject()
                 If Not String.IsNullOrEmpty(name) Then
                     ' The first character is dropped and the rest lowercased before hashing, so
                     ' the lookup ignores case in the path.

@@ -256,6 +256,7 @@ Namespace DevComponents.DotNetBar
     ''' <summary>Keeps one SuperTooltipInfo per control or item and shows its text in a ToolTip.</summary>
     Public Class SuperTooltip
         Inherits Component
+        Public Property Enabled As Boolean = True
 
         Private ReadOnly _infos As New Dictionary(Of Object, SuperTooltipInfo)
         Private ReadOnly _keys As New Dictionary(Of Control, Object)
@@ -354,6 +355,11 @@ Namespace DevComponents.DotNetBar
         Public Shared Property ToastForeColor As Color = Color.White
         Public Shared Property CustomGlowColor As Color
         Public Shared Property DefaultToastGlowColor As eToastGlowColor
+
+        Public Shared Function Show(ByVal parent As Control, ByVal message As String) As IntPtr
+            Show(parent, message, Nothing, 3000, DefaultToastGlowColor, eToastPosition.MiddleCenter)
+            Return IntPtr.Zero
+        End Function
 
         Public Shared Sub Show(ByVal parent As Control, ByVal message As String, ByVal image As Image, ByVal timeoutInterval As Integer, ByVal glowColor As eToastGlowColor, ByVal position As eToastPosition)
             If parent Is Nothing OrElse parent.IsDisposed Then Return

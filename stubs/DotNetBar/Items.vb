@@ -218,6 +218,7 @@ Namespace DevComponents.DotNetBar
 
     Public Class LabelItem
         Inherits BaseItem
+        Public Property PaddingBottom As Integer
         Public Property ImagePosition As eImagePosition
         Public Property BackColor As Color
         Public Property ForeColor As Color
@@ -331,6 +332,7 @@ Namespace DevComponents.DotNetBar
         Public Event KeyDown As KeyEventHandler
         Public Property ControlText As String = ""
         Public Property MaxLength As Integer = 32767
+        Public Property WatermarkColor As Color
 
         Friend Overrides Function CreateMenuItem() As ToolStripItem
             Dim box As New ToolStripTextBox() With {.Text = ControlText, .MaxLength = Math.Max(1, MaxLength)}

@@ -138,6 +138,7 @@ Namespace DevComponents.DotNetBar.Metro
         Public Event CheckedChanged As EventHandler
 
         Public Property TitleTextFont As Font
+        Public Property TitleText As String
         Public Property TileStyle As New ElementStyle()
         Public Property TileColor As eMetroTileColor
         Public Property SymbolColor As Color
