@@ -258,4 +258,56 @@ Public NotInheritable Class AspectLayout
     Private Sub SwitchButton_Pomade_ValueChanged(sender As Object, e As EventArgs) Handles SwitchButton_Pomade.ValueChanged
         Me.SelectItem()
     End Sub
+
+    Public Enum BuilderManager
+        CollectionsControlList = LayoutKind.Group
+        ActorsControlList = LayoutKind.Group
+        TrophiesControlList = 6
+        PlacesControlList
+        FireworksControlList
+        WeaponsControlList
+        FakeBuildControlList
+        LockedControlList
+        ItemsControlList
+        CamerasControlList
+        ZonesControlList
+    End Enum
+
+    Private parentLayout As AspectLayout
+
+    Public Sub SetParent(layout As AspectLayout)
+        parentLayout = layout
+    End Sub
+
+    Public Shadows ReadOnly Property Parent As AspectLayout
+        Get
+            Return parentLayout
+        End Get
+    End Property
+
+    Public ReadOnly Property Type As BuilderManager
+        Get
+            Return CType(itemKind, BuilderManager)
+        End Get
+    End Property
+
+    Public ReadOnly Property Image As Image
+        Get
+            Return thumbnailImage
+        End Get
+    End Property
+
+    Public ReadOnly Property Label As DevComponents.DotNetBar.LabelX
+        Get
+            Return Label_Name
+        End Get
+    End Property
+
+    Public Sub UpdateValue()
+        RefreshSelection()
+    End Sub
+
+    Public Sub Open()
+        SelectItem()
+    End Sub
 End Class

@@ -10,6 +10,7 @@ Friend NotInheritable Class AspectResolver
         {3473, "|"},                                    ' MenuItemScope: record separator of the saved locations
         {11142, "X"},                                   ' main.vb number holders and AssistantOptions: hex format, parsed back as hex
         {17979, ","},                                   ' MenuItemScope: field separator of a location record
+        {17982, "|"},                                   ' MenuItemScope: end of a written location record, the separator the reader splits on (3473)
         {18290, "0"},                                   ' MenuItemScope: numeric text converted with CDbl
         {72945, "000102030405060708090A0B0C0D0E0F"},    ' main.vb WindowStack: cipher IV, 16 bytes
         {73219, "101112131415161718191A1B1C1D1E1F202122232425262728292A2B2C2D2E2F"}, ' BuilderSettings: resource package key, 32 bytes

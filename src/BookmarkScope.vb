@@ -48,7 +48,7 @@ Partial Public NotInheritable Class BookmarkScope
         cellState = New DataGridViewTextBoxCell()
         cellName = New DataGridViewTextBoxCell()
         cellLabel.Value = ""
-        cellHash.Value = bookmarkHash.ToString("").PadLeft(8, "0"c)
+        cellHash.Value = bookmarkHash.ToString("X").PadLeft(8, "0"c)
         cellState.Value = ""
         If hashNames.ContainsKey(bookmarkHash) Then
             cellName.Value = hashNames(bookmarkHash)
@@ -66,7 +66,7 @@ Partial Public NotInheritable Class BookmarkScope
         cellState = New DataGridViewTextBoxCell()
         cellName = New DataGridViewTextBoxCell()
         cellLabel.Value = ""
-        cellHash.Value = checkpointHash.ToString("").PadLeft(8, "0"c)
+        cellHash.Value = checkpointHash.ToString("X").PadLeft(8, "0"c)
         cellState.Value = ""
         If hashNames.ContainsKey(checkpointHash) Then
             cellName.Value = hashNames(checkpointHash)
@@ -101,7 +101,7 @@ Partial Public NotInheritable Class BookmarkScope
             Dim entryState As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             Dim entryName As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             entryLabel.Value = ""
-            entryHash.Value = entry.bwy.ToString("").PadLeft(8, "0"c)
+            entryHash.Value = entry.bwy.ToString("X").PadLeft(8, "0"c)
             entryState.Value = ""
             ' A record gets a state value only when its first bxa element is 1. With currentOnly
             ' set, only the record that is current gets one.
@@ -141,7 +141,7 @@ Partial Public NotInheritable Class BookmarkScope
             Dim entryState As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             Dim entryName As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             entryLabel.Value = ""
-            entryHash.Value = entry.bwy.ToString("").PadLeft(8, "0"c)
+            entryHash.Value = entry.bwy.ToString("X").PadLeft(8, "0"c)
             entryState.Value = ""
             If entry.bxa(0) = 1 Then
                 If currentOnly Then
@@ -175,7 +175,7 @@ Partial Public NotInheritable Class BookmarkScope
             Dim entryState As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             Dim entryName As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             entryLabel.Value = ""
-            entryHash.Value = entry.bwy.ToString("").PadLeft(8, "0"c)
+            entryHash.Value = entry.bwy.ToString("X").PadLeft(8, "0"c)
             entryState.Value = ""
             If entry.bxa(0) = 1 Then
                 If currentOnly Then
@@ -209,7 +209,7 @@ Partial Public NotInheritable Class BookmarkScope
             Dim entryState As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             Dim entryName As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             entryLabel.Value = ""
-            entryHash.Value = entry.bwy.ToString("").PadLeft(8, "0"c)
+            entryHash.Value = entry.bwy.ToString("X").PadLeft(8, "0"c)
             entryState.Value = ""
             If entry.bxa(0) = 1 Then
                 If currentOnly Then
@@ -243,7 +243,7 @@ Partial Public NotInheritable Class BookmarkScope
             Dim entryState As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             Dim entryName As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             entryLabel.Value = ""
-            entryHash.Value = entry.bwy.ToString("").PadLeft(8, "0"c)
+            entryHash.Value = entry.bwy.ToString("X").PadLeft(8, "0"c)
             entryState.Value = ""
             If entry.bxa(0) = 1 Then
                 If currentOnly Then
@@ -277,7 +277,7 @@ Partial Public NotInheritable Class BookmarkScope
             Dim entryState As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             Dim entryName As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
             entryLabel.Value = ""
-            entryHash.Value = entry.bwy.ToString("").PadLeft(8, "0"c)
+            entryHash.Value = entry.bwy.ToString("X").PadLeft(8, "0"c)
             entryState.Value = ""
             If entry.bxa(0) = 1 Then
                 If currentOnly Then
@@ -372,9 +372,9 @@ Partial Public NotInheritable Class BookmarkScope
                 Dim entryName As String = CStr(row.Cells(3).Value)
                 Dim entryLabel As String = CStr(row.Cells(0).Value)
                 If Not String.IsNullOrEmpty(exportText) Then
-                    exportText = exportText & ""
+                    exportText = exportText & vbCrLf
                 End If
-                exportText = exportText & hash.ToString("").PadLeft(8, "0"c) & entryName & "" & entryLabel
+                exportText = exportText & hash.ToString("X").PadLeft(8, "0"c) & entryName & "" & entryLabel
                 listedHashes.Add(hash)
                 ServerToken.cis()
             Next
@@ -384,9 +384,9 @@ Partial Public NotInheritable Class BookmarkScope
             For Each pair As KeyValuePair(Of UInteger, String) In hashNames
                 If Not listedHashes.Contains(pair.Key) Then
                     If Not String.IsNullOrEmpty(exportText) Then
-                        exportText = exportText & ""
+                        exportText = exportText & vbCrLf
                     End If
-                    exportText = exportText & pair.Key.ToString("").PadLeft(8, "0"c) & pair.Value & ""
+                    exportText = exportText & pair.Key.ToString("X").PadLeft(8, "0"c) & pair.Value & ""
                 End If
                 ServerToken.cis()
             Next
@@ -416,9 +416,9 @@ Partial Public NotInheritable Class BookmarkScope
             ' splits at character 9.
             For Each pair As KeyValuePair(Of UInteger, String) In hashNames
                 If Not String.IsNullOrEmpty(content) Then
-                    content = content & ""
+                    content = content & vbCrLf
                 End If
-                content = content & pair.Key.ToString("").PadLeft(8, "0"c) & pair.Value
+                content = content & pair.Key.ToString("X").PadLeft(8, "0"c) & pair.Value
                 ServerToken.cis()
             Next
             Dim cleared As Boolean = ServerToken.cir(namesFilePath)

@@ -63,4 +63,14 @@ Public NotInheritable Class ClientDesigner
         Me.Refresh()
     End Sub
 
+    Public Sub DeployPackage()
+        SaveItems()
+    End Sub
+
+    Public Sub CloneTreeNode()
+        AdvTree_Items.Nodes.Clear()
+        nodeList.Clear()
+        Me.Dispose()
+    End Sub
+
 End Class

@@ -101,7 +101,7 @@ Partial Public NotInheritable Class Emulator
 #Region "Pack"
         Public Sub Pack(Optional ByVal reset As Boolean = False)
             If BitmapCollectionSelectionSite.ProcessProject(bpm) > TemplateProvider.ProcessProject(122980) Then
-                Dim num As UShort = bpl.ProcessProject
+                Dim num As UShort = bpl.ProcessProject.lastCaption
                 Dim header = ProcessProviderRegistryOptions.ProcessProject(bpk.ProcessProject, bpk.ProcessProject(AspectResolver.ProcessProject(82831))).ProcessProject
                 header.DeployPackage = TemplateProvider.ProcessProject(122984)
                 If reset Then

@@ -296,7 +296,7 @@ Partial Public NotInheritable Class Emulator
     End Class
     Partial Public NotInheritable Class PartitionConverter
         Private lastCaption As Integer
-        Private bqj As Emulator
+        Private rootContainer As Emulator
         Private bqk As Single
         Public isTitleUpdate As Boolean
         Public firstGenerator As Boolean

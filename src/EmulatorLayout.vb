@@ -4,6 +4,7 @@ Public NotInheritable Class EmulatorLayout
     ''' <summary> The image[] items.</summary>
     Private ImageItems() As Image
     Private Alive As Boolean = True
+    Private InitialValue As Single
 
     ''' <summary>
     ''' images must hold at least one entry; value picks the image shown while infinite is off.
@@ -14,6 +15,7 @@ Public NotInheritable Class EmulatorLayout
         INFINITE_Switch.Value = infinite
         ImageItems = images
         MaximumValue = value
+        InitialValue = value
         If Not hideMenu Then
             ' Sub menus
             ContextMenuBar1.SetContextMenuEx(PictureBox, Honor_ButtonItem)
@@ -175,5 +177,21 @@ Public NotInheritable Class EmulatorLayout
         PictureBox.Image = Nothing
         ImageItems = Nothing
         Me.Refresh()
+    End Sub
+
+    Public ReadOnly Property HasChanged As Boolean
+        Get
+            Return Not Lifed OrElse MaximumValue <> InitialValue
+        End Get
+    End Property
+
+    Public ReadOnly Property SelectedValue As Single
+        Get
+            Return Value
+        End Get
+    End Property
+
+    Public Sub DeployPackage()
+        Clear()
     End Sub
 End Class

@@ -417,4 +417,39 @@ Partial Public NotInheritable Class EmulatorSite
             XmlFileSiteRegistryOptions.ProcessProject(e, TemplateProvider.ProcessProject(91640) <> 0)
         End If
     End Sub
+
+    Public Sub New(ByVal images() As Image, ByVal value As Single, ByVal tooltipText As String, Optional ByVal linear As Boolean = False)
+        InitializeComponent()
+        normalImages = images
+        linearScale = linear
+        Dim tip As New SuperTooltipInfo
+        tip.BodyText = tooltipText
+        tip.Color = eTooltipColor.Gray
+        SuperTooltip.SetSuperTooltip(PictureBox, tip)
+        SetValue(value)
+    End Sub
+
+    Public Sub New(ByVal images() As Image, ByVal overlays() As Image, ByVal value As Single)
+        InitializeComponent()
+        normalImages = images
+        infiniteImages = overlays
+        linearScale = True
+        SetValue(value)
+    End Sub
+
+    Public ReadOnly Property HasChanged As Boolean
+        Get
+            Return IsModified
+        End Get
+    End Property
+
+    Public ReadOnly Property SelectedValue As Single
+        Get
+            Return Value
+        End Get
+    End Property
+
+    Public Sub CloneTreeNode()
+        Reset()
+    End Sub
 End Class

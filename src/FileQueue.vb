@@ -65,7 +65,8 @@ Partial Public NotInheritable Class Emulator
 
         ''' <summary>
         ''' One entry: its id and data. ProcessProject(Boolean) reads the data, ProcessProject()
-        ''' writes over a copy of it; bwf takes the finished bytes back.
+        ''' writes over a copy of it (a temp-file writer holding the data, so cmb gives the
+        ''' bytes); bwf takes the finished bytes back.
         ''' </summary>
         Public NotInheritable Class StubFactory
 
@@ -99,7 +100,8 @@ Partial Public NotInheritable Class Emulator
             End Function
 
             Public Function ProcessProject() As IconToken.VectorDesigner
-                Return New IconToken.VectorDesigner(Data)
+                ProcessProject = New IconToken.VectorDesigner()
+                ProcessProject.WriteBytes(Data)
             End Function
 
         End Class

@@ -322,7 +322,7 @@ Public NotInheritable Class NodeLoader
                             Try
                                 Dim SelectedEntry As Emulator.BitmapStack.StubFactory = TryCast(CType(EntryNode.Tag, Object())(1), Emulator.BitmapStack.StubFactory)
                                 If SelectedEntry IsNot Nothing Then
-                                    Dim FilePath As String = FolderDialog.SelectedPath & "" & "" & SelectedEntry.Id.ToString("").PadLeft(8, "0"c) & ""
+                                    Dim FilePath As String = FolderDialog.SelectedPath & "\" & "" & SelectedEntry.Id.ToString("").PadLeft(8, "0"c) & ""
                                     ' An entry counts as extracted only if WriteFile returns True
                                     ' and the file then exists. If WriteFile returns False, the
                                     ' entry is in neither list. An exception skips that entry and

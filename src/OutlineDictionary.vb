@@ -61,7 +61,7 @@ Partial Public NotInheritable Class OutlineDictionary
         ' tree is complete, a failed build leaves it Nothing, and then no picker is shown and
         ' no value is written.
         Try
-            Label_Selection.Font = GetTitleFont(18.0F)
+            Label_Selection.Font = ServerToken.GetFont(18.0F)
             If loadedEmulator IsNot Nothing Then
                 If loadedEmulator.SaveGame IsNot Nothing Then
                     If loadedEmulator.SaveGame IsNot Nothing Then
@@ -256,12 +256,12 @@ Partial Public NotInheritable Class OutlineDictionary
         If name = "" Then
             name = ""
         End If
-        Dim pack = GetImagePack("")
+        Dim pack = ServerToken.OpenResource("")
         If pack IsNot Nothing Then
             ' The lookup name is lowercased first, so callers may pass any casing.
             name = name.ToLower().Replace("", "").Replace("", "").Replace("", "") & ""
-            If pack.ContainsImage(name) Then
-                Dim entry = pack.GetEntry(name)
+            If pack.HasImage(name) Then
+                Dim entry = pack.GetImage(name)
                 imageSize = New Size(64, 64)
                 Return entry.GetImage(imageSize, 0)
             End If

@@ -346,4 +346,11 @@ Public NotInheritable Class MenuEditor
         Me.Refresh()
     End Sub
 
+    Public Sub DeployPackage()
+        ApplyChanges()
+    End Sub
+
+    Public Sub CloneTreeNode()
+        ClearAll()
+    End Sub
 End Class
