@@ -89,7 +89,7 @@ Partial Public NotInheritable Class Emulator
                 Next
 
                 If ccf Then
-                    [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                    [continue] = owner.ProcessProject(TemplateProvider.ProcessProject(146240), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 Else
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class Emulator
                 [continue] = owner.ProcessProject(ccg, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 If cch Then
-                    [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                    [continue] = owner.ProcessProject(TemplateProvider.ProcessProject(146260), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 Else
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
@@ -109,7 +109,7 @@ Partial Public NotInheritable Class Emulator
                 [continue] = owner.ProcessProject(sessionCache, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 If cci Then
-                    [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                    [continue] = owner.ProcessProject(TemplateProvider.ProcessProject(146288), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 Else
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
@@ -130,21 +130,21 @@ Partial Public NotInheritable Class Emulator
                 [continue] = owner.ProcessProject(pathLength, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 If cck Then
-                    [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                    [continue] = owner.ProcessProject(TemplateProvider.ProcessProject(146352), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 Else
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 End If
                 If ccl Then
-                    [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                    [continue] = owner.ProcessProject(TemplateProvider.ProcessProject(146364), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 Else
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 End If
                 If ccm Then
-                    [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                    [continue] = owner.ProcessProject(TemplateProvider.ProcessProject(146376), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 Else
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)

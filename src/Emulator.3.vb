@@ -139,7 +139,7 @@ Partial Public NotInheritable Class Emulator
                                 test = header.ProcessProject(SolutionItemItem.Value.bwz, TemplateProvider.ProcessProject(123048))
                                 test = header.ProcessProject(SolutionItemItem.Value.bxa, TemplateProvider.ProcessProject(123052))
                                 test = header.ProcessProject(SolutionItemItem.Value.bxc, TemplateProvider.ProcessProject(123056))
-                                header.DeployPackage()
+                                header.Flush()
                             End If
                             ServerToken.cis()
                         Next
