@@ -2,7 +2,7 @@ Imports DevComponents.DotNetBar
 
 Public NotInheritable Class DeploymentDictionary
 
-    Private editor As RegistryQueue = RegistryQueueOptions
+    Private editor As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
 
     ''' <summary>
     ''' Holds every listed item, whatever the search text. CloneTreeNode, Max All and GetItemIds all
@@ -32,28 +32,28 @@ Public NotInheritable Class DeploymentDictionary
         InitializeComponent()
         editor = owner
         icons.Clear()
-        Dim sprite As Image = IconProvider.GetIcon(IconProvider.AssistantInvoker.Loading)
+        Dim sprite As Image = IconProvider.GetImage(IconProvider.AssistantInvoker.Loading)
         ' Frames sit 99 px apart and are cut 98x71 from the top edge. For a 990 px wide sprite the
         ' bound is 990 / 99 - 4 = 6, which gives frames 0 to 6, seven in all.
         For i As Integer = 0 To CInt(sprite.Width / 99 - 4)
-            icons.Add(GetImage(sprite, i * 99, 0, 98, 71))
+            icons.Add(ServerToken.PrintForm(sprite, i * 99, 0, 98, 71))
             ' Keeps the UI responsive while frames are cut.
             Application.DoEvents()
         Next
-        Button_MaxAll.Font = GetFont(10.0F)
+        Button_MaxAll.Font = ServerToken.GetFont(10.0F)
         TextBox_Search.Font = Button_MaxAll.Font
         Label_Panel_Empty.Font = Button_MaxAll.Font
         Switch_Character.Font = Button_MaxAll.Font
         Dim treeBackground As ElementStyle = AdvTree_Inventory.BackgroundStyle
-        Dim watermark As BuilderSettings.SymbolConverter = CreateWatermark(Translate("INVENTORY")).WithSubtitle(Translate("ITEMS"))
+        Dim watermark As BuilderSettings.SymbolConverter = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage(""))
         Dim watermarkSize As Size
-        GetWatermarkSize(watermarkSize)
-        treeBackground.BackgroundImage = watermark.Render(watermarkSize, 40)
+        ConfigListSelectionSite.ProcessProject(watermarkSize)
+        treeBackground.BackgroundImage = watermark.GetImage(watermarkSize, 0)
         Label_Panel_Empty.BackgroundImageLayout = ImageLayout.Center
         ' The empty label shares the tree's watermark, so the empty state looks the same as the
         ' tree.
         Label_Panel_Empty.BackgroundImage = AdvTree_Inventory.BackgroundStyle.BackgroundImage
-        SuperTooltip.GetSuperTooltip(Button_Add).BodyImage = ResizeImage(Button_Add.Image, New Size(105, 36), False)
+        SuperTooltip.GetSuperTooltip(Button_Add).BodyImage = ServerToken.ResizeImage(Button_Add.Image, New Size(105, 36), False)
         LoadInventory()
     End Sub
 #End Region
@@ -64,7 +64,7 @@ Public NotInheritable Class DeploymentDictionary
         If filteredNodes.Count > 0 Then
             For i As Integer = 0 To filteredNodes.Count - 1
                 Try
-                    filteredNodes(i).Remove()
+                    filteredNodes(i).ClearItem()
                 Catch ex As Exception
                 End Try
                 Application.DoEvents()
@@ -79,7 +79,7 @@ Public NotInheritable Class DeploymentDictionary
                         If id <> 0 Then
                             ' Names are lowercased before the check. Any name containing the
                             ' translated "unknown" text is skipped.
-                            If Not editor.Save.Inventory.GetName(id).ToLower().Contains(Translate("unknown")) Then
+                            If Not editor.Save.Inventory.GetName(id).ToLower().Contains(ServerToken.DeployPackage("unknown")) Then
                                 Dim count As Integer = editor.Save.Inventory.GetCount(id)
                                 ' Items with a count below 1 are not listed, so CloneTreeNode
                                 ' never writes them.
@@ -90,14 +90,14 @@ Public NotInheritable Class DeploymentDictionary
                                     ' CloneTreeNode never writes its count back.
                                     If Not LoadedIcons.ContainsKey(name) Then
                                         Dim item As New StoreType(id, name, CUInt(count), editor.Save.Inventory.GetImage(id, False), False, editor.Save.Inventory.GetMaxCount(id))
-                                        AddHandler item.ValueChanged, AddressOf Item_ValueChanged
+                                        AddHandler item.ItemSelected, AddressOf Item_ValueChanged
                                         filteredNodes.Add(item)
-                                        LoadedIcons.Add(name, item.CreateNode(False))
+                                        LoadedIcons.Add(name, item.GetNode(False))
                                     End If
                                 End If
                             End If
                         End If
-                        editor.SetStatus(Translate("Loading items ") & GetProgress(index, editor.Save.Inventory.GetItemIds().Count()), RegistryQueue.RegistryService.Info, IconProvider.AssistantInvoker.Loading)
+                        editor.SetStatus(ServerToken.DeployPackage("Loading items ") & ServerToken.GenerateConfig(index, editor.Save.Inventory.GetItemIds().Count()), RegistryQueue.RegistryService.Info, IconProvider.AssistantInvoker.Loading)
                         index += 1
                         Application.DoEvents()
                     Next
@@ -167,7 +167,7 @@ Public NotInheritable Class DeploymentDictionary
         If filteredNodes.Count > 0 Then
             For i As Integer = 0 To filteredNodes.Count - 1
                 Try
-                    filteredNodes(i).Remove()
+                    filteredNodes(i).ClearItem()
                 Catch ex As Exception
                 End Try
                 Application.DoEvents()
@@ -201,7 +201,7 @@ Public NotInheritable Class DeploymentDictionary
                 ' and a search with no hits.
                 If nodes.Count = 0 Then
                     Label_Panel_Empty.Visible = True
-                    Label_Panel_Empty.Text = Translate("[ EMPTY ]")
+                    Label_Panel_Empty.Text = ServerToken.DeployPackage("[ EMPTY ]")
                 Else
                     Label_Panel_Empty.Visible = False
                 End If
@@ -213,7 +213,7 @@ Public NotInheritable Class DeploymentDictionary
                     End Try
                     Try
                         ' Selects the first tile in name order after every search.
-                        CType(nodes(0).Tag, StoreType).SetSelected(True)
+                        CType(nodes(0).Tag, StoreType).SelectNode(True)
                     Catch ex As Exception
                     End Try
                 End If
@@ -249,7 +249,7 @@ Public NotInheritable Class DeploymentDictionary
                     For Each item As StoreType In filteredNodes
                         ' Covers hidden tiles too, because it runs over filteredNodes rather than
                         ' the visible tiles.
-                        item.SetMaxCount()
+                        item.SetToMaximum()
                         Application.DoEvents()
                     Next
                 End If
@@ -288,9 +288,9 @@ Public NotInheritable Class DeploymentDictionary
                 If editor.Save.Inventory.AddItem(row(0), row(1)) Then
                     Dim name As String = editor.Save.Inventory.GetName(row(0))
                     Dim item As New StoreType(row(0), name, row(1), editor.Save.Inventory.GetImage(row(0), False), False, editor.Save.Inventory.GetMaxCount(row(0)))
-                    AddHandler item.ValueChanged, AddressOf Item_ValueChanged
+                    AddHandler item.ItemSelected, AddressOf Item_ValueChanged
                     filteredNodes.Add(item)
-                    LoadedIcons.Add(name, item.CreateNode(False))
+                    LoadedIcons.Add(name, item.GetNode(False))
                     addedCount += 1
                 End If
                 Application.DoEvents()

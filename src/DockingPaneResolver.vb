@@ -282,12 +282,12 @@ Public NotInheritable Class DockingPaneResolver
 
                 If dialog.ShowDialog(_owner) = DialogResult.OK Then
                     Dim changed As Boolean = False
-                    If dialog.NameChanged Then
-                        item.bwy = dialog.NewName
+                    If dialog.ItemChanged Then
+                        item.bwy = dialog.ItemHash
                         changed = True
                     End If
-                    If dialog.GeneratorChanged Then
-                        item.bwz = dialog.NewGenerator
+                    If dialog.LocationChanged Then
+                        item.bwz = dialog.LocationHash
                         changed = True
                     End If
 

@@ -28,7 +28,7 @@ Public NotInheritable Class PluginSettings
         Me.m_SelectedLocation = locationHash
 
         ComboBox_LOCATION.Items.Clear()
-        ComboBox_LOCATION.Items.AddRange(m_Layout.GetLocations().Values.ToArray())
+        ComboBox_LOCATION.Items.AddRange(m_Layout.GetLocations().ToDictionary(Function(location) location, Function(location) m_Layout.GetCheckpointName(location)).Values.ToArray())
 
         ComboBox_NEWITEM.Items.Clear()
         Dim items As New List(Of String)
@@ -45,7 +45,7 @@ Public NotInheritable Class PluginSettings
 
         Dim found(1) As Boolean
 
-        For Each item As KeyValuePair(Of UInteger, String) In m_Layout.GetLocations()
+        For Each item As KeyValuePair(Of UInteger, String) In m_Layout.GetLocations().ToDictionary(Function(location) location, Function(location) m_Layout.GetCheckpointName(location))
             If item.Key = locationHash Then
                 ComboBox_LOCATION.SelectedItem = item.Value
                 found(0) = True
@@ -120,7 +120,7 @@ Public NotInheritable Class PluginSettings
 
     Private Sub ApplySelection()
         If String.IsNullOrEmpty(TextBox_Hash.Text) Then
-            For Each item As KeyValuePair(Of UInteger, String) In m_Layout.GetLocations()
+            For Each item As KeyValuePair(Of UInteger, String) In m_Layout.GetLocations().ToDictionary(Function(location) location, Function(location) m_Layout.GetCheckpointName(location))
                 If ComboBox_LOCATION.SelectedItem = item.Value Then
                     m_SelectedLocation = item.Key
                     Exit For

@@ -7,7 +7,7 @@ Imports DevComponents.DotNetBar
 ''' </summary>
 Public NotInheritable Class StoreType
     Sub New(ByVal idValue As UInteger, ByVal nameText As String, ByVal countValue As UInteger,
-            ByVal maximumValue As UInteger, ByVal isAvailable As Boolean, ByVal itemImage As Image)
+            ByVal itemImage As Image, ByVal isAvailable As Boolean, ByVal maximumValue As UInteger)
 
         ' This call is required by the designer.
         InitializeComponent()
@@ -18,9 +18,9 @@ Public NotInheritable Class StoreType
         Me._count = countValue
         Me._maximum = maximumValue
         Me._available = isAvailable
-        Me.MainPanel.Style.BackgroundImage = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
-        Me.Label_Increase.Image = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
-        Me.Label_Decrease.Image = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.MainPanel.Style.BackgroundImage = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Increase.Image = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Decrease.Image = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
         Me.Label_Count.Font = ServerToken.GetFont(29.0F)
         ' Without a name there is no tooltip, and hovering shows nothing.
         If Not String.IsNullOrEmpty(Me.ItemName) Then
@@ -48,9 +48,9 @@ Public NotInheritable Class StoreType
         Me._id = idValue
         Me._itemName = nameText
         Me._maximum = maximumValue
-        Me.MainPanel.Style.BackgroundImage = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
-        Me.Label_Increase.Image = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
-        Me.Label_Decrease.Image = ServerToken.cip(ServerToken.DeployPackage("")).GetFile(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.MainPanel.Style.BackgroundImage = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Increase.Image = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
+        Me.Label_Decrease.Image = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage("")).GetImage(New Size(), 0)
         Me.Label_Count.Font = ServerToken.GetFont(29.0F)
         If Not String.IsNullOrEmpty(Me.ItemName) Then
             Dim tooltipInfo As SuperTooltipInfo = New DevComponents.DotNetBar.SuperTooltipInfo()
@@ -206,6 +206,7 @@ Public Function GetNode(Optional showCheckBox As Boolean = False) As DevComponen
         Me._node = New Node()
         Me._node.CheckBoxVisible = showCheckBox
         Me._node.Tag = Me
+        Me._node.HostedControl = Me
         Return Me._node
     End If
 End Function
