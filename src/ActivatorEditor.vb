@@ -121,7 +121,7 @@ Public NotInheritable Class ActivatorEditor
             For ctrId As Integer = &H8000 To &H8020 Step &H1
                 ' The inclusive range &H8000 to &H8020 gives 33 activators; they are built on the
                 ' first show only and reused by later clicks.
-                _controls.Add((New ControlOptions(_emulator, _cardName, CUInt(ctrId))).chg())
+                _controls.Add((New ControlOptions(_emulator, _cardName, CUInt(ctrId))).GetNode())
                 ServerToken.cis()
             Next ctrId
         End If
@@ -134,7 +134,7 @@ Public NotInheritable Class ActivatorEditor
         If _controls.Count > &H0 Then
             Dim activeControl As ControlOptions = TryCast(_controls.Item(&H0).HostedControl, ControlOptions)
             If activeControl IsNot Nothing Then
-                If activeControl.ProcessProject Then
+                If activeControl.HasBigImage Then
                     Point_Location = activeControl.Size
                 End If
             End If
@@ -178,7 +178,7 @@ Public NotInheritable Class ActivatorEditor
             For emuCtrl As Integer = &H0 To _controls.Count - 1 Step &H1
                 Try
                     Dim ctrlP As ControlOptions = TryCast(_controls.Item(emuCtrl).HostedControl, ControlOptions)
-                    If ctrlP IsNot Nothing Then ctrlP.CloneTreeNode()
+                    If ctrlP IsNot Nothing Then ctrlP.ClearControl()
                 Catch ex As Exception
                 End Try
                 ServerToken.cis()

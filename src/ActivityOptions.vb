@@ -1,4 +1,5 @@
 Imports System.Text
+Imports MainForm = RedDeadRedemptionSaveEditor.RegistryQueue
 
 ''' <summary>
 ''' Panel for uploading one save with a title and description. LoadingPanel and MainPanel overlap at

@@ -13,26 +13,26 @@ Public NotInheritable Class ContextHelper
         ' A negative index means a header was clicked, which maps to no flag.
         If initializing_form = False AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
             Try
-                Dim flags As MenuLoader.WeaponFlagsData = TryCast(Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Tag, MenuLoader.WeaponFlagsData)
+                Dim flags As MenuLoader.ProcessTree = TryCast(Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Tag, MenuLoader.ProcessTree)
 
                 If flags IsNot Nothing Then
                     initializing_form = True
 
                     ' The row right after the last Flags entry holds ExtraFlags, so a grid with 3
                     ' flags uses row 3 for ExtraFlags.
-                    If e.RowIndex = flags.Flags.Count() Then
+                    If e.RowIndex = flags.bzc.Count() Then
                         ' Cell text is left-padded to 8 characters and cut to its first 8, so
                         ' "123456789" is read as 12345678.
-                        flags.ExtraFlags = CUInt(CStr(Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(
+                        flags.bzb = CUInt(CStr(Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(
                             e.ColumnIndex).Value).PadLeft(8, "0"c).Substring(0, 8))
                         Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(e.ColumnIndex).Value =
-                            flags.ExtraFlags.ToString("X").PadLeft(8, "0"c)
+                            flags.bzb.ToString("X").PadLeft(8, "0"c)
 
                     Else
-                        flags.Flags(e.RowIndex) = CUInt(CStr(
+                        flags.bzc(e.RowIndex) = CUInt(CStr(
                             Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(e.ColumnIndex).Value).PadLeft(8, "0"c).Substring(0, 8))
                         Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(e.ColumnIndex).Value =
-                            flags.Flags(e.RowIndex).ToString("X").PadLeft(8, "0"c)
+                            flags.bzc(e.RowIndex).ToString("X").PadLeft(8, "0"c)
                     End If
 
                     initializing_form = False

@@ -14,17 +14,17 @@ Public NotInheritable Class DockingPaneInfo
         ' Add any initialization after the InitializeComponent() call.
         NetworkAttribute.ProcessProject(AdvTree_Weapons, treeStyle.ProcessProject(New Size(), 0))
 
-        If saveFile IsNot Nothing AndAlso saveFile.ProcessProject IsNot Nothing AndAlso saveFile.ProcessProject.ProcessProject IsNot Nothing Then
-            Dim totalCount As Integer = saveFile.ProcessProject.ProcessProject.ProcessProject().Count()
+        If saveFile IsNot Nothing AndAlso saveFile.ProcessProject IsNot Nothing AndAlso saveFile.ProcessProject.Weapons IsNot Nothing Then
+            Dim totalCount As Integer = saveFile.ProcessProject.Weapons.ProcessProject().Count()
             Dim current As Integer = 1
             Dim duplicateHashes As String = ""
 
-            For Each weapon As Emulator.MenuLoader.ProcessTree In saveFile.ProcessProject.ProcessProject.ProcessProject()
+            For Each weapon As Emulator.MenuLoader.ProcessTree In saveFile.ProcessProject.Weapons.ProcessProject()
 
                 ' An entry is added only when this check on its hash is false; otherwise the hash
                 ' is kept as eight hex digits, so 255 becomes "000000FF, ".
-                If Not CBool(saveFile.ProcessProject.ProcessProject.ProcessProject(weapon.byx.ProcessProject())) Then
-                    WeaponNodeList.Add(New NodeEventArgs(saveFile.ProcessProject, weapon).clg())
+                If Not CBool(TemplateManager.ProcessProject(saveFile.ProcessProject.Weapons.ProcessProject(weapon.byx.ProcessProject()))) Then
+                    WeaponNodeList.Add(New NodeEventArgs(saveFile.ProcessProject, weapon).GetNode())
                 Else
                     duplicateHashes &= weapon.byx.ProcessProject().ToString("X8") & ", "
                 End If
@@ -55,9 +55,9 @@ Public NotInheritable Class DockingPaneInfo
                 ' An exception from one entry is caught so the remaining entries are still
                 ' written.
                 Try
-                    Dim weapon As NodeEventArgs = CType(WeaponNodeList(i).Tag, NodeEventArgs)
+                    Dim weapon As NodeEventArgs = CType(WeaponNodeList(i).HostedControl, NodeEventArgs)
                     If weapon IsNot Nothing Then
-                        weapon.DeployPackage()
+                        weapon.Reset()
                     End If
                 Catch ex As Exception
                 End Try

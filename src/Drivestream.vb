@@ -6,13 +6,13 @@ Public NotInheritable Class DriveStream
     Private Tabs As New List(Of ResourceTree)()
     Private RibbonCtrl As TemplateEditor = LineResolverSelectionSite.lastCaption
     Private _app As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
-    Private _mainFile As StubType = StoreSelectionSite.lastCaption
+    Private _mainFile As Stub = StoreSelectionSite.lastCaption
     Private _pageMan As PageService = RegistryDictionarySelectionSite.lastCaption
     ''' <summary>
     ''' InitializeComponent runs first so the designer-built controls exist before the ribbon and
     ''' page manager are added into them.
     ''' </summary>
-    Public Sub New(app As RegistryQueue, mainFile As StubType)
+    Public Sub New(app As RegistryQueue, mainFile As Stub)
         InitializeComponent()
         _app = app
         _mainFile = mainFile

@@ -206,4 +206,30 @@ Partial Public NotInheritable Class EditorOptions : Inherits UserControl
 
 #End Region
 
+#Region " Names used by the pages "
+    Public Function ProcessProject(Optional ByVal ForceValue As Boolean = False) As Object
+        Return PropertyValue(ForceValue)
+    End Function
+
+    Public Function ckz() As Boolean
+        Return ValueChanged()
+    End Function
+
+    Public Function cla() As Node
+        Return GetNode()
+    End Function
+
+    Public Sub DeployPackage()
+        DisposeNode()
+    End Sub
+
+    Private Shared Function GetFont(ByVal size As Single) As Font
+        Return ServerToken.GetFont(size)
+    End Function
+
+    Private Shared Function Translate(ByVal text As String) As String
+        Return ServerToken.GetText(text)
+    End Function
+#End Region
+
 End Class

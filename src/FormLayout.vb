@@ -152,6 +152,17 @@ Public NotInheritable Class FormLayout
         selected = True
     End Sub
 
+    ''' <summary>
+    ''' The names the owning ResourceTree calls: ShowContent is SelectPage, RemoveItem is RemovePage.
+    ''' </summary>
+    Public Sub ShowContent()
+        SelectPage()
+    End Sub
+
+    Public Sub RemoveItem()
+        RemovePage()
+    End Sub
+
     Public Sub DeselectPage()
         NameLabel.BackColor = NodeBackColor_Selected
         selected = False

@@ -66,11 +66,11 @@ Public NotInheritable Class GroupStream
         '######################################################
 
         For i As Integer = 0 To arrFileText.Count - 1
-            ' This index gets an entry and the SplitMenuItem handler only when lineDisposed is
+            ' This index gets an entry and the SplitMenuItem handler only when setInsCustom is
             ' True. When it is not, nothing is added for it, so currentTreeNodes ends up with
             ' one entry fewer than arrFileText.
             If i = TemplateProvider.ProcessProject(75376) Then
-                If registry.ProcessProject.lineDisposed = True Then
+                If registry.Launcher.setInsCustom = True Then
 
                     ' Unlike the other entries, the third argument here is the text combined
                     ' with an extra string rather than the text itself.
@@ -291,16 +291,16 @@ Public NotInheritable Class GroupStream
 
         Try
 
-            ' This repeats the lineDisposed check made when the entry was added, because this
+            ' This repeats the setInsCustom check made when the entry was added, because this
             ' handler is Public and can be called directly.
-            If ProcessProject.ProcessProject.lineDisposed = True Then
+            If ProcessProject.Launcher.setInsCustom = True Then
 
                 ' The target is opened only when the first call returns False and the second
                 ' returns True. Any exception from either call or from Process.Start is
                 ' swallowed.
-                If Not TemplateManager.ProcessProject(ProcessProject.ProcessProject.am) Then
-                    If NetworkQueue.ProcessProject(ProcessProject.ProcessProject.am, AspectResolver.ProcessProject(4763)) Then
-                        System.Diagnostics.Process.Start(ProcessProject.ProcessProject.am)
+                If Not TemplateManager.ProcessProject(ProcessProject.Launcher.customUserPath) Then
+                    If NetworkQueue.ProcessProject(ProcessProject.Launcher.customUserPath, AspectResolver.ProcessProject(4763)) Then
+                        System.Diagnostics.Process.Start(ProcessProject.Launcher.customUserPath)
                     End If
                 End If
 

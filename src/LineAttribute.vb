@@ -4,12 +4,12 @@ Imports System.IO
 Imports System.Text
 
 Public NotInheritable Class LineAttribute
-    Private _mainForm As RdrForm = Nothing
+    Private _mainForm As RegistryQueue = Nothing
 
     ''' <summary>
     ''' The attribute folder is read during construction, before the form is shown.
     ''' </summary>
-    Public Sub New(mainForm As RdrForm)
+    Public Sub New(mainForm As RegistryQueue)
 
         ' This call is required by the designer.
         InitializeComponent()

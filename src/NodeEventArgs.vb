@@ -6,22 +6,22 @@ Partial Public NotInheritable Class NodeEventArgs
     Public Sub New(activeEmulator As Emulator, currentGun As Emulator.MenuLoader.ProcessTree)
         InitializeComponent()
 
-        LabelX1.Font = GetFont(10.0F)
+        LabelX1.Font = ServerToken.GetFont(10.0F)
         LabelX2.Font = LabelX1.Font
         LabelX3.Font = LabelX1.Font
         Label_CurrentWeapon.Font = LabelX1.Font
 
-        LabelX1.Text = Translate("CURRENT")
-        LabelX2.Text = Translate("POUCH")
-        LabelX3.Text = Translate("CHANGE TO")
+        LabelX1.Text = ServerToken.DeployPackage("CURRENT")
+        LabelX2.Text = ServerToken.DeployPackage("POUCH")
+        LabelX3.Text = ServerToken.DeployPackage("CHANGE TO")
 
-        PictureBox_WeaponCurrent.BackgroundImage = activeEmulator.Weapons.GetImage(currentGun.Weapon.GetHash())
+        PictureBox_WeaponCurrent.BackgroundImage = activeEmulator.Weapons.cni(currentGun.byx.ProcessProject())
         ' The "change to" picture starts as the current weapon until a selection is made.
         PictureBox_WeaponNew.BackgroundImage = PictureBox_WeaponCurrent.BackgroundImage
-        Label_CurrentWeapon.Text = activeEmulator.Weapons.GetName(currentGun.Weapon.GetHash())
+        Label_CurrentWeapon.Text = activeEmulator.Weapons.ProcessProject(currentGun.byx.ProcessProject())
 
         ComboBox_WeaponNew.Items.Clear()
-        ComboBox_WeaponNew.Items.AddRange(GetWeaponNames(activeEmulator.Weapons.Entries))
+        ComboBox_WeaponNew.Items.AddRange(GetWeaponNames(activeEmulator.Weapons))
 
         Try
             ComboBox_WeaponNew.Text = Label_CurrentWeapon.Text
@@ -51,21 +51,21 @@ Partial Public NotInheritable Class NodeEventArgs
 
     Private Sub ComboBox_WeaponNew_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox_WeaponNew.SelectedIndexChanged
         If activeEmulator IsNot Nothing AndAlso currentGun IsNot Nothing Then
-            If ContainsWeapon(CStr(ComboBox_WeaponNew.SelectedItem), activeEmulator.Weapons.Entries) Then
-                Dim gunIndex As Integer = IndexOfWeapon(CStr(ComboBox_WeaponNew.SelectedItem), activeEmulator.Weapons.Entries)
+            If ContainsWeapon(CStr(ComboBox_WeaponNew.SelectedItem), activeEmulator.Weapons) Then
+                Dim gunIndex As Integer = IndexOfWeapon(CStr(ComboBox_WeaponNew.SelectedItem), activeEmulator.Weapons)
                 If gunIndex > -1 Then
-                    Dim gunHash As UInteger = activeEmulator.Weapons.Entries(gunIndex).GetHash()
-                    PictureBox_WeaponNew.BackgroundImage = activeEmulator.Weapons.GetImage(gunHash)
+                    Dim gunHash As UInteger = activeEmulator.Weapons.TitleIds(gunIndex).ProcessProject()
+                    PictureBox_WeaponNew.BackgroundImage = activeEmulator.Weapons.cni(gunHash)
 
-                    SetModified()
+                    activeEmulator.SetModified()
 
                     ' The old weapon entry is released before the new one is built from the
                     ' selected hash.
-                    If Me.currentGun.Weapon IsNot Nothing Then
-                        Me.currentGun.Weapon.Release()
+                    If Me.currentGun.byx IsNot Nothing Then
+                        Me.currentGun.byx.Clear()
                     End If
 
-                    Me.currentGun.Weapon = New ToolbarDictionary(gunHash)
+                    Me.currentGun.byx = New ToolbarDictionary(gunHash)
                 End If
             End If
         End If
@@ -99,25 +99,25 @@ Partial Public NotInheritable Class NodeEventArgs
     End Sub
 
     Private Sub FlagsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FlagsButton.Click
-        If activeEmulator IsNot Nothing AndAlso currentGun IsNot Nothing AndAlso currentGun.Flags IsNot Nothing Then
-            If currentGun.Flags.Count() > 0 Then
+        If activeEmulator IsNot Nothing AndAlso currentGun IsNot Nothing AndAlso currentGun.bzc IsNot Nothing Then
+            If currentGun.bzc.Count() > 0 Then
                 Dim clonedValues As List(Of DataGridViewRow) = New List(Of DataGridViewRow)
 
                 ' The loop runs to Count inclusive; the extra last row shows FlagsDefault. With 3
                 ' flags the rows are "Flag 0" to "Flag 2" plus "Default".
-                For sp As Integer = 0 To currentGun.Flags.Count()
+                For sp As Integer = 0 To currentGun.bzc.Count()
                     Dim clonedVal As New DataGridViewRow
                     clonedVal.Tag = currentGun
                     Dim cell_0 As New DataGridViewTextBoxCell
                     Dim cell_1 As New DataGridViewTextBoxCell
 
                     cell_0.Value = "Flag " & sp.ToString()
-                    If sp = currentGun.Flags.Count() Then
+                    If sp = currentGun.bzc.Count() Then
                         cell_0.Value = "Default"
                         ' Values are shown as 8-digit hex, so 255 becomes "000000FF".
-                        cell_1.Value = currentGun.FlagsDefault.ToString("X").PadLeft(8, "0"c)
+                        cell_1.Value = currentGun.bzb.ToString("X").PadLeft(8, "0"c)
                     Else
-                        cell_1.Value = currentGun.Flags(sp).ToString("X").PadLeft(8, "0"c)
+                        cell_1.Value = currentGun.bzc(sp).ToString("X").PadLeft(8, "0"c)
                     End If
 
                     clonedVal.Cells.AddRange(New DataGridViewCell() {cell_0, cell_1})
@@ -126,15 +126,15 @@ Partial Public NotInheritable Class NodeEventArgs
                 Next sp
 
                 Dim flagsDialog As New ContextHelper
-                flagsDialog.Text = GetTextEntry(Translate("Weapon")).GetItem(Translate("Flags")).GetValue(0)
-                flagsDialog.Grid.Rows.Clear()
-                flagsDialog.Grid.Rows.AddRange(clonedValues.ToArray())
+                flagsDialog.Text = ServerToken.DeployPackage("Flags")
+                flagsDialog.DataGridView_WeaponFlags.Rows.Clear()
+                flagsDialog.DataGridView_WeaponFlags.Rows.AddRange(clonedValues.ToArray())
 
                 Dim result As DialogResult = flagsDialog.ShowDialog()
 
                 ' The grid is cleared before the rows are disposed below, so the rows are no
                 ' longer attached when they are disposed.
-                flagsDialog.Grid.Rows.Clear()
+                flagsDialog.DataGridView_WeaponFlags.Rows.Clear()
                 flagsDialog.Dispose()
 
                 For i As Integer = 0 To clonedValues.Count - 1

@@ -17,7 +17,7 @@ Public NotInheritable Class PluginLayout
         ' one.
         Me.Label_CardCollected.Font = Me.Label_CardDescipt.Font
 
-        Me.MainPanel.Style.BackgroundImage = ServerToken.GetArchive(ServerToken.GetText("")).GetEntry(ServerToken.GetText("")).GetImage(New Size(), 0)
+        Me.MainPanel.Style.BackgroundImage = ServerToken.GetArchive(ServerToken.GetText("")).clo(ServerToken.GetText("")).GetImage(New Size(), 0)
 
         ' The Tags keep the unlocked picture and description so the switch can restore them after
         ' they have been hidden.
@@ -114,13 +114,13 @@ Public NotInheritable Class PluginLayout
         If Me._TrailsCollection.Count = 0 Then
             Dim TemplateProvider As New PathHelper
             AddHandler TemplateProvider.MainPanel.Click, AddressOf Target.Node_Click
-            Call Me._TrailsCollection.Add(TemplateProvider.GetNode())
+            Call Me._TrailsCollection.Add(TemplateProvider.cgd())
 
             For AppendState As Integer = 0 To 11
                 Dim Source As New PathHelper(_ServerDesigner.Id, AppendState, _ServerDesigner.GetCollected(AppendState), Me._Instance.Cards.GetCardImage(_ServerDesigner.Id, AppendState), Me._Instance.Cards.GetCardTitle(_ServerDesigner.Id, AppendState), Me._Instance.Cards.GetCardDescription(_ServerDesigner.Id, AppendState), Me._Instance.Cards.GetCardInfo(_ServerDesigner.Id, AppendState))
                 ' Every card change comes back through the three-argument overload below.
-                AddHandler Source.StateChanged, New PathHelper.DriveManager(AddressOf Me.CustomizeText)
-                Call Me._TrailsCollection.Add(Source.GetNode())
+                AddHandler Source.CompletedChanged, New PathHelper.DriveManager(AddressOf Me.CustomizeText)
+                Call Me._TrailsCollection.Add(Source.cgd())
 
                 Call ServerToken.DoEvents()
             Next
@@ -154,7 +154,7 @@ Public NotInheritable Class PluginLayout
             For ItemIndex As Integer = 1 To Me._TrailsCollection.Count - 1
                 Dim Item As PathHelper = TryCast(Me._TrailsCollection(ItemIndex).Tag, PathHelper)
                 If Item IsNot Nothing Then
-                    Call Item.SetState(Me._ServerDesigner.GetCollected(Item.Index))
+                    Call Item.ProcessProject(Me._ServerDesigner.GetCollected(Item.ChallengeIndex))
                 End If
                 Call ServerToken.DoEvents()
             Next
@@ -188,7 +188,7 @@ Public NotInheritable Class PluginLayout
                 Try
                     Dim Item As PathHelper = TryCast(Me._TrailsCollection(ItemIndex).HostedControl, PathHelper)
                     If Item IsNot Nothing Then
-                        Call Item.Release()
+                        Call Item.DeployPackage()
                     End If
                 Catch ex As Exception
                 End Try

@@ -131,7 +131,7 @@ Partial Public NotInheritable Class ProjectDictionary
                     If Me.newDecoder IsNot Nothing Then
                         ' Starts from the shared instance so the cleanup below has an object to
                         ' call even if the constructor throws.
-                        Dim progress_bar As EmulatorManager = MainForm.progress_bar
+                        Dim progress_bar As EmulatorManager = AspectServiceSelectionSite.lastCaption
 
                         Try
                             Me.globOptions.fuzzyImage(0 <> 0, 0 <> 0)
@@ -160,7 +160,7 @@ Partial Public NotInheritable Class ProjectDictionary
 
                             End Try
 
-                            progress_bar = MainForm.progress_bar
+                            progress_bar = AspectServiceSelectionSite.lastCaption
 
                             Dim ap_return As DialogResult = MessageBox.Show(MainResource.searchPath(load_exception), MainResource.PxERROR_4230, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
@@ -172,7 +172,7 @@ Partial Public NotInheritable Class ProjectDictionary
 
                         End Try
 
-                        progress_bar = MainForm.progress_bar
+                        progress_bar = AspectServiceSelectionSite.lastCaption
 
                         Me.globOptions.fuzzyImage(0 <> 0, 0 <> 0)
                     End If

@@ -179,7 +179,7 @@ Partial Public NotInheritable Class VectorService
         MethodSettings.ProcessProject(Me)
         ' rapid must be copied before the call at 459. Only this tile copies it, so a change
         ' from the update check reaches the editor on its next open from here.
-        DotNetCLRStatus.ProcessProject = rapid
+        DotNetCLRStatus.UpdateAvailable = rapid
         AssistantManager.ProcessProject(DotNetCLRStatus, CBool(TemplateProvider.ProcessProject(632)))
         ConditionDictionary.ProcessProject(DotNetCLRStatus)
     End Sub

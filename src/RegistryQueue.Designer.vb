@@ -107,9 +107,9 @@ Partial Class RegistryQueue
         Me.Panel_Pages.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
         Me.Panel_Pages.DisabledBackColor = System.Drawing.Color.Empty
         Me.Panel_Pages.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Panel_Pages.Location = New System.Drawing.Point(0, 300)
+        Me.Panel_Pages.Location = New System.Drawing.Point(0, 330)
         Me.Panel_Pages.Name = "Panel_Pages"
-        Me.Panel_Pages.Size = New System.Drawing.Size(240, 307)
+        Me.Panel_Pages.Size = New System.Drawing.Size(240, 277)
         Me.Panel_Pages.Style.BackColor1.Color = System.Drawing.Color.Transparent
         Me.Panel_Pages.Style.BackColor2.Color = System.Drawing.Color.Transparent
         Me.Panel_Pages.TabIndex = 1
@@ -122,7 +122,7 @@ Partial Class RegistryQueue
         Me.Panel_Menu.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel_Menu.Location = New System.Drawing.Point(0, 0)
         Me.Panel_Menu.Name = "Panel_Menu"
-        Me.Panel_Menu.Size = New System.Drawing.Size(240, 300)
+        Me.Panel_Menu.Size = New System.Drawing.Size(240, 330)
         Me.Panel_Menu.Style.BackColor1.Color = System.Drawing.Color.Transparent
         Me.Panel_Menu.Style.BackColor2.Color = System.Drawing.Color.Transparent
         Me.Panel_Menu.TabIndex = 0

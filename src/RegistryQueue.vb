@@ -333,9 +333,16 @@ Partial Public NotInheritable Class RegistryQueue
 
     ''' <summary>
     ''' Saves the open save: every page writes its edits into the model, the model writes its
-    ''' sections into the container, and the container is written to its file.
+    ''' sections into the container, and the container is written to its file. With a settings
+    ''' container open (the ribbon's Save), its header page saves it.
     ''' </summary>
     Public Sub GenerateConfig()
+        If fileRibbon IsNot Nothing Then
+            For Each page As Global.System.Windows.Forms.Control In Panel_Host.Controls
+                If page.GetType().Name = "PageService" Then CallByNameIfAny(page, "Save")
+            Next
+            Return
+        End If
         If saveContainer Is Nothing Then Return
         ShowLoading(True, False)
         Dim saved As Boolean = False

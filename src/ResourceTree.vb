@@ -296,6 +296,37 @@ Partial Public NotInheritable Class ResourceTree
         End If
     End Function
 
+    ''' <summary>
+    ''' The names the menus and pages call these by: GetTree and GetMyTree are GetNode, Activate is
+    ''' SelectItem, ReduceImage is RemoveItem, getMenuItem is the name label.
+    ''' </summary>
+    Public Function GetTree(Optional ByVal createNew As Boolean = False) As Node
+        Return GetNode(createNew)
+    End Function
+
+    Public Function GetMyTree(Optional ByVal createNew As Boolean = False) As Node
+        Return GetNode(createNew)
+    End Function
+
+    Public Sub Activate(Optional ByVal reselect As Boolean = False)
+        SelectItem(reselect)
+    End Sub
+
+    Public Sub ReduceImage()
+        RemoveItem()
+    End Sub
+
+    Public Function getMenuItem() As LabelX
+        Return NameLabel
+    End Function
+
+    ''' <summary>
+    ''' Colours the name label as selected (True) or normal (False) without changing the selection.
+    ''' </summary>
+    Public Sub ChangeBackColor(ByVal selectedColor As Boolean)
+        NameLabel.BackColor = If(selectedColor, hoverColorValue, normalColorValue)
+    End Sub
+
     Private Sub MoreLabel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MoreLabel.MouseEnter
         MoreLabel.BackColor = hoverColorValue
     End Sub

@@ -10,7 +10,7 @@ Public NotInheritable Class SolutionResolver
 
     Dim NodeList As New List(Of Node)
 
-    Public Sub New(ByVal source As CompendiumSource, ByVal host As CompendiumContext, ByVal displayMode As ListMode)
+    Public Sub New(ByVal source As RegistryQueue, ByVal host As CompendiumContext, ByVal displayMode As ListMode)
         InitializeComponent()
 
         Context = host

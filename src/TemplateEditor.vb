@@ -76,6 +76,26 @@ Public Class TemplateEditor
     End Function
 
     ''' <summary>
+    ''' The names the menus call these by: ProcessProject is LoadTree, DeployPackage is ClearTree,
+    ''' CloneTreeNode is ReloadTree and ReduceImage is DisposeTemplates.
+    ''' </summary>
+    Public Sub ProcessProject(ByVal TTemplates() As ResourceTree)
+        LoadTree(TTemplates)
+    End Sub
+
+    Public Sub DeployPackage()
+        ClearTree()
+    End Sub
+
+    Public Sub CloneTreeNode()
+        ReloadTree()
+    End Sub
+
+    Public Sub ReduceImage()
+        DisposeTemplates()
+    End Sub
+
+    ''' <summary>
     ''' This also disposes the control itself; don't use it afterwards.
     ''' </summary>
     Public Sub DisposeTemplates()

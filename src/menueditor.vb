@@ -6,12 +6,12 @@ Imports DevComponents.DotNetBar
 ''' </summary>
 Public NotInheritable Class MenuEditor
 #Region " Init "
-    Dim ProjectSource As ProjectDocument = Nothing
+    Dim ProjectSource As RegistryQueue = Nothing
     ''' <summary>
     ''' The one tick image, shared by all seven tick boxes and assigned by reference.
     ''' </summary>
     Dim App As Image = Nothing
-    Sub New(ByVal document As ProjectDocument)
+    Sub New(ByVal document As RegistryQueue)
 
         ' This call is required by the designer.
         InitializeComponent()
