@@ -22,14 +22,14 @@ Partial Public NotInheritable Class AspectDesigner
     Public Sub CloneTreeNode()
         ' The grid is cleared before its rows are disposed, so the DoEvents calls below never
         ' repaint a row that is already disposed.
-        firstVirtualBlockDataGridView.Rows.Clear()
+        DataGridView_FiveFingerFillet.Rows.Clear()
         For i As Integer = 0 To servFirstVirtualBlockDataRow.Count - 1
             servFirstVirtualBlockDataRow(i).Dispose()
             ' Pumps pending window messages after each row to keep the window responsive. Input
             ' and timer handlers can run here, while the lists are only partly released.
             Application.DoEvents()
         Next
-        secondVirtualBlockDataGridView.Rows.Clear()
+        DataGridView_Activities.Rows.Clear()
         For i As Integer = 0 To legSecondVirtualBlockDataRow.Count - 1
             legSecondVirtualBlockDataRow(i).Dispose()
             Application.DoEvents()
@@ -37,7 +37,7 @@ Partial Public NotInheritable Class AspectDesigner
 
         ' The tree drops its nodes first. The list still holds its own references, so each node
         ' stays reachable for the release below.
-        intValueTypeAdvTree.Nodes.Clear()
+        AdvTree_Tutorials.Nodes.Clear()
         For Each treeNode As Node In namIntValueTypeNode3
             ' Only one level of children is walked. Any grandchildren are not visited here.
             If treeNode.HasChildNodes Then
@@ -74,7 +74,7 @@ Partial Public NotInheritable Class AspectDesigner
         ' The same sequence repeats for each tree. Each tree is cleared together with its own
         ' list, here hashValueTypeAdvTree with indHashValueTypeNode4. Keep these pairings if you
         ' add or rename trees.
-        hashValueTypeAdvTree.Nodes.Clear()
+        AdvTree_Fishing.Nodes.Clear()
         For Each treeNode As Node In indHashValueTypeNode4
             If treeNode.HasChildNodes Then
                 For Each childNode As Node In treeNode.Nodes
@@ -99,7 +99,7 @@ Partial Public NotInheritable Class AspectDesigner
         Next
         indHashValueTypeNode4.Clear()
 
-        resHashValueTypeAdvTree.Nodes.Clear()
+        AdvTree_Trains.Nodes.Clear()
         For Each treeNode As Node In resHashValueTypeNode6
             If treeNode.HasChildNodes Then
                 For Each childNode As Node In treeNode.Nodes
@@ -124,7 +124,7 @@ Partial Public NotInheritable Class AspectDesigner
         Next
         resHashValueTypeNode6.Clear()
 
-        unknownDataAdvTree.Nodes.Clear()
+        AdvTree_Hunting.Nodes.Clear()
         For Each treeNode As Node In dictionaryUnknownDataNode7
             If treeNode.HasChildNodes Then
                 For Each childNode As Node In treeNode.Nodes
@@ -149,7 +149,7 @@ Partial Public NotInheritable Class AspectDesigner
         Next
         dictionaryUnknownDataNode7.Clear()
 
-        enumSelectionsAdvTree.Nodes.Clear()
+        AdvTree_Shows.Nodes.Clear()
         For Each treeNode As Node In enumSelectionsValueTypeNode10
             If treeNode.HasChildNodes Then
                 For Each childNode As Node In treeNode.Nodes
@@ -174,7 +174,7 @@ Partial Public NotInheritable Class AspectDesigner
         Next
         enumSelectionsValueTypeNode10.Clear()
 
-        enumValuesAdvTree.Nodes.Clear()
+        AdvTree_BountyHunting.Nodes.Clear()
         ' Nodes in this list are treated as flat. Children are never visited or cleared, and only
         ' the node's own hosted editor is handled.
         For Each treeNode As Node In enumSelectionsValueTypeNode6
@@ -190,7 +190,7 @@ Partial Public NotInheritable Class AspectDesigner
         Next
         enumSelectionsValueTypeNode6.Clear()
 
-        floatSettingsAdvTree.Nodes.Clear()
+        AdvTree_Robberies_Bank.Nodes.Clear()
         For Each treeNode As Node In floatSettingsTreeNode17
             If treeNode.HasChildNodes Then
                 For Each childNode As Node In treeNode.Nodes
@@ -215,7 +215,7 @@ Partial Public NotInheritable Class AspectDesigner
         Next
         floatSettingsTreeNode17.Clear()
 
-        checkableSettingsAdvTree.Nodes.Clear()
+        AdvTree_Robberies_Home.Nodes.Clear()
         For Each treeNode As Node In floatSettingsCheckableTreeNode26
             If treeNode.HasChildNodes Then
                 For Each childNode As Node In treeNode.Nodes
@@ -240,7 +240,7 @@ Partial Public NotInheritable Class AspectDesigner
         Next
         floatSettingsCheckableTreeNode26.Clear()
 
-        checkableFloatSettingsAdvTree.Nodes.Clear()
+        AdvTree_Robberies_Coach.Nodes.Clear()
         For Each treeNode As Node In floatSettingsCheckableTreeNode15
             If treeNode.HasChildNodes Then
                 For Each childNode As Node In treeNode.Nodes

@@ -285,17 +285,23 @@ Partial Public NotInheritable Class RegistryQueue
     Public Sub RefreshSave(ByVal container As SaveFile)
         CloseFile()
         ShowLoading(True, False)
+        Dim failure As Exception = Nothing
+        saveContainer = container
         Try
-            saveContainer = container
+            ' The game data is read from the container's first block.
             Dim model As New Emulator(container)
             Dim block As Emulator.FileQueue = If(container.Blocks.Length > 0, container.Blocks(0), Nothing)
             If model.LoadSave(block) Then saveModel = model
-            CreatePages()
-        Finally
-            ShowLoading(False, False)
+        Catch ex As Exception
+            failure = ex
         End Try
+        ' Pages that read only the container work without a model; the others check for Nothing.
+        CreatePages()
+        ShowLoading(False, False)
         If saveModel IsNot Nothing Then
             SetStatus(Global.System.IO.Path.GetFileName(container.Path), RegistryService.Success, CType(0, IconProvider.AssistantInvoker))
+        ElseIf failure IsNot Nothing Then
+            SetStatus(failure.Message, RegistryService.Error, CType(0, IconProvider.AssistantInvoker))
         Else
             SetStatus(Global.System.IO.Path.GetFileName(container.Path), RegistryService.Error, CType(0, IconProvider.AssistantInvoker))
         End If
@@ -353,7 +359,7 @@ Partial Public NotInheritable Class RegistryQueue
             If saveModel IsNot Nothing Then saveModel.Save()
             saved = saveContainer.Save()
         Catch ex As Exception
-            saveContainer.LastError = ex.Message
+            saveContainer.LastError = If(ex.InnerException, ex).Message
         Finally
             ShowLoading(False, False)
         End Try
@@ -380,14 +386,17 @@ Partial Public NotInheritable Class RegistryQueue
     End Sub
 
     ''' <summary>
-    ''' Closing the window only hides it and brings the launcher back; the launcher reuses this
-    ''' editor on its next tile click.
+    ''' Closing the window only hides it and brings the launcher back (the tile click hid and
+    ''' disabled it); the launcher reuses this editor on its next tile click.
     ''' </summary>
     Private Sub RegistryQueue_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         If Not isTornDown AndAlso e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Hide()
-            If launcherForm IsNot Nothing Then launcherForm.Show()
+            If launcherForm IsNot Nothing Then
+                launcherForm.Enabled = True
+                launcherForm.Show()
+            End If
         End If
     End Sub
 
