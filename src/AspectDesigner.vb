@@ -28,7 +28,7 @@ Partial Public NotInheritable Class AspectDesigner
     Friend WithEvents SuperTabControlPanel1 As SuperTabControlPanel
     Friend WithEvents SuperTabItem1 As SuperTabItem
     Friend WithEvents DataGridView_FiveFingerFillet As DataGridViewX
-    Friend WithEvents SuperTooltip As SuperTooltip
+    Friend WithEvents SuperTooltip1 As SuperTooltip
     Friend WithEvents Column1 As DataGridViewTextBoxColumn
     ''' <summary>
     ''' The integer, date-time and double input columns limit what their cell editors accept, unlike

@@ -15,8 +15,8 @@ Partial Public NotInheritable Class Emulator
         Return axn(index)
     End Function
 
-    Public Function ProcessProject() As StoreLayout
-        Return axb
+    Public Function ProcessProject() As PartitionConverter
+        Return axg
     End Function
 
     Public ReadOnly Property SaveGame As PartitionConverter

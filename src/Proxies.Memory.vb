@@ -122,6 +122,6 @@ End Class
 Friend NotInheritable Class MemoryTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemoryTypeRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Fishing
+        Return form.AdvTree_Trains
     End Function
 End Class

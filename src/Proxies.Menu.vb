@@ -116,7 +116,7 @@ End Class
 Friend NotInheritable Class MenuItemManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MenuItemManagerRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Tutorials
+        Return form.AdvTree_Robberies_Coach
     End Function
 End Class
 Friend NotInheritable Class MenuItemRegistryOptions

@@ -158,7 +158,7 @@ End Class
 Friend NotInheritable Class RegistryQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryQueueRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.DotNetBar.Controls.DataGridViewX
-        Return form.DataGridView_Activities
+        Return form.DataGridView_FiveFingerFillet
     End Function
 End Class
 
