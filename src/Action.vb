@@ -66,7 +66,7 @@ End Class
 Friend NotInheritable Class ActionScopeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ActionScopeSelectionSite
     Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
-        Return form.LikesLabel
+        Return form.DislikesLabel
     End Function
 End Class
 

@@ -27,9 +27,9 @@ Partial Public NotInheritable Class AspectType
 
             If _PictureStateIndex = TemplateProvider.ProcessProject(101020) Then
                 If _Load IsNot Nothing Then
-                    If _Load.ProcessProject IsNot Nothing Then
-                        If DomainContextRegistryOptions.ProcessProject(_Load.ProcessProject) Then
-                            Dim PictureIndex As Byte = ReferenceResolver.ProcessProject(_Resolver(TemplateProvider.ProcessProject(101024)), PackageDictionarySelectionSite.ProcessProject(_Load.ProcessProject))
+                    If _Load.Account IsNot Nothing Then
+                        If DomainContextRegistryOptions.ProcessProject(_Load.Account) Then
+                            Dim PictureIndex As Byte = ReferenceResolver.ProcessProject(_Resolver(TemplateProvider.ProcessProject(101024)), PackageDictionarySelectionSite.ProcessProject(_Load.Account))
                             ' The result is cached before either branch runs. A failure in the
                             ' branches therefore does not cause the request to be repeated.
                             _PictureStateIndex = PictureIndex
@@ -75,9 +75,9 @@ Partial Public NotInheritable Class AspectType
 
             If _SymbolVersion Is Nothing Then
                 If _Load IsNot Nothing Then
-                    If _Load.ProcessProject IsNot Nothing Then
-                        If DomainContextRegistryOptions.ProcessProject(_Load.ProcessProject) Then
-                            _SymbolVersion = ReferenceResolver.ReadSymbolVersion(_Resolver(TemplateProvider.ProcessProject(101052)), PackageDictionarySelectionSite.ProcessProject(_Load.ProcessProject))
+                    If _Load.Account IsNot Nothing Then
+                        If DomainContextRegistryOptions.ProcessProject(_Load.Account) Then
+                            _SymbolVersion = ReferenceResolver.ckq(_Resolver(TemplateProvider.ProcessProject(101052)), PackageDictionarySelectionSite.ProcessProject(_Load.Account))
 
 
                             If _SymbolVersion IsNot Nothing Then
@@ -147,9 +147,9 @@ Partial Public NotInheritable Class AspectType
 
         End If
 
-        If _Load.ProcessProject IsNot Nothing Then
-            If DomainContextRegistryOptions.ProcessProject(_Load.ProcessProject) Then
-                Dim UserClanFiles As Integer = PageProvider.ProcessProject(PackageDictionarySelectionSite.ProcessProject(_Load.ProcessProject), _Resolver(TemplateProvider.ProcessProject(101096)), TemplateProvider.ProcessProject(101100) <> 0)
+        If _Load.Account IsNot Nothing Then
+            If DomainContextRegistryOptions.ProcessProject(_Load.Account) Then
+                Dim UserClanFiles As Integer = PageProvider.ProcessProject(PackageDictionarySelectionSite.ProcessProject(_Load.Account), _Resolver(TemplateProvider.ProcessProject(101096)), TemplateProvider.ProcessProject(101100) <> 0)
 
                 ' With a count of zero, three action controls are switched together. Any other
                 ' count leaves them as they were.

@@ -100,16 +100,16 @@ Partial Public NotInheritable Class AspectType
 
         ' This call is required by the designer.
         InitializeComponent()
-        Me.cache = cache
+        _Load = cache
         Me.propStore = propStore
         ' The caller's array is shared, not copied, so later changes the caller makes to it are
         ' seen here.
-        Me.collapsedItems = collapsedItems
+        _Resolver = collapsedItems
         ' This runs after InitializeComponent because ImageList1 is used here. The list must hold
         ' at least five images, or index 4 throws ArgumentOutOfRangeException.
-        gameProp = ImageList1.Images(4)
-        Dim creationIndex As Integer = cks()
-        Dim templateList As String() = ckt()
+        _ExtractedImageDds = ImageList1.Images(4)
+        Dim creationIndex As Integer = GetPictureIndex()
+        Dim templateList As String() = ExtractImagesFromDdsFiles()
 
         ' Add any initialization after the InitializeComponent() call.
 

@@ -707,6 +707,10 @@ Public NotInheritable Class BuilderSettings
 			Return Me.GetFolder(name)
 		End Function
 
+		Public Function ProcessProject(ByVal name As String) As Boolean
+			Return Me.HasImage(name)
+		End Function
+
 		Public ReadOnly Property Owner As BuilderSettings
 			Get
 				Return Me.ownerSettings
@@ -789,6 +793,14 @@ Public NotInheritable Class BuilderSettings
 			Else
 				Return Me.Owner.GetRawImageData(Me)
 			End If
+		End Function
+
+		Public Function ProcessProject() As Byte()()
+			Return Me.GetIconFrames()
+		End Function
+
+		Public Function ProcessProject(ByVal requestedSize As Size, ByVal attempt As Integer) As Image
+			Return Me.GetImage(requestedSize, attempt)
 		End Function
 
 		Public Function GetIconFrames() As Byte()()

@@ -39,8 +39,8 @@ End Class
 
 Friend NotInheritable Class DomainContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DomainContextRegistryOptions
-    Friend Shared Function ProcessProject(ByVal path As String) As Boolean
-        Return Global.System.IO.File.Exists(path)
+    Friend Shared Function ProcessProject(ByVal account As RegistryQueue.AccountInfo) As Boolean
+        Return account.IsLoggedIn
     End Function
 End Class
 

@@ -123,28 +123,28 @@ Public NotInheritable Class DriveStream
     Private Sub SaveAsDiskGeneratorEventHandler(sender As Object, e As EventArgs)
         If _pageMan IsNot Nothing Then
             RibbonCtrl.DeployPackage()
-            _pageMan.DeployPackage()
+            _pageMan.SaveAs()
             RibbonCtrl.CloneTreeNode()
         End If
     End Sub
     Private Sub CompareDiskGeneratorEventHandler(sender As Object, e As EventArgs)
         If _pageMan IsNot Nothing Then
             RibbonCtrl.DeployPackage()
-            _pageMan.CloneTreeNode()
+            _pageMan.ExportImage()
             RibbonCtrl.CloneTreeNode()
         End If
     End Sub
     Private Sub RefreshDiskGeneratorEventHandler(sender As Object, e As EventArgs)
         If _pageMan IsNot Nothing Then
             RibbonCtrl.DeployPackage()
-            _pageMan.ReduceImage()
+            _pageMan.ImportImage()
             RibbonCtrl.CloneTreeNode()
         End If
     End Sub
     Private Sub SearchDiskGeneratorEventHandler(sender As Object, e As EventArgs)
         If _pageMan IsNot Nothing Then
             RibbonCtrl.DeployPackage()
-            _pageMan.SearchPage()
+            _pageMan.Save()
             RibbonCtrl.CloneTreeNode()
         End If
     End Sub

@@ -194,4 +194,16 @@ Public NotInheritable Class EmulatorLayout
     Public Sub DeployPackage()
         Clear()
     End Sub
+
+    Public Function ProcessProject() As Single
+        Return Value
+    End Function
+
+    Public Sub ProcessProject(ByVal value As UInteger)
+        BuildImage(value)
+    End Sub
+
+    Public Sub anchorTransform()
+        Clear()
+    End Sub
 End Class

@@ -452,4 +452,24 @@ Partial Public NotInheritable Class EmulatorSite
     Public Sub CloneTreeNode()
         Reset()
     End Sub
+
+    Public Function ProcessProject() As Single
+        Return Value
+    End Function
+
+    Public Function ckh() As Integer
+        Return GetImageIndex()
+    End Function
+
+    Public Sub ckj(ByVal level As Integer)
+        LoadLevel(level)
+    End Sub
+
+    Public Sub DeployPackage(ByVal value As Single)
+        SetValue(value)
+    End Sub
+
+    Public Sub proxies()
+        Reset()
+    End Sub
 End Class

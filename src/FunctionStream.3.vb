@@ -44,7 +44,7 @@ Partial Public NotInheritable Class FunctionStream
         ActivatorInfo.ProcessProject(Me, MemoryManager.ProcessProject)
         ProjectContext.ProcessProject(Me, BookmarkEditor.ProcessProject)
         PaneInfo.ProcessProject(Me, EditorList.ProcessProject)
-        Bitmap.ProcessProject(Me, ConfigOptions.ProcessProject)
+        BitmapProxy.ProcessProject(Me, ConfigOptions.ProcessProject)
         TemplateList.ProcessProject(Me, DirectoryDictionary.ProcessProject)
         OutlineEventArgs.ProcessProject(Me, MemoryManager.ProcessProject)
         PaneStack.ProcessProject(Me, BookmarkEditor.ProcessProject)
@@ -151,12 +151,12 @@ Partial Public NotInheritable Class FunctionStream
         ' AspectAttribute here and DomainProvider two steps later both take AspectResolver(8807)
         ' as their first value, followed by a Single from GetSingle. A value wanted in only one of
         ' them needs its own key, because editing the shared entry changes both.
-        ConditionSet.ProcessProject(OutlineStream.ProcessProject(Me), AspectAttribute.ProcessProject(AspectResolver.ProcessProject(8807), TemplateProvider.GetSingle(8296), TemplateProvider.ProcessProject(8300)))
+        ConditionSet.ProcessProject(OutlineStream.ProcessProject(Me), AspectAttribute.ProcessProject(AspectResolver.ProcessProject(8807), TemplateProvider.cfz(8296), TemplateProvider.ProcessProject(8300)))
         OptionsType.ProcessProject(OutlineStream.ProcessProject(Me), TemplateProvider.ProcessProject(8304))
         ClientHelper.ProcessProject(OutlineStream.ProcessProject(Me), New System.Drawing.Size(TemplateProvider.ProcessProject(8308), TemplateProvider.ProcessProject(8312)))
         ' CByte throws OverflowException when the table value lies outside 0 to 255. That stops
         ' this method partway, after all earlier steps have already run.
-        ConnectionTable.ProcessProject(OutlineStream.ProcessProject(Me), DomainProvider.ProcessProject(AspectResolver.ProcessProject(8807), TemplateProvider.GetSingle(8316), TemplateProvider.ProcessProject(8320), TemplateProvider.ProcessProject(8324), CByte(TemplateProvider.ProcessProject(8328))))
+        ConnectionTable.ProcessProject(OutlineStream.ProcessProject(Me), DomainProvider.ProcessProject(AspectResolver.ProcessProject(8807), TemplateProvider.cfz(8316), TemplateProvider.ProcessProject(8320), TemplateProvider.ProcessProject(8324), CByte(TemplateProvider.ProcessProject(8328))))
         StoreList.ProcessProject(OutlineStream.ProcessProject(Me), TemplateProvider.ProcessProject(8332))
         Dim tabSubItems As DevComponents.DotNetBar.SubItemsCollection = NetworkStream.ProcessProject(OutlineStream.ProcessProject(Me))
         ' Seven items are stored here, matching the seven members linked under OutlineStream just
@@ -172,7 +172,7 @@ Partial Public NotInheritable Class FunctionStream
         tabItems(TemplateProvider.ProcessProject(8360)) = ControlInfo.ProcessProject(Me)
         tabItems(TemplateProvider.ProcessProject(8364)) = SymbolAttribute.ProcessProject(Me)
         ClientSettings.ProcessProject(tabSubItems, tabItems)
-        TreeNodeCollection.ProcessProject(OutlineStream.ProcessProject(Me), TemplateProvider.ProcessProject(8368))
+        TreeNodeCollectionProxy.ProcessProject(OutlineStream.ProcessProject(Me), TemplateProvider.ProcessProject(8368))
         ActivatorStream.ProcessProject(OutlineStream.ProcessProject(Me), AspectResolver.ProcessProject(9982))
         ' Each page block from here on follows one sequence. It links the inner member under the
         ' page, sets the page's values, and pairs the page with its item through
@@ -487,7 +487,7 @@ Partial Public NotInheritable Class FunctionStream
         BitmapStream.ProcessProject(DatabaseToken.ProcessProject(Me), AspectResolver.ProcessProject(11090))
         ' This is the only size in the method built from Singles, so fractional table values are
         ' kept rather than truncated.
-        NodeContext.ProcessProject(Me, New System.Drawing.SizeF(TemplateProvider.GetSingle(9464), TemplateProvider.GetSingle(9468)))
+        NodeContext.ProcessProject(Me, New System.Drawing.SizeF(TemplateProvider.cfz(9464), TemplateProvider.cfz(9468)))
         ConnectionSerializer.ProcessProject(Me, TemplateProvider.ProcessProject(9472))
         DeviceStream.ProcessProject(Me, CommandTree.ProcessProject)
         ' Me takes VectorLayout only after every member beneath it has been linked and configured.

@@ -891,6 +891,9 @@ Friend NotInheritable Class DiskDesigner
 End Class
 Friend NotInheritable Class DiskDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskDesignerRegistryOptions
+    Friend Shared Function ProcessProject(ByVal form As MultipartForm, ByVal fileName As String, ByVal data As Byte()) As String
+        Return form.UploadFile(fileName, data)
+    End Function
 End Class
 Friend NotInheritable Class DiskDictionary
     Protected Friend Shared ReadOnly lastCaption As DiskDictionary

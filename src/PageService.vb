@@ -1,4 +1,5 @@
 Imports DevComponents.AdvTree
+Imports SaveData = RedDeadRedemptionSaveEditor.Stub
 
 Public NotInheritable Class PageService
     Private CurrentSave As SaveData = Nothing
@@ -25,7 +26,7 @@ Public NotInheritable Class PageService
         If save IsNot Nothing Then
             If save.IsLoaded Then
                 Dim nodes As List(Of Node) = New List(Of Node)
-                For Each pair As KeyValuePair(Of String, SaveData.Setting) In save.Settings
+                For Each pair As KeyValuePair(Of String, SaveData.DataNode) In save.Nodes
                     ' ImageWidth, ImageHeight and ImageSize stay out of the tree because SaveTo
                     ' rewrites them from the thumbnail, so any edit there would be overwritten.
                     If pair.Value.Name <> "ImageWidth" Then
@@ -38,7 +39,7 @@ Public NotInheritable Class PageService
                                 node.Tag = pair
                                 node.Text = pair.Value.Name
                                 node.Editable = False
-                                For Each child As SaveData.Setting In pair.Value.GetChildren()
+                                For Each child As SaveData.DataNode In pair.Value.GetChildren()
                                     node.Nodes.Add(CreateNode(child))
                                     ServerToken.DoEvents()
                                 Next
@@ -52,7 +53,7 @@ Public NotInheritable Class PageService
                 AdvTree_Settings.Nodes.AddRange(nodes.ToArray())
                 TextBox_TITLE.Text = save.Title
                 TextBox_Description.Text = save.Description
-                PictureBox_Main.BackgroundImage = ServerToken.ProcessProject(save.Thumbnail, CType(Nothing, Exception), Nothing)
+                PictureBox_Main.BackgroundImage = ServerToken.ProcessProject(save.Data, CType(Nothing, Exception), Nothing)
                 PictureBox_Main.Refresh()
                 MainPanel.Enabled = True
                 ServerToken.DoEvents()
@@ -75,14 +76,14 @@ Public NotInheritable Class PageService
         ServerToken.DoEvents()
     End Sub
 
-    Private Function CreateNode(setting As SaveData.Setting) As Node
+    Private Function CreateNode(setting As SaveData.DataNode) As Node
         Dim node As Node = New Node()
         NodeList.Add(node)
         node.Tag = setting
         node.Editable = False
         If setting.GetChildren().Count() > 0 Then
             node.Text = setting.Name
-            For Each child As SaveData.Setting In setting.GetChildren()
+            For Each child As SaveData.DataNode In setting.GetChildren()
                 node.Nodes.Add(CreateNode(child))
                 ServerToken.DoEvents()
             Next
@@ -114,14 +115,14 @@ Public NotInheritable Class PageService
                 For Each node As Node In NodeList
                     node.Expanded = True
                     If node.Editable Then
-                        Dim setting As SaveData.Setting = TryCast(node.Tag, SaveData.Setting)
+                        Dim setting As SaveData.DataNode = TryCast(node.Tag, SaveData.DataNode)
                         If setting IsNot Nothing Then
                             setting.Value = node.Text
                         End If
                     End If
                     ServerToken.DoEvents()
                 Next
-                For Each pair As KeyValuePair(Of String, SaveData.Setting) In CurrentSave.Settings
+                For Each pair As KeyValuePair(Of String, SaveData.DataNode) In CurrentSave.Nodes
                     If pair.Value.Name = "ImageWidth" Then
                         ' Each of these settings keeps its value in its first child. Width and
                         ' height come from the displayed image, so they follow an imported
@@ -132,7 +133,7 @@ Public NotInheritable Class PageService
                     ElseIf pair.Value.Name = "ImageSize" Then
                         ' This is the thumbnail's byte count. For example, a 10485760-byte import
                         ' stores "10485760".
-                        pair.Value.GetChildren()(0).Value = CStr(CurrentSave.Thumbnail.Length)
+                        pair.Value.GetChildren()(0).Value = CStr(CurrentSave.Data.Length)
                     End If
                     ServerToken.DoEvents()
                 Next
@@ -151,7 +152,7 @@ Public NotInheritable Class PageService
                 dialog.Title = ServerToken.GetText("Export image")
                 dialog.Filter = ServerToken.GetText("Image filter")
                 If dialog.ShowDialog() = DialogResult.OK Then
-                    If ServerToken.WriteFile(dialog.FileName, CurrentSave.Thumbnail, True) Then
+                    If ServerToken.WriteFile(dialog.FileName, CurrentSave.Data, True) Then
                         MessageBox.Show(ServerToken.GetText("Image exported"), ServerToken.GetText("Export"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 End If
@@ -176,7 +177,7 @@ Public NotInheritable Class PageService
                             ServerToken.DoEvents()
                             ' The file's bytes are stored unchanged, and only after they decode as
                             ' an image.
-                            CurrentSave.Thumbnail = data
+                            CurrentSave.Data = data
                             MessageBox.Show(ServerToken.GetText("Image imported"), ServerToken.GetText("Import"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If

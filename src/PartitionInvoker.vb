@@ -31,6 +31,32 @@ Public NotInheritable Class PartitionInvoker
 
     Dim opc As Boolean = False
 
+    ''' <summary>
+    ''' The entered name, as the horses page reads it.
+    ''' </summary>
+    Public ReadOnly Property DeployPackage As String
+        Get
+            Return EnteredName
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The name the dialog was opened with.
+    ''' </summary>
+    Public ReadOnly Property ProcessProject As String
+        Get
+            Return TextBox_Name.WatermarkText
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The dialog holds no save, so it knows no bundle names; the horses page checks them itself
+    ''' and opens the dialog with skipExistsCheck set.
+    ''' </summary>
+    Private Shared Function SaveBundleExists(ByVal name As String) As Boolean
+        Return False
+    End Function
+
     Private Sub Button_Submit_Click(sender As Object, e As EventArgs) Handles Button_Submit.Click
         ' With skipExistsCheck set, any name closes the dialog without the overwrite prompt.
         If opc Then

@@ -70,9 +70,9 @@ Public NotInheritable Class PathEditor
     Private Sub MyButton_Click(sender As Object, e As EventArgs) Handles MyButton.Click
         Dim IsTreeNode As Boolean = ServerToken.ProcessProject(currentDirectory)
         If currentDirectory IsNot Nothing Then
-            If currentDirectory.ProcessProject IsNot Nothing Then
-                If DomainContextRegistryOptions.ProcessProject(currentDirectory.ProcessProject) Then
-                    ReduceImage(ContextScopeRegistryOptions.ProcessProject(currentDirectory.ProcessProject), ServerToken.DeployPackage(AspectResolver.ProcessProject(90841)))
+            If currentDirectory.Account IsNot Nothing Then
+                If DomainContextRegistryOptions.ProcessProject(currentDirectory.Account) Then
+                    ReduceImage(ContextScopeRegistryOptions.ProcessProject(currentDirectory.Account), ServerToken.DeployPackage(AspectResolver.ProcessProject(90841)))
                 End If
             End If
         End If

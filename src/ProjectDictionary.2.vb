@@ -34,7 +34,7 @@ Partial Public NotInheritable Class ProjectDictionary
     ''' </summary>
     Public Sub New(ByVal lastCaption As RegistryQueue)
 
-        ProcessProject()
+        InitializeComponent()
 
         Dim headerButton As DevComponents.DotNetBar.ButtonX = StreamListSelectionSite.ProcessProject(Me)
         Dim converter As BuilderSettings.SymbolConverter = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(74276)))

@@ -149,7 +149,7 @@ Partial Public NotInheritable Class ProjectDictionary
             ServerToken.cis()
         Next
         emulatorSites(TemplateProvider.ProcessProject(105304)) = New EmulatorSite(ImageFactoryRegistryOptions.ProcessProject(CharacterImages), TemplateProvider.cfz(105308), ServerToken.DeployPackage(AspectResolver.ProcessProject(99365)), TemplateProvider.ProcessProject(105312) <> 0)
-        AddHandler emulatorSites(TemplateProvider.ProcessProject(105316)).ProcessProject, New EmulatorSite.ActionTree(AddressOf ProcessProject)
+        AddHandler emulatorSites(TemplateProvider.ProcessProject(105316)).ValueChanged, New EmulatorSite.ActionTree(AddressOf ProcessProject)
         ToolbarCollection.ProcessProject(LineSiteRegistryOptions.ProcessProject(emulatorSites(TemplateProvider.ProcessProject(105320))), New EventHandler(AddressOf SplitMenuItem))
         PartitionDesigner.ProcessProject(LIHelmetImages)
         PartitionDesigner.ProcessProject(LIForsakensImages)
@@ -175,8 +175,8 @@ Partial Public NotInheritable Class ProjectDictionary
         Next
         emulatorLayouts(TemplateProvider.ProcessProject(105360)) = New EmulatorLayout(ImageFactoryRegistryOptions.ProcessProject(GearsImages), TemplateProvider.ProcessProject(105364), TemplateProvider.ProcessProject(105368) <> 0, ServerToken.DeployPackage(AspectResolver.ProcessProject(99472)), TemplateProvider.ProcessProject(105372) <> 0)
         emulatorLayouts(TemplateProvider.ProcessProject(105376)) = New EmulatorLayout(ImageFactoryRegistryOptions.ProcessProject(TrailsImages), TemplateProvider.ProcessProject(105380), TemplateProvider.ProcessProject(105384) <> 0, ServerToken.DeployPackage(AspectResolver.ProcessProject(99505)), TemplateProvider.ProcessProject(105388) <> 0)
-        AddHandler emulatorLayouts(TemplateProvider.ProcessProject(105392)).ProcessProject, New EmulatorLayout.StreamOptions(AddressOf ProcessProject)
-        AddHandler emulatorLayouts(TemplateProvider.ProcessProject(105396)).ProcessProject, New EmulatorLayout.StreamOptions(AddressOf ProcessProject)
+        AddHandler emulatorLayouts(TemplateProvider.ProcessProject(105392)).Build, New EmulatorLayout.StreamOptions(AddressOf ProcessProject)
+        AddHandler emulatorLayouts(TemplateProvider.ProcessProject(105396)).Build, New EmulatorLayout.StreamOptions(AddressOf ProcessProject)
         PartitionDesigner.ProcessProject(GearsImages)
         PartitionDesigner.ProcessProject(TrailsImages)
         DomainOptions.ProcessProject(emulatorLayouts(TemplateProvider.ProcessProject(105400)), CObj(FormToken.ProcessProject(ConfigCollectionSelectionSite.ProcessProject(Me))))

@@ -104,7 +104,7 @@ End Class
 Friend NotInheritable Class MethodStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MethodStackRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As PathEditor) As Global.System.Windows.Forms.DataGridViewTextBoxColumn
-        Return form.Column2
+        Return form.Column3
     End Function
 End Class
 Friend NotInheritable Class MethodStreamRegistryOptions

@@ -19,8 +19,8 @@ Friend NotInheritable Class PackageConverterRegistryOptions
 End Class
 Friend NotInheritable Class PackageDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As PackageDictionarySelectionSite
-    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As String
-        Return file.FullName
+    Friend Shared Function ProcessProject(ByVal account As RegistryQueue.AccountInfo) As String
+        Return account.UserId
     End Function
 End Class
 Friend NotInheritable Class PackageInvoker

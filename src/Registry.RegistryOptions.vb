@@ -280,6 +280,9 @@ End Class
 
 Friend NotInheritable Class FileProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileProviderRegistryOptions
+    Friend Shared Function ProcessProject(ByVal text As String) As String
+        Return text.Trim()
+    End Function
 End Class
 
 Friend NotInheritable Class FileQueueRegistryOptions

@@ -910,7 +910,7 @@ End Class
 
 Friend NotInheritable Class StoreSelectionSite
 
-    Friend Shared lastCaption As StubType
+    Friend Shared lastCaption As Stub
 
 End Class
 

@@ -136,7 +136,8 @@ Public NotInheritable Class Stub
             bw.ProcessProject(0UI, VectorDesigner.SelectionSerializer.BigEndian)
             bw.ProcessProject(CUInt(descriptionBytes.Length), VectorDesigner.SelectionSerializer.BigEndian)
             bw.ProcessProject(descriptionBytes, VectorDesigner.SelectionSerializer.BigEndian)
-            bw.ProcessProject(0UI, VectorDesigner.SelectionSerializer.BigEndian)
+            ' The end marker that Load checks in the file's last four bytes.
+            bw.ProcessProject(&H5337404EUI, VectorDesigner.SelectionSerializer.BigEndian)
             Dim totalSize As UInteger = CUInt(bw.DeployPackage)
             bw.Flush()
             ' Back-filling can only happen after every section is written, because the offsets are
@@ -154,12 +155,13 @@ Public NotInheritable Class Stub
             If Not String.IsNullOrWhiteSpace(path) Then targetPath = path
             bw = New VectorDesigner(targetPath)
             ' The title id, the 0x14 header bytes and the 0x40 extra bytes go back in the same
-            ' order Load read them, followed directly by the rebuilt buffer.
+            ' order Load read them, followed directly by the rebuilt buffer. The buffer's fields are
+            ' already in file order, so it is written as it is (a big-endian write would reverse it).
             bw.DeployPackage = &H2E8
             bw.ProcessProject(titleId, VectorDesigner.SelectionSerializer.BigEndian)
             bw.ProcessProject(headerBytes, VectorDesigner.SelectionSerializer.BigEndian)
             bw.ProcessProject(headerExtra, VectorDesigner.SelectionSerializer.BigEndian)
-            bw.ProcessProject(fileBuffer, VectorDesigner.SelectionSerializer.BigEndian)
+            bw.ProcessProject(fileBuffer, VectorDesigner.SelectionSerializer.LittleEndian)
             bw.Flush()
             bw.ProcessProject(True)
             fileBuffer = Nothing
@@ -226,12 +228,13 @@ Public NotInheritable Class Stub
         Try
             If Nodes IsNot Nothing Then
                 Dim section As String = ""
-                Using enumerator = Nodes.GetEnumerator
+                Using enumerator As IEnumerator(Of KeyValuePair(Of String, DataNode)) = Nodes.GetEnumerator
                     While enumerator.MoveNext
                         Dim current = enumerator.Current
-                        section = section & """" & current.Value.Name & ""
+                        ' Each entry is written as an element named after its node, as ParseXml read it.
+                        section = section & "<" & current.Value.Name & ">"
                         If current.Value.HasNestedChildren() Then section = section & ""
-                        If current.Value.GetChildren().Count > 1 Then
+                        If current.Value.GetChildren().Count > 0 Then
                             For Each i In current.Value.GetChildren()
                                 If i Is current.Value.GetChildren()(current.Value.GetChildren().Count - 1) Then
                                     section = section & FormatNode(i)
@@ -243,10 +246,10 @@ Public NotInheritable Class Stub
                             section = section & vbCrLf
                         End If
                         If current.Value.HasNestedChildren() Then
-                            section = section & ""
+                            section = section & "</" & current.Value.Name & ">"
                             Continue While
                         End If
-                        section = section & vbCrLf
+                        section = section & "</" & current.Value.Name & ">" & vbCrLf
                     End While
                 End Using
                 section = section & vbCrLf
@@ -266,8 +269,10 @@ Public NotInheritable Class Stub
 
     Private Function FormatNode(ByVal node As DataNode) As String
         Dim value As String = ""
-        If node.GetChildren().Count > 1 Then
-            value = value & """" & node.Name & ""
+        ' An element is written under its node name and holds its children's values; a "#text"
+        ' node (the text ParseXml read as a child) is written as the bare text.
+        If node.GetChildren().Count > 0 Then
+            value = value & "<" & node.Name & ">"
             For Each i In node.GetChildren()
                 If i Is node.GetChildren()(node.GetChildren().Count - 1) Then
                     value = value & i.Value
@@ -275,18 +280,19 @@ Public NotInheritable Class Stub
                     value = value & i.Value & vbCrLf
                 End If
             Next
+            value = value & "</" & node.Name & ">"
         ElseIf node.Parent.Name = "" Then
             value = value & """" & node.Value & """"
         ElseIf node.Parent.Name = "" Then
             value = value & """" & node.Value & """"
-        ElseIf node.Name = "" Then
+        ElseIf node.Name = "#text" Then
             If String.IsNullOrWhiteSpace(node.Value) Then
                 value = value & ""
             Else
                 value = value & node.Value
             End If
         Else
-            value = value & node.Value
+            value = value & "<" & node.Name & ">" & node.Value & "</" & node.Name & ">"
         End If
         Return value
     End Function

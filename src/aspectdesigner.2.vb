@@ -400,6 +400,13 @@ Partial Public NotInheritable Class AspectDesigner
 
 
         ' Done
+        yx = lastCaption
+        zb = groupNodes : zc = listNodes : zd = entryNodes : ze = itemNodes : zf = detailNodes
+        zg = valueNodes : zh = recordNodes : zi = propertyNodes : zj = elementNodes
+        servFirstVirtualBlockDataRow = scriptRows : legSecondVirtualBlockDataRow = comboRows
+        namIntValueTypeNode3 = groupNodes : indHashValueTypeNode4 = listNodes : resHashValueTypeNode6 = entryNodes
+        dictionaryUnknownDataNode7 = itemNodes : enumSelectionsValueTypeNode10 = detailNodes : enumSelectionsValueTypeNode6 = valueNodes
+        floatSettingsTreeNode17 = recordNodes : floatSettingsCheckableTreeNode26 = propertyNodes : floatSettingsCheckableTreeNode15 = elementNodes
         ChangeContext = lastCaption
     End Sub
 End Class
