@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public NotInheritable Class AspectDesigner
     Inherits UserControl
 

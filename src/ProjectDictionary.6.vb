@@ -75,7 +75,7 @@ Partial Public NotInheritable Class ProjectDictionary
                 End Try
 
                 Try
-                    with_comparer.Key.constNode()
+                    with_comparer.Key.Clear()
                 Catch ex As Exception
 
                 End Try
@@ -84,7 +84,7 @@ Partial Public NotInheritable Class ProjectDictionary
             Next
 
             Try
-                last_sorter.Key.constNode()
+                last_sorter.Key.Clear()
             Catch ex As Exception
 
             End Try
@@ -134,15 +134,15 @@ Partial Public NotInheritable Class ProjectDictionary
                         Dim progress_bar As EmulatorManager = AspectServiceSelectionSite.lastCaption
 
                         Try
-                            Me.globOptions.fuzzyImage(0 <> 0, 0 <> 0)
+                            Me.globOptions.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
                             progress_bar = New EmulatorManager(Me.newDecoder)
                             With progress_bar
-                                .exc_properties(Me.newTraceDirector(Me.newHistoryComparer(Path.barGrayscale(MainResource.PxBUTTON_4551)._XScale(MainResource.PxOPTION_Button74276)._MinimumButtonSize(New Size))))
+                                .exc_properties(ServerToken.cip(MainResource.PxBUTTON_4551).clo(MainResource.PxOPTION_Button74276).ProcessProject(New Size, 0))
 
                                 ' Appends the selection's title to the dialog's existing caption.
-                                .Text = .Text & MainResource.PxTITLE_9956 & Me.newDecoder.GetTitle()
+                                .Text = .Text & MainResource.PxTITLE_9956 & Me.newDecoder.coz()
 
-                                Me.globOptions.fuzzyImage(0 <> 0, 0 <> 0)
+                                Me.globOptions.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
                                 ' Modal, with globOptions as owner, so the call blocks until the
                                 ' dialog closes.
                                 Dim dialog_result As DialogResult = .ShowDialog(Me.globOptions)
@@ -174,12 +174,51 @@ Partial Public NotInheritable Class ProjectDictionary
 
                         progress_bar = AspectServiceSelectionSite.lastCaption
 
-                        Me.globOptions.fuzzyImage(0 <> 0, 0 <> 0)
+                        Me.globOptions.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
                     End If
                 End If
             End If
         End If
     End Sub
+
+#Region "Teardown steps"
+    ''' <summary>
+    ''' The Nothing values the teardown resets the fields to.
+    ''' </summary>
+    Private ReadOnly new_options As ProjectDictionaryDefaults = Nothing
+
+    Private Sub startDecoder(ByVal tree As AdvTree)
+        tree.SuspendLayout()
+    End Sub
+
+    Private Sub typeImage(ByVal tree As AdvTree)
+        tree.ResumeLayout()
+    End Sub
+
+    Private Sub saveFile(ByVal nodes As NodeCollection)
+        nodes.Clear()
+    End Sub
+
+    Private Sub removeForm(ByVal nodes As NodeCollection)
+        nodes.Clear()
+    End Sub
+
+    Private Sub groupEncoders(ByVal table As SortedDictionary(Of WindowStack, SortedDictionary(Of WindowStack, WindowStack())))
+        If table IsNot Nothing Then table.Clear()
+    End Sub
+
+    Private Sub buildFrame(ByVal node As Node, ByVal picture As Image)
+        node.Image = picture
+    End Sub
+
+    Private Sub saveStory(ByVal node As Node)
+        node.Remove()
+    End Sub
+
+    Private Sub traceInner()
+        Me.Dispose()
+    End Sub
+#End Region
 
     Private Sub SplitMenuItem(sender As Object, e As System.EventArgs)
         Me.ReduceImage()

@@ -10,3 +10,37 @@ Friend NotInheritable Class TreeNodeCollectionProxy
         control.TabStyle = CType(value, DevComponents.DotNetBar.eSuperTabStyle)
     End Sub
 End Class
+Friend NotInheritable Class SelectionHelper
+    Protected Friend Shared ReadOnly lastCaption As SelectionHelper
+    Friend Shared Function setGrayScale(ByVal form As ProjectDictionary) As DevComponents.AdvTree.AdvTree
+        Return form.AdvTree1
+    End Function
+End Class
+Friend NotInheritable Class ScaledSize
+    Protected Friend Shared ReadOnly lastCaption As ScaledSize
+    Friend Shared Function handleFailure(ByVal tree As DevComponents.AdvTree.AdvTree) As DevComponents.AdvTree.NodeCollection
+        Return tree.Nodes
+    End Function
+End Class
+Friend NotInheritable Class UpdateList
+    Protected Friend Shared ReadOnly lastCaption As UpdateList
+    Friend Shared Function drawFragment(ByVal tree As DevComponents.AdvTree.AdvTree) As DevComponents.AdvTree.NodeCollection
+        Return tree.SelectedNodes
+    End Function
+End Class
+Friend NotInheritable Class ClientTable
+    Protected Friend Shared ReadOnly lastCaption As ClientTable
+    Friend Shared Function ProcessProject(ByVal cells As Global.System.Windows.Forms.DataGridViewCellCollection, ByVal index As Integer) As Global.System.Windows.Forms.DataGridViewCell
+        Return cells(index)
+    End Function
+End Class
+Partial Friend NotInheritable Class PartitionConverterRegistryOptions
+    Friend Shared Function ProcessProject(ByVal e As Global.System.Windows.Forms.DataGridViewCellEventArgs) As Integer
+        Return e.ColumnIndex
+    End Function
+End Class
+Partial Friend NotInheritable Class ActivityResolverRegistryOptions
+    Friend Shared Function ProcessProject(ByVal value As Global.System.TimeSpan) As Double
+        Return value.TotalSeconds
+    End Function
+End Class
