@@ -2,6 +2,6 @@
 # Builds the program, the DotNetBar stand-in and the tests, then runs the tests under Mono and Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build tests/RedDeadRedemptionSaveEditor.Tests.vbproj -nologo -v:q
+dotnet build tests/RedDeadRedemptionSaveEditor.Tests.vbproj -nologo -v:q -clp:ErrorsOnly
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 xvfb-run -a mono "$runner" tests/bin/Debug/net48/RedDeadRedemptionSaveEditor.Tests.dll -noshadow -parallel none
