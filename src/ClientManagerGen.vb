@@ -97,8 +97,8 @@ Friend NotInheritable Class BitmapServiceRegistryOptions
 End Class
 Friend NotInheritable Class BitmapServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapServiceSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As Object()
-        Return New Object(length - 1) {}
+    Friend Shared Function ProcessProject(ByVal length As Integer) As EmulatorSite()
+        Return New EmulatorSite(length - 1) {}
     End Function
 End Class
 Friend NotInheritable Class BitmapSet

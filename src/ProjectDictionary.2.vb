@@ -1,15 +1,12 @@
 Partial Public NotInheritable Class ProjectDictionary
     Inherits System.Windows.Forms.UserControl
 
-    Private releaseReference As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
     Private treeCharm As Image = PcitureServiceSelectionSite.lastCaption
     Private scopeResolver As Image = PcitureServiceSelectionSite.lastCaption
-    Private _appInstance As Object = BitmapServiceSelectionSite.ProcessProject(TemplateProvider.ProcessProject(106472))
-    Private _fileSelector As Object = MethodLoaderSelectionSite.ProcessProject(TemplateProvider.ProcessProject(106476))
-    Private _logSelector As Boolean = TemplateProvider.ProcessProject(106480) <> 0
+    Private emulatorSites As EmulatorSite() = BitmapServiceSelectionSite.ProcessProject(TemplateProvider.ProcessProject(106472))
+    Private emulatorLayouts As EmulatorLayout() = MethodLoaderSelectionSite.ProcessProject(TemplateProvider.ProcessProject(106476))
     Private _previewServices As Image() = AssistantContextSelectionSite.ProcessProject(TemplateProvider.ProcessProject(106484))
-    Private selectedScope As Object = Nothing
-    Private _renderLogo As Integer = TemplateProvider.ProcessProject(106488)
+    Private MaxMenu As Integer = TemplateProvider.ProcessProject(106488)
     ''' <summary>
     ''' SortedDictionary keys are ordered by WindowStack's default comparison, so lookups and tree
     ''' order follow that comparison.
@@ -25,8 +22,6 @@ Partial Public NotInheritable Class ProjectDictionary
     ''' the second list.
     ''' </summary>
     Private imageNodeTable As New SortedDictionary(Of WindowStack, SortedDictionary(Of WindowStack, DevComponents.AdvTree.Node))
-    Private _viewportSelector As Boolean = TemplateProvider.ProcessProject(106492) <> 0
-    Private editorLayout As Object = EditorHelperSelectionSite.lastCaption
 
     ''' <summary>
     ''' lastCaption receives progress calls during both loops and supplies part of suffixesList. It
@@ -45,11 +40,11 @@ Partial Public NotInheritable Class ProjectDictionary
         Dim imageSize As Size = Nothing
         ConfigListSelectionSite.ProcessProject(imageSize)
         DialogSite.ProcessProject(headerButton, converter.ProcessProject(imageSize, TemplateProvider.ProcessProject(106496)))
-        ' These assignments override the field initializers. _logSelector is set once more at 415,
+        ' These assignments override the field initializers. bfo is set once more at 415,
         ' after loading finishes.
-        _logSelector = TemplateProvider.ProcessProject(106500) <> 0
-        _viewportSelector = TemplateProvider.ProcessProject(106504) <> 0
-        releaseReference = lastCaption
+        bfo = TemplateProvider.ProcessProject(106500) <> 0
+        bfv = TemplateProvider.ProcessProject(106504) <> 0
+        bfj = lastCaption
 
         DriveScope.ProcessProject(WindowSetSelectionSite.ProcessProject(Me), ServerToken.CloneTreeNode(TemplateProvider.cfz(106508)))
         DriveScope.ProcessProject(TemplateFactorySelectionSite.ProcessProject(Me), ServerToken.CloneTreeNode(TemplateProvider.cfz(106512)))
@@ -530,7 +525,7 @@ Partial Public NotInheritable Class ProjectDictionary
         ImageScopeRegistryOptions.ProcessProject(ignoreList)
         ignoreList = PathManagerSelectionSite.lastCaption
         Dim result As Boolean = ServerToken.CloneTreeNode()
-        _logSelector = TemplateProvider.ProcessProject(107328) <> 0
+        bfo = TemplateProvider.ProcessProject(107328) <> 0
         ' SearchPage runs last, after fileStack, windowChain and imageNodeTable are fully built.
         SearchPage()
     End Sub

@@ -13,14 +13,6 @@ Partial Public NotInheritable Class ProjectDictionary
 
     Private components As System.ComponentModel.IContainer
 
-    Private activeQueue As RegistryQueue
-    Private baseImage As Image
-    Private overlayImage As Image
-    Private emulatorSites As EmulatorSite()
-    Private emulatorLayouts As EmulatorLayout()
-    Private AriImages As Image()
-    Private CarouselSets As PcitureSet
-    Private MaxMenu As Integer
 
     Private Function ProcessProject(imagePack As BuilderSettings.DockingPaneEditor, itemId As String, barId As String, extension As String) As Image
         Dim thumbSize As Size
@@ -189,10 +181,10 @@ Partial Public NotInheritable Class ProjectDictionary
         ServerInfo.ProcessProject(emulatorLayouts(TemplateProvider.ProcessProject(105428)))
     End Sub
     Private Function ProcessProject(value As Double) As Image
-        If value <= TemplateProvider.cga(105432) Then Return baseImage
+        If value <= TemplateProvider.cga(105432) Then Return treeCharm
         Dim num As Single = CSng(value * TemplateProvider.cga(105440))
         If num > TemplateProvider.cfz(105448) Then num = TemplateProvider.cfz(105452)
-        Return ServerToken.ProcessProject(baseImage, ServerToken.PrintForm(overlayImage, TemplateProvider.ProcessProject(105456), TemplateProvider.ProcessProject(105460), CInt(StubTable.ProcessProject(num)), DirectoryTypeRegistryOptions.ProcessProject(overlayImage)), TemplateProvider.cfz(105464), TemplateProvider.cfz(105468))
+        Return ServerToken.ProcessProject(treeCharm, ServerToken.PrintForm(scopeResolver, TemplateProvider.ProcessProject(105456), TemplateProvider.ProcessProject(105460), CInt(StubTable.ProcessProject(num)), DirectoryTypeRegistryOptions.ProcessProject(scopeResolver)), TemplateProvider.cfz(105464), TemplateProvider.cfz(105468))
     End Function
     Private Function ckx(value As Double) As String
         Dim buttonName As String = ServerToken.DeployPackage(AspectResolver.ProcessProject(99538))
@@ -222,55 +214,55 @@ Partial Public NotInheritable Class ProjectDictionary
         EditorInfo.ProcessProject(ActivatorConverterSelectionSite.ProcessProject(Me), ProcessProject(value))
     End Sub
     Private Sub ReduceImage()
-        If activeQueue IsNot Nothing AndAlso CarouselSets IsNot Nothing Then
+        If bfj IsNot Nothing AndAlso bfq IsNot Nothing Then
             Dim ofps As Single = TemplateProvider.cfz(105488)
             If DeploymentTypeSelectionSite.ProcessProject(DriveTreeSelectionSite.ProcessProject(TreeNodeConverterRegistryOptions.ProcessProject(emulatorSites(TemplateProvider.ProcessProject(105492)))), ofps) Then
-                CarouselSets.cbx = ofps
+                bfq.cbx = ofps
                 Return
             End If
             Dim result As DialogResult = GroupProvider.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(99605)), ServerToken.DeployPackage(AspectResolver.ProcessProject(99694)), CType(TemplateProvider.ProcessProject(105496), MessageBoxButtons), CType(TemplateProvider.ProcessProject(105500), MessageBoxIcon))
         End If
     End Sub
     Private Sub ProcessProject(sender As EmulatorSite)
-        If activeQueue IsNot Nothing AndAlso CarouselSets IsNot Nothing AndAlso sender IsNot Nothing Then
+        If bfj IsNot Nothing AndAlso bfq IsNot Nothing AndAlso sender IsNot Nothing Then
             If sender Is emulatorSites(TemplateProvider.ProcessProject(105504)) Then
-                CarouselSets.cbx = sender.ProcessProject
-                CarouselSets.dataList = sender.ckh()
-                sender.DeployPackage(CarouselSets.cbx)
+                bfq.cbx = sender.ProcessProject
+                bfq.dataList = sender.ckh()
+                sender.DeployPackage(bfq.cbx)
             End If
         End If
     End Sub
     Private Sub ProcessProject(sender As EmulatorLayout)
-        If activeQueue IsNot Nothing AndAlso CarouselSets IsNot Nothing AndAlso sender IsNot Nothing Then
+        If bfj IsNot Nothing AndAlso bfq IsNot Nothing AndAlso sender IsNot Nothing Then
             If sender Is emulatorLayouts(TemplateProvider.ProcessProject(105508)) Then
-                PathEditorSelectionSite.ProcessProject(CarouselSets.ccc, TemplateProvider.ProcessProject(105512)).lastCaption = CInt(StubTable.ProcessProject(sender.ProcessProject))
+                PathEditorSelectionSite.ProcessProject(bfq.ccc, TemplateProvider.ProcessProject(105512)).lastCaption = CInt(StubTable.ProcessProject(sender.ProcessProject))
             ElseIf sender Is emulatorLayouts(TemplateProvider.ProcessProject(105516)) Then
-                PathEditorSelectionSite.ProcessProject(CarouselSets.ccc, TemplateProvider.ProcessProject(105520)).lastCaption = CInt(StubTable.ProcessProject(sender.ProcessProject))
+                PathEditorSelectionSite.ProcessProject(bfq.ccc, TemplateProvider.ProcessProject(105520)).lastCaption = CInt(StubTable.ProcessProject(sender.ProcessProject))
             End If
         End If
     End Sub
     Private Sub SearchPage()
         ServerToken.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me))
         ControlSite.ProcessProject(ImageToken.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me)))
-        If activeQueue IsNot Nothing Then
+        If bfj IsNot Nothing Then
             Dim showWarning As Boolean = TemplateProvider.ProcessProject(105524) <> 0
-            For Each pictureSet As PcitureSet In activeQueue.ProcessProject.ProcessProject.bte
+            For Each pictureSet As PcitureSet In bfj.ProcessProject.ProcessProject.bte
                 If pictureSet IsNot Nothing AndAlso pictureSet.DeployPackage Then
                     If Not ProcessProject(pictureSet, TemplateProvider.ProcessProject(105528) <> 0) Then showWarning = TemplateProvider.ProcessProject(105532) <> 0
                     Dim cntItem As ComboItem = PluginSerializer.ProcessProject()
                     If pictureSet.firstGenerator = 0 Then
                         DirectoryContextRegistryOptions.ProcessProject(cntItem, EmulatorFactorySelectionSite.lastCaption)
-                        AspectTypeSelectionSite.ProcessProject(cntItem, AriImages(TemplateProvider.ProcessProject(105536)))
+                        AspectTypeSelectionSite.ProcessProject(cntItem, _previewServices(TemplateProvider.ProcessProject(105536)))
                         SymbolProvider.ProcessProject(cntItem, ServerToken.DeployPackage(AspectResolver.ProcessProject(99783)))
                     Else
                         DirectoryContextRegistryOptions.ProcessProject(cntItem, pictureSet)
                         SymbolProvider.ProcessProject(cntItem, pictureSet.coz())
                         If pictureSet.ProcessProject() Then
-                            AspectTypeSelectionSite.ProcessProject(cntItem, AriImages(TemplateProvider.ProcessProject(105540)))
+                            AspectTypeSelectionSite.ProcessProject(cntItem, _previewServices(TemplateProvider.ProcessProject(105540)))
                         ElseIf ViewScope.ProcessProject(ImageToken.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me))) = 0 Then
-                            AspectTypeSelectionSite.ProcessProject(cntItem, AriImages(TemplateProvider.ProcessProject(105544)))
+                            AspectTypeSelectionSite.ProcessProject(cntItem, _previewServices(TemplateProvider.ProcessProject(105544)))
                         Else
-                            AspectTypeSelectionSite.ProcessProject(cntItem, AriImages(TemplateProvider.ProcessProject(105548)))
+                            AspectTypeSelectionSite.ProcessProject(cntItem, _previewServices(TemplateProvider.ProcessProject(105548)))
                         End If
                     End If
                     Dim z As Integer = MethodScope.ProcessProject(ImageToken.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me)), cntItem)
@@ -298,10 +290,10 @@ Partial Public NotInheritable Class ProjectDictionary
         End If
     End Sub
     Private Sub ProcessProject(sender As Object, e As EventArgs)
-        If activeQueue IsNot Nothing Then
+        If bfj IsNot Nothing Then
             ResourceCollection.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(105600) <> 0)
             MaxMenu = LineType.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me))
-            ProcessProject(ProjectDictionarySelectionSite.ProcessProject(activeQueue.ProcessProject.ProcessProject.bte, LineType.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me))))
+            ProcessProject(ProjectDictionarySelectionSite.ProcessProject(bfj.ProcessProject.ProcessProject.bte, LineType.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me))))
             ResourceCollection.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(105604) <> 0)
         End If
     End Sub

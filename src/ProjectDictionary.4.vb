@@ -1,9 +1,6 @@
 Partial Public NotInheritable Class ProjectDictionary
     Inherits System.Windows.Forms.UserControl
 
-    Private bfm As EmulatorSite()
-    Private bfn As EmulatorLayout()
-
     ''' <summary>
     ''' Set at the start of loading a save and set again when it ends. CloneTreeNode and ReduceImage
     ''' do nothing while it is true, so control changes made during loading are not written back
@@ -17,14 +14,6 @@ Partial Public NotInheritable Class ProjectDictionary
     ''' first.
     ''' </summary>
     Private bfq As Emulator.PartitionConverter.PcitureSet
-
-    Private bfs As SortedDictionary(Of WindowStack, WindowStack())
-    ''' <summary>
-    ''' Two-level lookup. The outer key comes from the selection in OutlineResolverSelectionSite and
-    ''' the inner key from the selection in BuilderDictionarySelectionSite. The value is the entry
-    ''' array passed to ProcessProject(entries).
-    ''' </summary>
-    Private bft As SortedDictionary(Of WindowStack, SortedDictionary(Of WindowStack, WindowStack()))
 
     Private bfw As DevComponents.DotNetBar.SuperTooltipInfo
 
@@ -80,8 +69,8 @@ Partial Public NotInheritable Class ProjectDictionary
 
                         ' CUInt throws OverflowException for a negative or too-large value. The
                         ' outer catch then treats the whole save as failed.
-                        bfn(TemplateProvider.ProcessProject(105692)).ProcessProject(CUInt(PathEditorSelectionSite.ProcessProject(save.ccc, TemplateProvider.ProcessProject(105696)).lastCaption))
-                        bfn(TemplateProvider.ProcessProject(105700)).ProcessProject(CUInt(PathEditorSelectionSite.ProcessProject(save.ccc, TemplateProvider.ProcessProject(105704)).lastCaption))
+                        emulatorLayouts(TemplateProvider.ProcessProject(105692)).ProcessProject(CUInt(PathEditorSelectionSite.ProcessProject(save.ccc, TemplateProvider.ProcessProject(105696)).lastCaption))
+                        emulatorLayouts(TemplateProvider.ProcessProject(105700)).ProcessProject(CUInt(PathEditorSelectionSite.ProcessProject(save.ccc, TemplateProvider.ProcessProject(105704)).lastCaption))
 
                         Dim entries As WindowStack()
                         ' If the computed value throws, the fixed value in the catch is used and
@@ -98,8 +87,8 @@ Partial Public NotInheritable Class ProjectDictionary
                         ' The key is built the same way here and on the next line. A change to one
                         ' must be made to the other, or the check and the fetch will use different
                         ' keys.
-                        If ServerToken.ProcessProject(BuilderDesigner.ProcessProject(DriveResolver.ProcessProject(save.firstGenerator, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(105720), ChrW(TemplateProvider.ProcessProject(105724))), bfs) Then
-                            entries = ServerToken.ciz(BuilderDesigner.ProcessProject(DriveResolver.ProcessProject(save.firstGenerator, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(105728), ChrW(TemplateProvider.ProcessProject(105732))), bfs)
+                        If ServerToken.ProcessProject(BuilderDesigner.ProcessProject(DriveResolver.ProcessProject(save.firstGenerator, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(105720), ChrW(TemplateProvider.ProcessProject(105724))), fileStack) Then
+                            entries = ServerToken.ciz(BuilderDesigner.ProcessProject(DriveResolver.ProcessProject(save.firstGenerator, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(105728), ChrW(TemplateProvider.ProcessProject(105732))), fileStack)
                             If entries IsNot Nothing Then
 
                                 ' Setting the outline selection may raise its change handler. The
@@ -126,7 +115,7 @@ Partial Public NotInheritable Class ProjectDictionary
                         End If
 
                         ProcessProject(entries)
-                        bfm(TemplateProvider.ProcessProject(105744)).DeployPackage(save.cbx)
+                        emulatorSites(TemplateProvider.ProcessProject(105744)).DeployPackage(save.cbx)
 
                         ' Assigned only after the entries are shown and both selections are set.
                         ' From here on, handlers write changes into this save.
@@ -183,9 +172,9 @@ Partial Public NotInheritable Class ProjectDictionary
                 End If
             End If
 
-            ' A failure here leaves bfm unchanged and the rest of the entry is still shown.
+            ' A failure here leaves emulatorSites unchanged and the rest of the entry is still shown.
             Try
-                bfm(TemplateProvider.ProcessProject(105812)).ckj(ImageDesigner.ProcessProject(entries(TemplateProvider.ProcessProject(105816)).ProcessProject()))
+                emulatorSites(TemplateProvider.ProcessProject(105812)).ckj(ImageDesigner.ProcessProject(entries(TemplateProvider.ProcessProject(105816)).ProcessProject()))
             Catch ex As Exception
             End Try
 
@@ -304,7 +293,7 @@ Partial Public NotInheritable Class ProjectDictionary
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the BuilderDictionarySelectionSite list from the bft entry for the current outline
+    ''' Rebuilds the BuilderDictionarySelectionSite list from the windowChain entry for the current outline
     ''' selection. It then selects the name whose entry matches bfq.firstGenerator. If nothing
     ''' matches, selectedName keeps its starting value. bfq must not be Nothing here, or the match
     ''' throws and every entry is skipped.
@@ -318,8 +307,8 @@ Partial Public NotInheritable Class ProjectDictionary
         Dim tabEntries As SortedDictionary(Of WindowStack, WindowStack())
         Dim names As List(Of String)
         Dim selectedName As String
-        If ServerToken.ProcessProject(ClientManager.ProcessProject(SelectionFactory.ProcessProject(OutlineResolverSelectionSite.ProcessProject(Me))), bft) Then
-            tabEntries = ServerToken.ciy(ClientManager.ProcessProject(SelectionFactory.ProcessProject(OutlineResolverSelectionSite.ProcessProject(Me))), bft)
+        If ServerToken.ProcessProject(ClientManager.ProcessProject(SelectionFactory.ProcessProject(OutlineResolverSelectionSite.ProcessProject(Me))), windowChain) Then
+            tabEntries = ServerToken.ciy(ClientManager.ProcessProject(SelectionFactory.ProcessProject(OutlineResolverSelectionSite.ProcessProject(Me))), windowChain)
 
             If tabEntries IsNot Nothing Then
                 names = PackageRegistryOptions.ProcessProject()
@@ -394,8 +383,8 @@ Partial Public NotInheritable Class ProjectDictionary
             If Not bfo AndAlso bfq IsNot Nothing Then
 
                 Dim entries As WindowStack() = GroupResolverSelectionSite.lastCaption
-                If ServerToken.ProcessProject(ClientManager.ProcessProject(SelectionFactory.ProcessProject(OutlineResolverSelectionSite.ProcessProject(Me))), bft) Then
-                    Dim tabEntries As SortedDictionary(Of WindowStack, WindowStack()) = ServerToken.ciy(ClientManager.ProcessProject(SelectionFactory.ProcessProject(OutlineResolverSelectionSite.ProcessProject(Me))), bft)
+                If ServerToken.ProcessProject(ClientManager.ProcessProject(SelectionFactory.ProcessProject(OutlineResolverSelectionSite.ProcessProject(Me))), windowChain) Then
+                    Dim tabEntries As SortedDictionary(Of WindowStack, WindowStack()) = ServerToken.ciy(ClientManager.ProcessProject(SelectionFactory.ProcessProject(OutlineResolverSelectionSite.ProcessProject(Me))), windowChain)
 
                     If tabEntries IsNot Nothing Then
                         If ServerToken.ProcessProject(ClientManager.ProcessProject(SelectionFactory.ProcessProject(BuilderDictionarySelectionSite.ProcessProject(Me))), tabEntries) Then

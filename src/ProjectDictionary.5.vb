@@ -4,7 +4,6 @@ Partial Public NotInheritable Class ProjectDictionary
     Inherits System.Windows.Forms.UserControl
 
     Private bfj As RegistryQueue
-    Private bfu As SortedDictionary(Of WindowStack, SortedDictionary(Of WindowStack, Node))
     Private bfv As Boolean
 
     Private Sub ShowNode()
@@ -103,11 +102,11 @@ Partial Public NotInheritable Class ProjectDictionary
                     If TemplateManager.ProcessProject(lastCaption) Then
                         DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(SelectionStreamSelectionSite.ProcessProject(Me)))
                         AssemblyAttribute.ProcessProject(SelectionStreamSelectionSite.ProcessProject(Me))
-                    ElseIf ServerToken.ProcessProject(lastCaption, bfu) Then
+                    ElseIf ServerToken.ProcessProject(lastCaption, imageNodeTable) Then
                         Dim toolbarCollectionSelectionSite As List(Of Node) = TreeNodeHelper.ProcessProject()
                         Dim treeNodeManagerSelectionSite As Node = NodeTypeSelectionSite.lastCaption
                         Try
-                            statusBarSelectionSite = TextFileAttribute.ProcessProject(ServerToken.cix(lastCaption, bfu))
+                            statusBarSelectionSite = TextFileAttribute.ProcessProject(ServerToken.cix(lastCaption, imageNodeTable))
                             While PackageResolver.ProcessProject(statusBarSelectionSite)
                                 Dim actionResolverSelectionSite As KeyValuePair(Of WindowStack, Node) = WindowTable.ProcessProject(statusBarSelectionSite)
                                 ProjectTableRegistryOptions.ProcessProject(StoreSettings.ProcessProject(actionResolverSelectionSite), TemplateProvider.ProcessProject(106068) <> 0)

@@ -7,39 +7,15 @@ Partial Public NotInheritable Class ProjectDictionary
 
     Private invokedFrames As ComponentModel.IContainer
 
-    Private globOptions As RegistryQueue
-
-    Private file_imager As Image
-
-    Private content_imager As Image
-
-    Private maxEmulators As EmulatorSite()
-
-    Private maxPackages As EmulatorLayout()
-
-    Private isMatch As Boolean
-
-    Private manageImageEnumerator As Image()
-
-    Private newDecoder As Emulator.PartitionConverter.PcitureSet
-
-    Private queryDecoder As Integer
-
-    Private isFlip As SortedDictionary(Of WindowStack, SortedDictionary(Of WindowStack, WindowStack()))
-
-    Private activeEncoder As SortedDictionary(Of WindowStack, SortedDictionary(Of WindowStack, Node))
-
-    Private createNext As Boolean
-
     ''' <summary>
     ''' Resets the view. Every teardown call sits in its own Try so one failure cannot stop the
     ''' rest, and DoEvents keeps the UI responsive during long loops.
     ''' </summary>
     Public Sub PrintForm()
         ' 0 <> 0 evaluates to False and 1 = 1 to True.
-        Me.isMatch = 0 <> 0
+        Me.bfo = 0 <> 0
 
-        Me.createNext = 1 = 1
+        Me.bfv = 1 = 1
 
 
         Me.startDecoder(SelectionHelper.setGrayScale(Me))
@@ -49,18 +25,18 @@ Partial Public NotInheritable Class ProjectDictionary
         Me.removeForm(UpdateList.drawFragment(SelectionHelper.setGrayScale(Me)))
         Me.typeImage(SelectionHelper.setGrayScale(Me))
 
-        Me.globOptions = Me.new_options.nextCodeword
-        Me.file_imager = Me.new_options.resultCache
-        Me.content_imager = Me.new_options.resultCache
+        Me.bfj = Me.new_options.nextCodeword
+        Me.treeCharm = Me.new_options.resultCache
+        Me.scopeResolver = Me.new_options.resultCache
 
-        Me.manageImageEnumerator = Me.new_options.proceduresList
-        Me.newDecoder = Nothing
-        Me.queryDecoder = 0
+        Me._previewServices = Me.new_options.proceduresList
+        Me.bfq = Nothing
+        Me.MaxMenu = 0
 
-        Me.groupEncoders(Me.isFlip)
+        Me.groupEncoders(Me.windowChain)
 
         ' Each inner entry is torn down before constNode runs on its outer key.
-        For Each last_sorter In Me.activeEncoder
+        For Each last_sorter In Me.imageNodeTable
             For Each with_comparer In last_sorter.Value
                 Try
                     Me.buildFrame(with_comparer.Value, Me.new_options.resultCache)
@@ -93,9 +69,9 @@ Partial Public NotInheritable Class ProjectDictionary
         Next
 
         ' An empty array skips this loop; the array itself must be set for Count to work.
-        For name_mapper = 0 To Me.maxEmulators.Count - 1 Step 1
+        For name_mapper = 0 To Me.emulatorSites.Count - 1 Step 1
             Try
-                Me.maxEmulators(name_mapper).proxies()
+                Me.emulatorSites(name_mapper).proxies()
             Catch ex As Exception
 
             End Try
@@ -103,9 +79,9 @@ Partial Public NotInheritable Class ProjectDictionary
             Application.DoEvents()
         Next
 
-        For name_mapper = 0 To Me.maxPackages.Count - 1 Step 1
+        For name_mapper = 0 To Me.emulatorLayouts.Count - 1 Step 1
             Try
-                Me.maxPackages(name_mapper).anchorTransform()
+                Me.emulatorLayouts(name_mapper).anchorTransform()
             Catch ex As Exception
 
             End Try
@@ -113,39 +89,39 @@ Partial Public NotInheritable Class ProjectDictionary
             Application.DoEvents()
         Next
 
-        Me.createNext = 1 = 1
+        Me.bfv = 1 = 1
 
 
-        Me.isMatch = 0 <> 0
+        Me.bfo = 0 <> 0
 
         Me.traceInner()
     End Sub
 
     ''' <summary>
-    ''' Does nothing unless globOptions, its fuzzyImage and newDecoder are all set.
+    ''' Does nothing unless bfj, its fuzzyImage and bfq are all set.
     ''' </summary>
     Private Sub PrintForm(sender As Object, e As System.EventArgs)
-        If Me.globOptions IsNot Nothing Then
-            If Me.globOptions.fuzzyImage IsNot Nothing Then
-                If Me.newDecoder IsNot Nothing Then
-                    If Me.newDecoder IsNot Nothing Then
+        If Me.bfj IsNot Nothing Then
+            If Me.bfj.fuzzyImage IsNot Nothing Then
+                If Me.bfq IsNot Nothing Then
+                    If Me.bfq IsNot Nothing Then
                         ' Starts from the shared instance so the cleanup below has an object to
                         ' call even if the constructor throws.
                         Dim progress_bar As EmulatorManager = AspectServiceSelectionSite.lastCaption
 
                         Try
-                            Me.globOptions.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
-                            progress_bar = New EmulatorManager(Me.newDecoder)
+                            Me.bfj.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
+                            progress_bar = New EmulatorManager(Me.bfq)
                             With progress_bar
                                 .exc_properties(ServerToken.cip(MainResource.PxBUTTON_4551).clo(MainResource.PxOPTION_Button74276).ProcessProject(New Size, 0))
 
                                 ' Appends the selection's title to the dialog's existing caption.
-                                .Text = .Text & MainResource.PxTITLE_9956 & Me.newDecoder.coz()
+                                .Text = .Text & MainResource.PxTITLE_9956 & Me.bfq.coz()
 
-                                Me.globOptions.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
-                                ' Modal, with globOptions as owner, so the call blocks until the
+                                Me.bfj.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
+                                ' Modal, with bfj as owner, so the call blocks until the
                                 ' dialog closes.
-                                Dim dialog_result As DialogResult = .ShowDialog(Me.globOptions)
+                                Dim dialog_result As DialogResult = .ShowDialog(Me.bfj)
 
                                 .startDecoder()
                                 .createQuery()
@@ -174,7 +150,7 @@ Partial Public NotInheritable Class ProjectDictionary
 
                         progress_bar = AspectServiceSelectionSite.lastCaption
 
-                        Me.globOptions.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
+                        Me.bfj.fuzzyImage.Invoke(0 <> 0, 0 <> 0)
                     End If
                 End If
             End If

@@ -55,8 +55,8 @@ Friend NotInheritable Class MethodListSelectionSite
 End Class
 Friend NotInheritable Class MethodLoaderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As MethodLoaderSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As Object()
-        Return New Object(length - 1) {}
+    Friend Shared Function ProcessProject(ByVal length As Integer) As EmulatorLayout()
+        Return New EmulatorLayout(length - 1) {}
     End Function
 End Class
 Friend NotInheritable Class MethodManagerRegistryOptions

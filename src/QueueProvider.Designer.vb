@@ -5,27 +5,28 @@ Partial Public NotInheritable Class QueueProvider
 
     Public Sub New(ByVal lastCaption As RegistryQueue)
         ' Initialize private members.
-        PropInjectionItems = ReferenceEventArgsSelectionSite.lastCaption
-        BaseLineResolver = Nothing
-        DictionaryItems = Nothing
-        BaseEndpoint = Nothing
-        BaseEnvironment = Nothing
-        BaseFunctionList = Nothing
-        BaseComponentList = Nothing
-        BaseCollectionList = Nothing
-        BaseGroupInfo = Nothing
-        BasePropertyCache = Nothing
-        BaseOptionsDictionary = Nothing
-        BaseMethodItems = Nothing
-        BaseTableQueue = Nothing
-        BaseProviderStream = Nothing
-        BaseRecordList = Nothing
+        RegQueue = ReferenceEventArgsSelectionSite.lastCaption
+        IconHolder = Nothing
+        ReferenceController = Nothing
+        RuntimeHolder = Nothing
+        TemplateHandle = Nothing
+        LineHandle = Nothing
+        Token = Nothing
+        QueryHandle = Nothing
+        OptionsHolder = Nothing
+        DirectoryHolder = Nothing
+        DatabaseHandle = Nothing
+        AddinHandle = Nothing
+        IconGroup = Nothing
+        ContextManager = Nothing
+        ReferenceBuilder = Nothing
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
         ' Put back last caption.
-        PropInjectionItems = lastCaption
+        RegQueue = lastCaption
+        ahs = lastCaption
 
         Dim superTabs As DevComponents.DotNetBar.SuperTabItem() = OptionsInvokerSelectionSite.ProcessProject(TemplateProvider.ProcessProject(62632))
         superTabs(TemplateProvider.ProcessProject(62636)) = BookmarkServiceRegistryOptions.ProcessProject(Me)
