@@ -224,8 +224,8 @@ End Class
 #Region "AspectType"
 NotInheritable Class AspectTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectTypeRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As T()
-        Return list.ToArray()
+    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
+        Return list.Count
     End Function
 End Class
 

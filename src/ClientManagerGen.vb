@@ -196,8 +196,8 @@ Friend NotInheritable Class BitmapTree
 End Class
 Friend NotInheritable Class BitmapTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapTreeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal switchButton As DevComponents.DotNetBar.Controls.SwitchButton) As Boolean
-        Return switchButton.Value
+    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Boolean
+        Return control.Visible
     End Function
 End Class
 Friend NotInheritable Class BitmapType

@@ -273,7 +273,7 @@ End Class
 Friend NotInheritable Class DockingPaneTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneTreeRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Shops_Shops
+        Return form.AdvTree_Herb
     End Function
 End Class
 

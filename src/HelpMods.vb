@@ -1002,8 +1002,8 @@ Friend NotInheritable Class PathDictionaryRegistryOptions
 End Class
 Friend NotInheritable Class PathEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PathEditorRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
-        Return list.ToArray()
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
     End Function
 End Class
 Friend NotInheritable Class PathEditorSelectionSite

@@ -374,12 +374,12 @@ Partial Public NotInheritable Class ProjectDictionary
                     Dim suffixesList As UInteger()() = OutlineSetSelectionSite.ProcessProject(TemplateProvider.ProcessProject(107076))
                     suffixesList(TemplateProvider.ProcessProject(107080)) = ActivityStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(107084))
                     suffixesList(TemplateProvider.ProcessProject(107088)) = ActivityStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(107092))
-                    suffixesList(TemplateProvider.ProcessProject(107096)) = lastCaption.ProcessProject.ProcessProject.cnd()
-                    suffixesList(TemplateProvider.ProcessProject(107100)) = lastCaption.ProcessProject.ProcessProject.cnc()
-                    suffixesList(TemplateProvider.ProcessProject(107104)) = lastCaption.ProcessProject.ProcessProject.cne()
-                    suffixesList(TemplateProvider.ProcessProject(107108)) = lastCaption.ProcessProject.ProcessProject.cnf()
-                    suffixesList(TemplateProvider.ProcessProject(107112)) = lastCaption.ProcessProject.ProcessProject.cng()
-                    suffixesList(TemplateProvider.ProcessProject(107116)) = lastCaption.ProcessProject.ProcessProject.ShowNode()
+                    suffixesList(TemplateProvider.ProcessProject(107096)) = lastCaption.ProcessProject.Partitions.GetDeployPackageSizes()
+                    suffixesList(TemplateProvider.ProcessProject(107100)) = lastCaption.ProcessProject.Partitions.GetPartitionSizes()
+                    suffixesList(TemplateProvider.ProcessProject(107104)) = lastCaption.ProcessProject.Partitions.GetCloneTreeNodeSizes()
+                    suffixesList(TemplateProvider.ProcessProject(107108)) = lastCaption.ProcessProject.Partitions.GetReduceImageSizes()
+                    suffixesList(TemplateProvider.ProcessProject(107112)) = lastCaption.ProcessProject.Partitions.GetSearchPageSizes()
+                    suffixesList(TemplateProvider.ProcessProject(107116)) = lastCaption.ProcessProject.Partitions.ShowNode()
 
                     Dim imageLine As String
                     Dim imageName As String

@@ -14,7 +14,7 @@ Partial Public NotInheritable Class ProjectDictionary
         Try
             If bfj IsNot Nothing Then
                 If bfj.ProcessProject IsNot Nothing AndAlso bfq IsNot Nothing Then
-                    Dim activityOptionsSelectionSite As String = bfq.ProcessProject(bfj.ProcessProject.ProcessProject, bfq.coz()).DeployPackage()
+                    Dim activityOptionsSelectionSite As String = bfq.ProcessProject(bfj.ProcessProject.Partitions, bfq.coz()).DeployPackage()
                     If TemplateManager.ProcessProject(activityOptionsSelectionSite) Then
                         bfv = TemplateProvider.ProcessProject(106016) <> 0
                         Return
@@ -33,7 +33,7 @@ Partial Public NotInheritable Class ProjectDictionary
                         End If
                         lastCaption = AspectResolver.ProcessProject(87054)
                         Try
-                            generateEventTriggerSelectionSite = bfj.ProcessProject.ProcessProject.ProcessProject(activityOptionsSelectionSite, CByte(TemplateProvider.ProcessProject(106052)))
+                            generateEventTriggerSelectionSite = bfj.ProcessProject.Partitions.ProcessProject(activityOptionsSelectionSite, CByte(TemplateProvider.ProcessProject(106052)))
                         Catch ex As Exception
                             PackageContext.ProcessProject(ex)
                             VectorProvider.ProcessProject()
@@ -45,7 +45,7 @@ Partial Public NotInheritable Class ProjectDictionary
                         End If
                         lastCaption = AspectResolver.ProcessProject(97523)
                         Try
-                            generateEventTriggerSelectionSite = bfj.ProcessProject.ProcessProject.DeployPackage(activityOptionsSelectionSite, CByte(TemplateProvider.ProcessProject(106064)))
+                            generateEventTriggerSelectionSite = bfj.ProcessProject.Partitions.GetDeployPackage(activityOptionsSelectionSite, CByte(TemplateProvider.ProcessProject(106064)))
                         Catch ex2 As Exception
                             PackageContext.ProcessProject(ex2)
                             VectorProvider.ProcessProject()
@@ -53,7 +53,7 @@ Partial Public NotInheritable Class ProjectDictionary
                     ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is ReferenceSerializerSelectionSite.ProcessProject(Me) Then
                         lastCaption = AspectResolver.ProcessProject(87072)
                         Try
-                            generateEventTriggerSelectionSite = bfj.ProcessProject.ProcessProject.cmv(eventID).bwy
+                            generateEventTriggerSelectionSite = bfj.ProcessProject.Partitions.GetPartition(eventID).bwy
                         Catch ex3 As Exception
                             PackageContext.ProcessProject(ex3)
                             VectorProvider.ProcessProject()
@@ -61,7 +61,7 @@ Partial Public NotInheritable Class ProjectDictionary
                     ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is TextFileDesignerSelectionSite.ProcessProject(Me) Then
                         lastCaption = AspectResolver.ProcessProject(98773)
                         Try
-                            generateEventTriggerSelectionSite = bfj.ProcessProject.ProcessProject.DeployPackage(eventID).bwy
+                            generateEventTriggerSelectionSite = bfj.ProcessProject.Partitions.DeployPackage(eventID).bwy
                         Catch ex4 As Exception
                             PackageContext.ProcessProject(ex4)
                             VectorProvider.ProcessProject()
@@ -69,7 +69,7 @@ Partial Public NotInheritable Class ProjectDictionary
                     ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is DeviceInfoSelectionSite.ProcessProject(Me) Then
                         lastCaption = AspectResolver.ProcessProject(87104)
                         Try
-                            generateEventTriggerSelectionSite = bfj.ProcessProject.ProcessProject.CloneTreeNode(eventID).bwy
+                            generateEventTriggerSelectionSite = bfj.ProcessProject.Partitions.CloneTreeNode(eventID).bwy
                         Catch ex5 As Exception
                             PackageContext.ProcessProject(ex5)
                             VectorProvider.ProcessProject()
@@ -77,7 +77,7 @@ Partial Public NotInheritable Class ProjectDictionary
                     ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is ToolbarContextSelectionSite.ProcessProject(Me) Then
                         lastCaption = AspectResolver.ProcessProject(87119)
                         Try
-                            generateEventTriggerSelectionSite = bfj.ProcessProject.ProcessProject.ReduceImage(eventID).bwy
+                            generateEventTriggerSelectionSite = bfj.ProcessProject.Partitions.ReduceImage(eventID).bwy
                         Catch ex6 As Exception
                             PackageContext.ProcessProject(ex6)
                             VectorProvider.ProcessProject()
@@ -85,7 +85,7 @@ Partial Public NotInheritable Class ProjectDictionary
                     ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is OptionsSiteSelectionSite.ProcessProject(Me) Then
                         lastCaption = AspectResolver.ProcessProject(87128)
                         Try
-                            generateEventTriggerSelectionSite = bfj.ProcessProject.ProcessProject.SearchPage(eventID).bwy
+                            generateEventTriggerSelectionSite = bfj.ProcessProject.Partitions.SearchPage(eventID).bwy
                         Catch ex7 As Exception
                             PackageContext.ProcessProject(ex7)
                             VectorProvider.ProcessProject()
@@ -93,7 +93,7 @@ Partial Public NotInheritable Class ProjectDictionary
                     ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is DialogTypeSelectionSite.ProcessProject(Me) Then
                         lastCaption = AspectResolver.ProcessProject(87143)
                         Try
-                            generateEventTriggerSelectionSite = bfj.ProcessProject.ProcessProject.GenerateConfig(eventID).bwy
+                            generateEventTriggerSelectionSite = bfj.ProcessProject.Partitions.GenerateConfig(eventID).bwy
                         Catch ex8 As Exception
                             PackageContext.ProcessProject(ex8)
                             VectorProvider.ProcessProject()
@@ -166,7 +166,7 @@ Partial Public NotInheritable Class ProjectDictionary
         Finally
             projectEnumerator.Dispose()
         End Try
-        Dim partitionOptionsSelectionSite As Emulator.PartitionOptions.StreamFactory() = bfj.ProcessProject.ProcessProject.cmz()
+        Dim partitionOptionsSelectionSite As Emulator.PartitionOptions.StreamFactory() = bfj.ProcessProject.Partitions.cmz()
         Dim projectProviderSelectionSite As Integer = TemplateProvider.ProcessProject(106108)
         While projectProviderSelectionSite < CInt(ConditionEventArgsSelectionSite.ProcessProject(partitionOptionsSelectionSite))
             Dim emulatorOptionsSelectionSite As String = partitionOptionsSelectionSite(projectProviderSelectionSite).ProcessProject()
@@ -203,7 +203,7 @@ Partial Public NotInheritable Class ProjectDictionary
         Finally
             projectEnumerator.Dispose()
         End Try
-        Dim partitionOptionsSelectionSite As Emulator.PartitionOptions.StreamFactory() = bfj.ProcessProject.ProcessProject.cmz()
+        Dim partitionOptionsSelectionSite As Emulator.PartitionOptions.StreamFactory() = bfj.ProcessProject.Partitions.cmz()
         Dim emulatorIndex As Integer = TemplateProvider.ProcessProject(106148)
         While emulatorIndex < CInt(ConditionEventArgsSelectionSite.ProcessProject(partitionOptionsSelectionSite))
             If PageProvider.ProcessProject(partitionOptionsSelectionSite(emulatorIndex).ProcessProject(), packageResolverSelectionSite, TemplateProvider.ProcessProject(106152) <> 0) = 0 Then
@@ -255,7 +255,7 @@ Partial Public NotInheritable Class ProjectDictionary
                         Finally
                             projectEnumerator.Dispose()
                         End Try
-                        Dim partitionOptionsSelectionSite As Emulator.PartitionOptions.StreamFactory() = bfj.ProcessProject.ProcessProject.cmz()
+                        Dim partitionOptionsSelectionSite As Emulator.PartitionOptions.StreamFactory() = bfj.ProcessProject.Partitions.cmz()
                         Dim emulatorIndex As Integer = TemplateProvider.ProcessProject(106264)
                         While emulatorIndex < CInt(ConditionEventArgsSelectionSite.ProcessProject(partitionOptionsSelectionSite))
                             If PageProvider.ProcessProject(partitionOptionsSelectionSite(emulatorIndex).ProcessProject(), partitionInvokerFactorySelectionSite.DeployPackage, TemplateProvider.ProcessProject(106268) <> 0) = 0 Then
@@ -266,7 +266,7 @@ Partial Public NotInheritable Class ProjectDictionary
                             emulatorIndex += TemplateProvider.ProcessProject(106276)
                         End While
                         If windowerSelectionSite Then
-                            If bfj.ProcessProject.ProcessProject.ProcessProject(bfq.ProcessProject(bfj.ProcessProject.ProcessProject, bfq.coz()), partitionInvokerFactorySelectionSite.DeployPackage) Then
+                            If bfj.ProcessProject.Partitions.ProcessProject(bfq.ProcessProject(bfj.ProcessProject.Partitions, bfq.coz()), partitionInvokerFactorySelectionSite.DeployPackage) Then
                                 bfq.ProcessProject(partitionInvokerFactorySelectionSite.DeployPackage)
                                 If PageProvider.ProcessProject(bfq.coz(), partitionInvokerFactorySelectionSite.DeployPackage, TemplateProvider.ProcessProject(106280) <> 0) = 0 Then
                                     bfq = Nothing
@@ -328,7 +328,7 @@ Partial Public NotInheritable Class ProjectDictionary
                         End Try
                         toolbarCollectionSelectionSite = SolutionInfoSelectionSite.ProcessProject(ToolboxEditor.ProcessProject(AddinSite.ProcessProject(firstGenerator.Cell)))
                         If toolbarCollectionSelectionSite IsNot Nothing Then
-                            Dim projectProviderSelectionSite As String = bfq.ProcessProject(bfj.ProcessProject.ProcessProject, bfq.coz()).DeployPackage()
+                            Dim projectProviderSelectionSite As String = bfq.ProcessProject(bfj.ProcessProject.Partitions, bfq.coz()).DeployPackage()
                             If TemplateManager.ProcessProject(projectProviderSelectionSite) Then
                                 bfv = TemplateProvider.ProcessProject(106324) <> 0
                                 Return
@@ -336,56 +336,56 @@ Partial Public NotInheritable Class ProjectDictionary
                             Dim partitionSearcherFileSerializerSelectionSite As String = PageOptions.ProcessProject(projectProviderSelectionSite, TemplateProvider.ProcessProject(106328), TemplateProvider.ProcessProject(106332))
                             If FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is ActivatorSelectionSite.ProcessProject(Me) Then
                                 Try
-                                    Dim errorCount As Boolean = bfj.ProcessProject.ProcessProject.ProcessProject(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106336)).ProcessProject()), CByte(TemplateProvider.ProcessProject(106340)))
+                                    Dim errorCount As Boolean = bfj.ProcessProject.Partitions.ProcessProject(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106336)).ProcessProject()), CByte(TemplateProvider.ProcessProject(106340)))
                                 Catch ex As Exception
                                     PackageContext.ProcessProject(ex)
                                     VectorProvider.ProcessProject()
                                 End Try
                             ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is DiskSerializerSelectionSite.ProcessProject(Me) Then
                                 Try
-                                    Dim errorCount2 As Boolean = bfj.ProcessProject.ProcessProject.DeployPackage(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106344)).ProcessProject()), CByte(TemplateProvider.ProcessProject(106348)))
+                                    Dim errorCount2 As Boolean = bfj.ProcessProject.Partitions.DeployPackage(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106344)).ProcessProject()), CByte(TemplateProvider.ProcessProject(106348)))
                                 Catch ex2 As Exception
                                     PackageContext.ProcessProject(ex2)
                                     VectorProvider.ProcessProject()
                                 End Try
                             ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is ReferenceSerializerSelectionSite.ProcessProject(Me) Then
                                 Try
-                                    Dim errorCount3 As Boolean = bfj.ProcessProject.ProcessProject.ProcessProject(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106352)).ProcessProject()))
+                                    Dim errorCount3 As Boolean = bfj.ProcessProject.Partitions.ProcessProject(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106352)).ProcessProject()))
                                 Catch ex3 As Exception
                                     PackageContext.ProcessProject(ex3)
                                     VectorProvider.ProcessProject()
                                 End Try
                             ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is TextFileDesignerSelectionSite.ProcessProject(Me) Then
                                 Try
-                                    Dim errorCount4 As Boolean = bfj.ProcessProject.ProcessProject.DeployPackage(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106356)).ProcessProject()))
+                                    Dim errorCount4 As Boolean = bfj.ProcessProject.Partitions.DeployPackage(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106356)).ProcessProject()))
                                 Catch ex4 As Exception
                                     PackageContext.ProcessProject(ex4)
                                     VectorProvider.ProcessProject()
                                 End Try
                             ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is DeviceInfoSelectionSite.ProcessProject(Me) Then
                                 Try
-                                    Dim errorCount5 As Boolean = bfj.ProcessProject.ProcessProject.CloneTreeNode(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106360)).ProcessProject()))
+                                    Dim errorCount5 As Boolean = bfj.ProcessProject.Partitions.CloneTreeNode(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106360)).ProcessProject()))
                                 Catch ex5 As Exception
                                     PackageContext.ProcessProject(ex5)
                                     VectorProvider.ProcessProject()
                                 End Try
                             ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is ToolbarContextSelectionSite.ProcessProject(Me) Then
                                 Try
-                                    Dim errorCount6 As Boolean = bfj.ProcessProject.ProcessProject.ReduceImage(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106364)).ProcessProject()))
+                                    Dim errorCount6 As Boolean = bfj.ProcessProject.Partitions.ReduceImage(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106364)).ProcessProject()))
                                 Catch ex6 As Exception
                                     PackageContext.ProcessProject(ex6)
                                     VectorProvider.ProcessProject()
                                 End Try
                             ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is OptionsSiteSelectionSite.ProcessProject(Me) Then
                                 Try
-                                    Dim errorCount7 As Boolean = bfj.ProcessProject.ProcessProject.SearchPage(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106368)).ProcessProject()))
+                                    Dim errorCount7 As Boolean = bfj.ProcessProject.Partitions.SearchPage(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106368)).ProcessProject()))
                                 Catch ex7 As Exception
                                     PackageContext.ProcessProject(ex7)
                                     VectorProvider.ProcessProject()
                                 End Try
                             ElseIf FileSiteRegistryOptions.ProcessProject(DomainAttributeSelectionSite.ProcessProject(Me)) Is DialogTypeSelectionSite.ProcessProject(Me) Then
                                 Try
-                                    Dim errorCount8 As Boolean = bfj.ProcessProject.ProcessProject.GenerateConfig(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106372)).ProcessProject()))
+                                    Dim errorCount8 As Boolean = bfj.ProcessProject.Partitions.GenerateConfig(projectProviderSelectionSite, ServerToken.cik(toolbarCollectionSelectionSite(TemplateProvider.ProcessProject(106372)).ProcessProject()))
                                 Catch ex8 As Exception
                                     PackageContext.ProcessProject(ex8)
                                     VectorProvider.ProcessProject()

@@ -62,7 +62,7 @@ End Class
 Friend NotInheritable Class ContextManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ContextManagerRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Beats_Main_CompletedLocations
+        Return form.AdvTree_Shops_Shops
     End Function
 End Class
 Friend NotInheritable Class ContextQueue

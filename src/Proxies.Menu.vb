@@ -94,6 +94,9 @@ Friend NotInheritable Class MenuItemInvoker
     Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As String)
         control.Text = value
     End Sub
+    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.ComboBox, ByVal value As DevComponents.Editors.ComboItem)
+        control.SelectedItem = value
+    End Sub
 End Class
 Friend NotInheritable Class MenuItemLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MenuItemLayoutRegistryOptions

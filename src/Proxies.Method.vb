@@ -67,8 +67,8 @@ Friend NotInheritable Class MethodManagerRegistryOptions
 End Class
 Friend NotInheritable Class MethodProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MethodProviderRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
-        Return list.ToArray()
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
     End Function
 End Class
 Friend NotInheritable Class MethodScope

@@ -19,8 +19,8 @@ Friend NotInheritable Class OutlineConverterRegistryOptions
 End Class
 Friend NotInheritable Class OutlineEditorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As OutlineEditorSelectionSite
-    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Global.System.Drawing.Font
-        Return control.Font
+    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Global.System.Drawing.Image
+        Return control.BackgroundImage
     End Function
 End Class
 Friend NotInheritable Class OutlineEventArgs

@@ -103,8 +103,8 @@ Friend NotInheritable Class TemplateSiteRegistryOptions
 End Class
 Friend NotInheritable Class TemplateTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As TemplateTokenRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
-        Return list.ToArray()
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
+        Return list.Count
     End Function
 End Class
 Friend NotInheritable Class TemplateTreeRegistryOptions

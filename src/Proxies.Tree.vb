@@ -1,7 +1,7 @@
 ' Call proxies of the obfuscated files (one framework operation each).
 Friend NotInheritable Class TreeNodeContext
     Protected Friend Shared ReadOnly lastCaption As TreeNodeContext
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal index As Integer) As Object
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
         Return list(index)
     End Function
 End Class
@@ -20,7 +20,7 @@ End Class
 Friend NotInheritable Class TreeNodeFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As TreeNodeFactoryRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Shops_Shops
+        Return form.AdvTree_Regions_CampConv
     End Function
 End Class
 Friend NotInheritable Class TreeNodeInfo

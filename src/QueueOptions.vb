@@ -281,7 +281,7 @@ End Class
 
 Friend NotInheritable Class QueueSerializer
     Protected Friend Shared ReadOnly lastCaption As QueueSerializer
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal index As Integer) As Object
+    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
         Return list(index)
     End Function
 End Class

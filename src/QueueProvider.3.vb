@@ -17,7 +17,7 @@ Partial Public NotInheritable Class QueueProvider
     Friend WithEvents wrapperMap As DevComponents.DotNetBar.SuperTabControlPanel
 
     ''' <summary>
-    ''' Every handler that reaches into ahs.ProcessProject.ProcessProject checks all three levels
+    ''' Every handler that reaches into ahs.ProcessProject.GetDeviceLoader checks all three levels
     ''' and does nothing if any of them is Nothing.
     ''' </summary>
     Dim ahs As RegistryQueue
@@ -57,14 +57,14 @@ Partial Public NotInheritable Class QueueProvider
         aif = Nothing
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
-                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
-                    DialogManager.ProcessProject(MethodSettingsRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection).lastCaption)
-                    Action.ProcessProject(ToolboxInfoRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection).cdr)
-                    Action.ProcessProject(EditorQueueRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection).firstGenerator)
-                    Action.ProcessProject(ServerInfoRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection).firstOutput)
+                If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
+                    DialogManager.ProcessProject(MethodSettingsRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection).lastCaption)
+                    Action.ProcessProject(ToolboxInfoRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection).cdr)
+                    Action.ProcessProject(EditorQueueRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection).firstGenerator)
+                    Action.ProcessProject(ServerInfoRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection).firstOutput)
                     ' Assigned only after all four fields hold this entry's values, so write-backs
                     ' can only reach an entry whose values are showing.
-                    aif = PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvr, projection)
+                    aif = PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection)
 
 
                 End If
@@ -107,14 +107,14 @@ Partial Public NotInheritable Class QueueProvider
         End If
     End Sub
     ''' <summary>
-    ''' These four handlers write straight into ahs.ProcessProject.ProcessProject rather than into a
+    ''' These four handlers write straight into ahs.ProcessProject.GetDeviceLoader rather than into a
     ''' selected entry, so they do not depend on ProcessQueue or DeployDatabase having run.
     ''' </summary>
     Private Sub LoadDatabase(sender As Object, e As EventArgs)
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
-                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
-                    ahs.ProcessProject.ProcessProject.firstOutput = SolutionFactory.ProcessProject(DeviceInvokerRegistryOptions.ProcessProject(Me))
+                If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
+                    ahs.ProcessProject.GetDeviceLoader.firstOutput = SolutionFactory.ProcessProject(DeviceInvokerRegistryOptions.ProcessProject(Me))
                 End If
             End If
         End If
@@ -123,8 +123,8 @@ Partial Public NotInheritable Class QueueProvider
     Private Sub ListEmulator(sender As Object, e As EventArgs)
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
-                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
-                    ahs.ProcessProject.ProcessProject.wrapperMap = SolutionFactory.ProcessProject(BookmarkAttributeRegistryOptions.ProcessProject(Me))
+                If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
+                    ahs.ProcessProject.GetDeviceLoader.wrapperMap = SolutionFactory.ProcessProject(BookmarkAttributeRegistryOptions.ProcessProject(Me))
                 End If
             End If
         End If
@@ -132,8 +132,8 @@ Partial Public NotInheritable Class QueueProvider
     Private Sub DisposeActivator(sender As Object, e As EventArgs)
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
-                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
-                    ahs.ProcessProject.ProcessProject.firstGenerator = SolutionFactory.ProcessProject(SolutionStreamRegistryOptions.ProcessProject(Me))
+                If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
+                    ahs.ProcessProject.GetDeviceLoader.firstGenerator = SolutionFactory.ProcessProject(SolutionStreamRegistryOptions.ProcessProject(Me))
                 End If
             End If
         End If
@@ -142,8 +142,8 @@ Partial Public NotInheritable Class QueueProvider
     Private Sub SearchWindow(sender As Object, e As EventArgs)
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
-                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
-                    ahs.ProcessProject.ProcessProject.propStoreAvailable = SolutionFactory.ProcessProject(MemoryTableRegistryOptions.ProcessProject(Me))
+                If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
+                    ahs.ProcessProject.GetDeviceLoader.propStoreAvailable = SolutionFactory.ProcessProject(MemoryTableRegistryOptions.ProcessProject(Me))
                 End If
             End If
         End If
@@ -156,13 +156,13 @@ Partial Public NotInheritable Class QueueProvider
         aig = Nothing
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
-                If Not ahs.ProcessProject.ProcessProject Is Nothing Then
-                    ReferenceEventArgs.ProcessProject(AddinQueueRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection).cdp)
-                    DialogManager.ProcessProject(ActivatorInvokerRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection).firstGenerator)
-                    DialogManager.ProcessProject(FileTreeRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection).lastCaption)
-                    DialogManager.ProcessProject(DiskHelperRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection).firstOutput)
+                If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
+                    ReferenceEventArgs.ProcessProject(AddinQueueRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection).cdp)
+                    DialogManager.ProcessProject(ActivatorInvokerRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection).firstGenerator)
+                    DialogManager.ProcessProject(FileTreeRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection).lastCaption)
+                    DialogManager.ProcessProject(DiskHelperRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection).firstOutput)
                     ' Set last, once all four fields show this entry.
-                    aig = StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.ProcessProject.bvp, projection)
+                    aig = StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection)
                 End If
 
             End If

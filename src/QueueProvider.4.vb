@@ -612,7 +612,7 @@ Partial Public NotInheritable Class QueueProvider
         Me.LabelX27.Size = New Size(150, 22)
         Me.AdvTree_Beats_Main_CompletedLocations.Location = New Point(8, 232)
         Me.AdvTree_Beats_Main_CompletedLocations.Size = New Size(560, 200)
-        Me.AdvTree_Beats_Main_CompletedLocations.Columns.AddRange(New DevComponents.AdvTree.ColumnHeader() {Me.ColumnHeader1})
+        Me.AdvTree_Beats_Main_CompletedLocations.Columns.Add(Me.ColumnHeader1)
         Me.AdvTree_Beats_Main_CompletedLocations.NodesConnector = Me.NodeConnector7
         Me.AdvTree_Beats_Main_CompletedLocations.NodeStyle = Me.ElementStyle7
         Me.SuperTabControlPanel14.Controls.AddRange(New Control() {Me.Switch_Beats_1, Me.LabelX11, Me.LabelX14, Me.Switch_Beats_4, Me.LabelX13, Me.Switch_Beats_3, Me.LabelX12, Me.Switch_Beats_2, Me.Input_Beats_Main_1, Me.LabelX15, Me.LabelX26, Me.Input_Beats_Main_2, Me.LabelX33, Me.Input_Beats_Main_8, Me.LabelX32, Me.Input_Beats_Main_7, Me.LabelX31, Me.Input_Beats_Main_6, Me.LabelX30, Me.Input_Beats_Main_5, Me.LabelX29, Me.Input_Beats_Main_4, Me.Input_Beats_Main_3, Me.LabelX27, Me.AdvTree_Beats_Main_CompletedLocations})
@@ -784,7 +784,15 @@ Partial Public NotInheritable Class QueueProvider
         Me.LabelX64.Size = New Size(150, 22)
         Me.AdvTree_Shops_Shops.Location = New Point(8, 176)
         Me.AdvTree_Shops_Shops.Size = New Size(560, 200)
-        Me.AdvTree_Shops_Shops.Columns.AddRange(New DevComponents.AdvTree.ColumnHeader() {Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10})
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader2)
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader3)
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader4)
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader5)
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader6)
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader7)
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader8)
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader9)
+        Me.AdvTree_Shops_Shops.Columns.Add(Me.ColumnHeader10)
         Me.AdvTree_Shops_Shops.NodesConnector = Me.NodeConnector1
         Me.AdvTree_Shops_Shops.NodeStyle = Me.ElementStyle1
         Me.SuperTabControlPanel11.Controls.AddRange(New Control() {Me.LabelX63, Me.SwitchButton_Shops_Main_4, Me.LabelX62, Me.SwitchButton_Shops_Main_3, Me.LabelX61, Me.SwitchButton_Shops_Main_2, Me.LabelX60, Me.SwitchButton_Shops_Main_1, Me.Input_Shops_Main_7, Me.LabelX70, Me.Input_Shops_Main_6, Me.LabelX69, Me.Input_Shops_Main_5, Me.LabelX68, Me.Input_Shops_Main_4, Me.LabelX67, Me.Input_Shops_Main_1, Me.LabelX64, Me.AdvTree_Shops_Shops})
@@ -937,12 +945,12 @@ Partial Public NotInheritable Class QueueProvider
         Me.LabelX102.Size = New Size(150, 22)
         Me.AdvTree_Regions_Conv.Location = New Point(8, 36)
         Me.AdvTree_Regions_Conv.Size = New Size(560, 200)
-        Me.AdvTree_Regions_Conv.Columns.AddRange(New DevComponents.AdvTree.ColumnHeader() {Me.ColumnHeader11})
+        Me.AdvTree_Regions_Conv.Columns.Add(Me.ColumnHeader11)
         Me.AdvTree_Regions_Conv.NodesConnector = Me.NodeConnector2
         Me.AdvTree_Regions_Conv.NodeStyle = Me.ElementStyle2
         Me.AdvTree_Regions_CampConv.Location = New Point(8, 244)
         Me.AdvTree_Regions_CampConv.Size = New Size(560, 200)
-        Me.AdvTree_Regions_CampConv.Columns.AddRange(New DevComponents.AdvTree.ColumnHeader() {Me.ColumnHeader12})
+        Me.AdvTree_Regions_CampConv.Columns.Add(Me.ColumnHeader12)
         Me.AdvTree_Regions_CampConv.NodesConnector = Me.NodeConnector3
         Me.AdvTree_Regions_CampConv.NodeStyle = Me.ElementStyle3
         Me.SuperTabControlPanel28.Controls.AddRange(New Control() {Me.LabelX102, Me.AdvTree_Regions_Conv, Me.AdvTree_Regions_CampConv})
@@ -993,7 +1001,7 @@ Partial Public NotInheritable Class QueueProvider
         Me.LabelX119.Size = New Size(150, 22)
         Me.AdvTree_Herb.Location = New Point(8, 176)
         Me.AdvTree_Herb.Size = New Size(560, 200)
-        Me.AdvTree_Herb.Columns.AddRange(New DevComponents.AdvTree.ColumnHeader() {Me.ColumnHeader13})
+        Me.AdvTree_Herb.Columns.Add(Me.ColumnHeader13)
         Me.AdvTree_Herb.NodesConnector = Me.NodeConnector4
         Me.AdvTree_Herb.NodeStyle = Me.ElementStyle4
         Me.SuperTabControlPanel10.Controls.AddRange(New Control() {Me.LabelX115, Me.LabelX116, Me.LabelX117, Me.LabelX118, Me.ComboBox_Hurb, Me.Input_Herb_4, Me.LabelX122, Me.Input_Herb_3, Me.LabelX121, Me.Input_Herb_2, Me.LabelX120, Me.Input_Herb_1, Me.LabelX119, Me.AdvTree_Herb})
@@ -1107,6 +1115,17 @@ Partial Public NotInheritable Class QueueProvider
         AddHandler FileTreeRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf SaveAction
         AddHandler DiskHelperRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf PrintDrive
         Me.ResumeLayout(False)
+    End Sub
+
+    ''' <summary>
+    ''' The list entries of a combo box: the name followed by the entry's number, one per entry.
+    ''' </summary>
+    Private Function ProcessProject(ByVal name As String, ByVal count As Integer) As Object()
+        Dim items As Object() = New Object(count - 1) {}
+        For index As Integer = 0 To count - 1
+            items(index) = name & CStr(index + 1)
+        Next
+        Return items
     End Sub
 
 End Class

@@ -271,11 +271,11 @@ Partial Public NotInheritable Class QueueProvider
         If lastCaption IsNot Nothing Then
             If lastCaption.ProcessProject IsNot Nothing Then
                 Dim names As New List(Of String)
-                If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
+                If lastCaption.ProcessProject.GetDomainFactory IsNot Nothing Then
                     ImageScopeRegistryOptions.ProcessProject(names)
                     ControlSite.ProcessProject(ImageToken.ProcessProject(NodeEventArgsRegistryOptions.ProcessProject(Me)))
-                    For index As Integer = TemplateProvider.ProcessProject(63580) To ClientServiceRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bub) - TemplateProvider.ProcessProject(63576) Step TemplateProvider.ProcessProject(63584)
-                        QueueManager.ProcessProject(names, RegistryTokenRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bub, index).ProcessProject())
+                    For index As Integer = TemplateProvider.ProcessProject(63580) To ClientServiceRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetDomainFactory.bub) - TemplateProvider.ProcessProject(63576) Step TemplateProvider.ProcessProject(63584)
+                        QueueManager.ProcessProject(names, RegistryTokenRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetDomainFactory.bub, index).ProcessProject())
                         ServerToken.cis()
                     Next
                     SolutionOptions.ProcessProject(ImageToken.ProcessProject(NodeEventArgsRegistryOptions.ProcessProject(Me)), MenuItemSite.ProcessProject(names))
@@ -285,24 +285,24 @@ Partial Public NotInheritable Class QueueProvider
                     End If
                 End If
 
-                If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
-                    ReferenceEventArgs.ProcessProject(ContextHelperRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.buf)
-                    ReferenceEventArgs.ProcessProject(DockingPaneInfoRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bug)
-                    ReferenceEventArgs.ProcessProject(OptionsDictionaryRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.buh)
-                    ReferenceEventArgs.ProcessProject(XmlFileDictionaryRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bui)
-                    DialogManager.ProcessProject(ContextDesignerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.parentQuery)
-                    DialogManager.ProcessProject(DeploymentProviderRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.dataList)
-                    DialogManager.ProcessProject(PartitionInvokerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.lineDisposed)
-                    DialogManager.ProcessProject(EditorOptionsRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.syncObjectEnabled)
-                    DialogManager.ProcessProject(ComponentTreeRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.firstOutput)
-                    DialogManager.ProcessProject(EmulatorManagerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.wrapperMap)
-                    DialogManager.ProcessProject(ProjectDictionaryRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.propStoreAvailable)
-                    DialogManager.ProcessProject(TreeNodeManagerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.firstGenerator)
+                If lastCaption.ProcessProject.GetPageInvoker IsNot Nothing Then
+                    ReferenceEventArgs.ProcessProject(ContextHelperRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.buf)
+                    ReferenceEventArgs.ProcessProject(DockingPaneInfoRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.bug)
+                    ReferenceEventArgs.ProcessProject(OptionsDictionaryRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.buh)
+                    ReferenceEventArgs.ProcessProject(XmlFileDictionaryRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.bui)
+                    DialogManager.ProcessProject(ContextDesignerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.parentQuery)
+                    DialogManager.ProcessProject(DeploymentProviderRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.dataList)
+                    DialogManager.ProcessProject(PartitionInvokerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.lineDisposed)
+                    DialogManager.ProcessProject(EditorOptionsRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.syncObjectEnabled)
+                    DialogManager.ProcessProject(ComponentTreeRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.firstOutput)
+                    DialogManager.ProcessProject(EmulatorManagerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.wrapperMap)
+                    DialogManager.ProcessProject(ProjectDictionaryRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.propStoreAvailable)
+                    DialogManager.ProcessProject(TreeNodeManagerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetPageInvoker.firstGenerator)
                     Dim nodes As New List(Of DevComponents.AdvTree.Node)
-                    For index As Integer = TemplateProvider.ProcessProject(63600) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.ProcessProject.buj) - TemplateProvider.ProcessProject(63596) Step TemplateProvider.ProcessProject(63604)
+                    For index As Integer = TemplateProvider.ProcessProject(63600) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.GetPageInvoker.buj) - TemplateProvider.ProcessProject(63596) Step TemplateProvider.ProcessProject(63604)
                         Dim node As New DevComponents.AdvTree.Node()
                         ConnectionOptions.ProcessProject(node, index)
-                        SolutionEditor.ProcessProject(node, PcitureCollection.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.buj, index)))
+                        SolutionEditor.ProcessProject(node, PcitureCollection.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetPageInvoker.buj, index)))
                         ToolbarEditor.ProcessProject(nodes, node)
                         ServerToken.cis()
                     Next
@@ -312,13 +312,13 @@ Partial Public NotInheritable Class QueueProvider
                     DiskSettings.ProcessProject(nodes)
                     nodes = ServerHelperSelectionSite.lastCaption
                     ControlSite.ProcessProject(ImageToken.ProcessProject(DeploymentTypeRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(DeploymentTypeRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(56942)), AspectTypeRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bul)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(DeploymentTypeRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(56942)), AspectTypeRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetPageInvoker.bul)))
                     ControlSite.ProcessProject(ImageToken.ProcessProject(AssistantTreeRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(AssistantTreeRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(56967)), ReferenceResolverRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bun)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(AssistantTreeRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(56967)), ReferenceResolverRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetPageInvoker.bun)))
                     ControlSite.ProcessProject(ImageToken.ProcessProject(SymbolTreeRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(SymbolTreeRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(56984)), PathEditorRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.buk)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(SymbolTreeRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(56984)), PathEditorRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetPageInvoker.buk)))
                     ControlSite.ProcessProject(ImageToken.ProcessProject(EmulatorLayoutRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(EmulatorLayoutRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57001)), DriveTreeRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bum)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(EmulatorLayoutRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57001)), DriveTreeRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetPageInvoker.bum)))
                     If ViewScope.ProcessProject(ImageToken.ProcessProject(DeploymentTypeRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(63608) Then
                         FormInvoker.ProcessProject(DeploymentTypeRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(63612))
                     End If
@@ -333,46 +333,46 @@ Partial Public NotInheritable Class QueueProvider
                     End If
                 End If
 
-                If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
-                    ReferenceEventArgs.ProcessProject(StreamOptionsRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.buu)
-                    ReferenceEventArgs.ProcessProject(OutlineRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.but)
-                    ReferenceEventArgs.ProcessProject(BookmarkScopeRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.buv)
-                    ReferenceEventArgs.ProcessProject(ToolboxStreamRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.buw)
-                    DialogManager.ProcessProject(StubTypeRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.firstGenerator)
-                    DialogManager.ProcessProject(ActionContextRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bux)
-                    DialogManager.ProcessProject(EmulatorRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bva)
-                    DialogManager.ProcessProject(QueueCollectionRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.buy)
-                    DialogManager.ProcessProject(DeviceLoaderRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.buz)
+                If lastCaption.ProcessProject.GetSelectionLoader IsNot Nothing Then
+                    ReferenceEventArgs.ProcessProject(StreamOptionsRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.buu)
+                    ReferenceEventArgs.ProcessProject(OutlineRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.but)
+                    ReferenceEventArgs.ProcessProject(BookmarkScopeRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.buv)
+                    ReferenceEventArgs.ProcessProject(ToolboxStreamRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.buw)
+                    DialogManager.ProcessProject(StubTypeRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.firstGenerator)
+                    DialogManager.ProcessProject(ActionContextRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.bux)
+                    DialogManager.ProcessProject(EmulatorRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.bva)
+                    DialogManager.ProcessProject(QueueCollectionRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.buy)
+                    DialogManager.ProcessProject(DeviceLoaderRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetSelectionLoader.buz)
                     Dim rowNodes As New List(Of DevComponents.AdvTree.Node)
-                    For index As Integer = TemplateProvider.ProcessProject(63644) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.ProcessProject.bur) - TemplateProvider.ProcessProject(63640) Step TemplateProvider.ProcessProject(63688)
+                    For index As Integer = TemplateProvider.ProcessProject(63644) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.bur) - TemplateProvider.ProcessProject(63640) Step TemplateProvider.ProcessProject(63688)
                         Dim node As New DevComponents.AdvTree.Node()
                         ConnectionOptions.ProcessProject(node, index)
                         SolutionEditor.ProcessProject(node, AddinInfo.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57042)), SymbolResolver.ProcessProject(index + TemplateProvider.ProcessProject(63648))))
                         AssistantList.ProcessProject(node, TemplateProvider.ProcessProject(63652) <> 0)
                         Dim cell1 As New DevComponents.AdvTree.Cell()
                         ReferenceLoader.ProcessProject(cell1, TemplateProvider.ProcessProject(63656))
-                        DockingPaneQueue.ProcessProject(cell1, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.bur, index)))
+                        DockingPaneQueue.ProcessProject(cell1, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.bur, index)))
                         Dim cell2 As New DevComponents.AdvTree.Cell()
                         ReferenceLoader.ProcessProject(cell2, TemplateProvider.ProcessProject(63660))
-                        DockingPaneQueue.ProcessProject(cell2, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.dataList, index)))
+                        DockingPaneQueue.ProcessProject(cell2, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.dataList, index)))
                         Dim cell3 As New DevComponents.AdvTree.Cell()
                         ReferenceLoader.ProcessProject(cell3, TemplateProvider.ProcessProject(63664))
-                        DockingPaneQueue.ProcessProject(cell3, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.parentQuery, index)))
+                        DockingPaneQueue.ProcessProject(cell3, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.parentQuery, index)))
                         Dim cell4 As New DevComponents.AdvTree.Cell()
                         ReferenceLoader.ProcessProject(cell4, TemplateProvider.ProcessProject(63668))
-                        DockingPaneQueue.ProcessProject(cell4, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.wrapperMap, index)))
+                        DockingPaneQueue.ProcessProject(cell4, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.wrapperMap, index)))
                         Dim cell5 As New DevComponents.AdvTree.Cell()
                         ReferenceLoader.ProcessProject(cell5, TemplateProvider.ProcessProject(63672))
-                        DockingPaneQueue.ProcessProject(cell5, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.firstOutput, index)))
+                        DockingPaneQueue.ProcessProject(cell5, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.firstOutput, index)))
                         Dim cell6 As New DevComponents.AdvTree.Cell()
                         ReferenceLoader.ProcessProject(cell6, TemplateProvider.ProcessProject(63676))
-                        DockingPaneQueue.ProcessProject(cell6, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.bus, index)))
+                        DockingPaneQueue.ProcessProject(cell6, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.bus, index)))
                         Dim cell7 As New DevComponents.AdvTree.Cell()
                         ReferenceLoader.ProcessProject(cell7, TemplateProvider.ProcessProject(63680))
-                        DockingPaneQueue.ProcessProject(cell7, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.propStoreAvailable, index)))
+                        DockingPaneQueue.ProcessProject(cell7, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.propStoreAvailable, index)))
                         Dim cell8 As New DevComponents.AdvTree.Cell()
                         ReferenceLoader.ProcessProject(cell8, TemplateProvider.ProcessProject(63684))
-                        DockingPaneQueue.ProcessProject(cell8, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.lineDisposed, index)))
+                        DockingPaneQueue.ProcessProject(cell8, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.lineDisposed, index)))
                         SelectionSet.ProcessProject(ContextContext.ProcessProject(node), cell1)
                         SelectionSet.ProcessProject(ContextContext.ProcessProject(node), cell2)
                         SelectionSet.ProcessProject(ContextContext.ProcessProject(node), cell3)
@@ -388,9 +388,9 @@ Partial Public NotInheritable Class QueueProvider
                     LineCollection.ProcessProject(SolutionConverter.ProcessProject(ContextManagerRegistryOptions.ProcessProject(Me)), FileSerializer.ProcessProject(rowNodes))
                     AssemblyAttribute.ProcessProject(ContextManagerRegistryOptions.ProcessProject(Me))
                     ControlSite.ProcessProject(ImageToken.ProcessProject(StoreContextRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(StoreContextRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57059)), IconTypeRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.buq)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(StoreContextRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57059)), IconTypeRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.buq)))
                     ControlSite.ProcessProject(ImageToken.ProcessProject(AddinInvokerRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(AddinInvokerRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57100)), ReferenceFactoryRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bup)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(AddinInvokerRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57100)), ReferenceFactoryRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetSelectionLoader.bup)))
                     If ViewScope.ProcessProject(ImageToken.ProcessProject(StoreContextRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(63692) Then
                         FormInvoker.ProcessProject(StoreContextRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(63696))
                     End If
@@ -399,15 +399,15 @@ Partial Public NotInheritable Class QueueProvider
                     End If
                 End If
 
-                If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
-                    DialogManager.ProcessProject(PathSerializerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bve)
+                If lastCaption.ProcessProject.GetConfigInvoker IsNot Nothing Then
+                    DialogManager.ProcessProject(PathSerializerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetConfigInvoker.bve)
                     ControlSite.ProcessProject(ImageToken.ProcessProject(ActivatorTokenRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(ActivatorTokenRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(56967)), MethodProviderRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvc)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(ActivatorTokenRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(56967)), MethodProviderRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetConfigInvoker.bvc)))
                     Dim listNodes As New List(Of DevComponents.AdvTree.Node)
-                    For index As Integer = TemplateProvider.ProcessProject(63712) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.ProcessProject.firstGenerator) - TemplateProvider.ProcessProject(63708) Step TemplateProvider.ProcessProject(63716)
+                    For index As Integer = TemplateProvider.ProcessProject(63712) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.GetConfigInvoker.firstGenerator) - TemplateProvider.ProcessProject(63708) Step TemplateProvider.ProcessProject(63716)
                         Dim node As New DevComponents.AdvTree.Node()
                         ConnectionOptions.ProcessProject(node, index)
-                        SolutionEditor.ProcessProject(node, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.firstGenerator, index)))
+                        SolutionEditor.ProcessProject(node, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetConfigInvoker.firstGenerator, index)))
                         ToolbarEditor.ProcessProject(listNodes, node)
                         ServerToken.cis()
                     Next
@@ -415,10 +415,10 @@ Partial Public NotInheritable Class QueueProvider
                     LineCollection.ProcessProject(SolutionConverter.ProcessProject(ResourceTableRegistryOptions.ProcessProject(Me)), FileSerializer.ProcessProject(listNodes))
                     AssemblyAttribute.ProcessProject(ResourceTableRegistryOptions.ProcessProject(Me))
                     listNodes = New List(Of DevComponents.AdvTree.Node)
-                    For index As Integer = TemplateProvider.ProcessProject(63724) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvd) - TemplateProvider.ProcessProject(63720) Step TemplateProvider.ProcessProject(63728)
+                    For index As Integer = TemplateProvider.ProcessProject(63724) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.GetConfigInvoker.bvd) - TemplateProvider.ProcessProject(63720) Step TemplateProvider.ProcessProject(63728)
                         Dim node As New DevComponents.AdvTree.Node()
                         ConnectionOptions.ProcessProject(node, index)
-                        SolutionEditor.ProcessProject(node, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvd, index)))
+                        SolutionEditor.ProcessProject(node, SymbolResolver.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.GetConfigInvoker.bvd, index)))
                         ToolbarEditor.ProcessProject(listNodes, node)
                         ServerToken.cis()
                     Next
@@ -431,46 +431,46 @@ Partial Public NotInheritable Class QueueProvider
                     End If
                 End If
 
-                If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
+                If lastCaption.ProcessProject.GetActivatorToken IsNot Nothing Then
                     ControlSite.ProcessProject(ImageToken.ProcessProject(ConfigInvokerRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(ConfigInvokerRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57117)), DatabaseServiceRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvg)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(ConfigInvokerRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57117)), DatabaseServiceRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetActivatorToken.bvg)))
                     If ViewScope.ProcessProject(ImageToken.ProcessProject(ConfigInvokerRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(63740) Then
                         FormInvoker.ProcessProject(ConfigInvokerRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(63744))
                     End If
                 End If
 
-                If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
+                If lastCaption.ProcessProject.GetStoreContext IsNot Nothing Then
                     ControlSite.ProcessProject(ImageToken.ProcessProject(SelectionLoaderRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(SelectionLoaderRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57142)), DirectoryResolverRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvn)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(SelectionLoaderRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57142)), DirectoryResolverRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetStoreContext.bvn)))
                     If ViewScope.ProcessProject(ImageToken.ProcessProject(SelectionLoaderRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(63748) Then
                         FormInvoker.ProcessProject(SelectionLoaderRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(63752))
                     End If
                 End If
 
-                If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
-                    DialogManager.ProcessProject(ContextTokenRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.lineDisposed)
-                    DialogManager.ProcessProject(PathRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.captionInitialized)
-                    DialogManager.ProcessProject(OptionsListRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.dataList)
-                    DialogManager.ProcessProject(PageInvokerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.parentQuery)
-                    DialogManager.ProcessProject(EmulatorEditorRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.syncObjectEnabled)
-                    DialogManager.ProcessProject(LineRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.parentOutput)
-                    DialogManager.ProcessProject(MethodInfoRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.sessionCache)
+                If lastCaption.ProcessProject.GetDeviceLoader IsNot Nothing Then
+                    DialogManager.ProcessProject(ContextTokenRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.lineDisposed)
+                    DialogManager.ProcessProject(PathRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.captionInitialized)
+                    DialogManager.ProcessProject(OptionsListRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.dataList)
+                    DialogManager.ProcessProject(PageInvokerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.parentQuery)
+                    DialogManager.ProcessProject(EmulatorEditorRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.syncObjectEnabled)
+                    DialogManager.ProcessProject(LineRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.parentOutput)
+                    DialogManager.ProcessProject(MethodInfoRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.sessionCache)
                     ControlSite.ProcessProject(ImageToken.ProcessProject(IconEditorRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(IconEditorRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57159)), TemplateTokenRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvq)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(IconEditorRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57159)), TemplateTokenRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetDeviceLoader.bvq)))
                     ControlSite.ProcessProject(ImageToken.ProcessProject(WindowQueueRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(WindowQueueRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57001)), DomainFactoryRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvr)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(WindowQueueRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57001)), DomainFactoryRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetDeviceLoader.bvr)))
                     If ViewScope.ProcessProject(ImageToken.ProcessProject(IconEditorRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(63756) Then
                         FormInvoker.ProcessProject(IconEditorRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(63760))
                     End If
                     If ViewScope.ProcessProject(ImageToken.ProcessProject(WindowQueueRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(63764) Then
                         FormInvoker.ProcessProject(WindowQueueRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(63768))
                     End If
-                    DialogManager.ProcessProject(DeviceInvokerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.firstOutput)
-                    DialogManager.ProcessProject(BookmarkAttributeRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.wrapperMap)
-                    DialogManager.ProcessProject(SolutionStreamRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.firstGenerator)
-                    DialogManager.ProcessProject(MemoryTableRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.propStoreAvailable)
+                    DialogManager.ProcessProject(DeviceInvokerRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.firstOutput)
+                    DialogManager.ProcessProject(BookmarkAttributeRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.wrapperMap)
+                    DialogManager.ProcessProject(SolutionStreamRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.firstGenerator)
+                    DialogManager.ProcessProject(MemoryTableRegistryOptions.ProcessProject(Me), lastCaption.ProcessProject.GetDeviceLoader.propStoreAvailable)
                     ControlSite.ProcessProject(ImageToken.ProcessProject(BitmapEditorRegistryOptions.ProcessProject(Me)))
-                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(BitmapEditorRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57216)), EmulatorOptionsRegistryOptions.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvp)))
+                    SolutionOptions.ProcessProject(ImageToken.ProcessProject(BitmapEditorRegistryOptions.ProcessProject(Me)), ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(57216)), EmulatorOptionsRegistryOptions.ProcessProject(lastCaption.ProcessProject.GetDeviceLoader.bvp)))
                     If ViewScope.ProcessProject(ImageToken.ProcessProject(BitmapEditorRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(63772) Then
                         FormInvoker.ProcessProject(BitmapEditorRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(63776))
                     End If
