@@ -68,7 +68,7 @@ Partial Public NotInheritable Class IconContext
         DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me)))
         AssemblyManager.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(86984) <> 0)
         ServerToken.cis()
-        Dim currentView As ViewLoader
+        Dim currentView As PaneLoader
         Dim sortedNodes As SortedDictionary(Of String, DevComponents.AdvTree.Node)
         Dim enumerator As List(Of PaneLoader).Enumerator = Nothing
         If Not TemplateManager.ProcessProject(tabName) Then
@@ -76,7 +76,7 @@ Partial Public NotInheritable Class IconContext
                 ' The resolver is created on the first visit only and reused after that. atl and
                 ' this control go to the constructor.
                 If atr Is Nothing Then
-                    atr = New SolutionResolver(atl, Me, CType(TemplateProvider.ProcessProject(86992), SolutionResolver.MenuItemManager))
+                    atr = New SolutionResolver(atl, Me, CType(TemplateProvider.ProcessProject(86992), SolutionResolver.ListMode))
                 End If
                 DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(ProjectEventArgsRegistryOptions.ProcessProject(Me)))
                 If atr IsNot Nothing Then
@@ -91,7 +91,7 @@ Partial Public NotInheritable Class IconContext
             ' panel.
             If PageProvider.ProcessProject(tabName, AspectResolver.ProcessProject(78771), TemplateProvider.ProcessProject(87004) <> 0) = 0 Then
                 If ats Is Nothing Then
-                    ats = New SolutionResolver(atl, Me, CType(TemplateProvider.ProcessProject(87008), SolutionResolver.MenuItemManager))
+                    ats = New SolutionResolver(atl, Me, CType(TemplateProvider.ProcessProject(87008), SolutionResolver.ListMode))
                 End If
                 DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(ProjectEventArgsRegistryOptions.ProcessProject(Me)))
                 If ats IsNot Nothing Then
@@ -144,7 +144,7 @@ Partial Public NotInheritable Class IconContext
                                 Dim loader As PaneLoader = NodeHelperRegistryOptions.ProcessProject(enumerator)
                                 ' Handlers are attached only while the set is being built. A tab
                                 ' served from atn keeps the subscriptions from its first build.
-                                AddHandler loader.ProcessProject, AddressOf ProcessProject
+                                AddHandler loader.ItemSelected, AddressOf ProcessProject
                                 Solution.ProcessProject(sortedNodes, loader.ProcessProject, loader.cka())
                                 ServerToken.cis()
                             End While

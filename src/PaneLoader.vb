@@ -7,7 +7,7 @@ Public NotInheritable Class PaneLoader
     Private _items As ULong()
     Private _itemName As String = Nothing
     Private _gameType As String = Nothing
-    Private _emulator As Emulator = Nothing
+    Private _emulator As Object = Nothing
     Private _ownedItems As ULong() = Nothing
     Private _context As Emulator.StreamDictionary.DriveQueue.EmulatorContext = Nothing
 #End Region
@@ -212,8 +212,8 @@ Public NotInheritable Class PaneLoader
 
         ElseIf GameType = "RDR2" Then
             If Not _context Is Nothing Then
-                progress(1) = _context.GetTotal()
-                progress(2) = _context.GetCompleted()
+                progress(1) = _context.DeployPackage()
+                progress(2) = _context.ProcessProject()
             End If
         End If
 
@@ -269,6 +269,19 @@ Public NotInheritable Class PaneLoader
     Public Sub SetProgress(ByVal values As Integer())
         Call SetProgress(values(2), values(1))
     End Sub
+
+    ' The names IconContext uses for the members above.
+    Public Function ProcessProject() As String
+        Return ItemName
+    End Function
+
+    Public Sub ProcessProject(ByVal focusTree As Boolean)
+        SelectNode(focusTree)
+    End Sub
+
+    Public Function cka() As DevComponents.AdvTree.Node
+        Return GetNode()
+    End Function
 
     Public Sub ClearPane()
         _context = Nothing

@@ -37,8 +37,8 @@ End Class
 
 Friend NotInheritable Class PluginEditorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PluginEditorSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As ViewLoader
-        Return TryCast(value, ViewLoader)
+    Friend Shared Function ProcessProject(ByVal value As Object) As PaneLoader
+        Return TryCast(value, PaneLoader)
     End Function
 End Class
 

@@ -1126,6 +1126,6 @@ Partial Public NotInheritable Class QueueProvider
             items(index) = name & CStr(index + 1)
         Next
         Return items
-    End Sub
+    End Function
 
 End Class

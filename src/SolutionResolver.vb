@@ -5,12 +5,12 @@ Public NotInheritable Class SolutionResolver
         Entries = 0
         Names = 1
     End Enum
-    Dim Context As CompendiumContext = Session.CompendiumContext
+    Dim Context As IconContext = Session.CompendiumContext
     Dim Mode As ListMode = ListMode.Entries
 
     Dim NodeList As New List(Of Node)
 
-    Public Sub New(ByVal source As RegistryQueue, ByVal host As CompendiumContext, ByVal displayMode As ListMode)
+    Public Sub New(ByVal source As RegistryQueue, ByVal host As IconContext, ByVal displayMode As ListMode)
         InitializeComponent()
 
         Context = host
