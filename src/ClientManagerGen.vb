@@ -1040,7 +1040,7 @@ Friend NotInheritable Class ClientSelectionSite
     ''' needs one consistent record across several reads should read it once into a local. Otherwise
     ''' an assignment between two reads would mix values from two different records.
     ''' </summary>
-    Friend Shared lastCaption As Deployment
+    Friend Shared lastCaption As DeploymentStats
 End Class
 Friend NotInheritable Class ClientSerializer
     Protected Friend Shared ReadOnly lastCaption As ClientSerializer

@@ -12,11 +12,15 @@ Public NotInheritable Class EntryItem
         Me.pictures = pictures
     End Sub
 
-    Public Function CreateNode() As DevComponents.AdvTree.Node
+    Public Function CreatePane() As PaneLoader
         Dim picture As Image = Nothing
         If pictures IsNot Nothing Then pictures.TryGetValue(entry.Name, picture)
         pane = New PaneLoader(entry.Context, entry.Name, picture)
-        Dim node As DevComponents.AdvTree.Node = pane.GetNode()
+        Return pane
+    End Function
+
+    Public Function CreateNode() As DevComponents.AdvTree.Node
+        Dim node As DevComponents.AdvTree.Node = CreatePane().GetNode()
         node.Tag = Me
         Return node
     End Function

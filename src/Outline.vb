@@ -222,7 +222,7 @@ Public Class Outline
                 If node IsNot Nothing Then
                     ' The combo position is cast straight to Owners, so the order of the combo
                     ' items must match the enum values.
-                    Dim loaded As Boolean = LoadStats(CType(CharacterComboBox.SelectedIndex, Emulator.TemplateContext.StoreLoader.Owners), CType(CInt(node.ProcessProject), Emulator.TemplateContext.StoreLoader.Types), showStatTypes, False)
+                    Dim loaded As Boolean = LoadStats(CType(CharacterComboBox.SelectedIndex, Emulator.TemplateContext.StoreLoader.Owners), CType(CInt(node.Data), Emulator.TemplateContext.StoreLoader.Types), showStatTypes, False)
                 End If
             End If
         Catch ex As Exception

@@ -1,7 +1,7 @@
 Public NotInheritable Class PackageList
 
     Private saveRegistry As RegistryQueue = Nothing
-    Private stats As Deployment = Nothing
+    Private stats As DeploymentStats = Nothing
 
     Private editor As TemplateEditor = Nothing
     Private categoryLookup As New Dictionary(Of Integer, String())
@@ -27,14 +27,14 @@ Public NotInheritable Class PackageList
 
         Try
             If categoryLookup.Count <= 0 Then
-                Dim reader As New IconToken.DirectoryFactory(ServerToken.cip(ServerToken.DeployPackage("$")).clo(ServerToken.DeployPackage("Categories")).ProcessProject(False))
+                Dim reader As New IconToken.DirectoryFactory(ServerToken.cip(ServerToken.DeployPackage("$")).clo(ServerToken.DeployPackage("Categories")).GetData(False))
 
                 reader.DeployPackage = 0
 
-                For index = 0 To reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.Rows) - 1
+                For index = 0 To reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.BigEndian) - 1
 
-                    Dim keyText As String = reader.DeployPackage(reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.Current), IconToken.DirectoryFactory.TreeNodeSite.Key)
-                    Dim valueText As String = reader.DeployPackage(reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.Current), IconToken.DirectoryFactory.TreeNodeSite.Value)
+                    Dim keyText As String = reader.DeployPackage(reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.BigEndian), IconToken.DirectoryFactory.TreeNodeSite.LittleEndian)
+                    Dim valueText As String = reader.DeployPackage(reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.BigEndian), IconToken.DirectoryFactory.TreeNodeSite.LittleEndian)
 
                     Dim statNames As String() = valueText.Split((Chr(57)))
 
@@ -146,26 +146,26 @@ Public NotInheritable Class PackageList
 
         For index = 0 To categoryNames.Count - 1
 
-            items.Add(New ResourceTree(categoryNames(index), Nothing, Nothing, False))
-            items(items.Count - 1).ProcessProject = index
+            items.Add(New ResourceTree(categoryNames(index), Nothing, CType(Nothing, String), False))
+            items(items.Count - 1).Data = index
             If index = 0 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category0_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category0_Click
             ElseIf index = 1 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category1_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category1_Click
             ElseIf index = 2 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category2_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category2_Click
             ElseIf index = 3 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category3_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category3_Click
             ElseIf index = 4 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category4_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category4_Click
             ElseIf index = 5 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category5_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category5_Click
             ElseIf index = 6 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category6_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category6_Click
             ElseIf index = 7 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category7_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category7_Click
             ElseIf index = 8 Then
-                AddHandler items(items.Count - 1).Button.Click, AddressOf Category8_Click
+                AddHandler items(items.Count - 1).NameLabel.Click, AddressOf Category8_Click
             End If
 
             ServerToken.cis()
@@ -178,7 +178,7 @@ Public NotInheritable Class PackageList
         Me.MPanel.Controls.Add(editor)
 
         Try
-            items(0).ProcessProject(True)
+            items(0).SelectItem(True)
         Catch ex As Exception
         End Try
 
