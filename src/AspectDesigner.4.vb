@@ -51,11 +51,11 @@ Partial Public NotInheritable Class AspectDesigner
                             ' matching no branch fall through without a write, so extra children
                             ' are ignored.
                             If counter = 0 Then
-                                LineAttributeRegistryOptions.ProcessProject(yx.ProcessProject.ProcessProject.bsr.car, userIndex).firstOutput = MethodDesigner.ProcessProject(childNodeCell.ProcessProject(TemplateProvider.ProcessProject(40168) <> 0))
+                                LineAttributeRegistryOptions.ProcessProject(yx.ProcessProject.ProcessProject.bsr.panes, userIndex).firstOutput = MethodDesigner.ProcessProject(childNodeCell.ProcessProject(TemplateProvider.ProcessProject(40168) <> 0))
                             ElseIf counter = TemplateProvider.ProcessProject(40172) Then
-                                LineAttributeRegistryOptions.ProcessProject(yx.ProcessProject.ProcessProject.bsr.car, userIndex).lastCaption = MethodDesigner.ProcessProject(childNodeCell.ProcessProject(TemplateProvider.ProcessProject(40176) <> 0))
+                                LineAttributeRegistryOptions.ProcessProject(yx.ProcessProject.ProcessProject.bsr.panes, userIndex).lastCaption = MethodDesigner.ProcessProject(childNodeCell.ProcessProject(TemplateProvider.ProcessProject(40176) <> 0))
                             ElseIf counter = TemplateProvider.ProcessProject(40180) Then
-                                LineAttributeRegistryOptions.ProcessProject(yx.ProcessProject.ProcessProject.bsr.car, userIndex).firstGenerator = MethodDesigner.ProcessProject(childNodeCell.ProcessProject(TemplateProvider.ProcessProject(40184) <> 0))
+                                LineAttributeRegistryOptions.ProcessProject(yx.ProcessProject.ProcessProject.bsr.panes, userIndex).firstGenerator = MethodDesigner.ProcessProject(childNodeCell.ProcessProject(TemplateProvider.ProcessProject(40184) <> 0))
                             End If
                         End If
                     End If

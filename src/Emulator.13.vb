@@ -314,7 +314,7 @@ Partial Public NotInheritable Class Emulator
         ''' A record holding a list of BookmarkOptions entries followed by a separately stored
         ''' entryTotal.
         ''' </summary>
-        Public NotInheritable Class PackageTable
+        Partial Public NotInheritable Class PackageTable
             Public lastCaption As List(Of BookmarkOptions) = New List(Of BookmarkOptions)
             Public entryTotal As Integer = TemplateProvider.ProcessProject(141768)
 
@@ -356,7 +356,7 @@ Partial Public NotInheritable Class Emulator
             ''' A fixed entry of five integers. Both the read and the write follow the field order
             ''' given here.
             ''' </summary>
-            Public NotInheritable Class BookmarkOptions
+            Partial Public NotInheritable Class BookmarkOptions
                 Public lastCaption As Integer = TemplateProvider.ProcessProject(151980)
                 Public firstGenerator As Integer = TemplateProvider.ProcessProject(151984)
                 Public firstOutput As Integer = TemplateProvider.ProcessProject(151988)

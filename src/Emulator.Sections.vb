@@ -110,16 +110,16 @@ Partial Public NotInheritable Class Emulator
         End Class
     End Class
 
-    Public NotInheritable Class DomainFactory
+    Partial Public NotInheritable Class DomainFactory
         Private ReadOnly owner As Emulator
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
         End Sub
-        Public NotInheritable Class IconEditor
+        Partial Public NotInheritable Class IconEditor
         End Class
     End Class
 
-    Public NotInheritable Class PageInvoker
+    Partial Public NotInheritable Class PageInvoker
         Private ReadOnly owner As Emulator
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
@@ -134,7 +134,7 @@ Partial Public NotInheritable Class Emulator
         End Class
     End Class
 
-    Public NotInheritable Class SelectionLoader
+    Partial Public NotInheritable Class SelectionLoader
         Private ReadOnly owner As Emulator
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
@@ -147,7 +147,7 @@ Partial Public NotInheritable Class Emulator
         End Class
     End Class
 
-    Public NotInheritable Class ConfigInvoker
+    Partial Public NotInheritable Class ConfigInvoker
         Private ReadOnly owner As Emulator
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
@@ -156,7 +156,7 @@ Partial Public NotInheritable Class Emulator
         End Class
     End Class
 
-    Public NotInheritable Class ActivatorToken
+    Partial Public NotInheritable Class ActivatorToken
         Private ReadOnly owner As Emulator
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
@@ -219,11 +219,13 @@ Partial Public NotInheritable Class Emulator
         ''' <summary>
         ''' One stat of the save.
         ''' </summary>
-        Public NotInheritable Class StoreLoader
+        Partial Public NotInheritable Class StoreLoader
             Public Enum Types
                 General
             End Enum
             Public Enum Owners
+                John
+                Arthur
                 All
             End Enum
         End Class
@@ -273,11 +275,11 @@ Partial Public NotInheritable Class Emulator
             bvq = New List(Of IconType)()
             bvr = New List(Of ContextManager)()
         End Sub
-        Public NotInheritable Class ReferenceFactory
+        Partial Public NotInheritable Class ReferenceFactory
         End Class
-        Public NotInheritable Class IconType
+        Partial Public NotInheritable Class IconType
         End Class
-        Public NotInheritable Class ContextManager
+        Partial Public NotInheritable Class ContextManager
         End Class
     End Class
 
@@ -490,18 +492,6 @@ Partial Public NotInheritable Class Emulator
         End Sub
 
         Public NotInheritable Class IconOptions
-            Public Sub New(ByVal reader As IconToken.DirectoryFactory)
-            End Sub
-            Public Sub ProcessProject(ByVal writer As IconToken.VectorDesigner)
-            End Sub
-        End Class
-        Public NotInheritable Class ActivitySite
-            Public Sub New(ByVal reader As IconToken.DirectoryFactory)
-            End Sub
-            Public Sub ProcessProject(ByVal writer As IconToken.VectorDesigner)
-            End Sub
-        End Class
-        Public NotInheritable Class TextFileContext
             Public Sub New(ByVal reader As IconToken.DirectoryFactory)
             End Sub
             Public Sub ProcessProject(ByVal writer As IconToken.VectorDesigner)
@@ -732,12 +722,6 @@ Partial Public NotInheritable Class Emulator
                         writer.cmd(TemplateProvider.ProcessProject(144064))
                     Next
             End Sub
-            Public NotInheritable Class DiskSerializer
-                Public Sub New(ByVal reader As IconToken.DirectoryFactory)
-                End Sub
-                Public Sub ProcessProject(ByVal writer As IconToken.VectorDesigner)
-                End Sub
-            End Class
             Partial Public NotInheritable Class Activator
                 ''' <summary>
                 ''' Reads what ProcessProject writes: four Int32 fields, each followed by an Int32.

@@ -149,15 +149,15 @@ Partial Public NotInheritable Class AspectDesigner
                             ' The summary node is added before the loop, so it always comes first
                             ' in the tree, ahead of the per-index nodes.
                             ToolbarEditor.ProcessProject(groupNodes, New EditorOptions(AspectResolver.ProcessProject(41121), .bsr.lastCaption, TemplateProvider.ProcessProject(40796), TemplateProvider.ProcessProject(40800)).cla())
-                            For i As Integer = TemplateProvider.ProcessProject(40808) To ActionAttributeRegistryOptions.ProcessProject(.bsr.car) - TemplateProvider.ProcessProject(40804) Step TemplateProvider.ProcessProject(40840)
+                            For i As Integer = TemplateProvider.ProcessProject(40808) To ActionAttributeRegistryOptions.ProcessProject(.bsr.panes) - TemplateProvider.ProcessProject(40804) Step TemplateProvider.ProcessProject(40840)
                                 Dim node As New Node()
                                 ConnectionOptions.ProcessProject(node, i)
                                 SolutionEditor.ProcessProject(node, AddinInfo.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(41154)), SymbolResolver.ProcessProject(i + TemplateProvider.ProcessProject(40812))))
-                                ' Element i of .bsr.car is fetched once for each child, and each
+                                ' Element i of .bsr.panes is fetched once for each child, and each
                                 ' child reads a different member of it.
-                                ViewProvider.ProcessProject(FileToken.ProcessProject(node), New EditorOptions(AspectResolver.ProcessProject(41179), LineAttributeRegistryOptions.ProcessProject(.bsr.car, i).firstOutput, TemplateProvider.ProcessProject(40816), TemplateProvider.ProcessProject(40820)).cla())
-                                ViewProvider.ProcessProject(FileToken.ProcessProject(node), New EditorOptions(AspectResolver.ProcessProject(41212), LineAttributeRegistryOptions.ProcessProject(.bsr.car, i).lastCaption, TemplateProvider.ProcessProject(40824), TemplateProvider.ProcessProject(40828)).cla())
-                                ViewProvider.ProcessProject(FileToken.ProcessProject(node), New EditorOptions(AspectResolver.ProcessProject(41253), LineAttributeRegistryOptions.ProcessProject(.bsr.car, i).firstGenerator, TemplateProvider.ProcessProject(40832), TemplateProvider.ProcessProject(40836)).cla())
+                                ViewProvider.ProcessProject(FileToken.ProcessProject(node), New EditorOptions(AspectResolver.ProcessProject(41179), LineAttributeRegistryOptions.ProcessProject(.bsr.panes, i).firstOutput, TemplateProvider.ProcessProject(40816), TemplateProvider.ProcessProject(40820)).cla())
+                                ViewProvider.ProcessProject(FileToken.ProcessProject(node), New EditorOptions(AspectResolver.ProcessProject(41212), LineAttributeRegistryOptions.ProcessProject(.bsr.panes, i).lastCaption, TemplateProvider.ProcessProject(40824), TemplateProvider.ProcessProject(40828)).cla())
+                                ViewProvider.ProcessProject(FileToken.ProcessProject(node), New EditorOptions(AspectResolver.ProcessProject(41253), LineAttributeRegistryOptions.ProcessProject(.bsr.panes, i).firstGenerator, TemplateProvider.ProcessProject(40832), TemplateProvider.ProcessProject(40836)).cla())
                                 ToolbarEditor.ProcessProject(groupNodes, node)
                                 ServerToken.cis()
                             Next
