@@ -687,9 +687,9 @@ Public NotInheritable Class BuilderSettings
 			If Me.HasImage(name) Then
 				Return StubManagerRegistryOptions.ProcessProject(Me.imageTable, name)
 			End If
-			' Unlike BuilderSettings.GetImage, which returns Nothing, this throws for an
-			' unknown name. Check HasImage first.
-			Throw OutlineSerializerRegistryOptions.ProcessProject(AddinInfo.ProcessProject(AspectResolver.ProcessProject(110935), name))
+			' Unlike BuilderSettings.GetImage, which returns Nothing, an unknown name gives a
+			' blank placeholder picture: the package that would hold it is absent.
+			Return BuilderSettings.SymbolConverter.Blank(Me.Owner)
 		End Function
 
 		Public Function GetFolder(ByVal name As String) As BuilderSettings.DockingPaneEditor
@@ -703,13 +703,25 @@ Public NotInheritable Class BuilderSettings
 			Return Me.GetImage(name)
 		End Function
 
+		Public Function clm(ByVal name As String) As BuilderSettings.SymbolConverter
+			Return Me.GetImage(name)
+		End Function
+
 		Public Function clp(ByVal name As String) As BuilderSettings.DockingPaneEditor
 			Return Me.GetFolder(name)
 		End Function
 
-		Public Function ProcessProject(ByVal name As String) As Boolean
-			Return Me.HasImage(name)
-		End Function
+		Public ReadOnly Property ProcessProject(ByVal name As String) As Boolean
+			Get
+				Return Me.HasImage(name)
+			End Get
+		End Property
+
+		Public ReadOnly Property ProcessProject As BuilderSettings.SymbolConverter()
+			Get
+				Return Me.Images
+			End Get
+		End Property
 
 		Public ReadOnly Property Owner As BuilderSettings
 			Get
@@ -737,6 +749,19 @@ Public NotInheritable Class BuilderSettings
 		Private cachedIcon As Icon = SymbolTokenSelectionSite.lastCaption
 
 		Private sizeCache As New Dictionary(Of Size, Image)()
+		Private blankData As Byte() = Nothing
+
+		''' <summary>
+		''' An entry for a picture the package does not hold: its data is a blank 1x1 picture.
+		''' </summary>
+		Friend Shared Function Blank(ByVal builder As BuilderSettings) As BuilderSettings.SymbolConverter
+			Dim entry As New BuilderSettings.SymbolConverter(New IconToken.DirectoryFactory(New Byte(63) {}), builder)
+			Using picture As New Global.System.Drawing.Bitmap(1, 1), stream As New MemoryStream()
+				picture.Save(stream, Global.System.Drawing.Imaging.ImageFormat.Png)
+				entry.blankData = stream.ToArray()
+			End Using
+			Return entry
+		End Function
 
 		''' <summary>
 		''' Constructor.
@@ -788,11 +813,16 @@ Public NotInheritable Class BuilderSettings
 		''' images keep their own caches for that reason.
 		''' </summary>
 		Public Function GetData(Optional ByVal decode As Boolean = True) As Byte()
+			If Me.blankData IsNot Nothing Then Return Me.blankData
 			If decode Then
 				Return Me.Owner.GetImageData(Me)
 			Else
 				Return Me.Owner.GetRawImageData(Me)
 			End If
+		End Function
+
+		Public Function ProcessProject(ByVal decode As Boolean) As Byte()
+			Return Me.GetData(decode)
 		End Function
 
 		Public Function ProcessProject() As Byte()()
@@ -801,6 +831,10 @@ Public NotInheritable Class BuilderSettings
 
 		Public Function ProcessProject(ByVal requestedSize As Size, ByVal attempt As Integer) As Image
 			Return Me.GetImage(requestedSize, attempt)
+		End Function
+
+		Public Function cny() As Icon
+			Return Me.GetIcon()
 		End Function
 
 		Public Function GetIconFrames() As Byte()()

@@ -9,6 +9,10 @@ Partial Public NotInheritable Class Emulator
         Private bpp As Boolean
 
 #Region "CheckSum"
+        Public Shared Sub cmf()
+            Checksum()
+        End Sub
+
         Public Shared Sub Checksum()
             Try
                 Dim gameKey As String = ConfigAttributeSelectionSite.lastCaption

@@ -105,8 +105,8 @@ End Class
 
 Friend NotInheritable Class DeviceQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeviceQueueRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Text.Encoding
-        Return Global.System.Text.Encoding.ASCII
+    Friend Shared Function ProcessProject() As Global.System.Security.Cryptography.HashAlgorithm
+        Return New Global.System.Security.Cryptography.SHA256CryptoServiceProvider()
     End Function
 End Class
 
@@ -1178,8 +1178,8 @@ Friend NotInheritable Class DockingPaneConverterRegistryOptions
 End Class
 Friend NotInheritable Class DockingPaneDesigner
     Protected Friend Shared ReadOnly lastCaption As DockingPaneDesigner
-    Friend Shared Function ProcessProject(ByVal directories As Global.Microsoft.VisualBasic.MyServices.SpecialDirectoriesProxy) As String
-        Return directories.MyDocuments
+    Friend Shared Function ProcessProject(ByVal fileSystem As Global.Microsoft.VisualBasic.MyServices.FileSystemProxy) As String
+        Return fileSystem.SpecialDirectories.MyDocuments
     End Function
 End Class
 Friend NotInheritable Class DockingPaneDesignerRegistryOptions

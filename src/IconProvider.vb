@@ -8,10 +8,18 @@ Public NotInheritable Class IconProvider
         Gamerpics
         Title
         AvatarAwards
+        firstGenerator
+        [Default]
+        Loading
+        Info
+        Information
+        None
+        Normal
     End Enum
     Public Enum ServerAttribute
         Automatic
         Manual
+        [Default]
     End Enum
 
 #Region "Properties"
@@ -166,6 +174,9 @@ Public NotInheritable Class IconProvider
         If AssistantType IsNot Nothing Then Return AssistantType.GetImage()
         Return My.Resources.Logo
 
+    End Function
+    Public Shared Function ProcessProject(ByVal Box_Type As AssistantInvoker) As Image
+        Return GetImage(Box_Type)
     End Function
     Public Shared Function GetAssistantType(ByVal Box_Type As AssistantInvoker) As PackageDictionary.GroupAttribute.AssistantType
 

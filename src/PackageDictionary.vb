@@ -137,6 +137,14 @@ Public NotInheritable Class PackageDictionary
         Next
         Return result
     End Function
+    ''' <summary>
+    ''' A group of the process-wide package; an empty group where the package or the group is
+    ''' absent.
+    ''' </summary>
+    Public Shared Function GetGroup(ByVal identifier As String) As GroupAttribute
+        If FunctionDictionarySelectionSite.lastCaption IsNot Nothing AndAlso FunctionDictionarySelectionSite.lastCaption.Exists(identifier) Then Return FunctionDictionarySelectionSite.lastCaption.FindGroup(identifier)
+        Return New GroupAttribute(identifier, Labels)
+    End Function
     Public ReadOnly Property IsLoaded As Boolean
         Get
             Return _isLoaded
@@ -548,6 +556,13 @@ Public NotInheritable Class PackageDictionary
         Public Function FindGroup(ByVal identifier As String) As GroupAttribute
             If GroupExists(identifier) Then Return _groups(identifier)
             Return Nothing
+        End Function
+        ''' <summary>
+        ''' An item of this group; an empty item where it is absent, so its image is Nothing.
+        ''' </summary>
+        Public Function GetAssistant(ByVal identifier As String) As AssistantType
+            If ItemExists(identifier) Then Return _items(identifier)
+            Return New AssistantType(identifier, ClientManagerSelectionSite.lastCaption, _length)
         End Function
 #End Region
         ''' <summary>

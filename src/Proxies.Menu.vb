@@ -160,8 +160,8 @@ Friend NotInheritable Class MenuItemSiteRegistryOptions
 End Class
 Friend NotInheritable Class MenuItemStream
     Protected Friend Shared ReadOnly lastCaption As MenuItemStream
-    Friend Shared Sub ProcessProject(ByVal info As DevComponents.DotNetBar.SuperTooltipInfo, ByVal value As DevComponents.DotNetBar.eTooltipColor)
-        info.Color = value
+    Friend Shared Sub ProcessProject(ByVal info As DevComponents.DotNetBar.SuperTooltipInfo, ByVal value As Global.System.Drawing.Size)
+        info.CustomSize = value
     End Sub
 End Class
 Friend NotInheritable Class MenuItemStreamRegistryOptions

@@ -222,8 +222,10 @@ Namespace DevComponents.DotNetBar
 
         Public Sub New(ByVal headerText As String, ByVal bodyText As String, ByVal footerText As String, ByVal bodyImage As Image, ByVal footerImage As Image, ByVal color As eTooltipColor, ByVal headerVisible As Boolean, ByVal footerVisible As Boolean, ByVal customSize As Size)
             Me.New(headerText, bodyText, footerText, bodyImage, footerImage, color)
+            Me.CustomSize = customSize
         End Sub
 
+        Public Property CustomSize As Size
         Public Property HeaderText As String
         Public Property BodyText As String
         Public Property FooterText As String
