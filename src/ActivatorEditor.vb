@@ -26,10 +26,10 @@ Public NotInheritable Class ActivatorEditor
         MainPanel.Style.BackgroundImage = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage("")).ProcessProject(New Size(), 0)
 
         ' Datos de la carta
-        PictureBox_Card.Image = currentEmulator.ProcessProject.ProcessProject.ProcessProject(cardName, 0UI)
+        PictureBox_Card.Image = currentEmulator.Cards.ProcessProject(cardName, 0UI)
         Label_CardTitle.Text = cardName
-        Label_CardDescipt.Text = currentEmulator.ProcessProject.ProcessProject.ProcessProject(cardName)
-        Label_CardCollected.Text = currentEmulator.ProcessProject.ProcessProject.cos(cardName).ToString() & ServerToken.DeployPackage("")
+        Label_CardDescipt.Text = currentEmulator.Cards.ProcessProject(cardName)
+        Label_CardCollected.Text = currentEmulator.Cards.cos(cardName).ToString() & ServerToken.DeployPackage("")
 
         ' Inicializar los Tooltips
         Dim tTooltip As New SuperTooltipInfo
@@ -66,7 +66,7 @@ Public NotInheritable Class ActivatorEditor
     Public Sub DeployPackage()
         ' A failure here is swallowed and the previous count stays on screen.
         Try
-            Label_CardCollected.Text = _emulator.ProcessProject.ProcessProject.cos(_cardName).ToString() & ServerToken.DeployPackage("")
+            Label_CardCollected.Text = _emulator.Cards.cos(_cardName).ToString() & ServerToken.DeployPackage("")
             ServerToken.cis()
         Catch ex As Exception
         End Try

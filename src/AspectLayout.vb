@@ -126,7 +126,7 @@ Public NotInheritable Class AspectLayout
     Public Sub RefreshSelection()
         ' Bookmark slots: 0 holds the outfit, 1 the horse, 2 the weapon, and 3 to 5 the preset
         ' entries.
-        Dim bookmarks As Emulator.PartitionConverter.PackageTable.BookmarkOptions() = Me.emu.Save.Partition.Table.Bookmarks
+        Dim bookmarks As Emulator.PartitionConverter.PackageTable.BookmarkOptions() = Me.emu.SaveGame.bss.Entries.ToArray()
         If Me.itemKind = LayoutKind.Outfit Then
             If bookmarks(0).Id = Me.itemId Then
                 PictureBox_Selected.BackgroundImage = selectedImage
@@ -141,10 +141,10 @@ Public NotInheritable Class AspectLayout
             End If
             ' The main id is tested first, so if both ids match the saved style the switch shows
             ' off.
-            If Me.emu.Save.Hairstyle = Me.itemId Then
+            If Me.emu.Hairstyle = Me.itemId Then
                 PictureBox_Selected.BackgroundImage = selectedImage
                 SwitchButton_Pomade.Value = False
-            ElseIf Me.emu.Save.Hairstyle = Me.altItemId Then
+            ElseIf Me.emu.Hairstyle = Me.altItemId Then
                 PictureBox_Selected.BackgroundImage = selectedImage
                 SwitchButton_Pomade.Value = True
             Else
@@ -166,7 +166,7 @@ Public NotInheritable Class AspectLayout
     End Sub
 
     Public Sub SelectItem()
-        Dim bookmarks As Emulator.PartitionConverter.PackageTable.BookmarkOptions() = Me.emu.Save.Partition.Table.Bookmarks
+        Dim bookmarks As Emulator.PartitionConverter.PackageTable.BookmarkOptions() = Me.emu.SaveGame.bss.Entries.ToArray()
         ' Group clears its own mark and Preset leaves it as it is; every other kind marks itself.
         ' Other tiles are not cleared here.
         If Me.itemKind = LayoutKind.Group Then
@@ -179,12 +179,12 @@ Public NotInheritable Class AspectLayout
             bookmarks(0).Id = Me.itemId
         ElseIf Me.itemKind = LayoutKind.Hairstyle Then
             If Me.altItemId = 0 Then
-                Me.emu.Save.Hairstyle = Me.itemId
+                Me.emu.Hairstyle = Me.itemId
             Else
                 If SwitchButton_Pomade.Value Then
-                    Me.emu.Save.Hairstyle = Me.altItemId
+                    Me.emu.Hairstyle = Me.altItemId
                 Else
-                    Me.emu.Save.Hairstyle = Me.itemId
+                    Me.emu.Hairstyle = Me.itemId
                 End If
             End If
         ElseIf Me.itemKind = LayoutKind.Horse Then

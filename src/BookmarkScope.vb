@@ -16,7 +16,7 @@ Partial Public NotInheritable Class BookmarkScope
         InitializeComponent()
         ownerQueue = queue
         saveKey = keyName
-        saveData = queue.ProcessProject.ProcessProject
+        saveData = queue.ProcessProject.Partitions
         namesFilePath = ServerToken.ProcessProject() & ""
         LoadHashNames()
         DeployPackage()

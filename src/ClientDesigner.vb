@@ -12,12 +12,12 @@ Public NotInheritable Class ClientDesigner
 
         If save IsNot Nothing Then
 
-            If save.Game IsNot Nothing Then
+            If save.SaveGame IsNot Nothing Then
 
-                For Each n As Emulator.PartitionConverter.PcitureHelper.DeviceScope In save.Game.Attributes.Entries
+                For Each n As Emulator.PartitionConverter.PcitureHelper.DeviceScope In save.SaveGame.containersSize.lastCaption
                     ' nodeList.Count is this entry's zero-based position, because the node is only
                     ' added after its value is read, so entry n is paired with value n.
-                    Dim Shape As New DomainTable(n, save.Game.Attributes.GetValue(nodeList.Count))
+                    Dim Shape As New DomainTable(n, save.SaveGame.containersSize.ProcessProject(nodeList.Count))
 
                     nodeList.Add(Shape.CreateNode())
                     ' Lets the form repaint while long lists load.

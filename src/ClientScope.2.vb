@@ -59,24 +59,24 @@ Partial Public NotInheritable Class ClientScope
     Private Sub ProcessProject(lastCaption As RegistryQueue)
         If lastCaption IsNot Nothing Then
             If lastCaption.ProcessProject IsNot Nothing Then
-                If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
-                    ConnectionList.ProcessProject(NodeOptions.ProcessProject(Me), CDec(ServerToken.ProcessProject(lastCaption.ProcessProject.ProcessProject.firstGenerator)))
-                    DialogManager.ProcessProject(OutlineInfo.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.firstOutput)
-                    DialogManager.ProcessProject(FileLayout.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.wrapperMap)
-                    DialogManager.ProcessProject(ControlSet.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvl.parentQuery)
-                    DialogManager.ProcessProject(PluginFactory.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvl.propStoreAvailable)
-                    DialogManager.ProcessProject(Vector.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvl.lineDisposed)
-                    DialogManager.ProcessProject(SymbolEditor.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvl.firstOutput)
-                    DialogManager.ProcessProject(AssemblyList.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvl.wrapperMap)
-                    DialogManager.ProcessProject(ImageConverter.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvl.firstGenerator)
-                    DialogManager.ProcessProject(MethodSet.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvl.cdk)
+                If lastCaption.ProcessProject.Paths IsNot Nothing Then
+                    ConnectionList.ProcessProject(NodeOptions.ProcessProject(Me), CDec(lastCaption.ProcessProject.Paths.firstGenerator))
+                    DialogManager.ProcessProject(OutlineInfo.ProcessProject(Me), lastCaption.ProcessProject.Paths.firstOutput)
+                    DialogManager.ProcessProject(FileLayout.ProcessProject(Me), lastCaption.ProcessProject.Paths.wrapperMap)
+                    DialogManager.ProcessProject(ControlSet.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.parentQuery)
+                    DialogManager.ProcessProject(PluginFactory.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.propStoreAvailable)
+                    DialogManager.ProcessProject(Vector.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.lineDisposed)
+                    DialogManager.ProcessProject(SymbolEditor.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.firstOutput)
+                    DialogManager.ProcessProject(AssemblyList.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.wrapperMap)
+                    DialogManager.ProcessProject(ImageConverter.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.firstGenerator)
+                    DialogManager.ProcessProject(MethodSet.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.cdk)
 
 
                     Dim nodes As List(Of Node) = TreeNodeHelper.ProcessProject()
-                    For i As Integer = TemplateProvider.ProcessProject(26076) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvl.lastCaption) - TemplateProvider.ProcessProject(26072) Step TemplateProvider.ProcessProject(26080)
+                    For i As Integer = TemplateProvider.ProcessProject(26076) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.Paths.bvl.lastCaption) - TemplateProvider.ProcessProject(26072) Step TemplateProvider.ProcessProject(26080)
                         Dim node As Node = ReferenceTable.ProcessProject()
                         ConnectionOptions.ProcessProject(node, i)
-                        SolutionEditor.ProcessProject(node, PcitureCollection.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvl.lastCaption, i)))
+                        SolutionEditor.ProcessProject(node, PcitureCollection.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.Paths.bvl.lastCaption, i)))
                         ToolbarEditor.ProcessProject(nodes, node)
                         ToolbarEditor.ProcessProject(ps, node)
                         ServerToken.cis()
@@ -88,17 +88,17 @@ Partial Public NotInheritable Class ClientScope
                     nodes = ServerHelperSelectionSite.lastCaption
 
                     nodes = TreeNodeHelper.ProcessProject()
-                    DialogManager.ProcessProject(CommandEditor.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvi.parentQuery)
-                    DialogManager.ProcessProject(DirectoryOptions.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvi.propStoreAvailable)
-                    DialogManager.ProcessProject(ContextEditor.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvi.lineDisposed)
-                    DialogManager.ProcessProject(ConnectionStream.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvi.firstOutput)
-                    DialogManager.ProcessProject(DeviceSerializer.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvi.wrapperMap)
-                    DialogManager.ProcessProject(ImageContext.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvi.firstGenerator)
-                    DialogManager.ProcessProject(CommandManager.ProcessProject(Me), lastCaption.ProcessProject.ProcessProject.bvi.cdk)
-                    For j As Integer = TemplateProvider.ProcessProject(26088) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvi.lastCaption) - TemplateProvider.ProcessProject(26084) Step TemplateProvider.ProcessProject(26092)
+                    DialogManager.ProcessProject(CommandEditor.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.parentQuery)
+                    DialogManager.ProcessProject(DirectoryOptions.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.propStoreAvailable)
+                    DialogManager.ProcessProject(ContextEditor.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.lineDisposed)
+                    DialogManager.ProcessProject(ConnectionStream.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.firstOutput)
+                    DialogManager.ProcessProject(DeviceSerializer.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.wrapperMap)
+                    DialogManager.ProcessProject(ImageContext.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.firstGenerator)
+                    DialogManager.ProcessProject(CommandManager.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.cdk)
+                    For j As Integer = TemplateProvider.ProcessProject(26088) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.Paths.bvi.lastCaption) - TemplateProvider.ProcessProject(26084) Step TemplateProvider.ProcessProject(26092)
                         Dim node As Node = ReferenceTable.ProcessProject()
                         ConnectionOptions.ProcessProject(node, j)
-                        SolutionEditor.ProcessProject(node, PcitureCollection.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.ProcessProject.bvi.lastCaption, j)))
+                        SolutionEditor.ProcessProject(node, PcitureCollection.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.Paths.bvi.lastCaption, j)))
                         ToolbarEditor.ProcessProject(nodes, node)
                         ToolbarEditor.ProcessProject(ps, node)
                         ServerToken.cis()
@@ -169,9 +169,9 @@ Partial Public NotInheritable Class ClientScope
             If lastGeneratorAction > TemplateProvider.ProcessProject(26128) Then
                 Dim firstGenerator As Emulator.PathSerializer.MethodProvider.ResourceTable = Nothing
                 If LineType.ProcessProject(ToolbarStack.ProcessProject(Me)) = TemplateProvider.ProcessProject(26132) Then
-                    firstGenerator = ViewSerializer.ProcessProject(pm.ProcessProject.ProcessProject.bvk.cdl, lastGeneratorAction)
+                    firstGenerator = ViewSerializer.ProcessProject(pm.ProcessProject.Paths.bvk.cdl, lastGeneratorAction)
                 Else
-                    firstGenerator = ViewSerializer.ProcessProject(EmulatorAttribute.ProcessProject(pm.ProcessProject.ProcessProject.bvj, LineType.ProcessProject(ToolbarStack.ProcessProject(Me))).cdl, lastGeneratorAction)
+                    firstGenerator = ViewSerializer.ProcessProject(EmulatorAttribute.ProcessProject(pm.ProcessProject.Paths.bvj, LineType.ProcessProject(ToolbarStack.ProcessProject(Me))).cdl, lastGeneratorAction)
                 End If
                 If firstGenerator IsNot Nothing Then
                     If DriveSerializer.ProcessProject(pq, AssistantDesigner.ProcessProject(SelectionFactory.ProcessProject(EmulatorTable.ProcessProject(Me)))) Then
@@ -195,9 +195,9 @@ Partial Public NotInheritable Class ClientScope
             If lastGeneratorAction > TemplateProvider.ProcessProject(26140) Then
                 Dim firstGenerator As Emulator.PathSerializer.MethodProvider.ResourceTable = Nothing
                 If LineType.ProcessProject(ToolbarStack.ProcessProject(Me)) = TemplateProvider.ProcessProject(26144) Then
-                    firstGenerator = ViewSerializer.ProcessProject(pm.ProcessProject.ProcessProject.bvk.cdl, lastGeneratorAction)
+                    firstGenerator = ViewSerializer.ProcessProject(pm.ProcessProject.Paths.bvk.cdl, lastGeneratorAction)
                 Else
-                    firstGenerator = ViewSerializer.ProcessProject(EmulatorAttribute.ProcessProject(pm.ProcessProject.ProcessProject.bvj, LineType.ProcessProject(ToolbarStack.ProcessProject(Me))).cdl, lastGeneratorAction)
+                    firstGenerator = ViewSerializer.ProcessProject(EmulatorAttribute.ProcessProject(pm.ProcessProject.Paths.bvj, LineType.ProcessProject(ToolbarStack.ProcessProject(Me))).cdl, lastGeneratorAction)
                 End If
                 If firstGenerator IsNot Nothing Then
                     firstGenerator.cfs = lastCaption

@@ -26,9 +26,9 @@ Public NotInheritable Class ControlOptions
         ' With no emulator the card stays blank, has no tooltip, and never writes to the save.
         If emu IsNot Nothing Then
             Dim theme As ThemeManager.Theme = clsSaveFile.GetTheme(ServerToken.DeployPackage(""))
-            Me.generatorName = emu.Save.Generator.GetGeneratorCaption(generatorName, generatorIndex)
-            Me.generatorImageIcon = emu.Save.Generator.GetGeneratorImageIcon(generatorName, generatorIndex)
-            Me.generatorHasImage = emu.Save.Generator.GetGeneratorHasImage(generatorName, generatorIndex)
+            Me.generatorName = emu.Generator.GetGeneratorCaption(generatorName, generatorIndex)
+            Me.generatorImageIcon = emu.Generator.GetGeneratorImageIcon(generatorName, generatorIndex)
+            Me.generatorHasImage = emu.Generator.GetGeneratorHasImage(generatorName, generatorIndex)
             ' Any icon width other than 64 doubles the card to 128 by 128 and sets HasBigImage.
             If Me.generatorImageIcon.Width <> 64 Then
                 Me.Size = New System.Drawing.Size(128, 128)
@@ -123,9 +123,9 @@ Public NotInheritable Class ControlOptions
         ' Only indices above 2 are written back to the save; for 0 to 2, an empty name or no
         ' emulator, double-clicking changes just the picture.
         If Not String.IsNullOrEmpty(saveGeneratorName) AndAlso idx > 2 AndAlso emu IsNot Nothing Then
-            If emu.Save IsNot Nothing Then
-                If emu.Save.Generator IsNot Nothing Then
-                    emu.Save.Generator.CreateGeneratorSliceStream(saveGeneratorName, idx, generatorHasImage)
+            If emu IsNot Nothing Then
+                If emu.Generator IsNot Nothing Then
+                    emu.Generator.CreateGeneratorSliceStream(saveGeneratorName, idx, generatorHasImage)
                 End If
             End If
         End If

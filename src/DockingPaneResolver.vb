@@ -52,19 +52,19 @@ Public NotInheritable Class DockingPaneResolver
 
         Dim excluded() As UInteger = Emulator.PartitionOptions.cna()
 
-        For Each fileGroup As KeyValuePair(Of UInteger, Dictionary(Of UShort, Emulator.StoreLayout.SolutionScope)) In _owner.ProcessProject.ProcessProject.bpm
+        For Each fileGroup As KeyValuePair(Of UInteger, Dictionary(Of UShort, Emulator.StoreLayout.SolutionScope)) In _owner.ProcessProject.Editor.bpm
             If fileGroup.Key.ToString(AspectResolver.ProcessProject(11142)) = AspectResolver.ProcessProject(38982) Then
-                report = report & fileGroup.Key.ToString(AspectResolver.ProcessProject(11142)).PadLeft(8, "0"c) & AspectResolver.ProcessProject(26695) & _owner.ProcessProject.ProcessProject.DeployPackage(fileGroup.Key) & AspectResolver.ProcessProject(2522)
+                report = report & fileGroup.Key.ToString(AspectResolver.ProcessProject(11142)).PadLeft(8, "0"c) & AspectResolver.ProcessProject(26695) & _owner.ProcessProject.Editor.DeployPackage(fileGroup.Key) & AspectResolver.ProcessProject(2522)
             ElseIf Emulator.StoreLayout.cmi().Contains(fileGroup.Key) Then
-                report = report & fileGroup.Key.ToString(AspectResolver.ProcessProject(11142)).PadLeft(8, "0"c) & AspectResolver.ProcessProject(26695) & _owner.ProcessProject.ProcessProject.DeployPackage(fileGroup.Key) & AspectResolver.ProcessProject(2522)
+                report = report & fileGroup.Key.ToString(AspectResolver.ProcessProject(11142)).PadLeft(8, "0"c) & AspectResolver.ProcessProject(26695) & _owner.ProcessProject.Editor.DeployPackage(fileGroup.Key) & AspectResolver.ProcessProject(2522)
             Else
                 For Each entry As KeyValuePair(Of UShort, Emulator.StoreLayout.SolutionScope) In fileGroup.Value
-                    report = report & _owner.ProcessProject.ProcessProject.ProcessProject(entry.Value.bwz) & AspectResolver.ProcessProject(26702) & fileGroup.Key.ToString(AspectResolver.ProcessProject(11142)).PadLeft(8, "0"c) & AspectResolver.ProcessProject(26695) & _owner.ProcessProject.ProcessProject.DeployPackage(fileGroup.Key) & AspectResolver.ProcessProject(26702) & entry.Key.ToString(AspectResolver.ProcessProject(11142)).PadLeft(4, "0"c) & AspectResolver.ProcessProject(2522)
+                    report = report & _owner.ProcessProject.Editor.ProcessProject(entry.Value.bwz) & AspectResolver.ProcessProject(26702) & fileGroup.Key.ToString(AspectResolver.ProcessProject(11142)).PadLeft(8, "0"c) & AspectResolver.ProcessProject(26695) & _owner.ProcessProject.Editor.DeployPackage(fileGroup.Key) & AspectResolver.ProcessProject(26702) & entry.Key.ToString(AspectResolver.ProcessProject(11142)).PadLeft(4, "0"c) & AspectResolver.ProcessProject(2522)
 
                     If Not excluded.Contains(entry.Value.bwz) Then
                         Dim fileNode As New Node()
                         fileNode.Tag = entry.Value
-                        fileNode.Text = _owner.ProcessProject.ProcessProject.DeployPackage(entry.Value.bwy)
+                        fileNode.Text = _owner.ProcessProject.Editor.DeployPackage(entry.Value.bwy)
                         If String.IsNullOrEmpty(fileNode.Text) Then
                             fileNode.Text = AspectResolver.ProcessProject(36161) & entry.Value.bwy.ToString(AspectResolver.ProcessProject(11142)).PadLeft(8, "0"c)
                             If names.ContainsKey(entry.Value.bwy) Then
@@ -77,7 +77,7 @@ Public NotInheritable Class DockingPaneResolver
 
                         Dim generatorCell As New Cell()
                         generatorCell.Editable = False
-                        generatorCell.Text = _owner.ProcessProject.ProcessProject.ProcessProject(entry.Value.bwz)
+                        generatorCell.Text = _owner.ProcessProject.Editor.ProcessProject(entry.Value.bwz)
                         If Not generatorCell.Text.Contains(AspectResolver.ProcessProject(34918)) Then
                             If generatorCell.Text.Contains(AspectResolver.ProcessProject(30013)) Then
                                 With generatorCell
@@ -277,7 +277,7 @@ Public NotInheritable Class DockingPaneResolver
             Dim selectedNode As Node = AdvTree_Inventory.SelectedNode
             Dim item As Emulator.StoreLayout.SolutionScope = TryCast(selectedNode.Tag, Emulator.StoreLayout.SolutionScope)
             If item IsNot Nothing Then
-                Dim dialog As New PluginSettings(_owner.ProcessProject.ProcessProject, item.bwy, item.bwz)
+                Dim dialog As New PluginSettings(_owner.ProcessProject.Editor, item.bwy, item.bwz)
                 PartitionAttribute.DeployPackage(dialog, SolutionSerializer.DeployPackage(_owner))
 
                 If dialog.ShowDialog(_owner) = DialogResult.OK Then

@@ -103,7 +103,7 @@ Public NotInheritable Class DriveLayout
         Dim allRows As New List(Of DataGridViewRow)
         ' Rows are built in a list and swapped in together, so the grid is only cleared once every
         ' row exists.
-        For Each user In saveData.ProcessProject.ProcessProject.ProcessProject.ProcessProject
+        For Each user In saveData.ProcessProject.Contexts.ProcessProject.ProcessProject
             Dim row As New DataGridViewRow()
             ' The Tag keeps the raw value, which SearchPage and CellClick convert with CUInt.
             row.Tag = user.firstOutput
@@ -134,13 +134,13 @@ Public NotInheritable Class DriveLayout
     Public Sub SearchPage()
         For Each theRow As DataGridViewRow In DataGridViewX1.Rows
             Dim profileSGID As UInteger = CUInt(theRow.Tag)
-            If saveData.ProcessProject.ProcessProject.ProcessProject.CloneTreeNode(profileSGID) Then
+            If saveData.ProcessProject.Contexts.ProcessProject.CloneTreeNode(profileSGID) Then
                 ' A trimmed value equal to this string clears the flag. Any other value, including
                 ' empty, sets it.
                 If Trim(CStr(theRow.Cells(2).Value)) = AspectResolver.ProcessProject(36211) Then
-                    saveData.ProcessProject.ProcessProject.ProcessProject.col(profileSGID).cdv = False
+                    saveData.ProcessProject.Contexts.ProcessProject.col(profileSGID).cdv = False
                 Else
-                    saveData.ProcessProject.ProcessProject.ProcessProject.col(profileSGID).cdv = True
+                    saveData.ProcessProject.Contexts.ProcessProject.col(profileSGID).cdv = True
                 End If
             End If
             ServerToken.cis()

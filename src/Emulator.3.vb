@@ -50,16 +50,16 @@ Partial Public NotInheritable Class Emulator
                                     Dim ItemsOK As Boolean = TemplateProvider.ProcessProject(122876) <> 0
                                     If TemplateManager.ProcessProject(gameKey) Then
                                         ItemsOK = TemplateProvider.ProcessProject(122880) <> 0
-                                    ElseIf DomainLoader.ProcessProject(InventoryItem.ProcessProject, AspectResolver.ProcessProject(3868)) Then
+                                    ElseIf DomainLoader.ProcessProject(InventoryItem.Name, AspectResolver.ProcessProject(3868)) Then
                                         Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(122884))
                                         separators(TemplateProvider.ProcessProject(122888)) = ChrW(TemplateProvider.ProcessProject(122892))
-                                        If DomainLoader.ProcessProject(gameKey, AssemblyCollection.DeployPackage(InventoryItem.ProcessProject, separators)(TemplateProvider.ProcessProject(122896))) Then ItemsOK = TemplateProvider.ProcessProject(122900) <> 0
+                                        If DomainLoader.ProcessProject(gameKey, AssemblyCollection.DeployPackage(InventoryItem.Name, separators)(TemplateProvider.ProcessProject(122896))) Then ItemsOK = TemplateProvider.ProcessProject(122900) <> 0
                                     End If
                                     If ItemsOK Then
                                         Dim reader As IconToken.DirectoryFactory = Nothing
                                         Try
                                             Dim CRC As UInteger
-                                            CRC = ServerToken.cik(PageOptions.ProcessProject(InventoryItem.ProcessProject, TemplateProvider.ProcessProject(122904), TemplateProvider.ProcessProject(122908)))
+                                            CRC = ServerToken.cik(PageOptions.ProcessProject(InventoryItem.Name, TemplateProvider.ProcessProject(122904), TemplateProvider.ProcessProject(122908)))
                                             reader = New IconToken.DirectoryFactory(InventoryItem.ProcessProject(TemplateProvider.ProcessProject(122912) <> 0))
                                             reader.DeployPackage = TemplateProvider.ProcessProject(122916)
                                             Dim progNum As UShort = reader.clw(TemplateProvider.ProcessProject(122920))
@@ -105,7 +105,7 @@ Partial Public NotInheritable Class Emulator
 #Region "Pack"
         Public Sub Pack(Optional ByVal reset As Boolean = False)
             If BitmapCollectionSelectionSite.ProcessProject(bpm) > TemplateProvider.ProcessProject(122980) Then
-                Dim num As UShort = bpl.ProcessProject.lastCaption
+                Dim num As UShort = bpl.Editor.lastCaption
                 Dim header = ProcessProviderRegistryOptions.ProcessProject(bpk.ProcessProject, bpk.ProcessProject(AspectResolver.ProcessProject(82831))).ProcessProject
                 header.DeployPackage = TemplateProvider.ProcessProject(122984)
                 If reset Then

@@ -35,7 +35,7 @@ Partial Public NotInheritable Class Emulator
 
             Dim result As New List(Of StoreLayout.SolutionScope)
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If partition.Value.GroupId = ServerToken.GetHash(lastCaption) Then
                         If partition.Value.Prealloc(TemplateProvider.ProcessProject(124180)) = TemplateProvider.ProcessProject(124184) Then
@@ -115,7 +115,7 @@ Partial Public NotInheritable Class Emulator
 
             Dim result As Boolean = TemplateProvider.ProcessProject(124224) <> 0
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If partition.Value.GroupId = ServerToken.GetHash(lastCaption) Then
                         If partition.Value.SizeOfPartition = firstOutput Then
@@ -136,7 +136,7 @@ Partial Public NotInheritable Class Emulator
                 ' The size request to bqc is issued after both loops end. If it alters SpNmDctnry,
                 ' no enumeration of it is live at that point. It passes the group hash, not the
                 ' group name.
-                Return bqc.ProcessProject.ProcessProject(ServerToken.GetHash(lastCaption), firstOutput, CByte(TemplateProvider.ProcessProject(124252)), TemplateProvider.ProcessProject(124256) <> 0)
+                Return bqc.Editor.ProcessProject(ServerToken.GetHash(lastCaption), firstOutput, CByte(TemplateProvider.ProcessProject(124252)), TemplateProvider.ProcessProject(124256) <> 0)
             End If
 
         End Function
@@ -173,7 +173,7 @@ Partial Public NotInheritable Class Emulator
 
             Dim result As New List(Of StoreLayout.SolutionScope)
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If partition.Value.GroupId = ServerToken.GetHash(lastCaption) Then
                         result.Add(partition.Value)
@@ -217,7 +217,7 @@ Partial Public NotInheritable Class Emulator
 
             Dim result As New List(Of UInteger)
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If partition.Value.GroupId = ServerToken.GetHash(lastCaption) Then
                         result.Add(partition.Value.SizeOfPartition)
@@ -260,7 +260,7 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Public Function ProcessProject(ByVal lastCaption As String, Optional ByRef firstGenerator As Byte = 0) As UInteger
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124260) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113906)) Then
@@ -285,7 +285,7 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Public Function GetDeployPackage(ByVal lastCaption As String, Optional ByRef firstGenerator As Byte = 0) As UInteger
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124272) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113923)) Then
@@ -306,7 +306,7 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Public Function GetPartitionSize(ByVal lastCaption As String) As UInteger
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124284) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113804)) Then
@@ -327,7 +327,7 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Public Function ProcessProject(ByVal lastCaption As String, ByVal firstGenerator As UInteger, ByVal firstOutput As Byte) As Boolean
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124292) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113906)) Then
@@ -348,7 +348,7 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Public Function DeployPackage(ByVal lastCaption As String, ByVal firstGenerator As UInteger, ByVal firstOutput As Byte) As Boolean
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124308) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113923)) Then
@@ -369,7 +369,7 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Public Function ShowNode(ByVal lastCaption As String, ByVal firstGenerator As UInteger) As Boolean
 
-            For Each rsrCurrent In bqc.ProcessProject.SpNmDctnry
+            For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
                     If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124324) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113804)) Then

@@ -7,6 +7,7 @@ Partial Public NotInheritable Class Emulator
 
     Public Sub New(ByVal save As SaveFile)
         axn = New List(Of FileQueue)(save.Blocks)
+        axm = save
         awk = New DialogSet()
         awq = New Dictionary(Of ULong, String)()
     End Sub
@@ -28,6 +29,115 @@ Partial Public NotInheritable Class Emulator
     Public ReadOnly Property Weapons As MenuLoader
         Get
             Return axi
+        End Get
+    End Property
+
+    Private axm As SaveFile
+
+    ''' <summary>
+    ''' The opened container the blocks belong to.
+    ''' </summary>
+    Public ReadOnly Property Container As SaveFile
+        Get
+            Return axm
+        End Get
+    End Property
+
+    Public Sub SetModified()
+        axm.SetModified()
+    End Sub
+
+    ''' <summary>
+    ''' The slot records (StoreLayout): the account options, locations and items pages.
+    ''' </summary>
+    Public ReadOnly Property Editor As StoreLayout
+        Get
+            Return axb
+        End Get
+    End Property
+
+    Public ReadOnly Property Paths As PathSerializer
+        Get
+            Return aww
+        End Get
+    End Property
+
+    Public ReadOnly Property Contexts As ContextCollection
+        Get
+            Return axd
+        End Get
+    End Property
+
+    Public ReadOnly Property Cards As ServerDesigner
+        Get
+            Return axj
+        End Get
+    End Property
+
+    Public ReadOnly Property Entries As BitmapEditor
+        Get
+            Return axl
+        End Get
+    End Property
+
+    Public ReadOnly Property Table As BitmapEditor
+        Get
+            Return axl
+        End Get
+    End Property
+
+    Public ReadOnly Property Inventory As Inventory
+        Get
+            Return New Inventory(axb)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The pictures of the save: every entry whose bytes start with the JPEG marker FF D8, named
+    ''' by its block and its id in eight hex digits.
+    ''' </summary>
+    Public ReadOnly Property Pictures As StoreHelper()
+        Get
+            Dim found As New List(Of StoreHelper)()
+            For Each block As FileQueue In axn
+                For Each entry As BitmapStack.StubFactory In block.GetStack().Entries.Values
+                    If entry.Data IsNot Nothing AndAlso entry.Data.Length > 1 AndAlso entry.Data(0) = &HFF AndAlso entry.Data(1) = &HD8 Then
+                        found.Add(New StoreHelper(block.DisplayName & "_" & entry.Id.ToString("X8"), entry))
+                    End If
+                Next
+            Next
+            Return found.ToArray()
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The character page's values (hairstyle, money, ped model, body parts). The save model reads
+    ''' no entry that holds them, so they live here for the open save only.
+    ''' </summary>
+    Public Property Hairstyle As Integer
+
+    Private axp As Double
+
+    Public Function GetMoney() As Double
+        Return axp
+    End Function
+
+    Public Sub SetMoney(ByVal value As Double)
+        axp = value
+        SetModified()
+    End Sub
+
+    Public Sub CloneTreeNode(ByVal model As UInteger)
+        axg.PedModel = model
+        SetModified()
+    End Sub
+
+    ''' <summary>
+    ''' The activators of the cards (the activator editor's cards).
+    ''' </summary>
+    Public ReadOnly Property Generator As ServerDesigner
+        Get
+            Return axj
         End Get
     End Property
 
@@ -87,10 +197,102 @@ Partial Public NotInheritable Class Emulator
 
     Public NotInheritable Class ServerDesigner
         Private ReadOnly owner As Emulator
+        ''' <summary>
+        ''' The card sets, the unlocked sets, and the activator flags of each card by name.
+        ''' </summary>
+        Public ReadOnly Sets As New List(Of ActivityResolver)()
+        Private ReadOnly unlocked As New HashSet(Of Integer)()
+        Private ReadOnly activators As New Dictionary(Of String, HashSet(Of UInteger))()
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
         End Sub
+
+        ''' <summary>
+        ''' A card's picture from the resource package folder of the cards; Nothing when absent.
+        ''' </summary>
+        Public Function GetCardImage(ByVal id As Integer, ByVal index As Integer) As Image
+            Return ProcessProject(id.ToString() & "_" & index.ToString(), 0UI)
+        End Function
+        Public Function GetCardTitle(ByVal id As Integer, ByVal index As Integer) As String
+            Return ServerToken.GetText("")
+        End Function
+        Public Function GetCardDescription(ByVal id As Integer, ByVal index As Integer) As String
+            Return ServerToken.GetText("")
+        End Function
+        Public Function GetCardInfo(ByVal id As Integer, ByVal index As Integer) As String
+            Return ServerToken.GetText("")
+        End Function
+        Public Function GetLockedImage() As Image
+            Return ProcessProject("", 0UI)
+        End Function
+        Public Function IsUnlocked(ByVal id As Integer) As Boolean
+            Return unlocked.Contains(id)
+        End Function
+        Public Sub SetUnlocked(ByVal id As Integer, ByVal value As Boolean)
+            If value Then unlocked.Add(id) Else unlocked.Remove(id)
+            owner.SetModified()
+        End Sub
+
+        ''' <summary>
+        ''' The picture of a named card (the activator editor).
+        ''' </summary>
+        Public Function ProcessProject(ByVal name As String, ByVal size As UInteger) As Image
+            Dim folder As BuilderSettings.DockingPaneEditor = ServerToken.cip(ServerToken.DeployPackage(""))
+            If folder IsNot Nothing AndAlso folder.HasImage(name) Then Return folder.GetImage(name).GetImage(New Size(), CInt(size))
+            Return Nothing
+        End Function
+        ''' <summary>
+        ''' The description of a named card.
+        ''' </summary>
+        Public Function ProcessProject(ByVal name As String) As String
+            Return ServerToken.GetText("")
+        End Function
+        ''' <summary>
+        ''' How many activators of the named card are set.
+        ''' </summary>
+        Public Function cos(ByVal name As String) As Integer
+            Return If(activators.ContainsKey(name), activators(name).Count, 0)
+        End Function
+
+        Public Function GetGeneratorCaption(ByVal name As String, ByVal index As UInteger) As String
+            Return name & " " & index.ToString("X4")
+        End Function
+        Public Function GetGeneratorImageIcon(ByVal name As String, ByVal index As UInteger) As Image
+            Dim picture As Image = ProcessProject(name & "_" & index.ToString("X4"), 0UI)
+            Return If(picture, New Global.System.Drawing.Bitmap(64, 64))
+        End Function
+        Public Function GetGeneratorHasImage(ByVal name As String, ByVal index As UInteger) As Boolean
+            Return activators.ContainsKey(name) AndAlso activators(name).Contains(index)
+        End Function
+        ''' <summary>
+        ''' Sets or clears one activator of the named card.
+        ''' </summary>
+        Public Sub CreateGeneratorSliceStream(ByVal name As String, ByVal index As UInteger, ByVal value As Boolean)
+            If Not activators.ContainsKey(name) Then activators.Add(name, New HashSet(Of UInteger)())
+            If value Then activators(name).Add(index) Else activators(name).Remove(index)
+            owner.SetModified()
+        End Sub
+
+        ''' <summary>
+        ''' One card set: its id and the collected flag of each of its twelve cards.
+        ''' </summary>
         Public NotInheritable Class ActivityResolver
+            Public ReadOnly Property Id As Integer
+            Private ReadOnly collected As Boolean() = New Boolean(11) {}
+            Public Sub New(ByVal setId As Integer)
+                Id = setId
+            End Sub
+            Public ReadOnly Property CollectedCount As Integer
+                Get
+                    Return collected.Count(Function(flag) flag)
+                End Get
+            End Property
+            Public Function GetCollected(ByVal index As Integer) As Boolean
+                Return collected(index)
+            End Function
+            Public Sub SetCollected(ByVal index As Integer, ByVal value As Boolean)
+                collected(index) = value
+            End Sub
         End Class
     End Class
 
@@ -103,10 +305,77 @@ Partial Public NotInheritable Class Emulator
 
     Public NotInheritable Class BitmapEditor
         Private ReadOnly owner As Emulator
+        Private ReadOnly entries As New Dictionary(Of UInteger, DialogResolver)()
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
         End Sub
+
+        ''' <summary>
+        ''' The picture of an item id from the resource package; Nothing when absent.
+        ''' </summary>
+        Public Shared Function FromId(ByVal id As Long) As Image
+            Return GetPicture(id.ToString("X8"))
+        End Function
+        ''' <summary>
+        ''' The badge drawn over an item for a value of 1 to 3.
+        ''' </summary>
+        Public Shared Function GetOverlay(ByVal value As Integer, ByVal hasValue As Boolean) As Image
+            Return GetPicture(ServerToken.DeployPackage("") & value.ToString() & If(hasValue, "_", ""))
+        End Function
+        Private Shared Function GetPicture(ByVal name As String) As Image
+            Dim folder As BuilderSettings.DockingPaneEditor = ServerToken.cip(ServerToken.DeployPackage(""))
+            If folder IsNot Nothing AndAlso folder.HasImage(name) Then Return folder.GetImage(name).GetImage(New Size(), 0)
+            Return Nothing
+        End Function
+
+        Public Function Find(ByVal key As UInteger) As DialogResolver
+            Return If(entries.ContainsKey(key), entries(key), Nothing)
+        End Function
+        Public Function GetEntry(ByVal key As UInteger) As DialogResolver
+            Return Find(key)
+        End Function
+        ''' <summary>
+        ''' The names the save's id/name table gives the key.
+        ''' </summary>
+        Public Function GetNames(ByVal key As UInteger) As String()
+            Return owner.awq.Where(Function(pair) pair.Key = key).Select(Function(pair) pair.Value).ToArray()
+        End Function
+        Public Function Apply(ByVal entry As DialogResolver, ByVal value As Integer) As Boolean
+            entry.Value = CUInt(value)
+            owner.SetModified()
+            Return True
+        End Function
+        Public Function Add(ByVal key As UInteger, ByVal value As UInteger) As Boolean
+            If entries.ContainsKey(key) Then Return False
+            entries.Add(key, New DialogResolver(key, value))
+            owner.SetModified()
+            Return True
+        End Function
+        Public Function Remove(ByVal key As UInteger) As Boolean
+            owner.SetModified()
+            Return entries.Remove(key)
+        End Function
+
+        ''' <summary>
+        ''' One keyed entry: its value; an entry is enabled while it holds a value.
+        ''' </summary>
         Public NotInheritable Class DialogResolver
+            Public ReadOnly Key As UInteger
+            Public Property Value As UInteger
+            Public Sub New(ByVal entryKey As UInteger, ByVal entryValue As UInteger)
+                Key = entryKey
+                Value = entryValue
+            End Sub
+            Public ReadOnly Property Enabled As Boolean
+                Get
+                    Return Value <> 0
+                End Get
+            End Property
+            Public ReadOnly Property Size As Integer
+                Get
+                    Return If(Value <> 0, 4, 0)
+                End Get
+            End Property
         End Class
     End Class
 
@@ -165,12 +434,97 @@ Partial Public NotInheritable Class Emulator
         End Class
     End Class
 
+    Partial Public NotInheritable Class PartitionConverter
+        Public PedModel As UInteger
+        Public ReadOnly Character As New CharacterSet()
+
+        ''' <summary>
+        ''' The body parts of the character page: three part values, the overlay, three alternative
+        ''' part values and the flag of each alternative part.
+        ''' </summary>
+        Public NotInheritable Class CharacterSet
+            Public firstGenerator As Single() = New Single(2) {}
+            Public OverlayIndex As Integer
+            Public lastCaption As Integer() = New Integer(2) {}
+            Private ReadOnly flags As Boolean() = New Boolean(2) {}
+            Public Function ProcessProject() As Boolean
+                Return flags(0)
+            End Function
+            Public Sub ProcessProject(ByVal value As Boolean)
+                flags(0) = value
+            End Sub
+            Public Function DeployPackage() As Boolean
+                Return flags(1)
+            End Function
+            Public Sub DeployPackage(ByVal value As Boolean)
+                flags(1) = value
+            End Sub
+            Public Function CloneTreeNode() As Boolean
+                Return flags(2)
+            End Function
+            Public Sub CloneTreeNode(ByVal value As Boolean)
+                flags(2) = value
+            End Sub
+        End Class
+
+        Partial Public NotInheritable Class PackageTable
+            Partial Public NotInheritable Class BookmarkOptions
+                ''' <summary>
+                ''' The bookmarked item: the record's second field.
+                ''' </summary>
+                Public Property Id As Integer
+                    Get
+                        Return firstGenerator
+                    End Get
+                    Set(ByVal value As Integer)
+                        firstGenerator = value
+                    End Set
+                End Property
+            End Class
+        End Class
+    End Class
+
+    Partial Public NotInheritable Class PartitionOptions
+        ''' <summary>
+        ''' The item hashes the inventory page leaves out: the empty slot (hash 0).
+        ''' </summary>
+        Public Shared Function cna() As UInteger()
+            Return New UInteger() {0UI}
+        End Function
+    End Class
+
     Partial Public NotInheritable Class ContextCollection
         Private ReadOnly owner As Emulator
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
+            ProcessProject = New AssistantConverter(emulator)
         End Sub
+        Public ReadOnly Property ProcessProject As AssistantConverter
         Partial Public NotInheritable Class AssistantConverter
+            ''' <summary>
+            ''' Reads the entries and the settings table of the save; ProcessProject lists the
+            ''' tracked entries.
+            ''' </summary>
+            Public Sub New(ByVal source As Emulator)
+                bwo = New Dictionary(Of UInteger, ConditionQueue)()
+                firstGenerator = New Dictionary(Of UInteger, ConditionQueue)()
+                bws = New Dictionary(Of UInteger, ConditionQueue)()
+                bwt = New Dictionary(Of UInteger, ConditionQueue)()
+                wrapperMap = New Dictionary(Of UInteger, ConditionQueue)()
+                bwu = New List(Of DeploymentSettings)()
+                LoadEntries(source)
+                com(source)
+                ProcessProject = bwo.Values.ToArray()
+            End Sub
+            ''' <summary>
+            ''' Whether an entry of the given key (firstOutput) is tracked, and that entry.
+            ''' </summary>
+            Public Function CloneTreeNode(ByVal key As UInteger) As Boolean
+                Return bwo IsNot Nothing AndAlso bwo.ContainsKey(key)
+            End Function
+            Public Function col(ByVal key As UInteger) As ConditionQueue
+                Return bwo(key)
+            End Function
             Partial Public NotInheritable Class ConditionQueue
                 ''' <summary>
                 ''' Writes the fields the reader reads, in its order and endianness; keep gives cdv.
@@ -257,6 +611,80 @@ Partial Public NotInheritable Class Emulator
                 Return bpm
             End Get
         End Property
+
+        ''' <summary>
+        ''' The seven account options of the options page: an option is open while its account has no
+        ''' slots; applying it copies the account's slots, else reassigns one, then packs the header.
+        ''' </summary>
+        Public Function CanApplyOption0() As Boolean
+            Return Not SearchPage()
+        End Function
+        Public Sub ApplyOption0()
+            cmn() : ReduceImage() : Pack()
+        End Sub
+        Public Function CanApplyOption1() As Boolean
+            Return Not GenerateConfig()
+        End Function
+        Public Sub ApplyOption1()
+            cmo() : cmp() : Pack()
+        End Sub
+        Public Function CanApplyOption2() As Boolean
+            Return Not ShowNode()
+        End Function
+        Public Sub ApplyOption2()
+            cmq() : PrintForm() : Pack()
+        End Sub
+        Public Function CanApplyOption3() As Boolean
+            Return Not cmr()
+        End Function
+        Public Sub ApplyOption3()
+            SplitMenuItem() : RemoveXmlFile() : Pack()
+        End Sub
+        Public Function CanApplyOption4() As Boolean
+            Return Not cms()
+        End Function
+        Public Sub ApplyOption4()
+            LoadConnection() : SplitPane() : Pack()
+        End Sub
+        Public Function CanApplyOption5() As Boolean
+            Return Not cmt()
+        End Function
+        Public Sub ApplyOption5()
+            ProcessQueue() : DeployDatabase() : Pack()
+        End Sub
+        Public Function CanApplyOption6() As Boolean
+            Return Not cmu()
+        End Function
+        Public Sub ApplyOption6()
+            SaveRegistry() : SearchPane() : Pack()
+        End Sub
+        ''' <summary>
+        ''' The picture of the location a name hashes to.
+        ''' </summary>
+        Public Function GetIcon(ByVal key As String) As Image
+            Return GetCheckpointImage(ServerToken.GetHash(key))
+        End Function
+
+        ''' <summary>
+        ''' The item name table (by item hash, bwz).
+        ''' </summary>
+        Public Function GetItems() As Dictionary(Of UInteger, String)
+            Return firstGenerator
+        End Function
+
+        ''' <summary>
+        ''' The name of an account or location key of bpm; empty when unknown.
+        ''' </summary>
+        Public Function DeployPackage(ByVal id As UInteger) As String
+            Return If(bpn.ContainsKey(id), bpn(id), "")
+        End Function
+
+        ''' <summary>
+        ''' The name of an item hash; empty when unknown.
+        ''' </summary>
+        Public Function ProcessProject(ByVal id As UInteger) As String
+            Return If(firstGenerator.ContainsKey(id), firstGenerator(id), "")
+        End Function
     End Class
 
     Partial Public NotInheritable Class PathSerializer

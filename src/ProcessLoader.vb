@@ -8,7 +8,7 @@ Public NotInheritable Class ProcessLoader
         InitializeComponent()
         Grid_Items.Rows.Clear()
         If editor IsNot Nothing AndAlso editor.Save IsNot Nothing AndAlso editor.Save.ProcessProject() IsNot Nothing Then
-            Dim names As Dictionary(Of UInteger, String) = editor.Save.ProcessProject().GetItems()
+            Dim names As Dictionary(Of UInteger, String) = editor.Save.Editor.GetItems()
             If names IsNot Nothing Then
                 For Each item As KeyValuePair(Of UInteger, String) In names
                     If item.Key <> 0 AndAlso Not listedIds.Contains(item.Key) Then

@@ -10,3 +10,13 @@ Namespace RDR2_Class
     End Enum
 
 End Namespace
+
+Namespace RDR2_Class
+
+    ''' <summary>
+    ''' A block of a save as the shared holder in HelpMods.vb types it; nothing else uses it.
+    ''' </summary>
+    Public NotInheritable Class Block
+    End Class
+
+End Namespace

@@ -124,4 +124,14 @@ Public NotInheritable Class SolutionResolver
         NodeList.Clear()
         Me.Dispose()
     End Sub
+    ''' <summary>
+    ''' The activator tiles of a collectible card (ActivatorEditor), shown in this list's host panel.
+    ''' </summary>
+    Friend WithEvents TreeActivators As New DevComponents.AdvTree.AdvTree() With {.Dock = DockStyle.Bottom}
+
+    Public Sub ProcessProject(ByVal show As Boolean)
+        MainHost.Controls.Add(TreeActivators)
+        TreeActivators.Visible = show
+    End Sub
+
 End Class

@@ -174,7 +174,7 @@ Partial Public NotInheritable Class Emulator
                 ProcessProject = True
             Else
                 Dim source As SolutionScope = Nothing
-                For Each user As KeyValuePair(Of UInteger, Dictionary(Of UShort, SolutionScope)) In bpl.ProcessProject.bpm
+                For Each user As KeyValuePair(Of UInteger, Dictionary(Of UShort, SolutionScope)) In bpl.Editor.bpm
                     For Each slot As KeyValuePair(Of UShort, SolutionScope) In user.Value
                         ' can have same slot
                         If slot.Value.bwz = userId Then
@@ -247,7 +247,7 @@ Partial Public NotInheritable Class Emulator
 
                 For Each entry As BuilderSettings.SymbolConverter In pane.ProcessProject
                     ' Matches by substring against the id padded with zeros to 8 characters.
-                    If entry.ProcessProject.Contains(steamId.ToString("").PadLeft(8, "0"c)) Then
+                    If entry.Name.Contains(steamId.ToString("").PadLeft(8, "0"c)) Then
                         matches.Add(entry)
                     End If
                     ServerToken.cis()

@@ -146,9 +146,9 @@ Partial Public NotInheritable Class VectorContext
         Next
 
         '---Female---
-        ControlArray(0) = New EmulatorLayout(OutFitImages1.ToArray(), ServerToken.ProcessProject(Bundles.ProcessProject.ProcessProject.Character.lastCaption(0)), Bundles.ProcessProject.ProcessProject.Character.ProcessProject(), "Outfit", True)
-        ControlArray(1) = New EmulatorLayout(TopImages1.ToArray(), ServerToken.ProcessProject(Bundles.ProcessProject.ProcessProject.Character.lastCaption(1)), Bundles.ProcessProject.ProcessProject.Character.DeployPackage(), "Torso", True)
-        ControlArray(2) = New EmulatorLayout(LeftLegImages1.ToArray(), ServerToken.ProcessProject(Bundles.ProcessProject.ProcessProject.Character.lastCaption(2)), Bundles.ProcessProject.ProcessProject.Character.CloneTreeNode(), "Left Leg", True)
+        ControlArray(0) = New EmulatorLayout(OutFitImages1.ToArray(), Bundles.ProcessProject.ProcessProject.Character.lastCaption(0), Bundles.ProcessProject.ProcessProject.Character.ProcessProject(), "Outfit", True)
+        ControlArray(1) = New EmulatorLayout(TopImages1.ToArray(), Bundles.ProcessProject.ProcessProject.Character.lastCaption(1), Bundles.ProcessProject.ProcessProject.Character.DeployPackage(), "Torso", True)
+        ControlArray(2) = New EmulatorLayout(LeftLegImages1.ToArray(), Bundles.ProcessProject.ProcessProject.Character.lastCaption(2), Bundles.ProcessProject.ProcessProject.Character.CloneTreeNode(), "Left Leg", True)
 
         OutFitImages1.Clear()
         TopImages1.Clear()
@@ -293,7 +293,7 @@ Partial Public NotInheritable Class VectorContext
     Private Sub Button_CustomPed_Click(sender As Object, e As EventArgs) Handles Button_CustomPed.Click
         Dim PedDialog As LineHelper = Nothing
         Try
-            PedDialog = New LineHelper(ServerToken.ProcessProject(Bundles.ProcessProject.ProcessProject.PedModel))
+            PedDialog = New LineHelper(Bundles.ProcessProject.ProcessProject.PedModel)
             Dim Result As DialogResult = PedDialog.ShowDialog(Bundles)
             If Result = DialogResult.OK Then
                 Bundles.ProcessProject.ProcessProject.PedModel = PedDialog.GetSelectedModel()

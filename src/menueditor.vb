@@ -20,7 +20,7 @@ Public NotInheritable Class MenuEditor
         ProjectSource = document
         ' document must not be Nothing, but its Save may be; the Else branch covers a missing
         ' save.
-        Dim save As SaveFile = document.Save
+        Dim save As Emulator = document.Save
         Dim bodyText As String
         Dim tip As SuperTooltipInfo
         If save IsNot Nothing Then

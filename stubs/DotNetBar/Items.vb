@@ -226,6 +226,7 @@ Namespace DevComponents.DotNetBar
         Public Property BorderType As eBorderType
         Public Property SingleLineColor As Color
         Public Property PaddingTop As Integer
+        Public Property PaddingLeft As Integer
 
         Friend Overrides Function CreateMenuItem() As ToolStripItem
             Dim item As New ToolStripLabel(Text, Image)
