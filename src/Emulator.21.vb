@@ -85,14 +85,9 @@ Partial Public NotInheritable Class Emulator
 				' The list length comes from the data. The loop runs from the start index up to
 				' that length less a fixed offset, inclusive.
 				Dim localCount As Integer = caption.ProcessProject(CType(TemplateProvider.ProcessProject(148500), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(148504)
+				caption.ProcessProject(TemplateProvider.ProcessProject(148512))
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(148508)
 				Do While (localInitial <= localCount)
-					' The extra call before the first element runs only on index 0. A stored count
-					' that gives no passes skips it as well, and reading goes straight to the
-					' fields after the list.
-					If (localInitial = 0) Then
-						caption.ProcessProject(TemplateProvider.ProcessProject(148512))
-					End If
 					RegistryList.ProcessProject(Me.lastCaption, caption.ProcessProject(CType(TemplateProvider.ProcessProject(148516), IconToken.DirectoryFactory.TreeNodeSite)))
 					' Each value read is followed by this call with a fixed argument. It matches
 					' the fixed write that follows each value in ProcessProject(VectorDesigner).
@@ -199,11 +194,9 @@ Partial Public NotInheritable Class Emulator
 				Me.firstGenerator = caption.ProcessProject(CType(TemplateProvider.ProcessProject(148592), IconToken.DirectoryFactory.TreeNodeSite))
 				caption.ProcessProject(TemplateProvider.ProcessProject(148596))
 				Dim localCount As Integer = caption.ProcessProject(CType(TemplateProvider.ProcessProject(148600), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(148604)
+				caption.ProcessProject(TemplateProvider.ProcessProject(148612))
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(148608)
 				Do While (localInitial <= localCount)
-					If (localInitial = 0) Then
-						caption.ProcessProject(TemplateProvider.ProcessProject(148612))
-					End If
 					' Each entry receives its loop index, and the ProcessProject property later
 					' uses that index to choose its name.
 					ProjectInfoSelectionSite.ProcessProject(Me.cdl, New ResourceTable(caption, localInitial))
@@ -352,11 +345,9 @@ Partial Public NotInheritable Class Emulator
 				Dim reader As IconToken.DirectoryFactory = ProcessProviderRegistryOptions.ProcessProject(emulator.ProcessProject(TemplateProvider.ProcessProject(131752)).ProcessProject().ProcessProject, Me.lastCaption).ProcessProject(TemplateProvider.ProcessProject(131756) <> 0)
 				reader.DeployPackage = TemplateProvider.ProcessProject(131760)
 				Dim localCount As Integer = reader.ProcessProject(CType(TemplateProvider.ProcessProject(131764), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(131768)
+				reader.ProcessProject(TemplateProvider.ProcessProject(131776))
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(131772)
 				Do While (localInitial <= localCount)
-					If (localInitial = 0) Then
-						reader.ProcessProject(TemplateProvider.ProcessProject(131776))
-					End If
 					' Each AddinInvoker takes its fields from the shared reader in turn, so the
 					' entry layout and the list order must match the data.
 					ContextTypeSelectionSite.ProcessProject(Me.bvn, New AddinInvoker(reader))
@@ -436,11 +427,9 @@ Partial Public NotInheritable Class Emulator
 				Me.propStoreAvailable = caption.ProcessProject(CType(TemplateProvider.ProcessProject(148824), IconToken.DirectoryFactory.TreeNodeSite))
 				caption.ProcessProject(TemplateProvider.ProcessProject(148828))
 				Dim localCount As Integer = caption.ProcessProject(CType(TemplateProvider.ProcessProject(148832), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(148836)
+				caption.ProcessProject(TemplateProvider.ProcessProject(148844))
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(148840)
 				Do While (localInitial <= localCount)
-					If (localInitial = 0) Then
-						caption.ProcessProject(TemplateProvider.ProcessProject(148844))
-					End If
 					RegistryList.ProcessProject(Me.cdo, caption.ProcessProject(CType(TemplateProvider.ProcessProject(148848), IconToken.DirectoryFactory.TreeNodeSite)))
 					caption.ProcessProject(TemplateProvider.ProcessProject(148852))
 					ServerToken.cis()

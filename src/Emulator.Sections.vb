@@ -688,10 +688,28 @@ Partial Public NotInheritable Class Emulator
     End Class
 
     Partial Public NotInheritable Class PathSerializer
+        ''' <summary>
+        ''' Reads the entry in the order Save writes it, with the same TemplateProvider endianness;
+        ''' each value and each list count is followed by a 4-byte separator.
+        ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
             lastCaption = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(83031))))
             bvh = emulator
             bvj = New List(Of MethodProvider)()
+            Dim reader As IconToken.DirectoryFactory = ProcessProviderRegistryOptions.ProcessProject(emulator.ProcessProject(TemplateProvider.ProcessProject(131600)).ProcessProject().ProcessProject, lastCaption).ProcessProject(True)
+            reader.DeployPackage = TemplateProvider.ProcessProject(131524)
+            bvi = New TreeNodeFactory(reader)
+            Dim count As Integer = reader.ProcessProject(CType(TemplateProvider.ProcessProject(131528), IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
+            For index As Integer = 1 To count
+                bvj.Add(New MethodProvider(reader))
+            Next
+            firstGenerator = reader.ProcessProject(CType(TemplateProvider.ProcessProject(131552), IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
+            bvk = New MethodProvider(reader)
+            bvl = New TreeNodeFactory(reader)
+            firstOutput = reader.ProcessProject(CType(TemplateProvider.ProcessProject(131564), IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
+            propStoreAvailable = reader.ProcessProject(CType(TemplateProvider.ProcessProject(131576), IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
+            wrapperMap = reader.ProcessProject(CType(TemplateProvider.ProcessProject(131588), IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
+            reader.ProcessProject(False)
         End Sub
     End Class
 
@@ -975,13 +993,13 @@ Partial Public NotInheritable Class Emulator
         Partial Public NotInheritable Class PcitureSet
             Partial Public NotInheritable Class ImageList
                 ''' <summary>
-                ''' Writes what the constructor reads: each flag as its constant when True (the
-                ''' constant plus one when False), then the bytes the constructor skips.
+                ''' Writes what the constructor reads: each flag as its constant when True (0 when
+                ''' False), then the bytes the constructor skips.
                 ''' </summary>
                 Public Sub ProcessProject(ByVal writer As IconToken.VectorDesigner)
-                    writer.ProcessProject(If(lastCaption, TemplateProvider.ProcessProject(146860), TemplateProvider.ProcessProject(146860) + 1), TemplateProvider.ProcessProject(146856))
+                    writer.ProcessProject(If(lastCaption, TemplateProvider.ProcessProject(146860), 0), TemplateProvider.ProcessProject(146856))
                     writer.cmd(TemplateProvider.ProcessProject(146864))
-                    writer.ProcessProject(If(firstGenerator, TemplateProvider.ProcessProject(146872), TemplateProvider.ProcessProject(146872) + 1), TemplateProvider.ProcessProject(146868))
+                    writer.ProcessProject(If(firstGenerator, TemplateProvider.ProcessProject(146872), 0), TemplateProvider.ProcessProject(146868))
                     writer.cmd(TemplateProvider.ProcessProject(146876))
                 End Sub
             End Class
@@ -1100,7 +1118,7 @@ Partial Public NotInheritable Class Emulator
                     writer.cmd(TemplateProvider.ProcessProject(143840))
                     writer.ProcessProject(syncObjectAvailable, TemplateProvider.ProcessProject(143844))
                     writer.cmd(TemplateProvider.ProcessProject(143848))
-                    writer.ProcessProject(If(cbc, TemplateProvider.ProcessProject(143856), TemplateProvider.ProcessProject(143856) + 1), TemplateProvider.ProcessProject(143852))
+                    writer.ProcessProject(If(cbc, TemplateProvider.ProcessProject(143856), 0), TemplateProvider.ProcessProject(143852))
                     writer.cmd(TemplateProvider.ProcessProject(143860))
                     writer.ProcessProject(cbd.Count, TemplateProvider.ProcessProject(143864))
                     If cbd.Count > 0 Then writer.cmd(TemplateProvider.ProcessProject(143876))

@@ -106,6 +106,9 @@ Friend NotInheritable Class MemoryStreamRegistryOptions
     Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal item As Object) As Boolean
         Return list.Contains(item)
     End Function
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
+        Return dictionary.ContainsKey(key)
+    End Function
 End Class
 Friend NotInheritable Class MemoryTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemoryTableRegistryOptions
