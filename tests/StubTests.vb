@@ -72,4 +72,21 @@ Public Class StubTests
         Assert.NotNull(err)
     End Sub
 
+    <Fact>
+    Public Sub ASavedFileLoadsAgainWithTheChangedValues()
+        Dim err As Exception = Nothing
+        Dim file As New Stub(BuildContainer("<Game><Level>3</Level><Name>Abc</Name></Game>", "Hi", "Desc", &H5337404EUI), err)
+        file.Nodes("Game").GetChildren()(0).GetChildren()(0).Value = "99"
+        file.Title = "New title"
+        Dim saved As String = IO.Path.GetTempFileName()
+        Assert.True(file.Save(saved))
+        Dim bytes As Byte() = IO.File.ReadAllBytes(saved)
+        Assert.Equal(New Byte() {&H53, &H37, &H40, &H4E}, bytes.Skip(bytes.Length - 4).ToArray())
+        Dim again As New Stub(saved, err)
+        Assert.True(again.IsLoaded)
+        Assert.Equal("New title", again.Title)
+        Assert.Equal("99", again.Nodes("Game").GetChildren()(0).Value)
+        Assert.Equal("Abc", again.Nodes("Game").GetChildren()(1).Value)
+    End Sub
+
 End Class
