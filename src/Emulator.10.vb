@@ -14,12 +14,11 @@ Partial Public NotInheritable Class Emulator
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
                 ' The count goes out before any record and is followed by a 0. The value passed
                 ' here also bounds the loop below.
-                Dim countWritten As Boolean = lastCaption.ProcessProject(XmlFileInfoSelectionSite.ProcessProject(Me.lastCaption), CType(20, IconToken.VectorDesigner.SelectionSerializer))
-                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(5, IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(XmlFileInfoSelectionSite.ProcessProject(Me.lastCaption), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
-                ' Writes indices 0 to value minus 2. For example, a value of 5 writes four
-                ' records.
-                For index = 0 To XmlFileInfoSelectionSite.ProcessProject(Me.lastCaption) - 2
+                ' Writes indices 0 to the count minus 1, one record each.
+                For index = 0 To XmlFileInfoSelectionSite.ProcessProject(Me.lastCaption) - 1
                     IconFactorySelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
@@ -28,7 +27,7 @@ Partial Public NotInheritable Class Emulator
             ''' <summary>
             ''' One record of six values: two Unknowns, resolution X and Y, start time and the
             ''' custom message flag. The constructor reads them in declaration order, each followed
-            ''' by a call with 0.
+            ''' by a skip of its 0 separator.
             ''' </summary>
             Public NotInheritable Class SelectionStream
                 Public lastCaption As Integer 'Unknown
@@ -47,22 +46,21 @@ Partial Public NotInheritable Class Emulator
                     cem = False 'NONE
 
                     ' Read order must stay the same as the write order in ProcessProject. Each
-                    ' field read is followed by a call with 0, matching the 0 written after each
-                    ' value.
-                    Me.lastCaption = lastCaption.ProcessProject(CType(75, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    firstGenerator = lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    firstOutput = lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    propStoreAvailable = lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    wrapperMap = lastCaption.ProcessProject(CType(125, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
+                    ' field read is followed by a skip of the 0 written after each value.
+                    Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstOutput = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    wrapperMap = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
                     ' Only a stored -1 sets the flag. A stored 1, 0 or any other value leaves it
                     ' False, which matches True being -1 as a Visual Basic integer.
-                    cem = lastCaption.ProcessProject(CType(131, IconToken.DirectoryFactory.TreeNodeSite)) = -1
-                    lastCaption.ProcessProject(52)
+                    cem = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)) = -1
+                    lastCaption.ProcessProject(4)
                 End Sub
 
                 ''' <summary>
@@ -70,25 +68,24 @@ Partial Public NotInheritable Class Emulator
                 ''' value below is followed by a write of 0, in declaration order.
                 ''' </summary>
                 Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
-                    Dim firstUnknownWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(78, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim firstPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(22, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim secondUnknownWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(46, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim secondPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(45, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim resolutionXWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(154, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim thirdPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(22, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim resolutionYWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(8, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim fourthPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(74, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim startTimeWritten As Boolean = lastCaption.ProcessProject(wrapperMap, CType(62, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim fifthPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(50, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim firstUnknownWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim firstPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim secondUnknownWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim secondPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim resolutionXWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim thirdPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim resolutionYWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim fourthPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim startTimeWritten As Boolean = lastCaption.ProcessProject(wrapperMap, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim fifthPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     ' cem itself is never passed to a write; its state shows only in which pair of
-                    ' calls below runs. Both pairs pass 0 as the value and differ only in the
-                    ' second argument.
+                    ' calls below runs: -1 when set, 0 when not.
                     If cem Then
-                        Dim customMessageWritten As Boolean = lastCaption.ProcessProject(0, CType(6, IconToken.VectorDesigner.SelectionSerializer))
-                        Dim customPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(151, IconToken.VectorDesigner.SelectionSerializer))
+                        Dim customMessageWritten As Boolean = lastCaption.ProcessProject(-1, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                        Dim customPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     Else
-                        Dim plainMessageWritten As Boolean = lastCaption.ProcessProject(0, CType(116, IconToken.VectorDesigner.SelectionSerializer))
-                        Dim plainPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(93, IconToken.VectorDesigner.SelectionSerializer))
+                        Dim plainMessageWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                        Dim plainPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     End If
                 End Sub
             End Class
@@ -103,14 +100,8 @@ Partial Public NotInheritable Class Emulator
                 ' leaves an empty list rather than Nothing.
                 Me.lastCaption = New List(Of DomainAttribute)
 
-                ' Record count is the read value minus 1. The call with 36 is made only before the
-                ' first record, so it is skipped when no record is read.
-                For index = 0 To lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite)) - 2
-
-                    If index = 0 Then
-                        lastCaption.ProcessProject(36)
-                    End If
-
+                ' The count and its separator come first, then the records.
+                For index = 0 To ReadValue(lastCaption) - 1
                     FunctionQueueSelectionSite.ProcessProject(Me.lastCaption, New DomainAttribute(lastCaption))
                     ServerToken.cis()
                 Next
@@ -119,11 +110,11 @@ Partial Public NotInheritable Class Emulator
             Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
                 ' The count is written first, as the constructor reads the count before any record
                 ' to bound its loop.
-                Dim countWritten As Boolean = lastCaption.ProcessProject(TextFileDictionarySelectionSite.ProcessProject(Me.lastCaption), CType(12, IconToken.VectorDesigner.SelectionSerializer))
-                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(4, IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(TextFileDictionarySelectionSite.ProcessProject(Me.lastCaption), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
-                ' Writes indices 0 to value minus 2. For example, a value of 3 writes two records.
-                For index = 0 To TextFileDictionarySelectionSite.ProcessProject(Me.lastCaption) - 2
+                ' Writes indices 0 to the count minus 1, one record each.
+                For index = 0 To TextFileDictionarySelectionSite.ProcessProject(Me.lastCaption) - 1
                     AspectCollectionSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
@@ -132,7 +123,7 @@ Partial Public NotInheritable Class Emulator
 
             ''' <summary>
             ''' Four pear counters: bar, darksari, house and stables. They are read in that order,
-            ''' each followed by a call with 0, and written back in the same order by
+            ''' each followed by a 0 separator, and written back in the same order by
             ''' ProcessProject.
             ''' </summary>
             Public NotInheritable Class DomainAttribute
@@ -147,29 +138,29 @@ Partial Public NotInheritable Class Emulator
                     firstOutput = 159 'NONE
                     propStoreAvailable = 101 'NONE
 
-                    Me.lastCaption = lastCaption.ProcessProject(CType(50, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    firstGenerator = lastCaption.ProcessProject(CType(78, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    firstOutput = lastCaption.ProcessProject(CType(153, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    propStoreAvailable = lastCaption.ProcessProject(CType(157, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
+                    Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstOutput = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
 
                 End Sub
 
                 Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
 
-                    ' Each counter is followed by a write of 0, mirroring the call with 0 after
+                    ' Each counter is followed by a write of 0, mirroring the separator skip after
                     ' each read in the constructor.
-                    Dim barWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(123, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim barPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(93, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim darksariWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(37, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim darksariPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(72, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim houseWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(70, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim housePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(4, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim stablesWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(224, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim stablesPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(4, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim barWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim barPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim darksariWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim darksariPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim houseWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim housePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim stablesWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim stablesPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 End Sub
 
@@ -209,76 +200,52 @@ Partial Public NotInheritable Class Emulator
                 wrapperMap = 68
                 lineDisposed = 115
 
-                ' Record count is the read value minus 1. For example, 5 reads four StoreStream
-                ' records. A value of 1 or less reads none, and the call with 10 below is then
-                ' never made.
-                For index = 0 To lastCaption.ProcessProject(CType(100, IconToken.DirectoryFactory.TreeNodeSite)) - 2
-
-                    ' The call with 10 happens once, after the count is read and before the first
-                    ' record, not between records.
-                    If index = 0 Then
-                        lastCaption.ProcessProject(10)
-                    End If
-
+                ' The count and its separator come first, then the StoreStream records.
+                For index = 0 To ReadValue(lastCaption) - 1
                     ReferenceContextSelectionSite.ProcessProject(Me.lastCaption, New StoreStream(lastCaption))
                     ServerToken.cis()
                 Next
 
-                ' Item count is the read value minus 17. For example, 20 reads indices 0 to 2,
-                ' which is three items. A value of 17 or less reads none, and the skip of 54 never
-                ' happens.
-                For index = 0 To lastCaption.ProcessProject(CType(85, IconToken.DirectoryFactory.TreeNodeSite)) - 18
-
-                    If index = 0 Then
-                        lastCaption.ProcessProject(54)
-                    End If
-
-                    ' Each item is read and then followed by a call with 28, in the same way for
-                    ' every item.
-                    RegistryList.ProcessProject(bzx, lastCaption.ProcessProject(CType(80, IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(28)
+                ' The count and its separator come first, then the items.
+                For index = 0 To ReadValue(lastCaption) - 1
+                    ' Each item is read and then followed by its separator.
+                    RegistryList.ProcessProject(bzx, lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.ProcessProject(4)
                     ServerToken.cis()
                 Next
 
-                ' Item count is the read value minus 10. For example, 12 reads two items. A value
-                ' of 10 or less reads none, and the skip of 192 never happens.
-                For index = 0 To lastCaption.ProcessProject(CType(86, IconToken.DirectoryFactory.TreeNodeSite)) - 11
-
-                    If index = 0 Then
-                        lastCaption.ProcessProject(192)
-                    End If
-
+                ' Same layout as the first list.
+                For index = 0 To ReadValue(lastCaption) - 1
                     ' Same pattern as the first list, with 28 after every item.
-                    RegistryList.ProcessProject(Me.firstGenerator, lastCaption.ProcessProject(CType(73, IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(28)
+                    RegistryList.ProcessProject(Me.firstGenerator, lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.ProcessProject(4)
                     ServerToken.cis()
                 Next
 
                 ' These six values are read only after all three lists, so where they are read
                 ' from depends on the list lengths. ProcessProject likewise writes them after both
                 ' integer lists.
-                bzy = lastCaption.ProcessProject(CType(70, IconToken.DirectoryFactory.TreeNodeSite))
-                lastCaption.ProcessProject(0)
-                bzz = lastCaption.ProcessProject(CType(177, IconToken.DirectoryFactory.TreeNodeSite))
-                lastCaption.ProcessProject(0)
-                firstOutput = lastCaption.ProcessProject(CType(175, IconToken.DirectoryFactory.TreeNodeSite))
-                lastCaption.ProcessProject(73)
-                propStoreAvailable = lastCaption.ProcessProject(CType(225, IconToken.DirectoryFactory.TreeNodeSite))
-                lastCaption.ProcessProject(61)
-                wrapperMap = lastCaption.ProcessProject(CType(230, IconToken.DirectoryFactory.TreeNodeSite))
-                lastCaption.ProcessProject(32)
-                lineDisposed = lastCaption.ProcessProject(CType(138, IconToken.DirectoryFactory.TreeNodeSite))
-                lastCaption.ProcessProject(15)
+                bzy = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(4)
+                bzz = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(4)
+                firstOutput = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(4)
+                propStoreAvailable = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(4)
+                wrapperMap = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(4)
+                lineDisposed = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                lastCaption.ProcessProject(4)
 
             End Sub
 
             Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
-                Dim countWritten As Boolean = lastCaption.ProcessProject(DeviceServiceSelectionSite.ProcessProject(Me.lastCaption), CType(36, IconToken.VectorDesigner.SelectionSerializer))
-                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(60, IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(DeviceServiceSelectionSite.ProcessProject(Me.lastCaption), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
-                ' Loop runs to the value minus 3. For example, 5 writes records 0 to 2, which is
-                ' three records.
-                For index = 0 To DeviceServiceSelectionSite.ProcessProject(Me.lastCaption) - 3
+                ' Writes indices 0 to the count minus 1, one record each.
+                For index = 0 To DeviceServiceSelectionSite.ProcessProject(Me.lastCaption) - 1
                     ContextConverterSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
@@ -289,36 +256,35 @@ Partial Public NotInheritable Class Emulator
                 Dim firstListCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(bzx), CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim firstListPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
-                ' Writes indices 0 to value minus 2. For example, a value of 4 writes three items,
-                ' each value followed by a 0.
-                For index = 0 To OptionsDesigner.ProcessProject(bzx) - 2
+                ' Writes indices 0 to the count minus 1, each value followed by a 0.
+                For index = 0 To OptionsDesigner.ProcessProject(bzx) - 1
                     Dim firstListItemWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(bzx, index), CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     Dim firstListItemPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
-                Dim secondListCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.firstGenerator), CType(5, IconToken.VectorDesigner.SelectionSerializer))
+                Dim secondListCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.firstGenerator), CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim secondListPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 ' This loop runs to value minus 1. For example, a value of 4 writes all four
                 ' items, indices 0 to 3.
                 For index = 0 To OptionsDesigner.ProcessProject(Me.firstGenerator) - 1
-                    Dim secondListItemWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(Me.firstGenerator, index), CType(4, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim secondListItemWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(Me.firstGenerator, index), CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     Dim secondListItemPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
-                Dim firstValueWritten As Boolean = lastCaption.ProcessProject(bzy, CType(3, IconToken.VectorDesigner.SelectionSerializer))
+                Dim firstValueWritten As Boolean = lastCaption.ProcessProject(bzy, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim firstValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
-                Dim secondValueWritten As Boolean = lastCaption.ProcessProject(bzz, CType(3, IconToken.VectorDesigner.SelectionSerializer))
+                Dim secondValueWritten As Boolean = lastCaption.ProcessProject(bzz, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim secondValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
-                Dim thirdValueWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(7, IconToken.VectorDesigner.SelectionSerializer))
+                Dim thirdValueWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim thirdValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
-                Dim fourthValueWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(5, IconToken.VectorDesigner.SelectionSerializer))
+                Dim fourthValueWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim fourthValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
-                Dim fifthValueWritten As Boolean = lastCaption.ProcessProject(wrapperMap, CType(10, IconToken.VectorDesigner.SelectionSerializer))
+                Dim fifthValueWritten As Boolean = lastCaption.ProcessProject(wrapperMap, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim fifthValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
-                Dim sixthValueWritten As Boolean = lastCaption.ProcessProject(lineDisposed, CType(7, IconToken.VectorDesigner.SelectionSerializer))
+                Dim sixthValueWritten As Boolean = lastCaption.ProcessProject(lineDisposed, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim sixthValuePaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
             End Sub
@@ -340,26 +306,26 @@ Partial Public NotInheritable Class Emulator
                     firstOutput = 127 'NONE
                     propStoreAvailable = 115 'NONE
 
-                    Me.lastCaption = lastCaption.ProcessProject(CType(150, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    firstGenerator = lastCaption.ProcessProject(CType(69, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    firstOutput = lastCaption.ProcessProject(CType(111, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    propStoreAvailable = lastCaption.ProcessProject(CType(203, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
+                    Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstOutput = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
 
                 End Sub
 
                 Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
 
-                    Dim greenWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(33, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim greenPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(15, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim springWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(38, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim springPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(7, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim summerWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(104, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim greenWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim greenPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim springWritten As Boolean = lastCaption.ProcessProject(firstGenerator, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim springPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim summerWritten As Boolean = lastCaption.ProcessProject(firstOutput, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     Dim summerPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
-                    Dim fallWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(22, IconToken.VectorDesigner.SelectionSerializer))
+                    Dim fallWritten As Boolean = lastCaption.ProcessProject(propStoreAvailable, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     Dim fallPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 End Sub
@@ -375,14 +341,8 @@ Partial Public NotInheritable Class Emulator
             Sub New(lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of ConnectionQueue)
 
-                ' Record count is the read value minus 1. For example, 3 reads two ConnectionQueue
-                ' records. The call with 80 is made only before the first.
-                For index = 0 To lastCaption.ProcessProject(CType(70, IconToken.DirectoryFactory.TreeNodeSite)) - 2
-
-                    If index = 0 Then
-                        lastCaption.ProcessProject(80)
-                    End If
-
+                ' The count and its separator come first, then the ConnectionQueue records.
+                For index = 0 To ReadValue(lastCaption) - 1
                     EditorInvokerSelectionSite.ProcessProject(Me.lastCaption, New ConnectionQueue(lastCaption))
                     ServerToken.cis()
                 Next
@@ -390,11 +350,11 @@ Partial Public NotInheritable Class Emulator
 
             Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
                 ' The count is written before any record, followed by a 0.
-                Dim countWritten As Boolean = lastCaption.ProcessProject(ComponentDesignerSelectionSite.ProcessProject(Me.lastCaption), CType(20, IconToken.VectorDesigner.SelectionSerializer))
-                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(4, IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(ComponentDesignerSelectionSite.ProcessProject(Me.lastCaption), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
-                ' Writes indices 0 to value minus 2. For example, a value of 3 writes two records.
-                For index = 0 To ComponentDesignerSelectionSite.ProcessProject(Me.lastCaption) - 2
+                ' Writes indices 0 to the count minus 1, one record each.
+                For index = 0 To ComponentDesignerSelectionSite.ProcessProject(Me.lastCaption) - 1
                     StubTreeSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
@@ -431,28 +391,28 @@ Partial Public NotInheritable Class Emulator
                     syncObjectEnabled = 158 'NONE
                     sessionCache = 130 'NONE
 
-                    ' Each field read is followed by a call with 0. Reordering these lines shifts
+                    ' Each field read is followed by a skip of its 0 separator. Reordering these lines shifts
                     ' every later field.
-                    Me.lastCaption = lastCaption.ProcessProject(CType(200, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    firstGenerator = lastCaption.ProcessProject(CType(59, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    firstOutput = lastCaption.ProcessProject(CType(76, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    propStoreAvailable = lastCaption.ProcessProject(CType(152, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    wrapperMap = lastCaption.ProcessProject(CType(60, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    lineDisposed = lastCaption.ProcessProject(CType(120, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    parentQuery = lastCaption.ProcessProject(CType(155, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    dataList = lastCaption.ProcessProject(CType(49, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    syncObjectEnabled = lastCaption.ProcessProject(CType(149, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
-                    sessionCache = lastCaption.ProcessProject(CType(123, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(0)
+                    Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstOutput = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    wrapperMap = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    lineDisposed = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    parentQuery = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    dataList = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    syncObjectEnabled = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    sessionCache = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
 
                 End Sub
 

@@ -49,13 +49,7 @@ Partial Public NotInheritable Class Emulator
                 ' The loop bound comes from a value read first from the reader. Entries are
                 ' consumed strictly in sequence, because each MenuItemSet constructor advances
                 ' the reader past its own fields.
-                For index As Integer = TemplateProvider.ProcessProject(139208) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(139200), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(139204) Step TemplateProvider.ProcessProject(139216)
-                    ' This extra reader call runs at most once, when index is 0, before the
-                    ' first entry is built. Moving it inside the entry constructor would
-                    ' repeat it for every entry.
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(139212))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(139208) To ReadInt32(lastCaption, 139200) - TemplateProvider.ProcessProject(139204) Step TemplateProvider.ProcessProject(139216)
                     ResourceQueueSelectionSite.ProcessProject(Me.lastCaption, New MenuItemSet(lastCaption))
                     ServerToken.cis()
                 Next
@@ -131,15 +125,12 @@ Partial Public NotInheritable Class Emulator
 
             ''' <summary>
             ''' This works the same as the TemplateFactory constructor. The count comes first
-            ''' from the reader, the extra call happens once at index 0, and each WindowSet
+            ''' from the reader with its separator, and each WindowSet
             ''' consumes its seven fields in sequence.
             ''' </summary>
             Public Sub New(lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of WindowSet)()
-                For index As Integer = TemplateProvider.ProcessProject(139252) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(139244), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(139248) Step TemplateProvider.ProcessProject(139260)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(139256))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(139252) To ReadInt32(lastCaption, 139244) - TemplateProvider.ProcessProject(139248) Step TemplateProvider.ProcessProject(139260)
                     ControlManagerSelectionSite.ProcessProject(Me.lastCaption, New WindowSet(lastCaption))
                     ServerToken.cis()
                 Next
@@ -230,15 +221,12 @@ Partial Public NotInheritable Class Emulator
             Public lastCaption As List(Of DialogInfo)
 
             ''' <summary>
-            ''' Same layout as the other groups: a leading count, one extra reader call before
-            ''' the first entry, then DialogInfo entries read one after another.
+            ''' Same layout as the other groups: a leading count and its separator, then
+            ''' DialogInfo entries read one after another.
             ''' </summary>
             Public Sub New(lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of DialogInfo)()
-                For index As Integer = TemplateProvider.ProcessProject(139296) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(139288), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(139292) Step TemplateProvider.ProcessProject(139304)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(139300))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(139296) To ReadInt32(lastCaption, 139288) - TemplateProvider.ProcessProject(139292) Step TemplateProvider.ProcessProject(139304)
                     AspectInvokerSelectionSite.ProcessProject(Me.lastCaption, New DialogInfo(lastCaption))
                     ServerToken.cis()
                 Next
@@ -306,10 +294,7 @@ Partial Public NotInheritable Class Emulator
                 Me.lastCaption = New List(Of DialogEditor)()
                 ' Each DialogEditor receives the same version value, so a group never mixes
                 ' entries with and without the trailing flag.
-                For index As Integer = TemplateProvider.ProcessProject(139340) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(139332), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(139336) Step TemplateProvider.ProcessProject(139348)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(139344))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(139340) To ReadInt32(lastCaption, 139332) - TemplateProvider.ProcessProject(139336) Step TemplateProvider.ProcessProject(139348)
                     SolutionEditorSelectionSite.ProcessProject(Me.lastCaption, New DialogEditor(lastCaption, firstGenerator))
                     ServerToken.cis()
                 Next

@@ -19,12 +19,7 @@ Partial Public NotInheritable Class Emulator
                 ' VB evaluates the upper bound once, before the first pass, so the count is read
                 ' from the stream once and ahead of any item. If the bound is below the start
                 ' value, the body never runs and no item reads happen.
-                For index As Integer = TemplateProvider.ProcessProject(140268) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140260), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(140264) Step TemplateProvider.ProcessProject(140284)
-                    ' This extra call runs only on the pass where index is 0. A list whose count
-                    ' gives no passes never makes it.
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(140272))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(140268) To ReadInt32(lastCaption, 140260) - TemplateProvider.ProcessProject(140264) Step TemplateProvider.ProcessProject(140284)
                     ' Me is needed here because the unqualified name refers to the reader
                     ' parameter, not the list.
                     RegistryList.ProcessProject(Me.lastCaption, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140276), IconToken.DirectoryFactory.TreeNodeSite)))
@@ -35,20 +30,14 @@ Partial Public NotInheritable Class Emulator
                 Next
                 ' The second list is read only after the first list's items are fully consumed, so
                 ' the two loops cannot be merged or reordered.
-                For index As Integer = TemplateProvider.ProcessProject(140296) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140288), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(140292) Step TemplateProvider.ProcessProject(140312)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(140300))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(140296) To ReadInt32(lastCaption, 140288) - TemplateProvider.ProcessProject(140292) Step TemplateProvider.ProcessProject(140312)
                     RegistryList.ProcessProject(firstGenerator, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140304), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140308))
                     ServerToken.cis()
                 Next
-                ' Same pattern for the third list. Its count is read once, before its items, and
-                ' the index-0 call is skipped when there are no passes.
-                For index As Integer = TemplateProvider.ProcessProject(140324) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140316), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(140320) Step TemplateProvider.ProcessProject(140340)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(140328))
-                    End If
+                ' Same pattern for the third list. Its count and separator are read once, before
+                ' its items.
+                For index As Integer = TemplateProvider.ProcessProject(140324) To ReadInt32(lastCaption, 140316) - TemplateProvider.ProcessProject(140320) Step TemplateProvider.ProcessProject(140340)
                     RegistryList.ProcessProject(firstOutput, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140332), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140336))
                     ServerToken.cis()
@@ -183,21 +172,15 @@ Partial Public NotInheritable Class Emulator
             Public Sub New(lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140588), IconToken.DirectoryFactory.TreeNodeSite))
                 lastCaption.ProcessProject(TemplateProvider.ProcessProject(140592))
-                ' The upper bound is taken from the stream once, before the first item. The extra
-                ' call on index 0 happens only when the list has at least one pass.
-                For index As Integer = TemplateProvider.ProcessProject(140604) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140596), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(140600) Step TemplateProvider.ProcessProject(140620)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(140608))
-                    End If
+                ' The upper bound and its separator are taken from the stream once, before the
+                ' first item.
+                For index As Integer = TemplateProvider.ProcessProject(140604) To ReadInt32(lastCaption, 140596) - TemplateProvider.ProcessProject(140600) Step TemplateProvider.ProcessProject(140620)
                     RegistryList.ProcessProject(cak, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140612), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140616))
                     ServerToken.cis()
                 Next
                 ' The second list's count is read only after the first list's items.
-                For index As Integer = TemplateProvider.ProcessProject(140632) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140624), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(140628) Step TemplateProvider.ProcessProject(140648)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(140636))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(140632) To ReadInt32(lastCaption, 140624) - TemplateProvider.ProcessProject(140628) Step TemplateProvider.ProcessProject(140648)
                     RegistryList.ProcessProject(firstGenerator, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140640), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140644))
                     ServerToken.cis()
@@ -329,20 +312,14 @@ Partial Public NotInheritable Class Emulator
             ''' field order, matching ProcessProject below.
             ''' </summary>
             Public Sub New(lastCaption As IconToken.DirectoryFactory)
-                ' As in the other sections, the count is read once when the loop starts. The
-                ' index-0 call happens only if the loop runs.
-                For index As Integer = TemplateProvider.ProcessProject(141008) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141000), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(141004) Step TemplateProvider.ProcessProject(141024)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(141012))
-                    End If
+                ' As in the other sections, the count and its separator are read once when the
+                ' loop starts.
+                For index As Integer = TemplateProvider.ProcessProject(141008) To ReadInt32(lastCaption, 141000) - TemplateProvider.ProcessProject(141004) Step TemplateProvider.ProcessProject(141024)
                     RegistryList.ProcessProject(Me.lastCaption, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141016), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(141020))
                     ServerToken.cis()
                 Next
-                For index As Integer = TemplateProvider.ProcessProject(141036) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141028), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(141032) Step TemplateProvider.ProcessProject(141052)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(141040))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(141036) To ReadInt32(lastCaption, 141028) - TemplateProvider.ProcessProject(141032) Step TemplateProvider.ProcessProject(141052)
                     RegistryList.ProcessProject(firstGenerator, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141044), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(141048))
                     ServerToken.cis()
@@ -420,10 +397,7 @@ Partial Public NotInheritable Class Emulator
                 ' cap must be set before the reads, because it decides further down whether the
                 ' last value is present.
                 cap = firstGenerator
-                For index As Integer = TemplateProvider.ProcessProject(141196) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141188), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(141192) Step TemplateProvider.ProcessProject(141212)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(141200))
-                    End If
+                For index As Integer = TemplateProvider.ProcessProject(141196) To ReadInt32(lastCaption, 141188) - TemplateProvider.ProcessProject(141192) Step TemplateProvider.ProcessProject(141212)
                     RegistryList.ProcessProject(Me.lastCaption, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141204), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(141208))
                     ServerToken.cis()

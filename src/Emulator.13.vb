@@ -73,10 +73,7 @@ Partial Public NotInheritable Class Emulator
             Sub New(tree As IconToken.DirectoryFactory)
                 ' The element count is read from the tree once, as the loop bound. When the bound
                 ' leaves the loop body unrun, no element is read and lastCaption stays empty.
-                For i = TemplateProvider.ProcessProject(141496) To tree.ProcessProject(CType(TemplateProvider.ProcessProject(141488), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(141492) Step TemplateProvider.ProcessProject(141512)
-                    ' This extra tree call happens once, on the pass where i is zero, before the
-                    ' first element. With no elements it is skipped as well.
-                    If i = 0 Then tree.ProcessProject(TemplateProvider.ProcessProject(141500))
+                For i = TemplateProvider.ProcessProject(141496) To ReadInt32(tree, 141488) - TemplateProvider.ProcessProject(141492) Step TemplateProvider.ProcessProject(141512)
                     ' Each element is one value read followed by one more tree call, so every
                     ' element consumes two steps of the reader.
                     RegistryList.ProcessProject(lastCaption, tree.ProcessProject(CType(TemplateProvider.ProcessProject(141504), IconToken.DirectoryFactory.TreeNodeSite)))
@@ -167,11 +164,8 @@ Partial Public NotInheritable Class Emulator
 
             Sub New(tree As IconToken.DirectoryFactory)
                 ' The count is read from the tree once, when the loop bound is evaluated. With no
-                ' elements, neither the extra call nor any ActionList read happens.
-                For i = TemplateProvider.ProcessProject(141652) To tree.ProcessProject(CType(TemplateProvider.ProcessProject(141644), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(141648) Step TemplateProvider.ProcessProject(141660)
-                    ' This call runs once, on the pass where i is zero, before the first nested
-                    ' entry is built.
-                    If i = 0 Then tree.ProcessProject(TemplateProvider.ProcessProject(141656))
+                ' elements, no ActionList read happens.
+                For i = TemplateProvider.ProcessProject(141652) To ReadInt32(tree, 141644) - TemplateProvider.ProcessProject(141648) Step TemplateProvider.ProcessProject(141660)
                     ' Each ActionList constructor consumes its values from the same tree. The
                     ' reader's position therefore advances entry by entry, and the entries must be
                     ' read strictly in sequence.
@@ -252,12 +246,8 @@ Partial Public NotInheritable Class Emulator
                 ' the loop below reads the count from the position that follows it.
                 lastCaption = tree.ProcessProject(CType(TemplateProvider.ProcessProject(141704), IconToken.DirectoryFactory.TreeNodeSite))
                 tree.ProcessProject(TemplateProvider.ProcessProject(141708))
-                ' The count is read once, as the loop bound. With no elements, panes stays empty
-                ' and the extra call below does not run.
-                For i = TemplateProvider.ProcessProject(141720) To tree.ProcessProject(CType(TemplateProvider.ProcessProject(141712), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(141716) Step TemplateProvider.ProcessProject(141728)
-                    ' This call runs only on the first pass, before the first PaneAttribute is
-                    ' built.
-                    If i = 0 Then tree.ProcessProject(TemplateProvider.ProcessProject(141724))
+                ' The count is read once, as the loop bound. With no elements, panes stays empty.
+                For i = TemplateProvider.ProcessProject(141720) To ReadInt32(tree, 141712) - TemplateProvider.ProcessProject(141716) Step TemplateProvider.ProcessProject(141728)
                     ' Each PaneAttribute constructor reads its own three values from the same
                     ' tree, which advances the reader.
                     DeviceContextSelectionSite.ProcessProject(panes, New EditorConverter.PaneAttribute(tree))
@@ -322,10 +312,7 @@ Partial Public NotInheritable Class Emulator
             ''' The list is read first and entryTotal afterwards. The writer keeps the same order.
             ''' </summary>
             Sub New(tree As IconToken.DirectoryFactory)
-                For i = TemplateProvider.ProcessProject(141780) To tree.ProcessProject(CType(TemplateProvider.ProcessProject(141772), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(141776) Step TemplateProvider.ProcessProject(141788)
-                    ' This call runs only on the pass where i is zero. It is skipped when the list
-                    ' is empty.
-                    If i = 0 Then tree.ProcessProject(TemplateProvider.ProcessProject(141784))
+                For i = TemplateProvider.ProcessProject(141780) To ReadInt32(tree, 141772) - TemplateProvider.ProcessProject(141776) Step TemplateProvider.ProcessProject(141788)
                     MemoryFactorySelectionSite.ProcessProject(lastCaption, New BookmarkOptions(tree))
                     ServerToken.cis()
                 Next
@@ -403,11 +390,9 @@ Partial Public NotInheritable Class Emulator
             Public lastCaption As List(Of ProcessFactory) = New List(Of ProcessFactory)
 
             Sub New(tree As IconToken.DirectoryFactory)
-                ' The count is read once, as the loop bound. With no elements, the extra call and
-                ' all entry reads are skipped.
-                For i = TemplateProvider.ProcessProject(141832) To tree.ProcessProject(CType(TemplateProvider.ProcessProject(141824), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(141828) Step TemplateProvider.ProcessProject(141840)
-                    ' This call runs only on the first pass, before the first entry.
-                    If i = 0 Then tree.ProcessProject(TemplateProvider.ProcessProject(141836))
+                ' The count is read once, as the loop bound. With no elements, all entry reads
+                ' are skipped.
+                For i = TemplateProvider.ProcessProject(141832) To ReadInt32(tree, 141824) - TemplateProvider.ProcessProject(141828) Step TemplateProvider.ProcessProject(141840)
                     ' Each ProcessFactory is constructed from the same tree, so entries are
                     ' consumed in file order.
                     EditorProviderSelectionSite.ProcessProject(lastCaption, New ProcessFactory(tree))

@@ -13,14 +13,14 @@ Partial Public NotInheritable Class Emulator
                 ''' section.
                 ''' </summary>
                 Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
-                    lastCaption.ProcessProject(Me.lastCaption, -925130846)
-                    lastCaption.ProcessProject(-696568512, -2073501751)
-                    lastCaption.ProcessProject(firstGenerator, 1141662987)
-                    lastCaption.ProcessProject(1368505327, 1313791053)
-                    lastCaption.ProcessProject(firstOutput, 389103526)
-                    lastCaption.ProcessProject(1914752311, -175293279)
-                    lastCaption.ProcessProject(propStoreAvailable, -256541379)
-                    lastCaption.ProcessProject(-202495979, -1498812333)
+                    lastCaption.ProcessProject(Me.lastCaption, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(firstGenerator, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(firstOutput, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(propStoreAvailable, 0)
+                    lastCaption.ProcessProject(0, 0)
                 End Sub
             End Class
 
@@ -35,19 +35,16 @@ Partial Public NotInheritable Class Emulator
                     Me.lastCaption = 28
                     firstGenerator = 76
                     cfe = New List(Of DiskTable)
-                    Me.lastCaption = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(24)
-                    ' A For loop evaluates its upper bound once, so the count is read a single
-                    ' time before any element. The extra ProcessProject(24) runs only before
-                    ' the first element. With a count of zero or less, the body never runs and
-                    ' that call is skipped.
-                    For handlecount = 0 To lastCaption.ProcessProject(CType(1, IconToken.DirectoryFactory.TreeNodeSite)) - 1
-                        If handlecount = 0 Then lastCaption.ProcessProject(24)
+                    Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    ' A For loop evaluates its upper bound once, so the count and its
+                    ' separator are read a single time before any element.
+                    For handlecount = 0 To ReadValue(lastCaption) - 1
                         cfe.Add(New DiskTable(lastCaption))
                         DirectoryWatcherEvent()
                     Next
-                    firstGenerator = lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(12)
+                    firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
                 End Sub
 
                 ''' <summary>
@@ -55,19 +52,19 @@ Partial Public NotInheritable Class Emulator
                 ''' firstGenerator. This is the same order in which the constructor reads them.
                 ''' </summary>
                 Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
-                    lastCaption.ProcessProject(Me.lastCaption, -403716554)
-                    lastCaption.ProcessProject(-740488078, -1965060105)
+                    lastCaption.ProcessProject(Me.lastCaption, 0)
+                    lastCaption.ProcessProject(0, 0)
                     ' The count written is cfe.Count at save time. Adding or removing records
                     ' in the editor changes how many DiskTable entries the next read will loop
                     ' over.
-                    lastCaption.ProcessProject(cfe.Count, -1841336645)
-                    lastCaption.ProcessProject(-202495979, -1498812333)
+                    lastCaption.ProcessProject(cfe.Count, 0)
+                    lastCaption.ProcessProject(0, 0)
                     For i = 0 To cfe.Count - 1
                         cfe(i).ProcessProject(lastCaption)
                         DirectoryWatcherEvent()
                     Next
-                    lastCaption.ProcessProject(firstGenerator, 1141662987)
-                    lastCaption.ProcessProject(257512447, 2028184901)
+                    lastCaption.ProcessProject(firstGenerator, 0)
+                    lastCaption.ProcessProject(0, 0)
                 End Sub
 
                 Public NotInheritable Class DiskTable
@@ -88,16 +85,16 @@ Partial Public NotInheritable Class Emulator
                         ' field. The write method emits the fields in this same order. A field
                         ' added or moved here needs a matching change at the same position in
                         ' ProcessProject, or every later field shifts.
-                        Me.lastCaption = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
-                        lastCaption.ProcessProject(24)
-                        firstGenerator = lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                        lastCaption.ProcessProject(12)
-                        firstOutput = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
-                        lastCaption.ProcessProject(24)
-                        propStoreAvailable = lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                        lastCaption.ProcessProject(12)
-                        wrapperMap = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
-                        lastCaption.ProcessProject(24)
+                        Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                        lastCaption.ProcessProject(4)
+                        firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                        lastCaption.ProcessProject(4)
+                        firstOutput = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                        lastCaption.ProcessProject(4)
+                        propStoreAvailable = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                        lastCaption.ProcessProject(4)
+                        wrapperMap = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                        lastCaption.ProcessProject(4)
                     End Sub
 
                     ''' <summary>
@@ -105,16 +102,16 @@ Partial Public NotInheritable Class Emulator
                     ''' matches the constructor's reads and must stay in step with it.
                     ''' </summary>
                     Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
-                        lastCaption.ProcessProject(Me.lastCaption, -69619972)
-                        lastCaption.ProcessProject(-618054852, 1917101334)
-                        lastCaption.ProcessProject(firstGenerator, 1141662987)
-                        lastCaption.ProcessProject(-992517621, 154328040)
-                        lastCaption.ProcessProject(firstOutput, 389103526)
-                        lastCaption.ProcessProject(173432482, 1529873977)
-                        lastCaption.ProcessProject(propStoreAvailable, -256541379)
-                        lastCaption.ProcessProject(852289170, 561601105)
-                        lastCaption.ProcessProject(wrapperMap, -62984303)
-                        lastCaption.ProcessProject(-439861980, 985455122)
+                        lastCaption.ProcessProject(Me.lastCaption, 0)
+                        lastCaption.ProcessProject(0, 0)
+                        lastCaption.ProcessProject(firstGenerator, 0)
+                        lastCaption.ProcessProject(0, 0)
+                        lastCaption.ProcessProject(firstOutput, 0)
+                        lastCaption.ProcessProject(0, 0)
+                        lastCaption.ProcessProject(propStoreAvailable, 0)
+                        lastCaption.ProcessProject(0, 0)
+                        lastCaption.ProcessProject(wrapperMap, 0)
+                        lastCaption.ProcessProject(0, 0)
                     End Sub
                 End Class
             End Class
@@ -125,10 +122,8 @@ Partial Public NotInheritable Class Emulator
 
             Public Sub New(ByVal lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of GroupSite)
-                ' The count is read once. The ProcessProject(24) inside the loop happens only
-                ' when there is at least one element.
-                For tolayout = 0 To lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)) - 1
-                    If tolayout = 0 Then lastCaption.ProcessProject(24)
+                ' The count and its separator are read once, before any element.
+                For tolayout = 0 To ReadValue(lastCaption) - 1
                     Me.lastCaption.Add(New GroupSite(lastCaption))
                     DirectoryWatcherEvent()
                 Next
@@ -137,8 +132,8 @@ Partial Public NotInheritable Class Emulator
             Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
                 ' The count written is the current list length, so edited lists save with
                 ' their new size.
-                lastCaption.ProcessProject(Me.lastCaption.Count, 1705081190)
-                lastCaption.ProcessProject(-202495979, -1498812333)
+                lastCaption.ProcessProject(Me.lastCaption.Count, 0)
+                lastCaption.ProcessProject(0, 0)
                 For i = 0 To Me.lastCaption.Count - 1
                     Me.lastCaption(i).ProcessProject(lastCaption)
                     DirectoryWatcherEvent()
@@ -155,14 +150,14 @@ Partial Public NotInheritable Class Emulator
                     Me.lastCaption = 20
                     firstGenerator = 28
                     cff = 0
-                    Me.lastCaption = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(24)
-                    firstGenerator = lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(12)
+                    Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
                     ' cff is True only when the value read here equals 9, and False for any
                     ' other value. The number itself is not kept, so a save writes back one of
                     ' the two fixed pairs below and nothing else.
-                    cff = lastCaption.ProcessProject(CType(16, IconToken.DirectoryFactory.TreeNodeSite)) = 9
+                    cff = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)) = 9
                     lastCaption.ProcessProject(4)
                 End Sub
 
@@ -171,18 +166,18 @@ Partial Public NotInheritable Class Emulator
                 ''' same order the constructor reads them.
                 ''' </summary>
                 Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
-                    lastCaption.ProcessProject(Me.lastCaption, -1713225293)
-                    lastCaption.ProcessProject(-346865253, -942390510)
-                    lastCaption.ProcessProject(firstGenerator, 1141662987)
-                    lastCaption.ProcessProject(-848930246, -1138885757)
+                    lastCaption.ProcessProject(Me.lastCaption, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(firstGenerator, 0)
+                    lastCaption.ProcessProject(0, 0)
                     ' The branch depends only on cff, so a record read with any value other
                     ' than 9 is written through the Else pair.
                     If cff Then
-                        lastCaption.ProcessProject(1550309165, 153237053)
-                        lastCaption.ProcessProject(-50098882, -926014451)
+                        lastCaption.ProcessProject(9, 0)
+                        lastCaption.ProcessProject(0, 0)
                     Else
-                        lastCaption.ProcessProject(791740412, 1029065535)
-                        lastCaption.ProcessProject(-110902207, 733248055)
+                        lastCaption.ProcessProject(0, 0)
+                        lastCaption.ProcessProject(0, 0)
                     End If
                 End Sub
             End Class
@@ -193,10 +188,8 @@ Partial Public NotInheritable Class Emulator
 
             Public Sub New(ByVal lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of DeviceScope)
-                ' The count is read once. The ProcessProject(24) inside the loop happens only
-                ' when there is at least one element.
-                For tolayout = 0 To lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)) - 1
-                    If tolayout = 0 Then lastCaption.ProcessProject(24)
+                ' The count and its separator are read once, before any element.
+                For tolayout = 0 To ReadValue(lastCaption) - 1
                     Me.lastCaption.Add(New DeviceScope(lastCaption))
                     DirectoryWatcherEvent()
                 Next
@@ -210,8 +203,8 @@ Partial Public NotInheritable Class Emulator
             Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
                 ' The count written is the current list length, so edited lists save with
                 ' their new size.
-                lastCaption.ProcessProject(Me.lastCaption.Count, 1705081190)
-                lastCaption.ProcessProject(-202495979, -1498812333)
+                lastCaption.ProcessProject(Me.lastCaption.Count, 0)
+                lastCaption.ProcessProject(0, 0)
                 ' For Each over a List(Of T) throws InvalidOperationException if the list
                 ' changes during the loop. Nothing may add to or remove from lastCaption while
                 ' a save is running.
@@ -252,29 +245,29 @@ Partial Public NotInheritable Class Emulator
                     dataList = 4
                     ' Reads run in declaration order: the three cfg values, cfh, then the
                     ' seven integers. The write method must keep that order.
-                    Me.lastCaption = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(24)
+                    Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
                     For handlecount = 0 To cfg.Count - 1
-                        cfg(handlecount) = lastCaption.clx(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                        lastCaption.ProcessProject(8)
+                        cfg(handlecount) = lastCaption.clx(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                        lastCaption.ProcessProject(4)
                         DirectoryWatcherEvent()
                     Next
-                    cfh = lastCaption.clx(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(8)
-                    firstGenerator = lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(12)
-                    firstOutput = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(24)
-                    propStoreAvailable = lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(12)
-                    wrapperMap = lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(24)
-                    lineDisposed = lastCaption.ProcessProject(CType(16, IconToken.DirectoryFactory.TreeNodeSite))
+                    cfh = lastCaption.clx(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
                     lastCaption.ProcessProject(4)
-                    parentQuery = lastCaption.ProcessProject(CType(16, IconToken.DirectoryFactory.TreeNodeSite))
+                    firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
                     lastCaption.ProcessProject(4)
-                    dataList = lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite))
-                    lastCaption.ProcessProject(8)
+                    firstOutput = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    propStoreAvailable = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    wrapperMap = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    lineDisposed = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    parentQuery = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
+                    dataList = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite))
+                    lastCaption.ProcessProject(4)
                 End Sub
 
                 ''' <summary>
@@ -282,31 +275,31 @@ Partial Public NotInheritable Class Emulator
                 ''' fixed pair. This matches the constructor's read order.
                 ''' </summary>
                 Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
-                    lastCaption.ProcessProject(Me.lastCaption, -421412011)
-                    lastCaption.ProcessProject(-138327769, 1296868870)
+                    lastCaption.ProcessProject(Me.lastCaption, 0)
+                    lastCaption.ProcessProject(0, 0)
                     ' One value is written per cfg element, so the count here follows cfg as
                     ' it stands, not the three values the constructor reads.
                     For i = 0 To cfg.Count - 1
-                        lastCaption.ProcessProject(cfg(i), -1476614720)
-                        lastCaption.ProcessProject(-436542081, 1626009335)
+                        lastCaption.ProcessProject(cfg(i), 0)
+                        lastCaption.ProcessProject(0, 0)
                         DirectoryWatcherEvent()
                     Next
-                    lastCaption.ProcessProject(cfh, -1604197868)
-                    lastCaption.ProcessProject(-1544744714, 1626009335)
-                    lastCaption.ProcessProject(firstGenerator, 1141662987)
-                    lastCaption.ProcessProject(-192404870, -541389107)
-                    lastCaption.ProcessProject(firstOutput, 389103526)
-                    lastCaption.ProcessProject(317633248, 1146308204)
-                    lastCaption.ProcessProject(propStoreAvailable, -256541379)
-                    lastCaption.ProcessProject(1522152, 32871798)
-                    lastCaption.ProcessProject(wrapperMap, -62984303)
-                    lastCaption.ProcessProject(1870848892, 1282124687)
-                    lastCaption.ProcessProject(lineDisposed, 2102155600)
-                    lastCaption.ProcessProject(-1461010774, 2109324579)
-                    lastCaption.ProcessProject(parentQuery, 1930641955)
-                    lastCaption.ProcessProject(492050882, 344469140)
-                    lastCaption.ProcessProject(dataList, 1520372584)
-                    lastCaption.ProcessProject(2124181609, 1016977621)
+                    lastCaption.ProcessProject(cfh, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(firstGenerator, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(firstOutput, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(propStoreAvailable, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(wrapperMap, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(lineDisposed, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(parentQuery, 0)
+                    lastCaption.ProcessProject(0, 0)
+                    lastCaption.ProcessProject(dataList, 0)
+                    lastCaption.ProcessProject(0, 0)
                 End Sub
             End Class
         End Class
@@ -332,43 +325,37 @@ Partial Public NotInheritable Class Emulator
                 propStoreAvailable = New List(Of Integer)
                 ' lastCaption is True only when the value read equals 9. Any other value
                 ' becomes False and is not kept.
-                Me.lastCaption = lastCaption.ProcessProject(CType(16, IconToken.DirectoryFactory.TreeNodeSite)) = 9
+                Me.lastCaption = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)) = 9
                 lastCaption.ProcessProject(4)
                 ' firstGenerator is True only when the value read equals 4. Any other value
                 ' becomes False and is not kept.
-                firstGenerator = lastCaption.ProcessProject(CType(16, IconToken.DirectoryFactory.TreeNodeSite)) = 4
+                firstGenerator = lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)) = 4
                 lastCaption.ProcessProject(4)
-                ' Each of the five lists below starts with its own count read. The
-                ' ProcessProject(24) in each loop runs only when that list is non-empty. The
+                ' Each of the five lists below starts with its own count and separator. The
                 ' lists are read strictly in this order: cbk, cbl, cbm, firstOutput,
                 ' propStoreAvailable.
-                For handlecount = 0 To lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite)) - 1
-                    If handlecount = 0 Then lastCaption.ProcessProject(24)
+                For handlecount = 0 To ReadValue(lastCaption) - 1
                     cbk.Add(New OptionsInfo(lastCaption))
                     DirectoryWatcherEvent()
                 Next
-                For handlecount = 0 To lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite)) - 1
-                    If handlecount = 0 Then lastCaption.ProcessProject(24)
-                    cbl.Add(lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(12)
+                For handlecount = 0 To ReadValue(lastCaption) - 1
+                    cbl.Add(lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.ProcessProject(4)
                     DirectoryWatcherEvent()
                 Next
-                For handlecount = 0 To lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite)) - 1
-                    If handlecount = 0 Then lastCaption.ProcessProject(24)
-                    cbm.Add(lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(12)
+                For handlecount = 0 To ReadValue(lastCaption) - 1
+                    cbm.Add(lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.ProcessProject(4)
                     DirectoryWatcherEvent()
                 Next
-                For handlecount = 0 To lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite)) - 1
-                    If handlecount = 0 Then lastCaption.ProcessProject(24)
-                    firstOutput.Add(lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(12)
+                For handlecount = 0 To ReadValue(lastCaption) - 1
+                    firstOutput.Add(lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.ProcessProject(4)
                     DirectoryWatcherEvent()
                 Next
-                For handlecount = 0 To lastCaption.ProcessProject(CType(8, IconToken.DirectoryFactory.TreeNodeSite)) - 1
-                    If handlecount = 0 Then lastCaption.ProcessProject(24)
-                    propStoreAvailable.Add(lastCaption.ProcessProject(CType(4, IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(12)
+                For handlecount = 0 To ReadValue(lastCaption) - 1
+                    propStoreAvailable.Add(lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.ProcessProject(4)
                     DirectoryWatcherEvent()
                 Next
             End Sub

@@ -213,14 +213,9 @@ Partial Public NotInheritable Class Emulator
                 parentQuery = buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145048), IconToken.DirectoryFactory.TreeNodeSite))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(145052))
                 ' Visual Basic evaluates a For loop's end expression once, before the first pass.
-                ' The list count is therefore consumed from the buffer exactly once, ahead of any
+                ' The list count and its separator are consumed exactly once, ahead of any
                 ' element, even though the read sits in the loop header.
-                For index As Int32 = TemplateProvider.ProcessProject(145064) To buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145056), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(145060) Step TemplateProvider.ProcessProject(145080)
-                    ' The separator after the count is consumed here, on the pass where index is
-                    ' 0. It is read only when that pass happens.
-                    If index = 0 Then
-                        buffer.ProcessProject(TemplateProvider.ProcessProject(145068))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(145064) To ReadInt32(buffer, 145056) - TemplateProvider.ProcessProject(145060) Step TemplateProvider.ProcessProject(145080)
                     ' Each element is read as an Int32 and followed by its own separator.
                     RegistryList.ProcessProject(cbs, buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145072), IconToken.DirectoryFactory.TreeNodeSite)))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(145076))
@@ -232,19 +227,13 @@ Partial Public NotInheritable Class Emulator
                 buffer.ProcessProject(TemplateProvider.ProcessProject(145096))
                 ' The cbt count comes right after syncObjectEnabled and its separator. The same
                 ' count-then-elements pattern as cbs applies.
-                For index As Int32 = TemplateProvider.ProcessProject(145108) To buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145100), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(145104) Step TemplateProvider.ProcessProject(145124)
-                    If index = 0 Then
-                        buffer.ProcessProject(TemplateProvider.ProcessProject(145112))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(145108) To ReadInt32(buffer, 145100) - TemplateProvider.ProcessProject(145104) Step TemplateProvider.ProcessProject(145124)
                     RegistryList.ProcessProject(cbt, buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145116), IconToken.DirectoryFactory.TreeNodeSite)))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(145120))
                     ServerToken.cis()
                 Next
                 ' cbu follows cbt directly, with no scalar field in between.
-                For index As Int32 = TemplateProvider.ProcessProject(145136) To buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145128), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(145132) Step TemplateProvider.ProcessProject(145152)
-                    If index = 0 Then
-                        buffer.ProcessProject(TemplateProvider.ProcessProject(145140))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(145136) To ReadInt32(buffer, 145128) - TemplateProvider.ProcessProject(145132) Step TemplateProvider.ProcessProject(145152)
                     RegistryList.ProcessProject(cbu, buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145144), IconToken.DirectoryFactory.TreeNodeSite)))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(145148))
                     ServerToken.cis()

@@ -59,26 +59,17 @@ Partial Public NotInheritable Class Emulator
                 parentQuery = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146084), IconToken.DirectoryFactory.TreeNodeSite))
                 lastCaption.ProcessProject(TemplateProvider.ProcessProject(146088))
 
-                For index As Int32 = TemplateProvider.ProcessProject(146100) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146092), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(146096) Step TemplateProvider.ProcessProject(146108)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(146104))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(146100) To ReadInt32(lastCaption, 146092) - TemplateProvider.ProcessProject(146096) Step TemplateProvider.ProcessProject(146108)
                     NetworkTableSelectionSite.ProcessProject(Me.cby, New ToolboxHelper(lastCaption))
                     ServerToken.cis()
                 Next
 
-                For index As Int32 = TemplateProvider.ProcessProject(146120) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146112), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(146116) Step TemplateProvider.ProcessProject(146128)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(146124))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(146120) To ReadInt32(lastCaption, 146112) - TemplateProvider.ProcessProject(146116) Step TemplateProvider.ProcessProject(146128)
                     GroupOptionsSelectionSite.ProcessProject(Me.cbz, New DriveType(lastCaption))
                     ServerToken.cis()
                 Next
 
-                For index As Int32 = TemplateProvider.ProcessProject(146140) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146132), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(146136) Step TemplateProvider.ProcessProject(146148)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(146144))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(146140) To ReadInt32(lastCaption, 146132) - TemplateProvider.ProcessProject(146136) Step TemplateProvider.ProcessProject(146148)
                     ToolbarInvokerSelectionSite.ProcessProject(Me.cca, New ImageSettings(lastCaption))
                     ServerToken.cis()
                 Next
@@ -88,27 +79,18 @@ Partial Public NotInheritable Class Emulator
                 cbx = lastCaption.clx(CType(TemplateProvider.ProcessProject(146160), IconToken.DirectoryFactory.TreeNodeSite))
                 lastCaption.ProcessProject(TemplateProvider.ProcessProject(146164))
 
-                For index As Int32 = TemplateProvider.ProcessProject(146176) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146168), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(146172) Step TemplateProvider.ProcessProject(146192)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(146180))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(146176) To ReadInt32(lastCaption, 146168) - TemplateProvider.ProcessProject(146172) Step TemplateProvider.ProcessProject(146192)
                     DriveSelectionSite.ProcessProject(Me.ccb, lastCaption.clx(CType(TemplateProvider.ProcessProject(146184), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(146188))
                     ServerToken.cis()
                 Next
 
-                For index As Int32 = TemplateProvider.ProcessProject(146204) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146196), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(146200) Step TemplateProvider.ProcessProject(146212)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(146208))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(146204) To ReadInt32(lastCaption, 146196) - TemplateProvider.ProcessProject(146200) Step TemplateProvider.ProcessProject(146212)
                     SolutionCollectionSelectionSite.ProcessProject(Me.ccc, New DialogToken(lastCaption))
                     ServerToken.cis()
                 Next
 
-                For index As Int32 = TemplateProvider.ProcessProject(146224) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146216), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(146220) Step TemplateProvider.ProcessProject(146232)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(146228))
-                    End If
+                For index As Int32 = TemplateProvider.ProcessProject(146224) To ReadInt32(lastCaption, 146216) - TemplateProvider.ProcessProject(146220) Step TemplateProvider.ProcessProject(146232)
                     DatabaseTokenSelectionSite.ProcessProject(Me.ccd, New ToolbarTable(lastCaption))
                     ServerToken.cis()
                 Next

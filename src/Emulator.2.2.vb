@@ -52,10 +52,7 @@ Partial Public NotInheritable Class Emulator
 
                 ' First float list: a count read from the stream, then that many floats, each
                 ' followed by a reader call.
-                For i = TemplateProvider.ProcessProject(138004) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(137996), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(138000) Step TemplateProvider.ProcessProject(138020)
-                    If i = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(138008))
-                    End If
+                For i = TemplateProvider.ProcessProject(138004) To ReadInt32(lastCaption, 137996) - TemplateProvider.ProcessProject(138000) Step TemplateProvider.ProcessProject(138020)
                     DriveSelectionSite.ProcessProject(Me.lastCaption, lastCaption.clx(CType(TemplateProvider.ProcessProject(138012), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(138016))
                     ServerToken.cis()
@@ -63,10 +60,7 @@ Partial Public NotInheritable Class Emulator
 
                 ' Pair list: each entry is two floats read in turn, and each float is followed by
                 ' its own reader call.
-                For i = TemplateProvider.ProcessProject(138032) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138024), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(138028) Step TemplateProvider.ProcessProject(138068)
-                    If i = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(138036))
-                    End If
+                For i = TemplateProvider.ProcessProject(138032) To ReadInt32(lastCaption, 138024) - TemplateProvider.ProcessProject(138028) Step TemplateProvider.ProcessProject(138068)
                     Dim float1 = lastCaption.clx(CType(TemplateProvider.ProcessProject(138040), IconToken.DirectoryFactory.TreeNodeSite))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(138044))
                     Dim float2 = lastCaption.clx(CType(TemplateProvider.ProcessProject(138048), IconToken.DirectoryFactory.TreeNodeSite))
@@ -84,10 +78,7 @@ Partial Public NotInheritable Class Emulator
                 Next
 
                 ' Second float list, read the same way as the first.
-                For i = TemplateProvider.ProcessProject(138080) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138072), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(138076) Step TemplateProvider.ProcessProject(138096)
-                    If i = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(138084))
-                    End If
+                For i = TemplateProvider.ProcessProject(138080) To ReadInt32(lastCaption, 138072) - TemplateProvider.ProcessProject(138076) Step TemplateProvider.ProcessProject(138096)
                     DriveSelectionSite.ProcessProject(Me.firstGenerator, lastCaption.clx(CType(TemplateProvider.ProcessProject(138088), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(138092))
                     ServerToken.cis()

@@ -61,12 +61,7 @@ Partial Public NotInheritable Class Emulator
                     ' The loop bound is read from the data at this point and evaluated once,
                     ' because VB computes For bounds before the first pass. The sub-records follow
                     ' it directly, so it must be read after sessionCache and before parentOutput.
-                    For index As Integer = TemplateProvider.ProcessProject(155176) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(155168), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(155172) Step TemplateProvider.ProcessProject(155184)
-                        ' The extra reader call happens only before the first sub-record. If the
-                        ' bound read above gives no passes, that call is never made.
-                        If index = 0 Then
-                            lastCaption.ProcessProject(TemplateProvider.ProcessProject(155180))
-                        End If
+                    For index As Integer = TemplateProvider.ProcessProject(155176) To ReadInt32(lastCaption, 155168) - TemplateProvider.ProcessProject(155172) Step TemplateProvider.ProcessProject(155184)
                         ' Each NetworkSite is built from the reader at its current position, so
                         ' sub-records are consumed strictly in data order and each one advances
                         ' the reader past its own fields.
@@ -225,22 +220,14 @@ Partial Public NotInheritable Class Emulator
                     Dim driveIndex As Integer
                     ' driveIndex is declared outside the loop but is used only as the loop
                     ' variable. The bound comes from the data at this point and is evaluated once.
-                    For driveIndex = TemplateProvider.ProcessProject(146540) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146532), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(146536) Step TemplateProvider.ProcessProject(146548)
-                        ' As with the other counted lists, the extra reader call happens only
-                        ' before the first element. It is skipped entirely when the bound gives no
-                        ' passes.
-                        If driveIndex = 0 Then
-                            lastCaption.ProcessProject(TemplateProvider.ProcessProject(146544))
-                        End If
+                    For driveIndex = TemplateProvider.ProcessProject(146540) To ReadInt32(lastCaption, 146532) - TemplateProvider.ProcessProject(146536) Step TemplateProvider.ProcessProject(146548)
+                        ' The count and its separator are read once, before the first element.
                         GroupOptionsSelectionSite.ProcessProject(Me.cco, New DriveType(lastCaption))
                         ServerToken.cis()
                     Next driveIndex
                     ' The second list follows the first directly. Its bound is read only after
                     ' every DriveType has been consumed, so the two loops cannot be swapped.
-                    For settingsIndex As Integer = TemplateProvider.ProcessProject(146560) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(146552), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(146556) Step TemplateProvider.ProcessProject(146568)
-                        If settingsIndex = 0 Then
-                            lastCaption.ProcessProject(TemplateProvider.ProcessProject(146564))
-                        End If
+                    For settingsIndex As Integer = TemplateProvider.ProcessProject(146560) To ReadInt32(lastCaption, 146552) - TemplateProvider.ProcessProject(146556) Step TemplateProvider.ProcessProject(146568)
                         ToolbarInvokerSelectionSite.ProcessProject(Me.ccp, New ImageSettings(lastCaption))
                         ServerToken.cis()
                     Next

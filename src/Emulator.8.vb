@@ -89,32 +89,32 @@ Partial Public NotInheritable Class Emulator
             Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
                 Dim lastCaptionWritten, lastCaptionEndWritten, firstGeneratorWritten, firstGeneratorEndWritten, firstOutputWritten, firstOutputEndWritten, propStoreAvailableWritten, propStoreAvailableEndWritten, wrapperMapWritten, wrapperMapEndWritten, lineDisposedWritten, lineDisposedEndWritten, parentQueryWritten, parentQueryEndWritten, dataListWritten, dataListEndWritten, syncObjectEnabledWritten, syncObjectEnabledEndWritten, sessionCacheWritten, sessionCacheEndWritten, parentOutputWritten, parentOutputEndWritten, captionInitializedWritten, captionInitializedEndWritten, pathLengthWritten, pathLengthEndWritten As Boolean
                 lastCaptionWritten = lastCaption.ProcessProject(Me.lastCaption, CType(TemplateProvider.ProcessProject(136120), IconToken.VectorDesigner.SelectionSerializer))
-                lastCaptionEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(136128), IconToken.VectorDesigner.SelectionSerializer))
+                lastCaptionEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136128), IconToken.VectorDesigner.SelectionSerializer))
                 firstGeneratorWritten = lastCaption.ProcessProject(firstGenerator, CType(TemplateProvider.ProcessProject(136132), IconToken.VectorDesigner.SelectionSerializer))
-                firstGeneratorEndWritten = lastCaption.ProcessProject(&H8, CType(TemplateProvider.ProcessProject(136140), IconToken.VectorDesigner.SelectionSerializer))
+                firstGeneratorEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136140), IconToken.VectorDesigner.SelectionSerializer))
                 firstOutputWritten = lastCaption.ProcessProject(firstOutput, CType(TemplateProvider.ProcessProject(136144), IconToken.VectorDesigner.SelectionSerializer))
-                firstOutputEndWritten = lastCaption.ProcessProject(&HC, CType(TemplateProvider.ProcessProject(136152), IconToken.VectorDesigner.SelectionSerializer))
+                firstOutputEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136152), IconToken.VectorDesigner.SelectionSerializer))
                 propStoreAvailableWritten = lastCaption.ProcessProject(propStoreAvailable, CType(TemplateProvider.ProcessProject(136156), IconToken.VectorDesigner.SelectionSerializer))
-                propStoreAvailableEndWritten = lastCaption.ProcessProject(&H10, CType(TemplateProvider.ProcessProject(136164), IconToken.VectorDesigner.SelectionSerializer))
+                propStoreAvailableEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136164), IconToken.VectorDesigner.SelectionSerializer))
                 wrapperMapWritten = lastCaption.ProcessProject(wrapperMap, CType(TemplateProvider.ProcessProject(136168), IconToken.VectorDesigner.SelectionSerializer))
-                wrapperMapEndWritten = lastCaption.ProcessProject(&H1C, CType(TemplateProvider.ProcessProject(136176), IconToken.VectorDesigner.SelectionSerializer))
+                wrapperMapEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136176), IconToken.VectorDesigner.SelectionSerializer))
                 lineDisposedWritten = lastCaption.ProcessProject(lineDisposed, CType(TemplateProvider.ProcessProject(136180), IconToken.VectorDesigner.SelectionSerializer))
-                lineDisposedEndWritten = lastCaption.ProcessProject(&H20, CType(TemplateProvider.ProcessProject(136188), IconToken.VectorDesigner.SelectionSerializer))
+                lineDisposedEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136188), IconToken.VectorDesigner.SelectionSerializer))
                 parentQueryWritten = lastCaption.ProcessProject(parentQuery, CType(TemplateProvider.ProcessProject(136192), IconToken.VectorDesigner.SelectionSerializer))
-                parentQueryEndWritten = lastCaption.ProcessProject(&H24, CType(TemplateProvider.ProcessProject(136200), IconToken.VectorDesigner.SelectionSerializer))
+                parentQueryEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136200), IconToken.VectorDesigner.SelectionSerializer))
                 dataListWritten = lastCaption.ProcessProject(dataList, CType(TemplateProvider.ProcessProject(136204), IconToken.VectorDesigner.SelectionSerializer))
-                dataListEndWritten = lastCaption.ProcessProject(&H28, CType(TemplateProvider.ProcessProject(136212), IconToken.VectorDesigner.SelectionSerializer))
+                dataListEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136212), IconToken.VectorDesigner.SelectionSerializer))
                 syncObjectEnabledWritten = lastCaption.ProcessProject(syncObjectEnabled, CType(TemplateProvider.ProcessProject(136216), IconToken.VectorDesigner.SelectionSerializer))
-                syncObjectEnabledEndWritten = lastCaption.ProcessProject(&H2C, CType(TemplateProvider.ProcessProject(136224), IconToken.VectorDesigner.SelectionSerializer))
+                syncObjectEnabledEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136224), IconToken.VectorDesigner.SelectionSerializer))
                 sessionCacheWritten = lastCaption.ProcessProject(sessionCache, CType(TemplateProvider.ProcessProject(136228), IconToken.VectorDesigner.SelectionSerializer))
                 sessionCacheEndWritten = lastCaption.ProcessProject(TemplateProvider.ProcessProject(136232), CType(TemplateProvider.ProcessProject(136236), IconToken.VectorDesigner.SelectionSerializer))
                 If saveVersion >= 28.2F Then
                     parentOutputWritten = lastCaption.ProcessProject(parentOutput, CType(TemplateProvider.ProcessProject(136244), IconToken.VectorDesigner.SelectionSerializer))
-                    parentOutputEndWritten = lastCaption.ProcessProject(&H38, CType(TemplateProvider.ProcessProject(136252), IconToken.VectorDesigner.SelectionSerializer))
+                    parentOutputEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136252), IconToken.VectorDesigner.SelectionSerializer))
                     captionInitializedWritten = lastCaption.ProcessProject(captionInitialized, CType(TemplateProvider.ProcessProject(136256), IconToken.VectorDesigner.SelectionSerializer))
-                    captionInitializedEndWritten = lastCaption.ProcessProject(&H3C, CType(TemplateProvider.ProcessProject(136264), IconToken.VectorDesigner.SelectionSerializer))
+                    captionInitializedEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136264), IconToken.VectorDesigner.SelectionSerializer))
                     pathLengthWritten = lastCaption.ProcessProject(pathLength, CType(TemplateProvider.ProcessProject(136268), IconToken.VectorDesigner.SelectionSerializer))
-                    pathLengthEndWritten = lastCaption.ProcessProject(&H40, CType(TemplateProvider.ProcessProject(136276), IconToken.VectorDesigner.SelectionSerializer))
+                    pathLengthEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136276), IconToken.VectorDesigner.SelectionSerializer))
                 End If
             End Sub
 
@@ -130,27 +130,24 @@ Partial Public NotInheritable Class Emulator
                 firstGenerator = New List(Of Integer)
                 firstOutput = New List(Of Integer)
                 Dim lastCaptionEnd As Integer
-                lastCaptionEnd = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136552), IconToken.DirectoryFactory.TreeNodeSite)) - &H1
+                lastCaptionEnd = ReadInt32(lastCaption, 136552) - &H1
                 For i = 0 To lastCaptionEnd Step +&H1
-                    If i = &H0 Then lastCaption.ProcessProject(&H6AC)
                     Me.lastCaption.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136568), IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(&H18)
+                    lastCaption.ProcessProject(4)
                     ServerToken.cis()
                 Next
                 Dim firstGeneratorEnd As Integer
-                firstGeneratorEnd = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136580), IconToken.DirectoryFactory.TreeNodeSite)) - &H1
+                firstGeneratorEnd = ReadInt32(lastCaption, 136580) - &H1
                 For i = 0 To firstGeneratorEnd Step +&H1
-                    If i = &H0 Then lastCaption.ProcessProject(&H6AC)
                     firstGenerator.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136596), IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(&H18)
+                    lastCaption.ProcessProject(4)
                     ServerToken.cis()
                 Next
                 Dim firstOutputEnd As Integer
-                firstOutputEnd = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136608), IconToken.DirectoryFactory.TreeNodeSite)) - &H1
+                firstOutputEnd = ReadInt32(lastCaption, 136608) - &H1
                 For i = 0 To firstOutputEnd Step +&H1
-                    If i = &H0 Then lastCaption.ProcessProject(&H6AC)
                     firstOutput.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136624), IconToken.DirectoryFactory.TreeNodeSite)))
-                    lastCaption.ProcessProject(&H18)
+                    lastCaption.ProcessProject(4)
                     ServerToken.cis()
                 Next
             End Sub
@@ -159,35 +156,35 @@ Partial Public NotInheritable Class Emulator
                 Dim countWritten, countEndWritten As Boolean
 
                 countWritten = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(136444), IconToken.VectorDesigner.SelectionSerializer))
-                countEndWritten = lastCaption.ProcessProject(&H18, CType(TemplateProvider.ProcessProject(136452), IconToken.VectorDesigner.SelectionSerializer))
+                countEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136452), IconToken.VectorDesigner.SelectionSerializer))
                 Dim lastCaptionEnd As Integer
                 lastCaptionEnd = Me.lastCaption.Count - &H1
                 For i = 0 To lastCaptionEnd Step +&H1
                     Dim itemWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption(i), CType(TemplateProvider.ProcessProject(136464), IconToken.VectorDesigner.SelectionSerializer))
-                    Dim itemEndWritten As Boolean = lastCaption.ProcessProject(&H18, CType(TemplateProvider.ProcessProject(136472), IconToken.VectorDesigner.SelectionSerializer))
+                    Dim itemEndWritten As Boolean = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136472), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
                 Dim generatorCountWritten As Boolean
                 generatorCountWritten = lastCaption.ProcessProject(firstGenerator.Count, CType(TemplateProvider.ProcessProject(136480), IconToken.VectorDesigner.SelectionSerializer))
                 Dim generatorCountEndWritten As Boolean
-                generatorCountEndWritten = lastCaption.ProcessProject(&H18, CType(TemplateProvider.ProcessProject(136488), IconToken.VectorDesigner.SelectionSerializer))
+                generatorCountEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136488), IconToken.VectorDesigner.SelectionSerializer))
                 Dim firstGeneratorEnd As Integer
                 firstGeneratorEnd = firstGenerator.Count - &H1
                 For i = 0 To firstGeneratorEnd Step +&H1
                     Dim itemWritten As Boolean = lastCaption.ProcessProject(firstGenerator(i), CType(TemplateProvider.ProcessProject(136500), IconToken.VectorDesigner.SelectionSerializer))
-                    Dim itemEndWritten As Boolean = lastCaption.ProcessProject(&H18, CType(TemplateProvider.ProcessProject(136508), IconToken.VectorDesigner.SelectionSerializer))
+                    Dim itemEndWritten As Boolean = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136508), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
                 Dim outputCountWritten As Boolean
                 outputCountWritten = lastCaption.ProcessProject(firstOutput.Count, CType(TemplateProvider.ProcessProject(136516), IconToken.VectorDesigner.SelectionSerializer))
                 Dim outputCountEndWritten As Boolean
-                outputCountEndWritten = lastCaption.ProcessProject(&H18, CType(TemplateProvider.ProcessProject(136524), IconToken.VectorDesigner.SelectionSerializer))
+                outputCountEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136524), IconToken.VectorDesigner.SelectionSerializer))
                 Dim firstOutputEnd As Integer
                 firstOutputEnd = firstOutput.Count - &H1
                 For i = 0 To firstOutputEnd Step +&H1
                     Dim itemWritten As Boolean = lastCaption.ProcessProject(firstOutput(i), CType(TemplateProvider.ProcessProject(136536), IconToken.VectorDesigner.SelectionSerializer))
-                    Dim itemEndWritten As Boolean = lastCaption.ProcessProject(&H18, CType(TemplateProvider.ProcessProject(136544), IconToken.VectorDesigner.SelectionSerializer))
+                    Dim itemEndWritten As Boolean = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136544), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
@@ -201,10 +198,9 @@ Partial Public NotInheritable Class Emulator
 
             Sub New(ByVal lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of XmlFileStack)
-                Dim count As Integer = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136660), IconToken.DirectoryFactory.TreeNodeSite))
+                Dim count As Integer = ReadInt32(lastCaption, 136660)
                 If count >= &H1C Then Throw New Exception(NodeTable.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(123149)), "Log.{0} - Player type count exceeded bounds!", ServerToken.DeployPackage(AspectResolver.ProcessProject(123222))))
                 For i = 0 To count - 1 Step +&H1
-                    If i = &H0 Then lastCaption.ProcessProject(&H44)
                     Me.lastCaption.Add(New XmlFileStack(lastCaption))
                     ServerToken.cis()
                 Next
@@ -212,7 +208,7 @@ Partial Public NotInheritable Class Emulator
 
             Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
                 Dim countWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(136636), IconToken.VectorDesigner.SelectionSerializer))
-                Dim countEndWritten As Boolean = lastCaption.ProcessProject(&H44, CType(TemplateProvider.ProcessProject(136644), IconToken.VectorDesigner.SelectionSerializer))
+                Dim countEndWritten As Boolean = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136644), IconToken.VectorDesigner.SelectionSerializer))
                 For i = 0 To Me.lastCaption.Count - 1 Step +&H1
                     Me.lastCaption(i).ProcessProject(lastCaption)
                     ServerToken.cis()
@@ -252,29 +248,29 @@ Partial Public NotInheritable Class Emulator
                     Dim lastCaptionWritten, lastCaptionEndWritten, firstGeneratorWritten, firstGeneratorEndWritten, firstOutputWritten, firstOutputEndWritten, propStoreAvailableWritten, propStoreAvailableEndWritten, wrapperMapWritten, wrapperMapEndWritten, lineDisposedWritten, lineDisposedEndWritten, parentQueryWritten, parentQueryEndWritten As Boolean
 
                     lastCaptionWritten = lastCaption.ProcessProject(Me.lastCaption, CType(TemplateProvider.ProcessProject(149940), IconToken.VectorDesigner.SelectionSerializer))
-                    lastCaptionEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(149948), IconToken.VectorDesigner.SelectionSerializer))
+                    lastCaptionEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(149948), IconToken.VectorDesigner.SelectionSerializer))
 
                     firstGeneratorWritten = lastCaption.ProcessProject(firstGenerator, CType(TemplateProvider.ProcessProject(149952), IconToken.VectorDesigner.SelectionSerializer))
-                    firstGeneratorEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(149960), IconToken.VectorDesigner.SelectionSerializer))
+                    firstGeneratorEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(149960), IconToken.VectorDesigner.SelectionSerializer))
 
                     firstOutputWritten = lastCaption.ProcessProject(firstOutput, CType(TemplateProvider.ProcessProject(149964), IconToken.VectorDesigner.SelectionSerializer))
-                    firstOutputEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(149972), IconToken.VectorDesigner.SelectionSerializer))
+                    firstOutputEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(149972), IconToken.VectorDesigner.SelectionSerializer))
 
                     propStoreAvailableWritten = lastCaption.ProcessProject(propStoreAvailable, CType(TemplateProvider.ProcessProject(149976), IconToken.VectorDesigner.SelectionSerializer))
-                    propStoreAvailableEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(149984), IconToken.VectorDesigner.SelectionSerializer))
+                    propStoreAvailableEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(149984), IconToken.VectorDesigner.SelectionSerializer))
 
                     wrapperMapWritten = lastCaption.ProcessProject(wrapperMap, CType(TemplateProvider.ProcessProject(149988), IconToken.VectorDesigner.SelectionSerializer))
-                    wrapperMapEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(149996), IconToken.VectorDesigner.SelectionSerializer))
+                    wrapperMapEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(149996), IconToken.VectorDesigner.SelectionSerializer))
 
                     lineDisposedWritten = lastCaption.ProcessProject(lineDisposed, CType(TemplateProvider.ProcessProject(150000), IconToken.VectorDesigner.SelectionSerializer))
-                    lineDisposedEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(150008), IconToken.VectorDesigner.SelectionSerializer))
+                    lineDisposedEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(150008), IconToken.VectorDesigner.SelectionSerializer))
 
                     parentQueryWritten = lastCaption.ProcessProject(parentQuery, CType(TemplateProvider.ProcessProject(150012), IconToken.VectorDesigner.SelectionSerializer))
-                    parentQueryEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(150020), IconToken.VectorDesigner.SelectionSerializer))
+                    parentQueryEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(150020), IconToken.VectorDesigner.SelectionSerializer))
 
                     Dim dataListWritten, dataListEndWritten As Boolean
                     dataListWritten = lastCaption.ProcessProject(dataList, CType(TemplateProvider.ProcessProject(150024), IconToken.VectorDesigner.SelectionSerializer))
-                    dataListEndWritten = lastCaption.ProcessProject(&H4, CType(TemplateProvider.ProcessProject(150032), IconToken.VectorDesigner.SelectionSerializer))
+                    dataListEndWritten = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(150032), IconToken.VectorDesigner.SelectionSerializer))
                 End Sub
 
             End Class
@@ -287,11 +283,9 @@ Partial Public NotInheritable Class Emulator
 
             Sub New(ByVal lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of List(Of DeploymentContext))
-                For i = 0 To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136732), IconToken.DirectoryFactory.TreeNodeSite)) - 1 Step +&H1
-                    If i = &H0 Then lastCaption.ProcessProject(&H58C)
+                For i = 0 To ReadInt32(lastCaption, 136732) - 1 Step +&H1
                     Dim group As New List(Of DeploymentContext)
-                    For j = 0 To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136748), IconToken.DirectoryFactory.TreeNodeSite)) - 1 Step +&H1
-                        If j = &H0 Then lastCaption.ProcessProject(&HC)
+                    For j = 0 To ReadInt32(lastCaption, 136748) - 1 Step +&H1
                         group.Add(New DeploymentContext(lastCaption))
                         ServerToken.cis()
                     Next
@@ -302,10 +296,10 @@ Partial Public NotInheritable Class Emulator
 
             Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)
                 Dim countWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(136684), IconToken.VectorDesigner.SelectionSerializer))
-                Dim countEndWritten As Boolean = lastCaption.ProcessProject(&H18, CType(TemplateProvider.ProcessProject(136692), IconToken.VectorDesigner.SelectionSerializer))
+                Dim countEndWritten As Boolean = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136692), IconToken.VectorDesigner.SelectionSerializer))
                 For i = 0 To Me.lastCaption.Count - 1 Step +&H1
                     Dim groupCountWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption(i).Count, CType(TemplateProvider.ProcessProject(136704), IconToken.VectorDesigner.SelectionSerializer))
-                    Dim groupCountEndWritten As Boolean = lastCaption.ProcessProject(&HC, CType(TemplateProvider.ProcessProject(136712), IconToken.VectorDesigner.SelectionSerializer))
+                    Dim groupCountEndWritten As Boolean = lastCaption.ProcessProject(0, CType(TemplateProvider.ProcessProject(136712), IconToken.VectorDesigner.SelectionSerializer))
                     For j = 0 To Me.lastCaption(i).Count - 1 Step +&H1
                         Me.lastCaption(i)(j).ProcessProject(lastCaption)
                         ServerToken.cis()

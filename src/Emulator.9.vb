@@ -85,22 +85,14 @@ Partial Public NotInheritable Class Emulator
 
                 ' The loop bound comes from a count read off the stream. A count below the start
                 ' value reads no elements.
-                For i = TemplateProvider.ProcessProject(136888) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136880), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(136884) Step TemplateProvider.ProcessProject(136904)
-                    ' This extra reader call happens only on the pass where i is 0. It does not
-                    ' happen when the list is empty.
-                    If i = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(136892))
-                    End If
+                For i = TemplateProvider.ProcessProject(136888) To ReadInt32(lastCaption, 136880) - TemplateProvider.ProcessProject(136884) Step TemplateProvider.ProcessProject(136904)
                     RegistryList.ProcessProject(Me.lastCaption, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136896), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(136900))
                     ' Called once per element in every read and write loop of this class.
                     ServerToken.cis()
                 Next
 
-                For i = TemplateProvider.ProcessProject(136916) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136908), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(136912) Step TemplateProvider.ProcessProject(136936)
-                    If i = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(136920))
-                    End If
+                For i = TemplateProvider.ProcessProject(136916) To ReadInt32(lastCaption, 136908) - TemplateProvider.ProcessProject(136912) Step TemplateProvider.ProcessProject(136936)
                     ' A flag is True only when the stored integer equals the table value. Any
                     ' other stored value reads as False and is written back in the False form.
                     DeviceTableSelectionSite.ProcessProject(Me.bze, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136924), IconToken.DirectoryFactory.TreeNodeSite)) = TemplateProvider.ProcessProject(136928))

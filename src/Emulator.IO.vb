@@ -215,13 +215,9 @@ Partial Public NotInheritable Class Emulator
             Public Sub New(lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of IconTree)
 
-                For index = TemplateProvider.ProcessProject(138440) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138432), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(138436) Step TemplateProvider.ProcessProject(138448)
-                    ' The extra reader call runs only on the iteration where index is 0, before
-                    ' the first record. With a zero count the loop body never runs, so an empty
-                    ' list consumes only the count.
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(138444))
-                    End If
+                For index = TemplateProvider.ProcessProject(138440) To ReadInt32(lastCaption, 138432) - TemplateProvider.ProcessProject(138436) Step TemplateProvider.ProcessProject(138448)
+                    ' With a zero count the loop body never runs, so an empty list consumes only
+                    ' the count and its separator.
                     ConditionResolverSelectionSite.ProcessProject(Me.lastCaption, New IconTree(lastCaption))
                     ServerToken.cis()
                 Next
@@ -339,13 +335,7 @@ Partial Public NotInheritable Class Emulator
 
                 ' The group count is read from the file, but no per-group length is. Every group
                 ' is filled with the same fixed number of Singles.
-                For index = TemplateProvider.ProcessProject(138656) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138648), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(138652) Step TemplateProvider.ProcessProject(138688)
-                    ' As in the other lists, this extra call happens once, before the first group.
-                    ' It is skipped entirely when the count is zero.
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(138660))
-                    End If
-
+                For index = TemplateProvider.ProcessProject(138656) To ReadInt32(lastCaption, 138648) - TemplateProvider.ProcessProject(138652) Step TemplateProvider.ProcessProject(138688)
                     ' A new array is allocated for each group, so every entry in bzv is its own
                     ' array. Changing a value in one group does not touch another.
                     Dim values As Single() = MethodTreeSelectionSite.ProcessProject(TemplateProvider.ProcessProject(138664))
@@ -359,12 +349,9 @@ Partial Public NotInheritable Class Emulator
                     ServerToken.cis()
                 Next
 
-                ' The Integer list follows the same shape: count, a one-time call before the first
-                ' entry, then each entry followed by a fixed reader call.
-                For index = TemplateProvider.ProcessProject(138700) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138692), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(138696) Step TemplateProvider.ProcessProject(138716)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(138704))
-                    End If
+                ' The Integer list follows the same shape: count and separator, then each entry
+                ' followed by a fixed reader call.
+                For index = TemplateProvider.ProcessProject(138700) To ReadInt32(lastCaption, 138692) - TemplateProvider.ProcessProject(138696) Step TemplateProvider.ProcessProject(138716)
 
                     RegistryList.ProcessProject(Me.bzw, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138708), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(138712))
@@ -409,7 +396,7 @@ Partial Public NotInheritable Class Emulator
                 Next
 
                 ' The Integer list goes out as its count followed by each entry with its companion
-                ' write. An empty list writes only the count.
+                ' write. An empty list writes only the count and its separator.
                 Dim entryCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.bzw), CType(TemplateProvider.ProcessProject(138548), IconToken.VectorDesigner.SelectionSerializer))
                 Dim entryCountWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(138552), CType(TemplateProvider.ProcessProject(138556), IconToken.VectorDesigner.SelectionSerializer))
                 For index = TemplateProvider.ProcessProject(138564) To OptionsDesigner.ProcessProject(Me.bzw) - TemplateProvider.ProcessProject(138560) Step TemplateProvider.ProcessProject(138580)
@@ -429,13 +416,10 @@ Partial Public NotInheritable Class Emulator
             Public Sub New(lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of SelectionStream)
 
-                ' The count is read once in the loop header. The extra call before the first
-                ' element runs only when the list is non-empty, and each SelectionStream is
-                ' constructed in file order so that it reads from where the previous one stopped.
-                For index = TemplateProvider.ProcessProject(138760) To lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138752), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(138756) Step TemplateProvider.ProcessProject(138768)
-                    If index = 0 Then
-                        lastCaption.ProcessProject(TemplateProvider.ProcessProject(138764))
-                    End If
+                ' The count and its separator are read once in the loop header, and each
+                ' SelectionStream is constructed in file order so that it reads from where the
+                ' previous one stopped.
+                For index = TemplateProvider.ProcessProject(138760) To ReadInt32(lastCaption, 138752) - TemplateProvider.ProcessProject(138756) Step TemplateProvider.ProcessProject(138768)
 
                     ContextEventArgsSelectionSite.ProcessProject(Me.lastCaption, New SelectionStream(lastCaption))
                     ServerToken.cis()

@@ -741,9 +741,7 @@ Partial Public NotInheritable Class Emulator
             Dim reader As IconToken.DirectoryFactory = ProcessProviderRegistryOptions.ProcessProject(emulator.ProcessProject(TemplateProvider.ProcessProject(126372)).ProcessProject().ProcessProject, lastCaption).ProcessProject(True)
             reader.DeployPackage = TemplateProvider.ProcessProject(124704)
             isTitleUpdate = ReadInt32(reader, 124712) = TemplateProvider.ProcessProject(124708)
-            ReadInt32(reader, 124720)
             firstGenerator = ReadInt32(reader, 124744) = TemplateProvider.ProcessProject(124740)
-            ReadInt32(reader, 124752)
             detailsList = New Single(TemplateProvider.ProcessProject(124792)) {}
             For index As Integer = TemplateProvider.ProcessProject(124772) To TemplateProvider.ProcessProject(124792) Step TemplateProvider.ProcessProject(124788)
                 detailsList(index) = ReadSingle(reader, 124776)
@@ -792,7 +790,6 @@ Partial Public NotInheritable Class Emulator
             connectionsStack = New WindowHelper(reader)
             classesStack = ReadInt32(reader, 125216)
             parametersStack = ReadInt32(reader, 125232) = TemplateProvider.ProcessProject(125228)
-            ReadInt32(reader, 125240)
             bss = New PackageTable(reader)
             methodsStack = ReadInt32(reader, 125260)
             dataList = ReadInt32(reader, 125272)
@@ -808,7 +805,6 @@ Partial Public NotInheritable Class Emulator
             activeName = ReadInt32(reader, 125404)
             columnWidths = ReadList(reader, 125416, 125436)
             rowsHandle = ReadInt32(reader, 125456) = TemplateProvider.ProcessProject(125452)
-            ReadInt32(reader, 125464)
             currentHandler = ReadInt32(reader, 125484)
             sourceCount = New ActionStream(reader)
             callbackID = New DatabaseQueue(reader)
@@ -828,7 +824,6 @@ Partial Public NotInheritable Class Emulator
             logHandle = ReadInt32(reader, 125556)
             options = ReadInt32(reader, 125568)
             clearVirtual = ReadInt32(reader, 125584) = TemplateProvider.ProcessProject(125580)
-            ReadInt32(reader, 125592)
             brz = New StreamList(reader)
             ifStack = New TemplateFactory(reader)
             stacksSites = ReadList(reader, 125612, 125632)
@@ -853,7 +848,6 @@ Partial Public NotInheritable Class Emulator
             timerCache = ReadInt32(reader, 125820)
             keySites = ReadList(reader, 125832, 125852)
             blocksAvailable = ReadInt32(reader, 125872) = TemplateProvider.ProcessProject(125868)
-            ReadInt32(reader, 125880)
             lockInitialized = ReadInt32(reader, 125900)
             currentCaption = ReadInt32(reader, 125912)
             windowEnabled = ReadInt32(reader, 125924)
@@ -866,7 +860,6 @@ Partial Public NotInheritable Class Emulator
             colorSet = ReadInt32(reader, 126080)
             conditionStack = New ProcessList(reader, bqk)
             blocksEnabled = ReadInt32(reader, 126096) = TemplateProvider.ProcessProject(126092)
-            ReadInt32(reader, 126104)
             urlID = ReadInt32(reader, 126124)
             versionHandle = ReadInt32(reader, 126136)
             generatorCache = ReadInt32(reader, 126148)
@@ -1173,10 +1166,10 @@ Partial Public NotInheritable Class Emulator
                 ''' Reads what ProcessProject writes: four Int32 fields, each followed by an Int32.
                 ''' </summary>
                 Public Sub New(ByVal reader As IconToken.DirectoryFactory)
-                    Me.lastCaption = reader.ProcessProject(CType(-925130846, IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
-                    firstGenerator = reader.ProcessProject(CType(1141662987, IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
-                    firstOutput = reader.ProcessProject(CType(389103526, IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
-                    propStoreAvailable = reader.ProcessProject(CType(-256541379, IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
+                    Me.lastCaption = ReadValue(reader)
+                    firstGenerator = ReadValue(reader)
+                    firstOutput = ReadValue(reader)
+                    propStoreAvailable = ReadValue(reader)
                 End Sub
             End Class
         End Class
