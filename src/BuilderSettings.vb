@@ -752,12 +752,13 @@ Public NotInheritable Class BuilderSettings
 		Private blankData As Byte() = Nothing
 
 		''' <summary>
-		''' An entry for a picture the package does not hold: its data is a blank 1x1 picture.
+		''' An entry for a picture the package does not hold: its data is a blank 16x16 icon,
+		''' which reads both as an icon and as an image.
 		''' </summary>
 		Friend Shared Function Blank(ByVal builder As BuilderSettings) As BuilderSettings.SymbolConverter
 			Dim entry As New BuilderSettings.SymbolConverter(New IconToken.DirectoryFactory(New Byte(63) {}), builder)
-			Using picture As New Global.System.Drawing.Bitmap(1, 1), stream As New MemoryStream()
-				picture.Save(stream, Global.System.Drawing.Imaging.ImageFormat.Png)
+			Using picture As New Global.System.Drawing.Bitmap(16, 16), stream As New MemoryStream()
+				Global.System.Drawing.Icon.FromHandle(picture.GetHicon()).Save(stream)
 				entry.blankData = stream.ToArray()
 			End Using
 			Return entry

@@ -29,7 +29,7 @@ Public Class HelperTests
         Assert.NotNull(folder)
         Assert.Empty(folder.Images)
         Dim picture As Image = folder.clo(AspectResolver.ProcessProject(82608)).GetImage()
-        Assert.Equal(New Size(1, 1), picture.Size)
+        Assert.Equal(New Size(16, 16), picture.Size)
     End Sub
 
 End Class
