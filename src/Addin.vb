@@ -47,7 +47,7 @@ End Class
 
 Friend NotInheritable Class AddinConverterSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AddinConverterSelectionSite
-    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As EditorOptions
+    Friend Shared Function ProcessProject(ByVal control As Object) As EditorOptions
         Return TryCast(control, EditorOptions)
     End Function
 End Class

@@ -103,6 +103,12 @@ Friend NotInheritable Class NetworkSet
     Friend Shared Function ProcessProject(ByVal enumerator As Global.System.Collections.IEnumerator) As Boolean
         Return enumerator.MoveNext()
     End Function
+    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As Boolean
+        Return enumerator.MoveNext()
+    End Function
+    Friend Shared Function ProcessProject(Of TKey, TValue)(ByRef enumerator As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).Enumerator) As Boolean
+        Return enumerator.MoveNext()
+    End Function
 End Class
 
 Friend NotInheritable Class NetworkStream

@@ -1,0 +1,58 @@
+Imports RedDeadRedemptionSaveEditor
+
+' The editor window (RegistryQueue), created behind a launcher that is never shown: open, save, reopen.
+Public Class EditorTests
+
+    Private Shared Function WriteTemp(ByVal data As Byte()) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(file, data)
+        Return file
+    End Function
+
+    Private Shared Function IsError(ByVal editor As RegistryQueue) As Boolean
+        Return editor.StatusLabel.ForeColor = Drawing.Color.Firebrick
+    End Function
+
+    <Fact>
+    Public Sub OpensABuiltSaveWithItsPagesSavesItAndTheSavedFileLoadsWithTheSameValues()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+            editor.CloneTreeNode(file)
+            Assert.False(IsError(editor), editor.StatusLabel.Text)
+            Assert.NotNull(editor.Save)
+            Assert.NotEmpty(editor.Panel_Host.Controls.Cast(Of Control)())
+            editor.Save.SaveGame.dataList = 77
+            editor.GenerateConfig()
+            Assert.False(IsError(editor), editor.StatusLabel.Text)
+            Assert.Equal(77, SaveModelTests.Open(IO.File.ReadAllBytes(file)).SaveGame.dataList)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatIsNotASaveShowsTheErrorStatus()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            editor.CloneTreeNode(WriteTemp(Text.Encoding.UTF8.GetBytes("not a save")))
+            Assert.True(IsError(editor))
+            Assert.Null(editor.Save)
+            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave(leaveOut:=2)))
+            Assert.True(IsError(editor))
+            Assert.Null(editor.Save)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASecondOpenReplacesTheFirst()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim first As String = WriteTemp(SaveModelTests.BuildSave())
+            Dim second As String = WriteTemp(SaveModelTests.BuildSave())
+            editor.CloneTreeNode(first)
+            Dim firstModel As Emulator = editor.Save
+            Dim pageCount As Integer = editor.Panel_Pages.Controls.Count
+            editor.CloneTreeNode(second)
+            Assert.NotSame(firstModel, editor.Save)
+            Assert.Equal(second, editor.SaveFile.Path)
+            Assert.Equal(pageCount, editor.Panel_Pages.Controls.Count)
+        End Using
+    End Sub
+
+End Class
