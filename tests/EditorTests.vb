@@ -55,4 +55,24 @@ Public Class EditorTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheSecondKindOfFileOpensInItsHeaderPageAndABrokenOneIsRefused()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            editor.DeployPackage(StubTests.BuildContainer("<Game><Level>3</Level></Game>", "Hi", "Desc", &H5337404EUI))
+            Dim header As PageService = FindPage(editor.Panel_Host)
+            Assert.Equal("Hi", header.TextBox_TITLE.Text)
+            Assert.Equal("Desc", header.TextBox_Description.Text)
+            editor.DeployPackage(StubTests.BuildContainer("<Game/>", "Hi", "", 0UI))
+            Assert.True(IsError(editor))
+        End Using
+    End Sub
+
+    Private Shared Function FindPage(ByVal host As Control) As PageService
+        For Each child As Control In host.Controls
+            Dim page As PageService = If(TryCast(child, PageService), FindPage(child))
+            If page IsNot Nothing Then Return page
+        Next
+        Return Nothing
+    End Function
+
 End Class
