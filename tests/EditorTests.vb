@@ -67,6 +67,13 @@ Public Class EditorTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LineAttributesWithNoDataFolderListNothing()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), window As New LineAttribute(editor)
+            Assert.Empty(window.AdvTree1.Nodes)
+        End Using
+    End Sub
+
     Private Shared Function FindPage(ByVal host As Control) As PageService
         For Each child As Control In host.Controls
             Dim page As PageService = If(TryCast(child, PageService), FindPage(child))
