@@ -35,8 +35,12 @@ Friend NotInheritable Class ServerToken
         Return DeployPackage(text)
     End Function
 
+    ''' <summary>
+    ''' The program's text for a key from its resource table; a key the table does not hold is
+    ''' its own text.
+    ''' </summary>
     Friend Shared Function GetText(ByVal text As String) As String
-        Return DeployPackage(text)
+        Return If(My.Resources.ResourceManager.GetString(text), DeployPackage(text))
     End Function
 
     Friend Shared Function ResourcePath(ByVal text As String) As String

@@ -1,4 +1,4 @@
-Imports System.Text
+﻿Imports System.Text
 Imports RedDeadRedemptionSaveEditor
 
 ' The second kind of file: the settings container (Stub.vb). All numbers are big-endian, and byte blocks
@@ -19,7 +19,8 @@ Public Class StubTests
         w.Write(copy)
     End Sub
 
-    Friend Shared Function BuildContainer(ByVal xml As String, ByVal title As String, ByVal description As String, ByVal endMarker As UInteger) As String
+    Friend Shared Function BuildContainer(ByVal xml As String, ByVal title As String, ByVal description As String, ByVal endMarker As UInteger, Optional ByVal data As Byte() = Nothing) As String
+        data = If(data, New Byte() {1, 2, 3, 4})
         Dim path As String = IO.Path.GetTempFileName()
         Using w As New BinaryWriter(File.Create(path))
             w.Write(New Byte(&H2E7) {})
@@ -29,9 +30,10 @@ Public Class StubTests
             For i As Integer = 1 To 5
                 U32(w, 0UI)
             Next
-            U32(w, 8UI)
-            U32(w, 4UI)
-            w.Write(New Byte() {4, 3, 2, 1, 0, 0, 0, 0})
+            U32(w, CUInt(data.Length + 4))
+            U32(w, CUInt(data.Length))
+            w.Write(data.Reverse().ToArray())
+            w.Write(New Byte(3) {})
             Block(w, Encoding.UTF8.GetBytes(xml))
             Block(w, Encoding.UTF8.GetBytes(title.PadRight(&H80, ChrW(0))))
             Block(w, Encoding.UTF8.GetBytes(description.PadRight(&H80, ChrW(0))))
