@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 Imports RedDeadRedemptionSaveEditor
 
 ' The launcher window (VectorService), created without being shown: its status panel and its hex reader.
@@ -26,6 +26,24 @@ Public Class LauncherTests
         Dim hexToBytes As MethodInfo = GetType(VectorService).GetMethod("HexToBytes", BindingFlags.NonPublic Or BindingFlags.Static)
         Assert.Equal(New Byte() {&HA, &HB1, &HFF}, hexToBytes.Invoke(Nothing, New Object() {"0AB1FF", False}))
         Assert.Equal(New Byte() {&HFF, &HB1, &HA}, hexToBytes.Invoke(Nothing, New Object() {"0AB1FF", True}))
+    End Sub
+
+    <Fact>
+    Public Sub EachTileOpensTheSharedEditorInItsLayoutAndClosingTheLauncherClosesIt()
+        Using launcher As New VectorService()
+            Dim click As Action(Of String) = Sub(tile) GetType(VectorService).GetMethod(tile & "MetroTileItem_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(launcher, New Object() {Nothing, EventArgs.Empty})
+            Dim layout As Func(Of RegistryQueue, Object) = Function(window) GetType(RegistryQueue).GetField("currentLayout", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window)
+            click("RDR2")
+            Dim editor As RegistryQueue = CType(Field(launcher, "DotNetCLRStatus"), RegistryQueue)
+            Assert.Equal(RegistryQueue.EditorLayout.RDR2, layout(editor))
+            Assert.True(editor.Visible AndAlso editor.Enabled)
+            Assert.False(launcher.Enabled)
+            click("RDR1")
+            Assert.Same(editor, Field(launcher, "DotNetCLRStatus"))
+            Assert.Equal(RegistryQueue.EditorLayout.RDR1, layout(editor))
+            GetType(VectorService).GetMethod("VectorService_FormClosing", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(launcher, New Object() {launcher, New FormClosingEventArgs(CloseReason.UserClosing, False)})
+            Assert.True(editor.IsDisposed OrElse Not editor.Visible)
+        End Using
     End Sub
 
     <Fact>
