@@ -442,6 +442,8 @@ Partial Public NotInheritable Class Emulator
                 For index As Integer = TemplateProvider.ProcessProject(136100) To hashValues.Count - TemplateProvider.ProcessProject(136096) Step TemplateProvider.ProcessProject(136112)
                     hashText &= BuilderDesigner.ProcessProject(hashValues(index).ToString(AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(136104), ChrW(TemplateProvider.ProcessProject(136108))) & AspectResolver.ProcessProject(1586)
                 Next
+                ' The header write (Emulator.6.vb) writes these fields under their other names.
+                byj = headerVersion : byk = headerValue : byl = headerBlock : bym = extraBlock : byn = dataValue : byo = titleBytes : byp = hashValues
 
             End Sub
 

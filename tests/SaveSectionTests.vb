@@ -1,0 +1,158 @@
+Imports RedDeadRedemptionSaveEditor
+
+' The save model section by section: a change made through a section survives save and reload, and a
+' damaged, short or missing entry takes the path the section's code has for it.
+Public Class SaveSectionTests
+
+    ''' <summary>
+    ''' The built save (SaveModelTests.BuildSave) with the data of some entries replaced.
+    ''' </summary>
+    Private Shared Function BuildWith(ByVal entries As Dictionary(Of Integer, Byte())) As Byte()
+        Dim blocks As Emulator.FileQueue() = SaveFile.Read(SaveModelTests.BuildSave())
+        For Each pair As KeyValuePair(Of Integer, Byte()) In entries
+            blocks(0).GetStack().Entries(pair.Key).Data = pair.Value
+        Next
+        Return SaveFile.Write(blocks)
+    End Function
+
+    Private Shared Function EntryOf(ByVal saved As Byte(), ByVal id As Integer) As Byte()
+        Return SaveFile.Read(saved)(0).GetStack().Entries(id).Data
+    End Function
+
+    ''' <summary>
+    ''' Bytes that differ from place to place, so a field read or written at the wrong place shows.
+    ''' </summary>
+    Private Shared Function Pattern(ByVal length As Integer) As Byte()
+        Return Enumerable.Range(0, length).Select(Function(i) CByte((i * 7 + 3) Mod 251)).ToArray()
+    End Function
+
+    Private Shared Function BigEndian(ByVal ParamArray values As Integer()) As Byte()
+        Return values.SelectMany(Function(value) BitConverter.GetBytes(value).Reverse()).ToArray()
+    End Function
+
+    ' --- Settings (PartitionConverter, entry 2) ---
+
+    <Fact>
+    Public Sub SettingsListItemsAndANestedRecordSurviveSaveAndLoad()
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        model.SaveGame.requestSites.AddRange({7, 8})
+        model.SaveGame.bsz.lastCaption = 99
+        Dim reopened As Emulator = SaveModelTests.Open(SaveModelTests.SaveBack(model))
+        Assert.Equal({7, 8}, reopened.SaveGame.requestSites)
+        Assert.Equal(99, reopened.SaveGame.bsz.lastCaption)
+        Assert.Equal(SaveModelTests.SettingsLength + 16, EntryOf(SaveModelTests.SaveBack(reopened), 2).Length)
+    End Sub
+
+    <Fact>
+    Public Sub AShortSettingsEntryReadsItsMissingFieldsAsTheReadersFallbackAndSavesTheWholeLayout()
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        model.SaveGame.dataList = 1234
+        Dim full As Byte() = EntryOf(SaveModelTests.SaveBack(model), 2)
+        Dim cut As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{2, full.Take(100).ToArray()}}))
+        Assert.Equal(0, cut.SaveGame.dataList)
+        Assert.Equal(SaveModelTests.SettingsLength, EntryOf(SaveModelTests.SaveBack(cut), 2).Length)
+    End Sub
+
+    ' --- Partitions (PartitionOptions, entry 9: records of 304 bytes) ---
+
+    <Fact>
+    Public Sub PartitionRecordsAreWrittenBackAsReadAndARenameSurvivesSaveAndLoad()
+        Dim records As Byte() = Pattern(304 * 80)
+        Dim model As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{9, records}}))
+        Assert.Equal(80, model.Partitions.cmz().Length)
+        Assert.Equal(records, EntryOf(SaveModelTests.SaveBack(model), 9))
+
+        Assert.True(model.Partitions.ProcessProject(model.Partitions.cmz()(0), "camp"))
+        Dim saved As Byte() = EntryOf(SaveModelTests.SaveBack(model), 9)
+        ' A record's name is the 128 bytes after its 112-byte header: the text, then zeros.
+        Dim name As Byte() = Text.Encoding.UTF8.GetBytes("camp").Concat(New Byte(123) {}).ToArray()
+        Assert.Equal(records.Take(112).Concat(name).Concat(records.Skip(240)), saved)
+        Assert.StartsWith("camp", SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{9, saved}})).Partitions.cmz()(0).ProcessProject())
+    End Sub
+
+    <Fact>
+    Public Sub WithoutAPartitionEntryThereAreNoPartitionsAndSavingAddsNone()
+        Dim built As Byte() = SaveModelTests.BuildSave(leaveOut:=9)
+        Dim model As Emulator = SaveModelTests.Open(built)
+        Assert.Empty(model.Partitions.cmz())
+        Assert.Equal(built, SaveModelTests.SaveBack(model))
+    End Sub
+
+    ' --- Weapons (MenuLoader, entry 10: records of 64 bytes) ---
+
+    <Fact>
+    Public Sub WeaponFlagsSurviveSaveAndLoadAndTheRestOfTheRecordStays()
+        Dim records As Byte() = Pattern(128)
+        Dim model As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{10, records}}))
+        Assert.Equal(2, model.Weapons.ProcessProject().Length)
+        model.Weapons.ProcessProject()(1).bzb = 5UI
+        model.Weapons.ProcessProject()(1).bzc(3) = &HDEADBEEFUI
+        Dim saved As Byte() = EntryOf(SaveModelTests.SaveBack(model), 10)
+        Dim expected As Byte() = CType(records.Clone(), Byte())
+        BigEndian(5).CopyTo(expected, 64 + 28)
+        BigEndian(&HDEADBEEF).CopyTo(expected, 64 + 32 + 12)
+        Assert.Equal(expected, saved)
+        Dim reopened As Emulator.MenuLoader.ProcessTree = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{10, saved}})).Weapons.ProcessProject()(1)
+        Assert.Equal(5UI, reopened.bzb)
+        Assert.Equal(&HDEADBEEFUI, reopened.bzc(3))
+    End Sub
+
+    <Fact>
+    Public Sub WithoutAWeaponEntryThereAreNoCategoriesAndSavingAddsNone()
+        Dim built As Byte() = SaveModelTests.BuildSave(leaveOut:=10)
+        Dim model As Emulator = SaveModelTests.Open(built)
+        Assert.Empty(model.Weapons.ProcessProject())
+        Assert.Equal(built, SaveModelTests.SaveBack(model))
+    End Sub
+
+    ' --- Paths (PathSerializer, entry &H13) ---
+
+    <Fact>
+    Public Sub PathValuesAndListItemsSurviveSaveAndLoad()
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        model.Paths.firstGenerator = 5
+        model.Paths.wrapperMap = -2
+        model.Paths.bvi.lastCaption.Add(11)
+        Dim reopened As Emulator = SaveModelTests.Open(SaveModelTests.SaveBack(model))
+        Assert.Equal(5, reopened.Paths.firstGenerator)
+        Assert.Equal(-2, reopened.Paths.wrapperMap)
+        Assert.Equal({11}, reopened.Paths.bvi.lastCaption)
+    End Sub
+
+    <Fact>
+    Public Sub AMissingPathEntryStopsLoadSaveWithTheLookupError()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(file, SaveModelTests.BuildSave(leaveOut:=&H13))
+        Dim save As New SaveFile(file)
+        Assert.True(save.Load())
+        Assert.Throws(Of KeyNotFoundException)(Function() New Emulator(save).LoadSave(save.Blocks(0)))
+    End Sub
+
+    ' --- Store (StoreContext, entry &H14: a list of records) ---
+
+    ''' <summary>
+    ''' One record: count 1, then four values and an empty list count, each with its separator.
+    ''' </summary>
+    Private Shared ReadOnly StoreEntry As Byte() = BigEndian(1, 0, 3, 0, 4, 0, 5, 0, 6, 0, 0, 0)
+
+    <Fact>
+    Public Sub AStoreRecordChangeSurvivesSaveAndLoad()
+        Dim model As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{&H14, StoreEntry}}))
+        Assert.True(model.GetStoreContext().ProcessProject)
+        model.GetStoreContext().bvn(0).firstOutput = 42
+        model.GetStoreContext().bvn(0).cdo.Add(9)
+        Dim reopened As Emulator.StoreContext.AddinInvoker = SaveModelTests.Open(SaveModelTests.SaveBack(model)).GetStoreContext().bvn.Single()
+        Assert.Equal({3, 4, 42, 6}, {reopened.lastCaption, reopened.firstGenerator, reopened.firstOutput, reopened.propStoreAvailable})
+        Assert.Equal({9}, reopened.cdo)
+    End Sub
+
+    <Fact>
+    Public Sub AStoreEntryWithBytesAfterItsRecordsIsNotWrittenBack()
+        Dim damaged As Byte() = StoreEntry.Concat({CByte(1)}).ToArray()
+        Dim model As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{&H14, damaged}}))
+        Assert.False(model.GetStoreContext().ProcessProject)
+        model.GetStoreContext().bvn(0).firstOutput = 42
+        Assert.Equal(damaged, EntryOf(SaveModelTests.SaveBack(model), &H14))
+    End Sub
+
+End Class
