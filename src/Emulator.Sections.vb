@@ -155,6 +155,7 @@ Partial Public NotInheritable Class Emulator
         axg.SaveSettings()
         axi.cnh()
         axh.ProcessProject()
+        axe.Save()
         aww.Save()
         awx.Save()
     End Sub
@@ -556,9 +557,41 @@ Partial Public NotInheritable Class Emulator
     End Class
 
     Partial Public NotInheritable Class StreamDictionary
+        ''' <summary>
+        ''' The entry the section is read from and written back to (its LoadSave address).
+        ''' </summary>
+        Private ReadOnly lastCaption As Integer
+        ''' <summary>
+        ''' Set only when every record of the entry was read whole; Save writes back only then.
+        ''' </summary>
         Private ReadOnly owner As Emulator
+        ''' <summary>
+        ''' Reads the entry's EmulatorContext records one after another up to its end.
+        ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
-            owner = emulator
+            lastCaption = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(82856))))
+            If emulator.ProcessProject(0).GetStack().Entries.ContainsKey(lastCaption) Then
+                Dim reader As IconToken.DirectoryFactory = emulator.ProcessProject(0).GetStack().Entries(lastCaption).ProcessProject(True)
+                Do While reader.DeployPackage < reader.ProcessProject
+                    Contexts.Add(New DriveQueue.EmulatorContext(reader))
+                Loop
+                If reader.Errors.Length = 0 Then owner = emulator
+                reader.ProcessProject(False)
+            End If
+        End Sub
+        ''' <summary>
+        ''' Writes the records back in their order with the records' own writer.
+        ''' </summary>
+        Public Sub Save()
+            If owner Is Nothing Then Return
+            Dim writer As New IconToken.VectorDesigner()
+            Dim offset As UInteger
+            For Each context As DriveQueue.EmulatorContext In Contexts
+                context.ProcessProject(writer, offset)
+            Next
+            writer.Flush()
+            owner.ProcessProject(0).GetStack().Entries(lastCaption).bwf = writer.cmb()
+            writer.ProcessProject(True)
         End Sub
     End Class
 

@@ -105,6 +105,36 @@ Public Class SaveSectionTests
         Assert.Equal(built, SaveModelTests.SaveBack(model))
     End Sub
 
+    ' --- Compendium (StreamDictionary, entry 7: EmulatorContext records of 56 bytes) ---
+
+    <Fact>
+    Public Sub CompendiumRecordsAreWrittenBackAsReadAndMarkingAllSurvivesSaveAndLoad()
+        Dim records As Byte() = New Byte(56 * 3 - 1) {}
+        BigEndian(&H11, 0, 0, 0).CopyTo(records, 0)
+        BigEndian(&H22, 0, 0, 0).CopyTo(records, 56)
+        BigEndian(&H33, 0, 0, 0).CopyTo(records, 112)
+        Dim model As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{7, records}}))
+        Assert.Equal({&H11UI, &H22UI, &H33UI}, model.Compendium.GetEntries().Select(Function(entry) entry.Context.cpd()))
+        Assert.Equal(records, EntryOf(SaveModelTests.SaveBack(model), 7))
+
+        model.Compendium.ApplyAll(True)
+        Dim reopened As Emulator = SaveModelTests.Open(SaveModelTests.SaveBack(model))
+        Assert.All(reopened.Compendium.GetEntries(), Sub(entry)
+                                                        Assert.True(entry.Context.IsFlagSet)
+                                                        Assert.Equal(1UI, entry.Context.StoredCount)
+                                                        Assert.Equal(CByte(1), entry.Context.PrimaryValue)
+                                                    End Sub)
+        Assert.Equal({&H11UI, &H22UI, &H33UI}, reopened.Compendium.GetEntries().Select(Function(entry) entry.Context.cpd()))
+    End Sub
+
+    <Fact>
+    Public Sub ACompendiumEntryEndingInAPartRecordIsNotWrittenBack()
+        Dim damaged As Byte() = New Byte(56 + 10 - 1) {}
+        Dim model As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{7, damaged}}))
+        model.Compendium.GetEntries().First().Context.IsFlagSet = True
+        Assert.Equal(damaged, EntryOf(SaveModelTests.SaveBack(model), 7))
+    End Sub
+
     ' --- Paths (PathSerializer, entry &H13) ---
 
     <Fact>
