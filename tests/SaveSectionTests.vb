@@ -43,6 +43,49 @@ Public Class SaveSectionTests
         Assert.Equal(SaveModelTests.SettingsLength + 16, EntryOf(SaveModelTests.SaveBack(reopened), 2).Length)
     End Sub
 
+    ''' <summary>
+    ''' Gives every list of a settings record one item, down three levels of nested records: a number for
+    ''' a list of numbers or flags, a pair for a list of pairs, and a record read from zeros for a list of
+    ''' records that read themselves. Lists of floats keep their length: their records read a fixed number.
+    ''' </summary>
+    Private Shared Sub Fill(ByVal record As Object, ByVal depth As Integer)
+        If record Is Nothing OrElse depth > 3 Then Return
+        For Each field As Reflection.FieldInfo In record.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            Dim fieldType As Type = field.FieldType
+            If fieldType.IsGenericType AndAlso fieldType.GetGenericTypeDefinition() Is GetType(List(Of )) Then
+                Dim list As Collections.IList = CType(field.GetValue(record), Collections.IList)
+                If list Is Nothing Then Continue For
+                Dim itemType As Type = fieldType.GetGenericArguments()(0)
+                If itemType Is GetType(Integer) Then
+                    list.Add(7)
+                ElseIf itemType Is GetType(Integer()) Then
+                    list.Add(New Integer() {7, 8})
+                ElseIf itemType Is GetType(Boolean) Then
+                    list.Add(True)
+                ElseIf itemType.GetConstructor({GetType(IconToken.DirectoryFactory)}) IsNot Nothing Then
+                    Dim item As Object = Activator.CreateInstance(itemType, New IconToken.DirectoryFactory(New Byte(65535) {}))
+                    Fill(item, depth + 1)
+                    list.Add(item)
+                ElseIf itemType.GetConstructor({GetType(IconToken.DirectoryFactory), GetType(Integer)}) IsNot Nothing Then
+                    Dim item As Object = Activator.CreateInstance(itemType, New IconToken.DirectoryFactory(New Byte(65535) {}), list.Count)
+                    Fill(item, depth + 1)
+                    list.Add(item)
+                End If
+            ElseIf fieldType.IsClass AndAlso fieldType.FullName.Contains("Emulator+PartitionConverter+") Then
+                Fill(field.GetValue(record), depth + 1)
+            End If
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub EveryListOfTheSettingsWithAnItemReadsBackAsWritten()
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        Fill(model.SaveGame, 0)
+        Dim saved As Byte() = SaveModelTests.SaveBack(model)
+        Assert.True(EntryOf(saved, 2).Length > SaveModelTests.SettingsLength)
+        Assert.Equal(saved, SaveModelTests.SaveBack(SaveModelTests.Open(saved)))
+    End Sub
+
     <Fact>
     Public Sub AShortSettingsEntryReadsItsMissingFieldsAsTheReadersFallbackAndSavesTheWholeLayout()
         Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
