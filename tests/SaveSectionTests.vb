@@ -96,6 +96,18 @@ Public Class SaveSectionTests
         Assert.Equal(SaveModelTests.SettingsLength, EntryOf(SaveModelTests.SaveBack(cut), 2).Length)
     End Sub
 
+    ' --- Entries table (ContextCollection.AssistantConverter: ConditionQueue records of 56 bytes) ---
+
+    <Fact>
+    Public Sub AnEntryRecordIsWrittenAsItsReaderReadsIt()
+        Dim record As Byte() = Pattern(56)
+        Dim entry As New Emulator.ContextCollection.AssistantConverter.ConditionQueue(New IconToken.DirectoryFactory(record))
+        Dim writer As New IconToken.VectorDesigner()
+        entry.ProcessProject(writer, True, True)
+        writer.Flush()
+        Assert.Equal(record, writer.cmb())
+    End Sub
+
     ' --- Partitions (PartitionOptions, entry 9: records of 304 bytes) ---
 
     <Fact>
