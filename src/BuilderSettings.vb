@@ -696,7 +696,8 @@ Public NotInheritable Class BuilderSettings
 			If Me.HasFolder(name) Then
 				Return PageListRegistryOptions.ProcessProject(Me.folderTable, name)
 			End If
-			Return Nothing
+			' As ServerToken.cip: an absent sub-folder reads as an empty folder, never Nothing.
+			Return New BuilderSettings.DockingPaneEditor(New IconToken.DirectoryFactory(New Byte(63) {}), Me.Owner)
 		End Function
 
 		Public Function clo(ByVal name As String) As BuilderSettings.SymbolConverter

@@ -602,7 +602,7 @@ End Class
 Friend NotInheritable Class BuilderDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderDictionarySelectionSite
     Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.Controls.ComboBoxEx
-        Return form.ComboBox_Horse_Breed
+        Return form.ComboBox_Horse_Coat
     End Function
 End Class
 Friend NotInheritable Class BuilderEditor

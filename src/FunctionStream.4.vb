@@ -440,9 +440,9 @@ Partial Public NotInheritable Class FunctionStream
                         ' Fourth pass. A node here is either a bit-set node whose children each
                         ' set one bit, or a node that carries a single value itself.
                         nodeEnumerator4 = FileHelper.ProcessProject(fl)
+                        Dim index As Integer = TemplateProvider.ProcessProject(10116)
                         While ResourceConverter.ProcessProject(nodeEnumerator4)
                             Dim node As Node = WindowTree.ProcessProject(nodeEnumerator4)
-                            Dim index As Integer = TemplateProvider.ProcessProject(10116)
                             ' This test picks the bit-set handling. Every other node is treated as
                             ' a single-value node.
                             If ResourceInfo.ProcessProject(node) Then
@@ -458,7 +458,7 @@ Partial Public NotInheritable Class FunctionStream
                                     childEnumerator9 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
                                     While NetworkSet.ProcessProject(childEnumerator9)
                                         Dim childNode As Node = FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator9))
-                                        Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(node))
+                                        Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(childNode))
                                         If options IsNot Nothing Then
                                             If options.ckz() Then
                                                 TreeNodeTable.ProcessProject(bits, bitIndex, DirectoryConverter.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10132) <> 0)))
@@ -496,6 +496,7 @@ Partial Public NotInheritable Class FunctionStream
                                     End If
                                 End If
                             End If
+                            index = index + 1
                             ServerToken.cis()
                         End While
                     Finally

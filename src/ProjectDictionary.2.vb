@@ -30,6 +30,14 @@ Partial Public NotInheritable Class ProjectDictionary
     Public Sub New(ByVal lastCaption As RegistryQueue)
 
         InitializeComponent()
+        ' The designer names its controls by type; the page reads them under these names.
+        Button_Settings = ButtonX1 : Button_Rename = ButtonX3 : Slider_Cleanliness = SliderItem1 : SwitchButton_Sex = SwitchButton1 : SuperTooltip = SuperTooltip1
+        ComboBox_Horse_Breed = ComboBoxEx1 : ComboBox_Horse_Coat = ComboBoxEx2 : ComboBox_Mount = ComboBoxEx3 : Label_DLC = LabelX5
+        Label_Speed = LabelX7 : Label_Acceleration = LabelX8 : Label_Courage = LabelX9 : Label_Handling = LabelX10
+        PictureBox_SPEED = PictureBox1 : PictureBox_ACCELERATION = PictureBox2 : PictureBox_COURAGE = PictureBox3 : PictureBox_HANDLING = PictureBox4
+        PictureBox_LEVEL = PictureBox5 : PictureBox_HEALTH = PictureBox6 : PictureBox_STAMINA = PictureBox7 : PictureBox_MOUNT = PictureBox8
+        SuperTabStrip_TackAndServices = SuperTabStrip1 : SuperTabItem_Mane = SuperTabItem1 : SuperTabItem_Tale = SuperTabItem2 : SuperTabItem_Saddle = SuperTabItem3 : SuperTabItem_Saddlebags = SuperTabItem4
+        SuperTabItem_Stirrups = SuperTabItem5 : SuperTabItem_Horns = SuperTabItem6 : SuperTabItem_Blanket = SuperTabItem7 : SuperTabItem_Bedroll = SuperTabItem8
 
         Dim headerButton As DevComponents.DotNetBar.ButtonX = StreamListSelectionSite.ProcessProject(Me)
         Dim converter As BuilderSettings.SymbolConverter = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(74276)))

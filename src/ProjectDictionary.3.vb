@@ -289,7 +289,7 @@ Partial Public NotInheritable Class ProjectDictionary
             End If
         End If
     End Sub
-    Private Sub ProcessProject(sender As Object, e As EventArgs)
+    Private Sub ProcessProject(sender As Object, e As EventArgs) Handles ComboBox_Mount.SelectedIndexChanged
         If bfj IsNot Nothing Then
             ResourceCollection.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(105600) <> 0)
             MaxMenu = LineType.ProcessProject(StoreStreamSelectionSite.ProcessProject(Me))

@@ -262,7 +262,7 @@ Partial Public NotInheritable Class ProjectDictionary
     ''' Positions the label at its current x, offset vertically from PluginCollectionSelectionSite.
     ''' The check on that control chooses whether the offset is subtracted or added.
     ''' </summary>
-    Private Sub DeployPackage(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DeployPackage(ByVal sender As Object, ByVal e As EventArgs) Handles PictureBox_SPEED.VisibleChanged
         Dim location As Point
         If BitmapTreeRegistryOptions.ProcessProject(PluginCollectionSelectionSite.ProcessProject(Me)) Then
             Dim label As DevComponents.DotNetBar.LabelX = WindowSetSelectionSite.ProcessProject(Me)
@@ -284,7 +284,7 @@ Partial Public NotInheritable Class ProjectDictionary
     ''' <summary>
     ''' The list is rebuilt only when a save is shown and no load is running.
     ''' </summary>
-    Private Sub CloneTreeNode(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CloneTreeNode(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox_Horse_Breed.SelectedIndexChanged
         If Not bfo Then
             If bfq IsNot Nothing Then
                 GenerateConfig()
@@ -371,7 +371,7 @@ Partial Public NotInheritable Class ProjectDictionary
     ''' outline and list selections and writes its value into bfq.firstGenerator. Edits reach the
     ''' save only through this handler.
     ''' </summary>
-    Private Sub ReduceImage(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ReduceImage(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox_Horse_Coat.SelectedIndexChanged
         Try
             ViewDesigner.ProcessProject(ViewAttribute.ProcessProject(AddinEventArgsSelectionSite.ProcessProject(Me), BuilderDictionarySelectionSite.ProcessProject(Me)), ClientManager.ProcessProject(SelectionFactory.ProcessProject(BuilderDictionarySelectionSite.ProcessProject(Me))))
         Catch ex As Exception
@@ -410,7 +410,7 @@ Partial Public NotInheritable Class ProjectDictionary
     ''' <summary>
     ''' Refreshes the shown node whenever the tab selection changes.
     ''' </summary>
-    Private Sub ProcessProject(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.SuperTabStripSelectedTabChangedEventArgs)
+    Private Sub ProcessProject(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.SuperTabStripSelectedTabChangedEventArgs) Handles SuperTabStrip_TackAndServices.SelectedTabChanged
 
         ShowNode()
 

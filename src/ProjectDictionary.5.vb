@@ -220,7 +220,7 @@ Partial Public NotInheritable Class ProjectDictionary
         End If
     End Function
 
-    Private Sub SearchPage(ByVal lastCaption As Object, ByVal firstGenerator As EventArgs)
+    Private Sub SearchPage(ByVal lastCaption As Object, ByVal firstGenerator As EventArgs) Handles Button_Rename.Click
         Dim projectEnumerator As List(Of Emulator.PartitionConverter.PcitureSet).Enumerator = Nothing
         If CommandSet.ProcessProject(TextFileToken.ProcessProject(DialogInfoSelectionSite.ProcessProject(Me)), CObj(TemplateProvider.ProcessProject(106180) <> 0), TemplateProvider.ProcessProject(106184) <> 0) Then
             If bfj IsNot Nothing AndAlso bfq IsNot Nothing Then
@@ -292,7 +292,7 @@ Partial Public NotInheritable Class ProjectDictionary
         End If
     End Sub
 
-    Private Sub GenerateConfig(ByVal lastCaption As Object, ByVal firstGenerator As EventArgs)
+    Private Sub GenerateConfig(ByVal lastCaption As Object, ByVal firstGenerator As EventArgs) Handles SwitchButton_Sex.ValueChanged
         If bfj IsNot Nothing Then
             If bfq IsNot Nothing Then
                 If DockingPaneStack.ProcessProject(ConditionServiceSelectionSite.ProcessProject(Me)) Then
@@ -304,7 +304,7 @@ Partial Public NotInheritable Class ProjectDictionary
         End If
     End Sub
 
-    Private Sub ProcessProject(ByVal lastCaption As Object, ByVal firstGenerator As AdvTreeCellEventArgs)
+    Private Sub ProcessProject(ByVal lastCaption As Object, ByVal firstGenerator As AdvTreeCellEventArgs) Handles AdvTree1.AfterCheck
         Dim toolbarCollectionSelectionSite As WindowStack()
         Dim nodeEnumerator As IEnumerator = Nothing
         If Not bfv Then
@@ -399,7 +399,7 @@ Partial Public NotInheritable Class ProjectDictionary
         End If
     End Sub
 
-    Private Sub ShowNode(ByVal lastCaption As Object, ByVal firstGenerator As EventArgs)
+    Private Sub ShowNode(ByVal lastCaption As Object, ByVal firstGenerator As EventArgs) Handles Slider_Cleanliness.ValueChanged
         If bfj IsNot Nothing Then
             If bfj.ProcessProject IsNot Nothing AndAlso bfq IsNot Nothing AndAlso bfq IsNot Nothing Then
                 Try

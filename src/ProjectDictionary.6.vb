@@ -100,7 +100,7 @@ Partial Public NotInheritable Class ProjectDictionary
     ''' <summary>
     ''' Does nothing unless bfj, its fuzzyImage and bfq are all set.
     ''' </summary>
-    Private Sub PrintForm(sender As Object, e As System.EventArgs)
+    Private Sub PrintForm(sender As Object, e As System.EventArgs) Handles Button_Settings.Click
         If Me.bfj IsNot Nothing Then
             If Me.bfj.fuzzyImage IsNot Nothing Then
                 If Me.bfq IsNot Nothing Then

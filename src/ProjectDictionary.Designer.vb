@@ -179,6 +179,7 @@ Partial Public NotInheritable Class ProjectDictionary
         Me.AdvTree1.BackgroundStyle.BorderTop = DevComponents.DotNetBar.eStyleBorderType.Solid
         Me.AdvTree1.BackgroundStyle.Class = "TreeBorderKey"
         Me.AdvTree1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.AdvTree1.BackgroundImage = CType(resources.GetObject("AdvTree1.BackgroundImage"), System.Drawing.Image)
         Me.AdvTree1.CheckBoxImageChecked = CType(resources.GetObject("AdvTree1.CheckBoxImageChecked"), System.Drawing.Image)
         Me.AdvTree1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.AdvTree1.Location = New System.Drawing.Point(0, 28)

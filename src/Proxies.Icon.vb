@@ -80,7 +80,7 @@ End Class
 Friend NotInheritable Class IconTreeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As IconTreeSelectionSite
     Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As Global.System.Windows.Forms.PictureBox
-        Return form.PictureBox_COURAGE
+        Return form.PictureBox_ACCELERATION
     End Function
 End Class
 

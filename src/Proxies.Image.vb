@@ -92,7 +92,7 @@ End Class
 Friend NotInheritable Class ImageSetSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ImageSetSelectionSite
     Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.LabelX
-        Return form.Label_Speed
+        Return form.Label_Courage
     End Function
 End Class
 Friend NotInheritable Class ImageStack

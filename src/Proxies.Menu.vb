@@ -137,7 +137,7 @@ End Class
 Friend NotInheritable Class MenuItemSetSelectionSite
     Protected Friend Shared ReadOnly lastCaption As MenuItemSetSelectionSite
     Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.LabelX
-        Return form.Label_DLC
+        Return form.Label_Acceleration
     End Function
 End Class
 Friend NotInheritable Class MenuItemSettings

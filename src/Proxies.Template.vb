@@ -32,7 +32,7 @@ End Class
 Friend NotInheritable Class TemplateFactorySelectionSite
     Protected Friend Shared ReadOnly lastCaption As TemplateFactorySelectionSite
     Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.LabelX
-        Return form.Label_DLC
+        Return form.Label_Speed
     End Function
 End Class
 Friend NotInheritable Class TemplateHelper

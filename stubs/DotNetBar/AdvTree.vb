@@ -560,6 +560,7 @@ Namespace DevComponents.AdvTree
         Public Event AfterCellEdit As EventHandler(Of CellEditEventArgs)
         Public Event NodeClick As EventHandler(Of TreeNodeMouseEventArgs)
         Public Event BeforeCheck As AdvTreeCellBeforeCheckEventHandler
+        Public Event AfterCheck As EventHandler(Of AdvTreeCellEventArgs)
 
         Public Sub New()
             _nodes = New NodeCollection(Me, Nothing)
@@ -1049,7 +1050,9 @@ Namespace DevComponents.AdvTree
         Private Sub ToggleCheck(ByVal n As Node)
             Dim args As New AdvTreeCellBeforeCheckEventArgs(n.Cells(0), If(n.Checked, CheckState.Unchecked, CheckState.Checked))
             RaiseEvent BeforeCheck(Me, args)
-            If Not args.Cancel Then n.Checked = args.NewCheckState = CheckState.Checked
+            If args.Cancel Then Return
+            n.Checked = args.NewCheckState = CheckState.Checked
+            RaiseEvent AfterCheck(Me, New AdvTreeCellEventArgs(n.Cells(0)))
         End Sub
 
         Friend Sub RowsDoubleClick(ByVal e As MouseEventArgs)

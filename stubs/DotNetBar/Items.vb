@@ -270,7 +270,19 @@ Namespace DevComponents.DotNetBar
     Public Class SliderItem
         Inherits BaseItem
         Public Property LabelVisible As Boolean = True
+        Private _value As Integer
+        Public Event ValueChanged As EventHandler
+
         Public Property Value As Integer
+            Get
+                Return _value
+            End Get
+            Set(ByVal v As Integer)
+                If v = _value Then Return
+                _value = v
+                RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
 
         Friend Overrides Function CreateMenuItem() As ToolStripItem
             Dim bar As New TrackBar With {.Minimum = 0, .Maximum = 100, .TickStyle = TickStyle.None, .AutoSize = False, .Height = 28}
