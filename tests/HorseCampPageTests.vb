@@ -66,4 +66,39 @@ Public Class HorseCampPageTests
         Assert.Equal(3, saved.ProcessProject().bse.propStoreAvailable)
     End Sub
 
+    ''' <summary>
+    ''' A built save holding one horse: a breed value, the two tack values the page shows and one
+    ''' cleanliness entry; every other field reads as zero (no name of its own).
+    ''' </summary>
+    Private Shared Function SaveWithAHorse() As String
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        Dim zeros As Func(Of IconToken.DirectoryFactory) = Function() New IconToken.DirectoryFactory(New Byte(4095) {})
+        Dim horse As New Emulator.PartitionConverter.PcitureSet(zeros(), 0)
+        horse.firstGenerator = &H1234
+        horse.ccc.Add(New Emulator.PartitionConverter.PcitureSet.DialogToken(zeros()))
+        horse.ccc.Add(New Emulator.PartitionConverter.PcitureSet.DialogToken(zeros()))
+        horse.ccd.Add(New Emulator.PartitionConverter.PcitureSet.ToolbarTable(zeros()))
+        model.ProcessProject().bte.Add(horse)
+        SaveModelTests.SaveBack(model)
+        Return model.Container.Path
+    End Function
+
+    <Fact>
+    Public Sub AHorseChosenInTheHorsesPageTakesItsSexAndCleanlinessChangesIntoTheSavedFile()
+        Dim file As String = SaveWithAHorse()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            editor.CloneTreeNode(file)
+            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            Assert.Equal(1, page.ComboBox_Mount.Items.Count)
+            page.ComboBox_Mount.SelectedIndex = 0
+            page.SwitchButton_Sex.Value = Not page.SwitchButton_Sex.Value
+            page.Slider_Cleanliness.Value = 30
+            editor.GenerateConfig()
+        End Using
+        Dim horse As Emulator.PartitionConverter.PcitureSet = SaveModelTests.Open(IO.File.ReadAllBytes(file)).ProcessProject().bte(0)
+        Assert.Equal(&H1234, horse.firstGenerator)
+        Assert.Equal(1, horse.firstOutput)
+        Assert.Equal(70, horse.ccd(0).lastCaption)
+    End Sub
+
 End Class
