@@ -67,25 +67,37 @@ Public Class HorseCampPageTests
     End Sub
 
     ''' <summary>
-    ''' A built save holding one horse: a breed value, the two tack values the page shows and one
-    ''' cleanliness entry; every other field reads as zero (no name of its own).
+    ''' A built save holding these horses, each read from zeros (no name of its own) and then
+    ''' given a breed value and its tack and cleanliness entries by the test.
     ''' </summary>
-    Private Shared Function SaveWithAHorse() As String
+    Private Shared Function SaveWithHorses(ParamArray setups As Action(Of Emulator.PartitionConverter.PcitureSet)()) As String
         Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
-        Dim zeros As Func(Of IconToken.DirectoryFactory) = Function() New IconToken.DirectoryFactory(New Byte(4095) {})
-        Dim horse As New Emulator.PartitionConverter.PcitureSet(zeros(), 0)
-        horse.firstGenerator = &H1234
-        horse.ccc.Add(New Emulator.PartitionConverter.PcitureSet.DialogToken(zeros()))
-        horse.ccc.Add(New Emulator.PartitionConverter.PcitureSet.DialogToken(zeros()))
-        horse.ccd.Add(New Emulator.PartitionConverter.PcitureSet.ToolbarTable(zeros()))
-        model.ProcessProject().bte.Add(horse)
+        For Each setup In setups
+            Dim horse As New Emulator.PartitionConverter.PcitureSet(Zeros(), model.ProcessProject().bte.Count)
+            setup(horse)
+            model.ProcessProject().bte.Add(horse)
+        Next
         SaveModelTests.SaveBack(model)
         Return model.Container.Path
     End Function
 
+    Private Shared Function Zeros() As IconToken.DirectoryFactory
+        Return New IconToken.DirectoryFactory(New Byte(4095) {})
+    End Function
+
+    ''' <summary>
+    ''' A horse the page shows in full: a breed value, the two tack values and one cleanliness entry.
+    ''' </summary>
+    Private Shared Sub FullHorse(ByVal horse As Emulator.PartitionConverter.PcitureSet)
+        horse.firstGenerator = &H1234
+        horse.ccc.Add(New Emulator.PartitionConverter.PcitureSet.DialogToken(Zeros()))
+        horse.ccc.Add(New Emulator.PartitionConverter.PcitureSet.DialogToken(Zeros()))
+        horse.ccd.Add(New Emulator.PartitionConverter.PcitureSet.ToolbarTable(Zeros()))
+    End Sub
+
     <Fact>
     Public Sub AHorseChosenInTheHorsesPageTakesItsSexAndCleanlinessChangesIntoTheSavedFile()
-        Dim file As String = SaveWithAHorse()
+        Dim file As String = SaveWithHorses(AddressOf FullHorse)
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(file)
             Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
@@ -99,6 +111,32 @@ Public Class HorseCampPageTests
         Assert.Equal(&H1234, horse.firstGenerator)
         Assert.Equal(1, horse.firstOutput)
         Assert.Equal(70, horse.ccd(0).lastCaption)
+    End Sub
+
+    <Fact>
+    Public Sub AHorseWithoutABreedValueOrWithoutItsTackValuesIsListedButTakesNoEdits()
+        Dim file As String = SaveWithHorses(
+            Sub(horse) horse.ccd.Add(New Emulator.PartitionConverter.PcitureSet.ToolbarTable(Zeros())),
+            Sub(horse)
+                horse.firstGenerator = &H1234
+                horse.ccd.Add(New Emulator.PartitionConverter.PcitureSet.ToolbarTable(Zeros()))
+            End Sub)
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            editor.CloneTreeNode(file)
+            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            Assert.Equal(2, page.ComboBox_Mount.Items.Count)
+            For index As Integer = 0 To 1
+                page.ComboBox_Mount.SelectedIndex = index
+                Assert.False(page.Button_Rename.Enabled)
+                page.SwitchButton_Sex.Value = Not page.SwitchButton_Sex.Value
+                page.Slider_Cleanliness.Value = 30 + index
+            Next
+            editor.GenerateConfig()
+        End Using
+        For Each horse As Emulator.PartitionConverter.PcitureSet In SaveModelTests.Open(IO.File.ReadAllBytes(file)).ProcessProject().bte
+            Assert.Equal(0, horse.firstOutput)
+            Assert.Equal(0, horse.ccd(0).lastCaption)
+        Next
     End Sub
 
 End Class
