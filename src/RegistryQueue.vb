@@ -57,7 +57,7 @@ Partial Public NotInheritable Class RegistryQueue
         {"DockingPaneResolver", "Items", "", "CloneTreeNode"},
         {"ProjectDictionary", "Horses", "", "PrintForm"},
         {"FunctionStream", "Camp", "DeployPackage", "CloneTreeNode"},
-        {"QueueProvider", "World", "DeployPackage", ""},
+        {"QueueProvider", "World", "", "DeployPackage"},
         {"AspectDesigner", "Activities", "DeployPackage", "CloneTreeNode"},
         {"IconContext", "Compendium", "", ""},
         {"Outline", "Statistics", "DeployPackage", "ReduceImage"},
