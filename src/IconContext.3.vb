@@ -50,13 +50,48 @@ Partial Public NotInheritable Class IconContext
     End Sub
 
     ''' <summary>
-    ''' A tile was selected: its picture, name and progress go to the edit panel.
+    ''' Set while a selected tile's values are put in the edit panel, so its switches write nothing.
     ''' </summary>
-    Private Sub ProcessProject(ByVal item As PaneLoader)
+    Private showingItem As Boolean
+
+    ''' <summary>
+    ''' A tile was selected (in a tab's tree or in a list panel): its picture, name, progress and
+    ''' the switches of its save record go to the edit panel.
+    ''' </summary>
+    Friend Sub ProcessProject(ByVal item As PaneLoader)
         SubPaneLoader = item
         Label_Item.Text = item.ItemName
         PictureBox_Item.BackgroundImage = item.ItemImage
         PictureBox_Progress.Width = item.ProgressWidth * PictureBox_ProgressBack.Width \ 194
+        If item.Context IsNot Nothing Then
+            showingItem = True
+            Switch_Discovered.Value = item.Context.IsFlagSet
+            Switch_Studied.Value = item.Context.SecondaryValue > 0
+            SwitchButton_Unlocked.Value = item.Context.PrimaryValue > 0
+            showingItem = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The edit panel's switches write the selected tile's save record: discovered is the record's
+    ''' flag, studied its second value, unlocked its first value; the tile's progress follows.
+    ''' </summary>
+    Private Sub Switch_Discovered_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Switch_Discovered.ValueChanged
+        If showingItem OrElse SubPaneLoader Is Nothing OrElse SubPaneLoader.Context Is Nothing Then Return
+        SubPaneLoader.Context.IsFlagSet = Switch_Discovered.Value
+        SubPaneLoader.SetProgress(SubPaneLoader.GetProgress())
+    End Sub
+
+    Private Sub Switch_Studied_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Switch_Studied.ValueChanged
+        If showingItem OrElse SubPaneLoader Is Nothing OrElse SubPaneLoader.Context Is Nothing Then Return
+        SubPaneLoader.Context.SecondaryValue = CByte(If(Switch_Studied.Value, 1, 0))
+        SubPaneLoader.SetProgress(SubPaneLoader.GetProgress())
+    End Sub
+
+    Private Sub SwitchButton_Unlocked_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SwitchButton_Unlocked.ValueChanged
+        If showingItem OrElse SubPaneLoader Is Nothing OrElse SubPaneLoader.Context Is Nothing Then Return
+        SubPaneLoader.Context.PrimaryValue = CByte(If(SwitchButton_Unlocked.Value, 1, 0))
+        SubPaneLoader.SetProgress(SubPaneLoader.GetProgress())
     End Sub
 
 End Class

@@ -27,6 +27,7 @@ Public NotInheritable Class SolutionResolver
                     If source.Editor.Save.Compendium IsNot Nothing Then
                         For Each entry As CompendiumEntry In source.Editor.Save.Compendium.GetEntries()
                             NodeList.Add(New EntryItem(entry, source.Editor.Save.Compendium.Data).CreateNode())
+                            AddHandler CType(NodeList(NodeList.Count - 1).HostedControl, PaneLoader).ItemSelected, AddressOf host.ProcessProject
                             Application.DoEvents()
                         Next
 

@@ -26,6 +26,28 @@ Public Class WorldStatsPageTests
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Adds compendium records (of zeros, with no parts) to the open save's compendium section,
+    ''' which reads none from a built save.
+    ''' </summary>
+    Private Shared Function AddCompendiumRecords(ByVal save As Emulator, ByVal count As Integer) As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext)
+        Dim section As Emulator.StreamDictionary = DirectCast(GetType(Emulator).GetField("axe", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(save), Emulator.StreamDictionary)
+        For index As Integer = 1 To count
+            Dim record As New Emulator.StreamDictionary.DriveQueue.EmulatorContext(New IconToken.DirectoryFactory(New Byte(55) {}))
+            record.ProcessProject("", "")
+            section.Contexts.Add(record)
+        Next
+        Return section.Contexts
+    End Function
+
+    ''' <summary>
+    ''' The compendium page with its Weapons tab open: the list of every entry of the save.
+    ''' </summary>
+    Private Shared Function OpenEntryList(ByVal page As IconContext) As SolutionResolver
+        page.TabStrip.SelectedTab = page.TabItem_Weapons
+        Return page.SubPanelHost.Controls.OfType(Of SolutionResolver)().Single()
+    End Function
+
     <Fact>
     Public Sub WorldValuesGoIntoTheSaveModelAndThePageOutlivesASave()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
@@ -56,6 +78,59 @@ Public Class WorldStatsPageTests
             Assert.True(settings.btg.lastCaption)
             Assert.Equal(250, settings.bth.lastCaption)
             Assert.False(settings.bti.firstGenerator)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACompendiumTileSelectedInTheListIsEditedByTheDiscoveredStudiedAndUnlockedSwitches()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim records As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext) = AddCompendiumRecords(editor.Save, 2)
+            Using page As New IconContext(editor)
+                Dim list As SolutionResolver = OpenEntryList(page)
+                Dim tiles As PaneLoader() = list.AdvTree_Compendium.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) DirectCast(n.HostedControl, PaneLoader)).ToArray()
+                Assert.Equal(2, tiles.Length)
+                tiles(1).SelectNode(False)
+                page.Switch_Discovered.Value = True
+                page.Switch_Studied.Value = True
+                page.SwitchButton_Unlocked.Value = True
+                Assert.True(records(1).IsFlagSet)
+                Assert.Equal(CByte(1), records(1).SecondaryValue)
+                Assert.Equal(CByte(1), records(1).PrimaryValue)
+                Assert.False(records(0).IsFlagSet Or records(0).SecondaryValue > 0 Or records(0).PrimaryValue > 0)
+                ' Selecting the other tile shows its values and writes nothing into it.
+                tiles(0).SelectNode(False)
+                Assert.False(page.Switch_Discovered.Value Or page.Switch_Studied.Value Or page.SwitchButton_Unlocked.Value)
+                Assert.False(records(0).IsFlagSet)
+                page.Switch_Studied.Value = True
+                page.Switch_Studied.Value = False
+                Assert.Equal(CByte(0), records(0).SecondaryValue)
+                Assert.Equal(CByte(1), records(1).SecondaryValue)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ApplyAllMarksEveryCompendiumEntryAndClearsThemAgain()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim records As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext) = AddCompendiumRecords(editor.Save, 3)
+            Using page As New IconContext(editor)
+                Dim list As SolutionResolver = OpenEntryList(page)
+                For Each value As Boolean In {True, False}
+                    list.ApplyAll(value)
+                    Do While page.Worker.IsBusy
+                        Application.DoEvents()
+                    Loop
+                    Application.DoEvents()
+                    Dim marked As Byte = CByte(If(value, 1, 0))
+                    Assert.All(records, Sub(r)
+                                            Assert.Equal(value, r.IsFlagSet)
+                                            Assert.Equal(marked, r.PrimaryValue)
+                                            Assert.Equal(marked, r.SecondaryValue)
+                                            Assert.Equal(CUInt(marked), r.StoredCount)
+                                        End Sub)
+                Next
+                Assert.Equal(3, list.AdvTree_Compendium.Nodes.Count)
+            End Using
         End Using
     End Sub
 
