@@ -260,7 +260,7 @@ End Class
 Friend NotInheritable Class EditorQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorQueueRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.DoubleInput
-        Return form.Input_Beats_UsedLocations_4
+        Return form.Input_Vignettas_Ambient_15
     End Function
 End Class
 

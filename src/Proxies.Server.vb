@@ -32,7 +32,7 @@ End Class
 Friend NotInheritable Class ServerInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ServerInfoRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.DoubleInput
-        Return form.Input_Beats_UsedLocations_4
+        Return form.Input_Vignettas_Ambient_16
     End Function
 End Class
 Friend NotInheritable Class ServerInvokerSelectionSite

@@ -82,6 +82,29 @@ Public Class WorldStatsPageTests
     End Sub
 
     <Fact>
+    Public Sub AWorldEntryChosenInItsListTakesTheEditsAndTheOtherEntryKeepsItsValues()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim entries As List(Of Emulator.DeviceLoader.ContextManager) = editor.Save.GetDeviceLoader().bvr
+            entries.Add(New Emulator.DeviceLoader.ContextManager() With {.lastCaption = 1, .cdr = 1.5F})
+            entries.Add(New Emulator.DeviceLoader.ContextManager() With {.lastCaption = 2, .firstGenerator = 2.5F, .firstOutput = 3.5F})
+            Using world As New QueueProvider(editor)
+                world.ComboBox_Hurb.SelectedIndex = 1
+                Assert.Equal(2, world.Input_Vignettas_Camp_5.Value)
+                world.Input_Vignettas_Camp_5.Value = 20
+                world.Input_Vignettas_Ambient_15.Value = 4.5R
+                Assert.Equal(20, entries(1).lastCaption)
+                Assert.Equal(4.5F, entries(1).firstGenerator)
+                Assert.Equal(3.5F, entries(1).firstOutput)
+                world.ComboBox_Hurb.SelectedIndex = 0
+                Assert.Equal(1.5R, world.Input_Vignettas_Ambient_14.Value, 3)
+                Assert.Equal(1, entries(0).lastCaption)
+                Assert.Equal(0F, entries(0).firstGenerator)
+                Assert.Equal(20, entries(1).lastCaption)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACompendiumTileSelectedInTheListIsEditedByTheDiscoveredStudiedAndUnlockedSwitches()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
             Dim records As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext) = AddCompendiumRecords(editor.Save, 2)
