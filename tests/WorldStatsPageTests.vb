@@ -105,6 +105,29 @@ Public Class WorldStatsPageTests
     End Sub
 
     <Fact>
+    Public Sub TheStatisticsPageListsTheChosenCharactersStatsWithTheSharedOnes()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim stats As New Dictionary(Of ULong, Emulator.TemplateContext.StoreLoader)()
+            Dim add = Sub(id As ULong, owner As Emulator.TemplateContext.StoreLoader.Owners, kind As Integer, name As String, value As Single)
+                          stats.Add(id, New Emulator.TemplateContext.StoreLoader() With {.bxh = owner, .bxg = CType(kind, Emulator.TemplateContext.StoreLoader.StatKind), .bxi = name, .bxf = value})
+                      End Sub
+            add(1UL, Emulator.TemplateContext.StoreLoader.Owners.John, 1, "Hunting", 5.0F)
+            add(2UL, Emulator.TemplateContext.StoreLoader.Owners.Arthur, 1, "Fishing", 6.0F)
+            add(3UL, Emulator.TemplateContext.StoreLoader.Owners.All, 1, "Distance", 7.0F)
+            add(4UL, Emulator.TemplateContext.StoreLoader.Owners.John, 0, "NoKind", 8.0F)
+            add(5UL, Emulator.TemplateContext.StoreLoader.Owners.John, 1, "With_Underscore", 9.0F)
+            add(6UL, Emulator.TemplateContext.StoreLoader.Owners.Arthur, 1, Nothing, 10.0F)
+            editor.Save.ProcessProject.bps().Add(Emulator.TemplateContext.StoreLoader.Types.General, stats)
+            Dim page As Outline = FindPage(Of Outline)(editor)
+            Dim shown = Function() page.DataGridView.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value) & "=" & CStr(r.Cells(2).Value)).ToArray()
+            page.CharacterComboBox.SelectedIndex = 1
+            Assert.Equal({"Distance=7", "Fishing=6"}, shown())
+            page.CharacterComboBox.SelectedIndex = 0
+            Assert.Equal({"Distance=7", "Hunting=5"}, shown())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACompendiumTileSelectedInTheListIsEditedByTheDiscoveredStudiedAndUnlockedSwitches()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
             Dim records As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext) = AddCompendiumRecords(editor.Save, 2)
