@@ -105,6 +105,29 @@ Public Class WorldStatsPageTests
     End Sub
 
     <Fact>
+    Public Sub AWorldRecordChosenInTheSecondListTakesItsSwitchAndValues()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim records As List(Of Emulator.DeviceLoader.ReferenceFactory) = editor.Save.GetDeviceLoader().bvp
+            records.Add(New Emulator.DeviceLoader.ReferenceFactory() With {.cdp = True, .lastCaption = 3})
+            records.Add(New Emulator.DeviceLoader.ReferenceFactory() With {.firstGenerator = 4})
+            Using world As New QueueProvider(editor)
+                ' The page opens on the first record.
+                Assert.Equal(0, world.ComboBox_Vignettes_Ambient_2.SelectedIndex)
+                Assert.True(world.SwitchButton_Shops_Main_2.Value)
+                Assert.Equal(3, world.Input_Deed_GenericInt2.Value)
+                world.SwitchButton_Shops_Main_2.Value = False
+                world.Input_Shops_Main_7.Value = 40
+                world.ComboBox_Vignettes_Ambient_2.SelectedIndex = 1
+                Assert.Equal(4, world.Input_Vignettas_Ambient_1.Value)
+                world.Input_Vignettas_Ambient_1.Value = 41
+                Assert.Equal({False, False}, records.Select(Function(r) r.cdp).ToArray())
+                Assert.Equal({40, 0}, records.Select(Function(r) r.firstOutput).ToArray())
+                Assert.Equal({0, 41}, records.Select(Function(r) r.firstGenerator).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheStatisticsPageListsTheChosenCharactersStatsWithTheSharedOnes()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
             Dim stats As New Dictionary(Of ULong, Emulator.TemplateContext.StoreLoader)()
