@@ -393,64 +393,52 @@ Partial Public NotInheritable Class QueueProvider
         Me.SuperTabControlPanel2.Dock = DockStyle.Fill
         Me.SuperTabControlPanel2.TabItem = Me.SuperTabItem_Deeds
         Me.SuperTabItem_Deeds.AttachedControl = Me.SuperTabControlPanel2
-        Me.SuperTabItem_Deeds.Text = "Deeds"
         Me.SuperTabControl1.Controls.Add(Me.SuperTabControlPanel2)
         Me.SuperTabControlPanel10.Dock = DockStyle.Fill
         Me.SuperTabControlPanel10.TabItem = Me.SuperTabItem_Herbs
         Me.SuperTabItem_Herbs.AttachedControl = Me.SuperTabControlPanel10
-        Me.SuperTabItem_Herbs.Text = "Herbs"
         Me.SuperTabControl1.Controls.Add(Me.SuperTabControlPanel10)
         Me.SuperTabControlPanel7.Dock = DockStyle.Fill
         Me.SuperTabControlPanel7.TabItem = Me.SuperTabItem_Vignettes
         Me.SuperTabItem_Vignettes.AttachedControl = Me.SuperTabControlPanel7
-        Me.SuperTabItem_Vignettes.Text = "Vignettes"
         Me.SuperTabControl1.Controls.Add(Me.SuperTabControlPanel7)
         Me.SuperTabControlPanel9.Dock = DockStyle.Fill
         Me.SuperTabControlPanel9.TabItem = Me.SuperTabItem_Beats
         Me.SuperTabItem_Beats.AttachedControl = Me.SuperTabControlPanel9
-        Me.SuperTabItem_Beats.Text = "Beats"
         Me.SuperTabControl1.Controls.Add(Me.SuperTabControlPanel9)
         Me.SuperTabControlPanel6.Dock = DockStyle.Fill
         Me.SuperTabControlPanel6.TabItem = Me.SuperTabItem_ReginalCharacters
         Me.SuperTabItem_ReginalCharacters.AttachedControl = Me.SuperTabControlPanel6
-        Me.SuperTabItem_ReginalCharacters.Text = "Regional Characters"
         Me.SuperTabControl1.Controls.Add(Me.SuperTabControlPanel6)
         Me.SuperTabControlPanel4.Dock = DockStyle.Fill
         Me.SuperTabControlPanel4.TabItem = Me.SuperTabItem_Shops
         Me.SuperTabItem_Shops.AttachedControl = Me.SuperTabControlPanel4
-        Me.SuperTabItem_Shops.Text = "Shops"
         Me.SuperTabControl1.Controls.Add(Me.SuperTabControlPanel4)
         Me.SuperTabControlPanel1.Dock = DockStyle.Fill
         Me.SuperTabControlPanel1.TabItem = Me.SuperTabItem_Regions
         Me.SuperTabItem_Regions.AttachedControl = Me.SuperTabControlPanel1
-        Me.SuperTabItem_Regions.Text = "Regions"
         Me.SuperTabControl1.Controls.Add(Me.SuperTabControlPanel1)
         Me.SuperTabControl2.Dock = DockStyle.Fill
         Me.SuperTabControl2.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.SuperTabItem7, Me.SuperTabItem2, Me.SuperTabItem1, Me.SuperTabItem6, Me.SuperTabItem8})
         Me.SuperTabControlPanel14.Dock = DockStyle.Fill
         Me.SuperTabControlPanel14.TabItem = Me.SuperTabItem7
         Me.SuperTabItem7.AttachedControl = Me.SuperTabControlPanel14
-        Me.SuperTabItem7.Text = "Main"
         Me.SuperTabControl2.Controls.Add(Me.SuperTabControlPanel14)
         Me.SuperTabControlPanel5.Dock = DockStyle.Fill
         Me.SuperTabControlPanel5.TabItem = Me.SuperTabItem2
         Me.SuperTabItem2.AttachedControl = Me.SuperTabControlPanel5
-        Me.SuperTabItem2.Text = "Generic"
         Me.SuperTabControl2.Controls.Add(Me.SuperTabControlPanel5)
         Me.SuperTabControlPanel3.Dock = DockStyle.Fill
         Me.SuperTabControlPanel3.TabItem = Me.SuperTabItem1
         Me.SuperTabItem1.AttachedControl = Me.SuperTabControlPanel3
-        Me.SuperTabItem1.Text = "Regions"
         Me.SuperTabControl2.Controls.Add(Me.SuperTabControlPanel3)
         Me.SuperTabControlPanel13.Dock = DockStyle.Fill
         Me.SuperTabControlPanel13.TabItem = Me.SuperTabItem6
         Me.SuperTabItem6.AttachedControl = Me.SuperTabControlPanel13
-        Me.SuperTabItem6.Text = "Tracks"
         Me.SuperTabControl2.Controls.Add(Me.SuperTabControlPanel13)
         Me.SuperTabControlPanel15.Dock = DockStyle.Fill
         Me.SuperTabControlPanel15.TabItem = Me.SuperTabItem8
         Me.SuperTabItem8.AttachedControl = Me.SuperTabControlPanel15
-        Me.SuperTabItem8.Text = "Used Locations"
         Me.SuperTabControl2.Controls.Add(Me.SuperTabControlPanel15)
         Me.SuperTabControlPanel9.Controls.Add(Me.SuperTabControl2)
         Me.SuperTabControl3.Dock = DockStyle.Fill
@@ -458,17 +446,14 @@ Partial Public NotInheritable Class QueueProvider
         Me.SuperTabControlPanel11.Dock = DockStyle.Fill
         Me.SuperTabControlPanel11.TabItem = Me.SuperTabItem4
         Me.SuperTabItem4.AttachedControl = Me.SuperTabControlPanel11
-        Me.SuperTabItem4.Text = "Shops"
         Me.SuperTabControl3.Controls.Add(Me.SuperTabControlPanel11)
         Me.SuperTabControlPanel8.Dock = DockStyle.Fill
         Me.SuperTabControlPanel8.TabItem = Me.SuperTabItem3
         Me.SuperTabItem3.AttachedControl = Me.SuperTabControlPanel8
-        Me.SuperTabItem3.Text = "Purchases"
         Me.SuperTabControl3.Controls.Add(Me.SuperTabControlPanel8)
         Me.SuperTabControlPanel12.Dock = DockStyle.Fill
         Me.SuperTabControlPanel12.TabItem = Me.SuperTabItem5
         Me.SuperTabItem5.AttachedControl = Me.SuperTabControlPanel12
-        Me.SuperTabItem5.Text = "Player Purchases"
         Me.SuperTabControl3.Controls.Add(Me.SuperTabControlPanel12)
         Me.SuperTabControlPanel4.Controls.Add(Me.SuperTabControl3)
         Me.SuperTabControl7.Dock = DockStyle.Fill
@@ -476,12 +461,10 @@ Partial Public NotInheritable Class QueueProvider
         Me.SuperTabControlPanel25.Dock = DockStyle.Fill
         Me.SuperTabControlPanel25.TabItem = Me.SuperTabItem18
         Me.SuperTabItem18.AttachedControl = Me.SuperTabControlPanel25
-        Me.SuperTabItem18.Text = "Camp"
         Me.SuperTabControl7.Controls.Add(Me.SuperTabControlPanel25)
         Me.SuperTabControlPanel26.Dock = DockStyle.Fill
         Me.SuperTabControlPanel26.TabItem = Me.SuperTabItem19
         Me.SuperTabItem19.AttachedControl = Me.SuperTabControlPanel26
-        Me.SuperTabItem19.Text = "Ambient"
         Me.SuperTabControl7.Controls.Add(Me.SuperTabControlPanel26)
         Me.SuperTabControlPanel7.Controls.Add(Me.SuperTabControl7)
         Me.SuperTabControl4.Dock = DockStyle.Fill
@@ -489,12 +472,10 @@ Partial Public NotInheritable Class QueueProvider
         Me.SuperTabControlPanel16.Dock = DockStyle.Fill
         Me.SuperTabControlPanel16.TabItem = Me.SuperTabItem9
         Me.SuperTabItem9.AttachedControl = Me.SuperTabControlPanel16
-        Me.SuperTabItem9.Text = "Main"
         Me.SuperTabControl4.Controls.Add(Me.SuperTabControlPanel16)
         Me.SuperTabControlPanel28.Dock = DockStyle.Fill
         Me.SuperTabControlPanel28.TabItem = Me.SuperTabItem21
         Me.SuperTabItem21.AttachedControl = Me.SuperTabControlPanel28
-        Me.SuperTabItem21.Text = "Conversations"
         Me.SuperTabControl4.Controls.Add(Me.SuperTabControlPanel28)
         Me.SuperTabControlPanel1.Controls.Add(Me.SuperTabControl4)
         Me.LabelX156.Location = New Point(8, 8)
