@@ -45,6 +45,23 @@ Partial Public NotInheritable Class QueueProvider
         End If
     End Sub
     ''' <summary>
+    ''' Shows the three values of the entry at index projection of bvq, then makes that entry the
+    ''' target of the aie handlers (the same steps as ProcessQueue for bvr).
+    ''' </summary>
+    Private Sub LoadIconType(ByVal projection As Integer)
+        aie = Nothing
+        If Not ahs Is Nothing AndAlso Not ahs.ProcessProject Is Nothing AndAlso Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
+            DialogManager.ProcessProject(CommandOptionsRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvq, projection).firstOutput)
+            DialogManager.ProcessProject(OutlineSiteRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvq, projection).propStoreAvailable)
+            DialogManager.ProcessProject(ConditionDictionaryRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvq, projection).wrapperMap)
+            aie = StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvq, projection)
+        End If
+    End Sub
+
+    Private Sub IconTypeChanged(sender As Object, e As EventArgs)
+        LoadIconType(LineType.ProcessProject(IconEditorRegistryOptions.ProcessProject(Me)))
+    End Sub
+    ''' <summary>
     ''' Copies four values from the entry at index projection of bvr into the fields, then makes
     ''' that same entry the write-back target.
     ''' </summary>

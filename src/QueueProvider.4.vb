@@ -1100,6 +1100,7 @@ Partial Public NotInheritable Class QueueProvider
         AddHandler CommandOptionsRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf AllocateToolbox
         AddHandler OutlineSiteRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf ShowMethod
         AddHandler ConditionDictionaryRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf DisposeServer
+        AddHandler IconEditorRegistryOptions.ProcessProject(Me).SelectedIndexChanged, AddressOf IconTypeChanged
         AddHandler WindowQueueRegistryOptions.ProcessProject(Me).SelectedIndexChanged, AddressOf EditContext
         AddHandler MethodSettingsRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf IncreaseDevice
         AddHandler ToolboxInfoRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf DisposeTextFile

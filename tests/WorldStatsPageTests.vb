@@ -128,6 +128,25 @@ Public Class WorldStatsPageTests
     End Sub
 
     <Fact>
+    Public Sub AWorldRecordChosenInTheThirdListTakesItsValues()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim records As List(Of Emulator.DeviceLoader.IconType) = editor.Save.GetDeviceLoader().bvq
+            records.Add(New Emulator.DeviceLoader.IconType() With {.firstOutput = 1})
+            records.Add(New Emulator.DeviceLoader.IconType() With {.wrapperMap = 2})
+            Using world As New QueueProvider(editor)
+                Assert.Equal(1, world.Input_Vignettas_Camp_1.Value)
+                world.ComboBox_ReginalCharacters.SelectedIndex = 1
+                Assert.Equal(2, world.Input_Vignettas_Camp_2.Value)
+                world.Input_Vignettas_Camp_1.Value = 10
+                world.Input_Beats_Track_3.Value = 11
+                Assert.Equal({1, 10}, records.Select(Function(r) r.firstOutput).ToArray())
+                Assert.Equal({0, 11}, records.Select(Function(r) r.propStoreAvailable).ToArray())
+                Assert.Equal({0, 2}, records.Select(Function(r) r.wrapperMap).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheStatisticsPageListsTheChosenCharactersStatsWithTheSharedOnes()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
             Dim stats As New Dictionary(Of ULong, Emulator.TemplateContext.StoreLoader)()
