@@ -1,0 +1,225 @@
+Imports RedDeadRedemptionSaveEditor
+
+' The world, compendium, statistics and numeric settings pages, created as the editor creates them
+' on a built save; each edit is checked in the save model.
+Public Class WorldStatsPageTests
+
+    Private Shared Function OpenEditor(ByVal launcher As VectorService, ByVal layout As RegistryQueue.EditorLayout) As RegistryQueue
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(file, SaveModelTests.BuildSave())
+        Dim editor As New RegistryQueue(launcher, layout)
+        editor.CloneTreeNode(file)
+        Assert.NotNull(editor.Save)
+        Return editor
+    End Function
+
+    ''' <summary>
+    ''' The page of this type among the pages of the editor's page menu.
+    ''' </summary>
+    Private Shared Function FindPage(Of T As Control)(ByVal editor As RegistryQueue) As T
+        For Each menu As TemplateEditor In editor.Panel_Pages.Controls.OfType(Of TemplateEditor)()
+            For Each node As DevComponents.AdvTree.Node In menu.MenuTree.Nodes
+                Dim tile As ResourceTree = TryCast(node.HostedControl, ResourceTree)
+                If tile IsNot Nothing AndAlso TypeOf tile.Data Is T Then Return DirectCast(tile.Data, T)
+            Next
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Adds compendium records (of zeros, with no parts) to the open save's compendium section,
+    ''' which reads none from a built save.
+    ''' </summary>
+    Private Shared Function AddCompendiumRecords(ByVal save As Emulator, ByVal count As Integer) As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext)
+        Dim section As Emulator.StreamDictionary = DirectCast(GetType(Emulator).GetField("axe", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(save), Emulator.StreamDictionary)
+        For index As Integer = 1 To count
+            Dim record As New Emulator.StreamDictionary.DriveQueue.EmulatorContext(New IconToken.DirectoryFactory(New Byte(55) {}))
+            record.ProcessProject("", "")
+            section.Contexts.Add(record)
+        Next
+        Return section.Contexts
+    End Function
+
+    ''' <summary>
+    ''' The compendium page with its Weapons tab open: the list of every entry of the save.
+    ''' </summary>
+    Private Shared Function OpenEntryList(ByVal page As IconContext) As SolutionResolver
+        page.TabStrip.SelectedTab = page.TabItem_Weapons
+        Return page.SubPanelHost.Controls.OfType(Of SolutionResolver)().Single()
+    End Function
+
+    <Fact>
+    Public Sub WorldValuesGoIntoTheSaveModelAndThePageOutlivesASave()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim world As QueueProvider = FindPage(Of QueueProvider)(editor)
+            Assert.NotNull(world)
+            world.Input_Beats_Regions_2.Value = 5
+            world.Input_Deed_LastCompletedTime.Value = 6
+            world.Input_Herb_2.Value = 7
+            world.Input_Deed_GenericInt1.Value = 8
+            Dim device As Emulator.DeviceLoader = editor.Save.GetDeviceLoader()
+            Assert.Equal({5, 6, 7, 8}, {device.firstOutput, device.wrapperMap, device.firstGenerator, device.propStoreAvailable})
+            editor.GenerateConfig()
+            Assert.False(world.IsDisposed)
+            world.Input_Beats_Regions_2.Value = 9
+            Assert.Equal(9, editor.Save.GetDeviceLoader().firstOutput)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NumericSettingsAreWrittenIntoTheSettingsSectionAndSurviveSaveAndLoad()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2), window As New ComponentTree(editor)
+            Dim rows As EditorOptions() = window.AdvTree_Settings.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) DirectCast(n.HostedControl, EditorOptions)).ToArray()
+            Assert.Equal(8, rows.Length)
+            rows(0).Control_Bool.Value = True
+            rows(4).Control_Hash.Value = 250
+            window.DeployPackage()
+            Dim settings As Emulator.PartitionConverter = SaveModelTests.Open(SaveModelTests.SaveBack(editor.Save)).ProcessProject
+            Assert.True(settings.btg.lastCaption)
+            Assert.Equal(250, settings.bth.lastCaption)
+            Assert.False(settings.bti.firstGenerator)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AWorldEntryChosenInItsListTakesTheEditsAndTheOtherEntryKeepsItsValues()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim entries As List(Of Emulator.DeviceLoader.ContextManager) = editor.Save.GetDeviceLoader().bvr
+            entries.Add(New Emulator.DeviceLoader.ContextManager() With {.lastCaption = 1, .cdr = 1.5F})
+            entries.Add(New Emulator.DeviceLoader.ContextManager() With {.lastCaption = 2, .firstGenerator = 2.5F, .firstOutput = 3.5F})
+            Using world As New QueueProvider(editor)
+                world.ComboBox_Hurb.SelectedIndex = 1
+                Assert.Equal(2, world.Input_Vignettas_Camp_5.Value)
+                world.Input_Vignettas_Camp_5.Value = 20
+                world.Input_Vignettas_Ambient_15.Value = 4.5R
+                Assert.Equal(20, entries(1).lastCaption)
+                Assert.Equal(4.5F, entries(1).firstGenerator)
+                Assert.Equal(3.5F, entries(1).firstOutput)
+                world.ComboBox_Hurb.SelectedIndex = 0
+                Assert.Equal(1.5R, world.Input_Vignettas_Ambient_14.Value, 3)
+                Assert.Equal(1, entries(0).lastCaption)
+                Assert.Equal(0F, entries(0).firstGenerator)
+                Assert.Equal(20, entries(1).lastCaption)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AWorldRecordChosenInTheSecondListTakesItsSwitchAndValues()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim records As List(Of Emulator.DeviceLoader.ReferenceFactory) = editor.Save.GetDeviceLoader().bvp
+            records.Add(New Emulator.DeviceLoader.ReferenceFactory() With {.cdp = True, .lastCaption = 3})
+            records.Add(New Emulator.DeviceLoader.ReferenceFactory() With {.firstGenerator = 4})
+            Using world As New QueueProvider(editor)
+                ' The page opens on the first record.
+                Assert.Equal(0, world.ComboBox_Vignettes_Ambient_2.SelectedIndex)
+                Assert.True(world.SwitchButton_Shops_Main_2.Value)
+                Assert.Equal(3, world.Input_Deed_GenericInt2.Value)
+                world.SwitchButton_Shops_Main_2.Value = False
+                world.Input_Shops_Main_7.Value = 40
+                world.ComboBox_Vignettes_Ambient_2.SelectedIndex = 1
+                Assert.Equal(4, world.Input_Vignettas_Ambient_1.Value)
+                world.Input_Vignettas_Ambient_1.Value = 41
+                Assert.Equal({False, False}, records.Select(Function(r) r.cdp).ToArray())
+                Assert.Equal({40, 0}, records.Select(Function(r) r.firstOutput).ToArray())
+                Assert.Equal({0, 41}, records.Select(Function(r) r.firstGenerator).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AWorldRecordChosenInTheThirdListTakesItsValues()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim records As List(Of Emulator.DeviceLoader.IconType) = editor.Save.GetDeviceLoader().bvq
+            records.Add(New Emulator.DeviceLoader.IconType() With {.firstOutput = 1})
+            records.Add(New Emulator.DeviceLoader.IconType() With {.wrapperMap = 2})
+            Using world As New QueueProvider(editor)
+                Assert.Equal(1, world.Input_Vignettas_Camp_1.Value)
+                world.ComboBox_ReginalCharacters.SelectedIndex = 1
+                Assert.Equal(2, world.Input_Vignettas_Camp_2.Value)
+                world.Input_Vignettas_Camp_1.Value = 10
+                world.Input_Beats_Track_3.Value = 11
+                Assert.Equal({1, 10}, records.Select(Function(r) r.firstOutput).ToArray())
+                Assert.Equal({0, 11}, records.Select(Function(r) r.propStoreAvailable).ToArray())
+                Assert.Equal({0, 2}, records.Select(Function(r) r.wrapperMap).ToArray())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStatisticsPageListsTheChosenCharactersStatsWithTheSharedOnes()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim stats As New Dictionary(Of ULong, Emulator.TemplateContext.StoreLoader)()
+            Dim add = Sub(id As ULong, owner As Emulator.TemplateContext.StoreLoader.Owners, kind As Integer, name As String, value As Single)
+                          stats.Add(id, New Emulator.TemplateContext.StoreLoader() With {.bxh = owner, .bxg = CType(kind, Emulator.TemplateContext.StoreLoader.StatKind), .bxi = name, .bxf = value})
+                      End Sub
+            add(1UL, Emulator.TemplateContext.StoreLoader.Owners.John, 1, "Hunting", 5.0F)
+            add(2UL, Emulator.TemplateContext.StoreLoader.Owners.Arthur, 1, "Fishing", 6.0F)
+            add(3UL, Emulator.TemplateContext.StoreLoader.Owners.All, 1, "Distance", 7.0F)
+            add(4UL, Emulator.TemplateContext.StoreLoader.Owners.John, 0, "NoKind", 8.0F)
+            add(5UL, Emulator.TemplateContext.StoreLoader.Owners.John, 1, "With_Underscore", 9.0F)
+            add(6UL, Emulator.TemplateContext.StoreLoader.Owners.Arthur, 1, Nothing, 10.0F)
+            editor.Save.ProcessProject.bps().Add(Emulator.TemplateContext.StoreLoader.Types.General, stats)
+            Dim page As Outline = FindPage(Of Outline)(editor)
+            Dim shown = Function() page.DataGridView.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value) & "=" & CStr(r.Cells(2).Value)).ToArray()
+            page.CharacterComboBox.SelectedIndex = 1
+            Assert.Equal({"Distance=7", "Fishing=6"}, shown())
+            page.CharacterComboBox.SelectedIndex = 0
+            Assert.Equal({"Distance=7", "Hunting=5"}, shown())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACompendiumTileSelectedInTheListIsEditedByTheDiscoveredStudiedAndUnlockedSwitches()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim records As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext) = AddCompendiumRecords(editor.Save, 2)
+            Using page As New IconContext(editor)
+                Dim list As SolutionResolver = OpenEntryList(page)
+                Dim tiles As PaneLoader() = list.AdvTree_Compendium.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) DirectCast(n.HostedControl, PaneLoader)).ToArray()
+                Assert.Equal(2, tiles.Length)
+                tiles(1).SelectNode(False)
+                page.Switch_Discovered.Value = True
+                page.Switch_Studied.Value = True
+                page.SwitchButton_Unlocked.Value = True
+                Assert.True(records(1).IsFlagSet)
+                Assert.Equal(CByte(1), records(1).SecondaryValue)
+                Assert.Equal(CByte(1), records(1).PrimaryValue)
+                Assert.False(records(0).IsFlagSet Or records(0).SecondaryValue > 0 Or records(0).PrimaryValue > 0)
+                ' Selecting the other tile shows its values and writes nothing into it.
+                tiles(0).SelectNode(False)
+                Assert.False(page.Switch_Discovered.Value Or page.Switch_Studied.Value Or page.SwitchButton_Unlocked.Value)
+                Assert.False(records(0).IsFlagSet)
+                page.Switch_Studied.Value = True
+                page.Switch_Studied.Value = False
+                Assert.Equal(CByte(0), records(0).SecondaryValue)
+                Assert.Equal(CByte(1), records(1).SecondaryValue)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ApplyAllMarksEveryCompendiumEntryAndClearsThemAgain()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim records As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext) = AddCompendiumRecords(editor.Save, 3)
+            Using page As New IconContext(editor)
+                Dim list As SolutionResolver = OpenEntryList(page)
+                For Each value As Boolean In {True, False}
+                    list.ApplyAll(value)
+                    Do While page.Worker.IsBusy
+                        Application.DoEvents()
+                    Loop
+                    Application.DoEvents()
+                    Dim marked As Byte = CByte(If(value, 1, 0))
+                    Assert.All(records, Sub(r)
+                                            Assert.Equal(value, r.IsFlagSet)
+                                            Assert.Equal(marked, r.PrimaryValue)
+                                            Assert.Equal(marked, r.SecondaryValue)
+                                            Assert.Equal(CUInt(marked), r.StoredCount)
+                                        End Sub)
+                Next
+                Assert.Equal(3, list.AdvTree_Compendium.Nodes.Count)
+            End Using
+        End Using
+    End Sub
+
+End Class
