@@ -1,0 +1,251 @@
+Imports System.Reflection
+Imports RedDeadRedemptionSaveEditor
+
+' The online pages: the community browser (PathEditor), a file's details (AspectType), the search dialog
+' (DeploymentType), the upload page (ActivityOptions) and the web API (ReferenceResolver). The hosts are
+' hidden, so no request reaches a server: each request the web API sends is recorded here and refused as
+' an unreachable host, and the pages take the code's path for a failed request. No one is signed in.
+Public Class OnlineTests
+
+    ''' <summary>
+    ''' Takes every request for the web API's base address (a hidden string, so a local name) and
+    ''' fails it as an unreachable host; the addresses asked for are kept in Sent.
+    ''' </summary>
+    Private NotInheritable Class UnreachableHost
+        Implements Net.IWebRequestCreate
+
+        Public Shared ReadOnly Sent As New List(Of String)
+        Public Shared ReadOnly Base As String = Path.GetFullPath(AspectResolver.ProcessProject(92595))
+
+        Shared Sub New()
+            Net.WebRequest.RegisterPrefix(New Uri(Base).AbsoluteUri, New UnreachableHost())
+        End Sub
+
+        Public Function Create(ByVal address As Uri) As Net.WebRequest Implements Net.IWebRequestCreate.Create
+            Sent.Add(Uri.UnescapeDataString(address.AbsoluteUri).Substring(Uri.UnescapeDataString(New Uri(Base).AbsoluteUri).Length))
+            Throw New Net.WebException("unreachable", Net.WebExceptionStatus.NameResolutionFailure)
+        End Function
+
+        ''' <summary>Starts a new record: the requests sent from here on.</summary>
+        Public Shared Sub Clear()
+            Sent.Clear()
+        End Sub
+    End Class
+
+    Public Sub New()
+        UnreachableHost.Clear()
+    End Sub
+
+    ''' <summary>The text of a hidden string, as the program passes it on.</summary>
+    Private Shared Function Hidden(ByVal offset As Integer) As String
+        Return AspectResolver.ProcessProject(offset)
+    End Function
+
+    ''' <summary>
+    ''' A request as ReferenceResolver builds it: the request name, then per parameter the hidden
+    ''' parameter prefix, its index, the hidden separator and the value.
+    ''' </summary>
+    Private Shared Function Request(ByVal name As Integer, ParamArray values As String()) As String
+        Dim text As String = Hidden(name)
+        For i As Integer = 0 To values.Length - 1
+            text &= Hidden(92578) & i & Hidden(25578) & values(i)
+        Next
+        Return text
+    End Function
+
+    Private Shared Sub Invoke(ByVal target As Object, ByVal name As String, ParamArray args As Object())
+        Dim method As MethodInfo = target.GetType().GetMethods(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).First(Function(m) m.Name = name AndAlso m.GetParameters().Length = args.Length)
+        method.Invoke(target, args)
+    End Sub
+
+    ''' <summary>A click on a control, as the user's click raises it.</summary>
+    Private Shared Sub Click(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Hex(ByVal value As String) As String
+        Return BitConverter.ToString(Global.System.Text.Encoding.UTF8.GetBytes(value)).Replace("-", "")
+    End Function
+
+    ''' <summary>
+    ''' Runs body with the settings (and so the favourites file beside them) in a fresh folder.
+    ''' </summary>
+    Private Shared Sub WithFavourites(ByVal lines As String(), ByVal body As Global.System.Action)
+        Dim saved As String = SelectionContext.FilePath
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Global.System.IO.Directory.CreateDirectory(folder)
+        If lines IsNot Nothing Then IO.File.WriteAllLines(Path.Combine(folder, "favourites.txt"), lines)
+        SelectionContext.FilePath = Path.Combine(folder, "settings.txt")
+        Try
+            body()
+        Finally
+            SelectionContext.FilePath = saved
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A shared file as the lists give it: id, title (hex), description (hex), uploader, date (hex),
+    ''' likes, dislikes, downloads, uploader id.
+    ''' </summary>
+    Private Shared Function SharedFile(ByVal id As String, ByVal title As String) As String
+        Return String.Join(vbTab, {id, Hex(title), Hex("About " & title), "rider", Hex("2026-12-19"), "5", "2", "40", "u7"})
+    End Function
+
+    <Fact>
+    Public Sub TheCommunityEntryWithNoReachableServerOpensNothing()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim menu As GroupStream = editor.Panel_Menu.Controls.OfType(Of GroupStream)().First()
+            Invoke(menu, "SearchPage", menu, EventArgs.Empty)
+            Assert.Empty(editor.Panel_Host.Controls.Cast(Of Control)())
+            Assert.Empty(UnreachableHost.Sent)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheBrowserListsAskTheServerAndWithNoAnswerListNothing()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
+            ' Created as the community entry creates it: the recent files are asked for at once.
+            Assert.Equal({Request(92821, "0", "50")}, UnreachableHost.Sent)
+            Invoke(browser, "MostLikedButton_Click", Nothing, EventArgs.Empty)
+            Invoke(browser, "MostDownloadedButton_Click", Nothing, EventArgs.Empty)
+            Invoke(browser, "RecentFilesButton_Click", Nothing, EventArgs.Empty)
+            Assert.Equal({Request(92821, "0", "50"), Request(92895, "0", "50", Hidden(91015), Hidden(91024)), Request(92895, "0", "50", Hidden(91015), Hidden(91057)), Request(92821, "0", "50")}, UnreachableHost.Sent)
+            Assert.Equal(0, browser.DataGridView.Rows.Count)
+            ' The loading animation stops and the status is back at its ready text.
+            Assert.False(browser.LoadingPanelTimer.Enabled)
+            Assert.Equal(Hidden(1571), editor.StatusLabel.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FavouritesListFromTheirFileAndADoubleClickOpensTheFileDetails()
+        WithFavourites({SharedFile("f1", "Camp 100%"), "", "short" & vbTab & "row", SharedFile("f2", "All horses")},
+            Sub()
+                Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
+                    Invoke(browser, "MyFavoritesButton_Click", Nothing, EventArgs.Empty)
+                    Dim rows As DataGridViewRowCollection = browser.DataGridView.Rows
+                    Assert.Equal(2, rows.Count)
+                    Assert.Equal({"Camp 100%", "2026-12-19", "rider", "40"}, rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)).ToArray())
+                    Assert.Equal("All horses", rows(1).Cells(0).Value)
+                    ' Without sign-in, "my files" asks nothing and leaves the list.
+                    UnreachableHost.Clear()
+                    Invoke(browser, "MyButton_Click", Nothing, EventArgs.Empty)
+                    Assert.Empty(UnreachableHost.Sent)
+                    Assert.Equal(2, rows.Count)
+                    ' The favourites list does not page: scrolling to its end asks nothing.
+                    Invoke(browser, "LoadNextPage")
+                    Assert.Empty(UnreachableHost.Sent)
+
+                    Invoke(browser, "DataGridView_CellContentDoubleClick", Nothing, New DataGridViewCellEventArgs(0, 1))
+                    Dim details As AspectType = browser.Panel_Host.Controls.OfType(Of AspectType)().Single()
+                    Assert.True(browser.Panel_Host.Visible)
+                    Assert.Equal("All horses", details.TitleLabel.Text)
+                    Assert.Equal("About All horses", details.DesTextBox.Text)
+                    Assert.Equal("rider", details.UploaderLabel.Text)
+                    Assert.Equal("5" & Hidden(95220), details.LikesLabel.Text)
+                    Assert.Equal("2" & Hidden(95237), details.DislikesLabel.Text)
+                    Assert.Equal("40" & Hidden(95187), details.DownloadsLabel.Text)
+                    ' No one is signed in, so the vote and favourite state are not asked for.
+                    Assert.Empty(UnreachableHost.Sent)
+
+                    ' The back picture closes the details and hides the host.
+                    Click(details.BackButton)
+                    Assert.Empty(browser.Panel_Host.Controls.Cast(Of Control)())
+                    Assert.False(browser.Panel_Host.Visible)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NoFavouritesFileLeavesTheListAsItWas()
+        WithFavourites(Nothing,
+            Sub()
+                Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
+                    UnreachableHost.Clear()
+                    Invoke(browser, "MyFavoritesButton_Click", Nothing, EventArgs.Empty)
+                    Assert.Equal(0, browser.DataGridView.Rows.Count)
+                    ' The next page is not asked for any more: the list counts as a favourites list.
+                    Invoke(browser, "LoadNextPage")
+                    Assert.Empty(UnreachableHost.Sent)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACustomSearchSendsTheDialogTextWithTheFirstChosenKind()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
+            Dim answers As New Queue(Of String)({"horse", ""})
+            Dim timer As New Timer() With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    Dim dialog As DeploymentType = Application.OpenForms.OfType(Of DeploymentType)().FirstOrDefault()
+                    If dialog Is Nothing OrElse Not dialog.Visible Then Return
+                    dialog.SearchTextBox.Text = answers.Dequeue()
+                    dialog.TitleCheckBox.Checked = True
+                    dialog.SearchButton.PerformClick()
+                End Sub
+            timer.Start()
+            Try
+                UnreachableHost.Clear()
+                Invoke(browser, "CustomSearchButton_Click", Nothing, EventArgs.Empty)
+                ' Description is chosen in the dialog's start state and comes first.
+                Assert.Equal({Request(92895, "0", "50", "horse", Hidden(90841))}, UnreachableHost.Sent)
+                Assert.Equal(0, browser.DataGridView.Rows.Count)
+                ' An empty search text sends nothing.
+                Invoke(browser, "CustomSearchButton_Click", Nothing, EventArgs.Empty)
+                Assert.Single(UnreachableHost.Sent)
+                Assert.Empty(answers)
+            Finally
+                timer.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheWebApiBuildsItsRequestsAndAFailedRequestGivesTheFallback()
+        ' The details reader: the request carries its two values; with no answer it gives the
+        ' fallback record of the error text, both inputs and two empty fields.
+        Assert.Equal({Hidden(39667), "id", "user", "", ""}, ReferenceResolver.ckq("id", "user"))
+        ' The reviews list: no answer, no rows.
+        Assert.Empty(ReferenceResolver.ckr("id"))
+        ' The vote state: no answer is the third (fallback) code.
+        Assert.Equal(CByte(TemplateProvider.ProcessProject(98784)), ReferenceResolver.ProcessProject("id", "user"))
+        Dim count As Integer = 7
+        Assert.Empty(ReferenceResolver.ProcessProject(10, 50, count))
+        Assert.Equal(7, count)
+        Assert.Equal({Request(92493, "id", "user"), Request(92749, "id"), Request(92060, "id", "user"), Request(92821, "10", "50")}, UnreachableHost.Sent)
+
+        ' The upload form checks its fields in order and names the first one missing; without save
+        ' bytes it refuses before anything is sent.
+        Dim failure As Exception = Nothing
+        Assert.False(ReferenceResolver.ProcessProject("a", "", "c", "d", "e", "f", "g", "h", "i", {1}, failure))
+        Assert.Equal(Hidden(92027), failure.Message)
+        Assert.False(ReferenceResolver.ProcessProject("a", "b", "c", "d", "e", "f", "g", "h", "", {1}, failure))
+        Assert.Equal(Hidden(91668), failure.Message)
+        Assert.False(ReferenceResolver.ProcessProject("a", "b", "c", "d", "e", "f", "g", "h", "i", Nothing, failure))
+        Assert.Equal(Hidden(91619), failure.Message)
+    End Sub
+
+    <Fact>
+    Public Sub TheUploadPageOpensFromTheBrowserAndWithoutSignInReadsNothing()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(file, SaveModelTests.BuildSave())
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
+            Invoke(browser, "UploadButton_Click", Nothing, EventArgs.Empty)
+            Dim upload As ActivityOptions = browser.Panel_Host.Controls.OfType(Of ActivityOptions)().Single()
+            Assert.True(browser.Panel_Host.Visible)
+            upload.TextBox_SaveFilePath.Text = file
+            editor.SetStatus("before")
+            Invoke(upload, "Button_Upload_Click", Nothing, EventArgs.Empty)
+            ' The sign-in check fails: the save is not read and the status is cleared.
+            Assert.True(String.IsNullOrEmpty(upload.TextBox_Title.Text))
+            Assert.Equal("", editor.StatusLabel.Text)
+            Assert.False(upload.LoadingPanelTimer.Enabled)
+            ' Cancel closes the page and the browser's host with it.
+            Click(upload.Button_Cancel)
+            Assert.Empty(browser.Panel_Host.Controls.Cast(Of Control)())
+            Assert.False(browser.Panel_Host.Visible)
+        End Using
+    End Sub
+
+End Class
