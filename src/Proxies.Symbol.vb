@@ -38,7 +38,7 @@ End Class
 Friend NotInheritable Class SymbolEventArgsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As SymbolEventArgsSelectionSite
     Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.ButtonX
-        Return form.DownloadButton
+        Return form.LikeButton
     End Function
 End Class
 Friend NotInheritable Class SymbolLayout

@@ -248,4 +248,70 @@ Public Class OnlineTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheUploadPageReadsTheSaveItIsGiven()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(file, SaveModelTests.BuildSave())
+        Dim other As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(other, Global.System.Text.Encoding.UTF8.GetBytes("not a save"))
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), upload As New ActivityOptions(editor, file), notASave As New ActivityOptions(editor, other)
+            upload.CreateControl()
+            notASave.CreateControl()
+            ' A save the editor reads is an RDR2 save; its title is the file's name.
+            Assert.Equal(Path.GetFileNameWithoutExtension(file), upload.TextBox_Title.Text)
+            Assert.Equal(RDR2_Class.SaveTypes.RDR2, GetType(ActivityOptions).GetField("currentSaveType", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(upload))
+            Assert.False(upload.OpenFileButton.Enabled)
+            Assert.True(String.IsNullOrEmpty(notASave.TextBox_Title.Text))
+            Assert.Equal(RDR2_Class.SaveTypes.UNKNOWN, GetType(ActivityOptions).GetField("currentSaveType", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(notASave))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The steps the upload takes on the save before it is sent (Button_Upload_Click after the
+    ''' sign-in check), with the page's own helpers.
+    ''' </summary>
+    <Fact>
+    Public Sub TheUploadsLocalStepsReadHashAndPackTheSaveAndTakeItsEntries()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        Dim original As Byte() = SaveModelTests.BuildSave()
+        IO.File.WriteAllBytes(file, original)
+        Dim helper = Function(name As String, args As Object()) As Object
+                         Return GetType(ActivityOptions).GetMethod(name, BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, args)
+                     End Function
+
+        ' The save read, with the 10 MiB limit; a limit below its size refuses it.
+        Dim readArgs As Object() = {file, Nothing, 10485760L}
+        Assert.True(CBool(helper("ReadFileBytes", readArgs)))
+        Dim data As Byte() = CType(readArgs(1), Byte())
+        Assert.Equal(original, data)
+        Assert.False(CBool(helper("ReadFileBytes", New Object() {file, Nothing, CLng(original.Length - 1)})))
+
+        ' Its hash as lower-case hex.
+        Dim hash As String = CStr(helper("ToHexString", New Object() {New HashHelper().ComputeHash(data)})).ToLower()
+        Using sha As Security.Cryptography.SHA256 = Security.Cryptography.SHA256.Create()
+            Assert.Equal(String.Concat(sha.ComputeHash(original).Select(Function(b) b.ToString("x2"))), hash)
+        End Using
+
+        ' The packed data unpacks to the save.
+        Dim packArgs As Object() = {data, Nothing}
+        Assert.True(CBool(helper("CompressData", packArgs)))
+        Using input As New MemoryStream(CType(packArgs(1), Byte())), unpack As New Compression.GZipStream(input, Compression.CompressionMode.Decompress), output As New MemoryStream()
+            unpack.CopyTo(output)
+            Assert.Equal(original, output.ToArray())
+        End Using
+
+        ' The container: the meta entry is the save itself, the data entry a one-block save.
+        Dim container As New SaveLib.SaveContainer(file, False)
+        container.OpenMode = 1
+        Assert.Equal(file, container.GetEntry(SaveLib.SaveContainer.EntryType.Meta).FilePath)
+        Dim dataFile As New SaveFile(container.ExtractEntry(0, SaveLib.SaveContainer.EntryType.Data))
+        container.Close(False)
+        Assert.True(dataFile.Load(), dataFile.LastError)
+        Assert.Equal(original, IO.File.ReadAllBytes(dataFile.Path))
+        Assert.Equal(original, IO.File.ReadAllBytes(file))
+        ' A file that is not a save is refused when the container opens it.
+        IO.File.WriteAllBytes(file, Global.System.Text.Encoding.UTF8.GetBytes("not a save"))
+        Assert.ThrowsAny(Of Exception)(Function() New SaveLib.SaveContainer(file, False))
+    End Sub
+
 End Class
