@@ -314,4 +314,24 @@ Public Class OnlineTests
         Assert.ThrowsAny(Of Exception)(Function() New SaveLib.SaveContainer(file, False))
     End Sub
 
+    <Fact>
+    Public Sub ADownloadFromAnUnreachableHostClosesItsWindowAsFailedAndLeavesNoFile()
+        Dim target As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(target, {1, 2, 3})
+        ' A window left open would block the test; none is expected, this only ends a failure.
+        Dim watchdog As New Timer() With {.Interval = 5000}
+        AddHandler watchdog.Tick, Sub() Application.OpenForms.OfType(Of BookmarkManager)().ToList().ForEach(Sub(f) f.Close())
+        watchdog.Start()
+        Try
+            Assert.False(ServerToken.DeployPackage("save", target, Hidden(92595) & "file", 3, False))
+        Finally
+            watchdog.Dispose()
+        End Try
+        Assert.Equal({"file"}, UnreachableHost.Sent)
+        Assert.False(IO.File.Exists(target))
+        ' With no size given nothing is fetched and the window closes as done.
+        Assert.True(ServerToken.DeployPackage("save", target, Hidden(92595) & "file", 0, False))
+        Assert.Single(UnreachableHost.Sent)
+    End Sub
+
 End Class
