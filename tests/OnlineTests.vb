@@ -173,7 +173,13 @@ Public Class OnlineTests
 
     <Fact>
     Public Sub ACustomSearchSendsTheDialogTextWithTheFirstChosenKind()
+        WithFavourites({SharedFile("f1", "Camp 100%")}, AddressOf CustomSearch)
+    End Sub
+
+    Private Shared Sub CustomSearch()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
+            Invoke(browser, "MyFavoritesButton_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(1, browser.DataGridView.Rows.Count)
             Dim answers As New Queue(Of String)({"horse", ""})
             Dim timer As New Timer() With {.Interval = 50}
             AddHandler timer.Tick,
@@ -188,7 +194,8 @@ Public Class OnlineTests
             Try
                 UnreachableHost.Clear()
                 Invoke(browser, "CustomSearchButton_Click", Nothing, EventArgs.Empty)
-                ' Description is chosen in the dialog's start state and comes first.
+                ' Description is chosen in the dialog's start state and comes first. The list is
+                ' emptied before the request, and the failed request adds nothing.
                 Assert.Equal({Request(92895, "0", "50", "horse", Hidden(90841))}, UnreachableHost.Sent)
                 Assert.Equal(0, browser.DataGridView.Rows.Count)
                 ' An empty search text sends nothing.
