@@ -106,6 +106,8 @@ Public Class OnlineTests
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
             ' Created as the community entry creates it: the recent files are asked for at once.
             Assert.Equal({Request(92821, "0", "50")}, UnreachableHost.Sent)
+            ' Below this row count the community entry closes the browser again and shows its warning.
+            Assert.True(browser.DataGridView.RowCount < TemplateProvider.ProcessProject(75216))
             Invoke(browser, "MostLikedButton_Click", Nothing, EventArgs.Empty)
             Invoke(browser, "MostDownloadedButton_Click", Nothing, EventArgs.Empty)
             Invoke(browser, "RecentFilesButton_Click", Nothing, EventArgs.Empty)
