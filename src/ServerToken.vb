@@ -284,6 +284,13 @@ Friend NotInheritable Class ServerToken
     End Sub
 
     ''' <summary>
+    ''' The sign-in check the community browser makes before it asks for the user's own files.
+    ''' </summary>
+    Friend Shared Function ProcessProject(ByVal owner As RegistryQueue) As Boolean
+        Return CheckLogin(owner)
+    End Function
+
+    ''' <summary>
     ''' Gives target the input focus; True when it took it.
     ''' </summary>
     Friend Shared Function ProcessProject(ByVal target As Global.System.Windows.Forms.Control) As Boolean
