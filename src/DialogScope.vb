@@ -16,13 +16,13 @@ Public NotInheritable Class DialogScope
 
     End Sub
 
-    Private Sub DialogScope_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub DialogScope_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.FormClosing
 
         If Not String.IsNullOrEmpty(Me.ProfileNameTextBox.Text) Then
             Try
                 If Not String.IsNullOrEmpty(CStr(Me.LabelX1.Tag)) Then
                     If ProfileFile.WriteProfileName(CStr(Me.LabelX1.Tag), Me.ProfileNameTextBox.Text, True) Then
-                        ' Setting the result during Load closes the modal dialog immediately.
+                        ' Setting the result while the dialog closes makes ShowDialog return OK.
                         Me.DialogResult = DialogResult.OK
                     End If
                 End If

@@ -11,7 +11,7 @@ Public NotInheritable Class MemoryType
     Private Selected As Boolean = False
 
     ''' <summary>
-    ''' One item per entry; it is added to the Open button only in the DeployPackage branch.
+    ''' One item per entry, added to the Open button: "Open folder" on a save, "Export" otherwise.
     ''' </summary>
     Dim ButtonItemCVM2 As New DevComponents.DotNetBar.ButtonItem
 #End Region
@@ -60,7 +60,7 @@ Public NotInheritable Class MemoryType
             End If
 
             ' The True branch appends to the designer prefixes with &= and adds an "Open folder"
-            ' drop-down item. The False branch replaces the prefixes outright.
+            ' drop-down item. The False branch replaces the prefixes outright and adds "Export".
             If Not PInfo.SkipPreview Then
                 ButtonItemCVM2.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
                 ButtonItemCVM2.ForeColor = Color.White
@@ -73,6 +73,9 @@ Public NotInheritable Class MemoryType
                 Me.LastPlayedLabel.Text &= PInfo.GetSaveDate()
                 Me.SuperTooltip.GetSuperTooltip(Me.FileNameLabel).BodyText = PInfo.FilePath
             Else
+                AddHandler ButtonItemCVM2.Click, AddressOf ExportSave
+                ButtonItemCVM2.Text = "Export"
+                Me.OpenSaveButton.SubItems.Add(ButtonItemCVM2)
                 Me.OpenSaveButton.Text = "Browse"
                 Me.ProfileLabel.Text &= PInfo.FolderName
                 Me.LastPlayedLabel.Text = "Last modified: " & PInfo.GetSaveDate()
