@@ -717,9 +717,20 @@ Namespace DevComponents.AdvTree
             _selected.RemoveAll(Function(n) n.TreeControl IsNot Me)
             If _editCell IsNot Nothing AndAlso (_editCell.Parent Is Nothing OrElse _editCell.Parent.TreeControl IsNot Me) Then EndEdit(False)
             BuildRows()
-            If _view = eView.Tile Then SyncTiles()
+            Dim tiles As Boolean = ShowsTiles()
+            _treePane.Visible = Not tiles
+            _tilePane.Visible = tiles
+            If tiles Then SyncTiles()
             _treePane.Invalidate()
         End Sub
+
+        ''' <summary>
+        ''' The tile view, and a tree without columns whose nodes all host controls: those controls
+        ''' are shown one after another, as the tile view lays them out.
+        ''' </summary>
+        Private Function ShowsTiles() As Boolean
+            Return _view = eView.Tile OrElse (_columns.Count = 0 AndAlso _nodes.Count > 0 AndAlso _nodes.All(Function(n) n.HostedControl IsNot Nothing))
+        End Function
 
         Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
             MyBase.OnHandleCreated(e)

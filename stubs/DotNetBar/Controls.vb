@@ -15,7 +15,19 @@ Namespace DevComponents.DotNetBar
             TextImageRelation = TextImageRelation.ImageBeforeText
         End Sub
 
+        Private _colorTable As eButtonColor
+
+        ''' <summary>The Blue table paints the button blue.</summary>
         Public Property ColorTable As eButtonColor
+            Get
+                Return _colorTable
+            End Get
+            Set(ByVal value As eButtonColor)
+                _colorTable = value
+                If value = eButtonColor.Blue Then BackColor = Color.SteelBlue
+            End Set
+        End Property
+
         Public Property Style As eDotNetBarStyle
         Public Property AutoExpandOnClick As Boolean
 
