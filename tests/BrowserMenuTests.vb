@@ -168,6 +168,41 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
+    ' The scan's rules: a file of the first kind needs its exact name length and no extension; the
+    ' second kind is listed only beside a save; with nothing listed the browser shows its message.
+    <Fact>
+    Public Sub FilesTheScanRefusesLeaveTheNoSavesMessage()
+        Using profile As New Profile(), launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            For Each name As String In {AspectResolver.ProcessProject(58665) & "000", AspectResolver.ProcessProject(58665) & ".bak"}
+                IO.File.WriteAllBytes(Path.Combine(profile.Folder, name), SaveModelTests.BuildSave())
+            Next
+            profile.AddContainer()
+            Dim listed As Integer = -1
+            Dim emptyShown As Boolean = False
+            Using New Driver(Sub(f)
+                                 Dim browser As DeviceProvider = TryCast(f, DeviceProvider)
+                                 If browser Is Nothing Then Return
+                                 listed = browser.PCAdvTree.Nodes.Count
+                                 emptyShown = browser.NoSavesFoundLabel.Visible
+                                 browser.DialogResult = DialogResult.OK
+                             End Sub)
+                ClickEntry(editor, BrowserEntry)
+            End Using
+            Assert.Equal(0, listed)
+            Assert.True(emptyShown)
+        End Using
+    End Sub
+
+    ' Saves written at the same second share a date key; each still gets its tile.
+    <Fact>
+    Public Sub SavesOfTheSameDateAreAllListed()
+        Using profile As New Profile(), launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New DeviceProvider(editor)
+            Dim saves As String() = {profile.AddSave("0000", New Date(2020, 1, 1)), profile.AddSave("0001", New Date(2020, 1, 1)), profile.AddSave("0002", New Date(2020, 1, 1))}
+            browser.DeployPackage()
+            Assert.Equal(saves.OrderBy(Function(x) x), Tiles(browser).Select(AddressOf PathOf).OrderBy(Function(x) x))
+        End Using
+    End Sub
+
     ' J13: a tile of the second kind (Browse) hands its file to the editor as a settings container.
     <Fact>
     Public Sub BrowseOnASettingsContainerOpensItInItsHeaderPage()
