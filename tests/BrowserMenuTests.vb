@@ -103,8 +103,8 @@ Public Class BrowserMenuTests
 
     ''' <summary>
     ''' A profile folder as the browser scans it (the hidden folder names of its levels), under a
-    ''' temporary data folder that the scan's second special folder (local application data)
-    ''' points at while the test runs. Returns the save folder.
+    ''' temporary data folder that the scan's second special folder (local application data) points
+    ''' at while the test runs: under Mono that folder follows XDG_DATA_HOME, read at each call.
     ''' </summary>
     Private NotInheritable Class Profile
         Implements IDisposable
@@ -360,7 +360,7 @@ Public Class BrowserMenuTests
                                         window.Close()
                                     End Sub)
                 Using driver
-                    Menu(editor).Items(Nothing, EventArgs.Empty)
+                    ClickEntry(editor, LineAttributesEntry)
                 End Using
                 Assert.Equal(0, listed)
                 Assert.Equal(New String() {"No Selection", "No Selection"}, driver.Messages)
