@@ -696,7 +696,8 @@ Public NotInheritable Class BuilderSettings
 			If Me.HasFolder(name) Then
 				Return PageListRegistryOptions.ProcessProject(Me.folderTable, name)
 			End If
-			Return Nothing
+			' Like ServerToken.cip: an absent folder reads as an empty one (the package is absent).
+			Return New BuilderSettings.DockingPaneEditor(New IconToken.DirectoryFactory(New Byte(63) {}), Me.Owner)
 		End Function
 
 		Public Function clo(ByVal name As String) As BuilderSettings.SymbolConverter

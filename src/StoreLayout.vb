@@ -334,13 +334,13 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Shared Function cmi() As UInteger()
             Dim ids As UInteger() = New UInteger(6) {}
-            ids(0) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn1"))
-            ids(1) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn2"))
-            ids(2) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn3"))
-            ids(3) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn4"))
-            ids(4) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn5"))
-            ids(5) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn6"))
-            ids(6) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn7"))
+            ids(0) = ServerToken.cik(SelectionContext.CloneTreeNode("SteamIDJohn1"))
+            ids(1) = ServerToken.cik(SelectionContext.CloneTreeNode("SteamIDJohn2"))
+            ids(2) = ServerToken.cik(SelectionContext.CloneTreeNode("SteamIDJohn3"))
+            ids(3) = ServerToken.cik(SelectionContext.CloneTreeNode("SteamIDJohn4"))
+            ids(4) = ServerToken.cik(SelectionContext.CloneTreeNode("SteamIDJohn5"))
+            ids(5) = ServerToken.cik(SelectionContext.CloneTreeNode("SteamIDJohn6"))
+            ids(6) = ServerToken.cik(SelectionContext.CloneTreeNode("SteamIDJohn7"))
             Return ids
         End Function
         ''' <summary>
@@ -457,7 +457,7 @@ Partial Public NotInheritable Class Emulator
             For Each user As KeyValuePair(Of UInteger, Dictionary(Of UShort, SolutionScope)) In bpm
                 For Each slot As KeyValuePair(Of UShort, SolutionScope) In user.Value
 
-                    If slot.Value.bwz.ToString("") = ServerToken.DeployPackage("ProfileName") Then
+                    If slot.Value.bwz.ToString("") = SelectionContext.CloneTreeNode("ProfileName") Then
                         ' if time greater than x then search
                         If slot.Value.bxc > 1504903378 Then
                             If Not ids.Contains(slot.Value.bwy) Then
