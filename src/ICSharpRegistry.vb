@@ -844,7 +844,7 @@ End Class
 Friend NotInheritable Class Disk
     Protected Friend Shared ReadOnly lastCaption As Disk
     Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_PS_PL
+        Return form.AdvTree_PW_PL
     End Function
 End Class
 Friend NotInheritable Class DiskAttributeRegistryOptions

@@ -17,7 +17,7 @@ End Class
 Friend NotInheritable Class NetworkFactory
     Protected Friend Shared ReadOnly lastCaption As NetworkFactory
     Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_PW_PL
+        Return form.AdvTree_PS_PL
     End Function
 End Class
 

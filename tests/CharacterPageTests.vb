@@ -44,6 +44,27 @@ Public Class CharacterPageTests
         GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {e})
     End Sub
 
+    ''' <summary>
+    ''' Commits an edit of a tree cell as the tree does when the user finishes typing: AfterCellEdit
+    ''' with the cell and the new text.
+    ''' </summary>
+    Private Shared Sub EditCell(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal row As Integer, ByVal text As String)
+        Dim handlers As [Delegate] = CType(GetType(DevComponents.AdvTree.AdvTree).GetField("AfterCellEditEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tree), [Delegate])
+        handlers.DynamicInvoke(tree, New DevComponents.AdvTree.CellEditEventArgs(tree.Nodes(row).Cells(0), text))
+    End Sub
+
+    ''' <summary>
+    ''' A save whose custom outfit blocks hold two values each, written by the editor itself.
+    ''' </summary>
+    Private Shared Function SaveWithOutfitValues(ByVal editor As RegistryQueue) As String
+        Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+        editor.CloneTreeNode(file)
+        editor.Save.Paths.bvi.lastCaption.AddRange({5, 6})
+        editor.Save.Paths.bvl.lastCaption.AddRange({7, 8})
+        editor.GenerateConfig()
+        Return file
+    End Function
+
     <Fact>
     Public Sub MoneyTypedOnThePageIsSetInTheSaveModelWithinTheInputsRange()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
@@ -55,6 +76,39 @@ Public Class CharacterPageTests
             page.MoneyInput.Value = 5000000000.0
             editor.GenerateConfig()
             Assert.Equal(page.MoneyInput.MaxValue, editor.Save.GetMoney())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnOutfitPartClickedInTheModelViewIsSetOnTheCharacter()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            ' The outfit slot sits where the page placed it (its Tag).
+            Dim outfit As EmulatorSite = page.PanelEx2.Controls.OfType(Of EmulatorSite)().Single(Function(slot) CType(slot.Tag, Point) = page.PictureBox_Health.Location)
+            ' A left click in the top left step of the scale picks step 1.
+            Raise(outfit.PictureBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            editor.GenerateConfig()
+            Dim character As Emulator.PartitionConverter.CharacterSet = editor.Save.SaveGame.Character
+            Assert.Equal(1.0F, character.firstGenerator(0))
+            Assert.Equal(0.0F, character.firstGenerator(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomOutfitValuesEditedOnTheTabSurviveSaveAndLoad()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = SaveWithOutfitValues(editor)
+            Dim page As VectorContext = OpenPage(editor, file)
+            Dim outfits As ClientScope = ShowTab(Of ClientScope)(page, page.TabItem_CustomOutfits)
+            Assert.Equal({"5", "6"}, outfits.AdvTree_PW_PL.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) n.Text))
+            outfits.Input_PW_7.Value = 9
+            EditCell(outfits.AdvTree_PW_PL, 1, "42")
+            EditCell(outfits.AdvTree_PS_PL, 0, "17")
+            editor.GenerateConfig()
+            Dim saved As Emulator.PathSerializer = SaveModelTests.Open(IO.File.ReadAllBytes(file)).Paths
+            Assert.Equal(9, saved.bvi.cdk)
+            Assert.Equal({5, 42}, saved.bvi.lastCaption)
+            Assert.Equal({17, 8}, saved.bvl.lastCaption)
         End Using
     End Sub
 
