@@ -112,4 +112,24 @@ Public Class CharacterPageTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AGameAttributeEditedInTheListSurvivesSaveAndLoad()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+            editor.CloneTreeNode(file)
+            editor.Save.SaveGame.containersSize.lastCaption.Add(New Emulator.PartitionConverter.PcitureHelper.DeviceScope(New IconToken.DirectoryFactory(New Byte(255) {})))
+            editor.GenerateConfig()
+            Dim page As VectorContext = OpenPage(editor, file)
+            Dim attributes As ClientDesigner = ShowTab(Of ClientDesigner)(page, page.TabItem_Bounties)
+            Dim entry As DevComponents.AdvTree.Node = attributes.AdvTree_Items.Nodes(0)
+            entry.Nodes(0).Text = "77"
+            entry.Nodes(6).Text = "3"
+            editor.GenerateConfig()
+            Dim saved As Emulator.PartitionConverter.PcitureHelper.DeviceScope = SaveModelTests.Open(IO.File.ReadAllBytes(file)).SaveGame.containersSize.lastCaption.Single()
+            Assert.Equal(77, saved.firstGenerator)
+            Assert.Equal(3, saved.dataList)
+            Assert.Equal(0, saved.firstOutput)
+        End Using
+    End Sub
+
 End Class
