@@ -4,6 +4,14 @@ Imports RedDeadRedemptionSaveEditor
 ' The character page (VectorContext) and its tabs, as the editor creates them on a built save: a value
 ' changed on the page is committed by the editor's save (GenerateConfig calls the page's SearchPage).
 Public Class CharacterPageTests
+    Implements IDisposable
+
+    ' The general options read the settings store; each test that sets accounts gets its own file.
+    Private ReadOnly settingsFile As String = SelectionContext.FilePath
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        SelectionContext.FilePath = settingsFile
+    End Sub
 
     Private Shared Function WriteTemp(ByVal data As Byte()) As String
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
@@ -63,6 +71,28 @@ Public Class CharacterPageTests
         editor.Save.Paths.bvl.lastCaption.AddRange({7, 8})
         editor.GenerateConfig()
         Return file
+    End Function
+
+    ''' <summary>
+    ''' The settings the general options read: the seven accounts (hex 1 to 7) and the profile name.
+    ''' </summary>
+    Private Shared Sub SetOptionAccounts()
+        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
+        For account As Integer = 1 To 7
+            SelectionContext.ReduceImage("SteamIDJohn" & account.ToString(), account.ToString("X"), True)
+        Next
+        SelectionContext.ReduceImage("ProfileName", "1234", True)
+    End Sub
+
+    ''' <summary>
+    ''' A slot record under an account that is none of the seven, named by the profile name and
+    ''' newer than the time the options test for: the slot an option hands to its account.
+    ''' </summary>
+    Private Shared Function AddSlot(ByVal save As Emulator, ByVal account As UInteger, ByVal name As UInteger, ByVal time As UInteger) As Emulator.StoreLayout.SolutionScope
+        Dim slot As New Emulator.StoreLayout.SolutionScope With {.bwy = account, .bwz = name, .bxc = time, .bwv = New Byte(6) {}, .bww = New Byte(6) {}, .bxa = New Byte(6) {}}
+        If Not save.Editor.bpm.ContainsKey(account) Then save.Editor.bpm.Add(account, New Dictionary(Of UShort, Emulator.StoreLayout.SolutionScope)())
+        save.Editor.bpm(account).Add(CUShort(save.Editor.bpm(account).Count), slot)
+        Return slot
     End Function
 
     <Fact>
@@ -129,6 +159,79 @@ Public Class CharacterPageTests
             Assert.Equal(77, saved.firstGenerator)
             Assert.Equal(3, saved.dataList)
             Assert.Equal(0, saved.firstOutput)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheTickedGeneralOptionsGiveTheProfileSlotToTheFirstAccountOnSave()
+        SetOptionAccounts()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+            Dim options As MenuEditor = Find(Of MenuEditor)(OpenPage(editor, file))
+            Assert.NotNull(options.PictureBox0.BackgroundImage)
+            Dim slot As Emulator.StoreLayout.SolutionScope = AddSlot(editor.Save, 99UI, 1234UI, 1600000000UI)
+            editor.GenerateConfig()
+            Assert.Equal(1UI, slot.bwy)
+            Assert.Equal(3UI, slot.bxc)
+            ' Options 0 to 5 ran and are done.
+            Assert.All({options.PictureBox0, options.PictureBox1, options.PictureBox2, options.PictureBox3, options.PictureBox4, options.PictureBox5}, Sub(box) Assert.False(CBool(box.Tag)))
+            Assert.NotEmpty(SaveFile.Read(IO.File.ReadAllBytes(file))(0).GetStack().Entries(6).Data)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnOptionThatCannotBeAppliedStaysOffAndTheLastOptionNeedsAllSixOthers()
+        SetOptionAccounts()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            ' Account 1 (option 0) already has a slot, so option 0 cannot be applied.
+            AddSlot(editor.Save, 1UI, 1UI, 0UI)
+            Dim slot As Emulator.StoreLayout.SolutionScope = AddSlot(editor.Save, 99UI, 1234UI, 1600000000UI)
+            Using options As New MenuEditor(editor)
+                Assert.False(CBool(options.PictureBox0.Tag))
+                Assert.Null(options.PictureBox0.BackgroundImage)
+                Raise(options.PictureBox0, "OnClick", EventArgs.Empty)
+                Assert.Null(options.PictureBox0.BackgroundImage)
+                ' Unticking option 1 unticks the last option too.
+                Assert.NotNull(options.PictureBox6.BackgroundImage)
+                Raise(options.PictureBox1, "OnClick", EventArgs.Empty)
+                Assert.Null(options.PictureBox1.BackgroundImage)
+                Assert.Null(options.PictureBox6.BackgroundImage)
+                options.DeployPackage()
+                ' Options 0 and 1 are skipped; option 2 (account 3) is the first to take the slot.
+                Assert.Equal(3UI, slot.bwy)
+                Assert.True(CBool(options.PictureBox1.Tag))
+                Assert.True(CBool(options.PictureBox6.Tag))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACustomPedChosenInTheDialogBecomesTheCharacterModel()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            Dim seen As New List(Of String)
+            ' While the dialogs are open, the user picks model ABCD in the ped list and presses OK,
+            ' then closes the message that confirms it.
+            Using answer As New Timer With {.Interval = 50}
+                AddHandler answer.Tick, Sub()
+                                            For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                If TypeOf open Is LineHelper Then
+                                                    Dim list As ListBox = open.Controls.OfType(Of ListBox)().Single()
+                                                    list.SelectedIndex = list.Items.Add("0000ABCD")
+                                                    seen.Add("ped")
+                                                    open.DialogResult = DialogResult.OK
+                                                ElseIf open IsNot launcher AndAlso open IsNot editor AndAlso open.Modal Then
+                                                    seen.Add("message")
+                                                    open.Close()
+                                                End If
+                                            Next
+                                        End Sub
+                answer.Start()
+                Raise(page.Button_CustomPed, "OnClick", EventArgs.Empty)
+            End Using
+            Assert.Equal({"ped", "message"}, seen)
+            Assert.Equal(&HABCDUI, editor.Save.SaveGame.PedModel)
         End Using
     End Sub
 
