@@ -62,15 +62,13 @@ Public Class CharacterPageTests
     End Sub
 
     ''' <summary>
-    ''' A save whose custom outfit blocks hold two values each, written by the editor itself.
+    ''' A save whose custom outfit blocks hold two values each, written by the save model.
     ''' </summary>
-    Private Shared Function SaveWithOutfitValues(ByVal editor As RegistryQueue) As String
-        Dim file As String = WriteTemp(SaveModelTests.BuildSave())
-        editor.CloneTreeNode(file)
-        editor.Save.Paths.bvi.lastCaption.AddRange({5, 6})
-        editor.Save.Paths.bvl.lastCaption.AddRange({7, 8})
-        editor.GenerateConfig()
-        Return file
+    Private Shared Function SaveWithOutfitValues() As String
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        model.Paths.bvi.lastCaption.AddRange({5, 6})
+        model.Paths.bvl.lastCaption.AddRange({7, 8})
+        Return WriteTemp(SaveModelTests.SaveBack(model))
     End Function
 
     ''' <summary>
@@ -127,7 +125,7 @@ Public Class CharacterPageTests
     <Fact>
     Public Sub CustomOutfitValuesEditedOnTheTabSurviveSaveAndLoad()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim file As String = SaveWithOutfitValues(editor)
+            Dim file As String = SaveWithOutfitValues()
             Dim page As VectorContext = OpenPage(editor, file)
             Dim outfits As ClientScope = ShowTab(Of ClientScope)(page, page.TabItem_CustomOutfits)
             Assert.Equal({"5", "6"}, outfits.AdvTree_PW_PL.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) n.Text))
@@ -145,10 +143,9 @@ Public Class CharacterPageTests
     <Fact>
     Public Sub AGameAttributeEditedInTheListSurvivesSaveAndLoad()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim file As String = WriteTemp(SaveModelTests.BuildSave())
-            editor.CloneTreeNode(file)
-            editor.Save.SaveGame.containersSize.lastCaption.Add(New Emulator.PartitionConverter.PcitureHelper.DeviceScope(New IconToken.DirectoryFactory(New Byte(255) {})))
-            editor.GenerateConfig()
+            Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+            model.SaveGame.containersSize.lastCaption.Add(New Emulator.PartitionConverter.PcitureHelper.DeviceScope(New IconToken.DirectoryFactory(New Byte(255) {})))
+            Dim file As String = WriteTemp(SaveModelTests.SaveBack(model))
             Dim page As VectorContext = OpenPage(editor, file)
             Dim attributes As ClientDesigner = ShowTab(Of ClientDesigner)(page, page.TabItem_Bounties)
             Dim entry As DevComponents.AdvTree.Node = attributes.AdvTree_Items.Nodes(0)
@@ -232,6 +229,19 @@ Public Class CharacterPageTests
             End Using
             Assert.Equal({"ped", "message"}, seen)
             Assert.Equal(&HABCDUI, editor.Save.SaveGame.PedModel)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextThatIsNotANumberInAnOutfitListIsNotWritten()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = SaveWithOutfitValues()
+            Dim page As VectorContext = OpenPage(editor, file)
+            Dim outfits As ClientScope = ShowTab(Of ClientScope)(page, page.TabItem_CustomOutfits)
+            EditCell(outfits.AdvTree_PW_PL, 0, "abc")
+            EditCell(outfits.AdvTree_PS_PL, 1, "")
+            Assert.Equal({5, 6}, editor.Save.Paths.bvi.lastCaption)
+            Assert.Equal({7, 8}, editor.Save.Paths.bvl.lastCaption)
         End Using
     End Sub
 
