@@ -185,6 +185,19 @@ Public NotInheritable Class EmulatorLayout
         End Get
     End Property
 
+    ''' <summary>
+    ''' The chosen level as text; empty while infinite is on, which the character page stores as
+    ''' the part's flag.
+    ''' </summary>
+    Public Overrides Property Text As String
+        Get
+            Return If(INFINITE_Switch.Value, "", Value.ToString())
+        End Get
+        Set(ByVal value As String)
+            MyBase.Text = value
+        End Set
+    End Property
+
     Public ReadOnly Property SelectedValue As Single
         Get
             Return Value

@@ -123,6 +123,28 @@ Public Class CharacterPageTests
     End Sub
 
     <Fact>
+    Public Sub OnTheSecondModelALevelClickedIsStoredAndAnInfinitePartSetsItsFlag()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            page.Switch_Systems.Value = True
+            Dim slots As EmulatorLayout() = page.PanelEx2.Controls.OfType(Of EmulatorLayout)().ToArray()
+            Dim outfit As EmulatorLayout = slots.Single(Function(slot) CType(slot.Tag, Point) = page.PictureBox_Health.Location)
+            Dim torso As EmulatorLayout = slots.Single(Function(slot) CType(slot.Tag, Point) = page.PictureBox_Stamina.Location)
+            Assert.Equal(page.PictureBox_Health.Location, outfit.Location)
+            ' Each level is two pixels high, counting down from 96 at the top: y 10 is level 92.
+            Raise(outfit.PictureBox, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 10, 0))
+            torso.INFINITE_Switch.Value = True
+            editor.GenerateConfig()
+            Dim character As Emulator.PartitionConverter.CharacterSet = editor.Save.SaveGame.Character
+            Assert.Equal(92, character.lastCaption(0))
+            Assert.False(character.ProcessProject())
+            Assert.True(character.DeployPackage())
+            Assert.Equal(0, character.lastCaption(1))
+            Assert.False(character.CloneTreeNode())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CustomOutfitValuesEditedOnTheTabSurviveSaveAndLoad()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             Dim file As String = SaveWithOutfitValues()
