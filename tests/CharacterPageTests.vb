@@ -1,0 +1,270 @@
+Imports System.Reflection
+Imports RedDeadRedemptionSaveEditor
+
+' The character page (VectorContext) and its tabs, as the editor creates them on a built save: a value
+' changed on the page is committed by the editor's save (GenerateConfig calls the page's SearchPage).
+Public Class CharacterPageTests
+    Implements IDisposable
+
+    ' The general options read the settings store; each test that sets accounts gets its own file.
+    Private ReadOnly settingsFile As String = SelectionContext.FilePath
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        SelectionContext.FilePath = settingsFile
+    End Sub
+
+    Private Shared Function WriteTemp(ByVal data As Byte()) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(file, data)
+        Return file
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal root As Control) As T
+        For Each child As Control In root.Controls
+            Dim found As T = If(TryCast(child, T), Find(Of T)(child))
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' The character page the editor shows first after opening the save in file.
+    ''' </summary>
+    Private Shared Function OpenPage(ByVal editor As RegistryQueue, ByVal file As String) As VectorContext
+        editor.CloneTreeNode(file)
+        Assert.NotNull(editor.Save)
+        Dim page As VectorContext = Find(Of VectorContext)(editor.Panel_Host)
+        Assert.NotNull(page)
+        Return page
+    End Function
+
+    ''' <summary>
+    ''' The control a tab of the character page swaps in when the user selects the tab.
+    ''' </summary>
+    Private Shared Function ShowTab(Of T As Control)(ByVal page As VectorContext, ByVal tab As DevComponents.DotNetBar.SuperTabItem) As T
+        page.TabStrip.SelectedTab = tab
+        Dim shown As T = Find(Of T)(page.TabPanel)
+        Assert.NotNull(shown)
+        Return shown
+    End Function
+
+    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {e})
+    End Sub
+
+    ''' <summary>
+    ''' Commits an edit of a tree cell as the tree does when the user finishes typing: AfterCellEdit
+    ''' with the cell and the new text.
+    ''' </summary>
+    Private Shared Sub EditCell(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal row As Integer, ByVal text As String)
+        Dim handlers As [Delegate] = CType(GetType(DevComponents.AdvTree.AdvTree).GetField("AfterCellEditEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tree), [Delegate])
+        handlers.DynamicInvoke(tree, New DevComponents.AdvTree.CellEditEventArgs(tree.Nodes(row).Cells(0), text))
+    End Sub
+
+    ''' <summary>
+    ''' A save whose custom outfit blocks hold two values each, written by the save model.
+    ''' </summary>
+    Private Shared Function SaveWithOutfitValues() As String
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        model.Paths.bvi.lastCaption.AddRange({5, 6})
+        model.Paths.bvl.lastCaption.AddRange({7, 8})
+        Return WriteTemp(SaveModelTests.SaveBack(model))
+    End Function
+
+    ''' <summary>
+    ''' The settings the general options read: the seven accounts (hex 1 to 7) and the profile name.
+    ''' </summary>
+    Private Shared Sub SetOptionAccounts()
+        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
+        For account As Integer = 1 To 7
+            SelectionContext.ReduceImage("SteamIDJohn" & account.ToString(), account.ToString("X"), True)
+        Next
+        SelectionContext.ReduceImage("ProfileName", "1234", True)
+    End Sub
+
+    ''' <summary>
+    ''' A slot record under an account that is none of the seven, named by the profile name and
+    ''' newer than the time the options test for: the slot an option hands to its account.
+    ''' </summary>
+    Private Shared Function AddSlot(ByVal save As Emulator, ByVal account As UInteger, ByVal name As UInteger, ByVal time As UInteger) As Emulator.StoreLayout.SolutionScope
+        Dim slot As New Emulator.StoreLayout.SolutionScope With {.bwy = account, .bwz = name, .bxc = time, .bwv = New Byte(6) {}, .bww = New Byte(6) {}, .bxa = New Byte(6) {}}
+        If Not save.Editor.bpm.ContainsKey(account) Then save.Editor.bpm.Add(account, New Dictionary(Of UShort, Emulator.StoreLayout.SolutionScope)())
+        save.Editor.bpm(account).Add(CUShort(save.Editor.bpm(account).Count), slot)
+        Return slot
+    End Function
+
+    <Fact>
+    Public Sub MoneyTypedOnThePageIsSetInTheSaveModelWithinTheInputsRange()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            page.MoneyInput.Value = 1234.5
+            editor.GenerateConfig()
+            Assert.Equal(1234.5, editor.Save.GetMoney())
+            ' Above the input's maximum the input holds its maximum, and that is what is written.
+            page.MoneyInput.Value = 5000000000.0
+            editor.GenerateConfig()
+            Assert.Equal(page.MoneyInput.MaxValue, editor.Save.GetMoney())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnOutfitPartClickedInTheModelViewIsSetOnTheCharacter()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            ' The outfit slot sits where the page placed it (its Tag).
+            Dim outfit As EmulatorSite = page.PanelEx2.Controls.OfType(Of EmulatorSite)().Single(Function(slot) CType(slot.Tag, Point) = page.PictureBox_Health.Location)
+            ' A left click in the top left step of the scale picks step 1.
+            Raise(outfit.PictureBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            editor.GenerateConfig()
+            Dim character As Emulator.PartitionConverter.CharacterSet = editor.Save.SaveGame.Character
+            Assert.Equal(1.0F, character.firstGenerator(0))
+            Assert.Equal(0.0F, character.firstGenerator(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OnTheSecondModelALevelClickedIsStoredAndAnInfinitePartSetsItsFlag()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            page.Switch_Systems.Value = True
+            Dim slots As EmulatorLayout() = page.PanelEx2.Controls.OfType(Of EmulatorLayout)().ToArray()
+            Dim outfit As EmulatorLayout = slots.Single(Function(slot) CType(slot.Tag, Point) = page.PictureBox_Health.Location)
+            Dim torso As EmulatorLayout = slots.Single(Function(slot) CType(slot.Tag, Point) = page.PictureBox_Stamina.Location)
+            Assert.Equal(page.PictureBox_Health.Location, outfit.Location)
+            ' Each level is two pixels high, counting down from 96 at the top: y 10 is level 92.
+            Raise(outfit.PictureBox, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 10, 0))
+            torso.INFINITE_Switch.Value = True
+            editor.GenerateConfig()
+            Dim character As Emulator.PartitionConverter.CharacterSet = editor.Save.SaveGame.Character
+            Assert.Equal(92, character.lastCaption(0))
+            Assert.False(character.ProcessProject())
+            Assert.True(character.DeployPackage())
+            Assert.Equal(0, character.lastCaption(1))
+            Assert.False(character.CloneTreeNode())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomOutfitValuesEditedOnTheTabSurviveSaveAndLoad()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = SaveWithOutfitValues()
+            Dim page As VectorContext = OpenPage(editor, file)
+            Dim outfits As ClientScope = ShowTab(Of ClientScope)(page, page.TabItem_CustomOutfits)
+            Assert.Equal({"5", "6"}, outfits.AdvTree_PW_PL.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) n.Text))
+            outfits.Input_PW_7.Value = 9
+            EditCell(outfits.AdvTree_PW_PL, 1, "42")
+            EditCell(outfits.AdvTree_PS_PL, 0, "17")
+            editor.GenerateConfig()
+            Dim saved As Emulator.PathSerializer = SaveModelTests.Open(IO.File.ReadAllBytes(file)).Paths
+            Assert.Equal(9, saved.bvi.cdk)
+            Assert.Equal({5, 42}, saved.bvi.lastCaption)
+            Assert.Equal({17, 8}, saved.bvl.lastCaption)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AGameAttributeEditedInTheListSurvivesSaveAndLoad()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+            model.SaveGame.containersSize.lastCaption.Add(New Emulator.PartitionConverter.PcitureHelper.DeviceScope(New IconToken.DirectoryFactory(New Byte(255) {})))
+            Dim file As String = WriteTemp(SaveModelTests.SaveBack(model))
+            Dim page As VectorContext = OpenPage(editor, file)
+            Dim attributes As ClientDesigner = ShowTab(Of ClientDesigner)(page, page.TabItem_Bounties)
+            Dim entry As DevComponents.AdvTree.Node = attributes.AdvTree_Items.Nodes(0)
+            entry.Nodes(0).Text = "77"
+            entry.Nodes(6).Text = "3"
+            editor.GenerateConfig()
+            Dim saved As Emulator.PartitionConverter.PcitureHelper.DeviceScope = SaveModelTests.Open(IO.File.ReadAllBytes(file)).SaveGame.containersSize.lastCaption.Single()
+            Assert.Equal(77, saved.firstGenerator)
+            Assert.Equal(3, saved.dataList)
+            Assert.Equal(0, saved.firstOutput)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheTickedGeneralOptionsGiveTheProfileSlotToTheFirstAccountOnSave()
+        SetOptionAccounts()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+            Dim options As MenuEditor = Find(Of MenuEditor)(OpenPage(editor, file))
+            Assert.NotNull(options.PictureBox0.BackgroundImage)
+            Dim slot As Emulator.StoreLayout.SolutionScope = AddSlot(editor.Save, 99UI, 1234UI, 1600000000UI)
+            editor.GenerateConfig()
+            Assert.Equal(1UI, slot.bwy)
+            Assert.Equal(3UI, slot.bxc)
+            ' Options 0 to 5 ran and are done.
+            Assert.All({options.PictureBox0, options.PictureBox1, options.PictureBox2, options.PictureBox3, options.PictureBox4, options.PictureBox5}, Sub(box) Assert.False(CBool(box.Tag)))
+            Assert.NotEmpty(SaveFile.Read(IO.File.ReadAllBytes(file))(0).GetStack().Entries(6).Data)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnOptionThatCannotBeAppliedStaysOffAndTheLastOptionNeedsAllSixOthers()
+        SetOptionAccounts()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            ' Account 1 (option 0) already has a slot, so option 0 cannot be applied.
+            AddSlot(editor.Save, 1UI, 1UI, 0UI)
+            Dim slot As Emulator.StoreLayout.SolutionScope = AddSlot(editor.Save, 99UI, 1234UI, 1600000000UI)
+            Using options As New MenuEditor(editor)
+                Assert.False(CBool(options.PictureBox0.Tag))
+                Assert.Null(options.PictureBox0.BackgroundImage)
+                Raise(options.PictureBox0, "OnClick", EventArgs.Empty)
+                Assert.Null(options.PictureBox0.BackgroundImage)
+                ' Unticking option 1 unticks the last option too.
+                Assert.NotNull(options.PictureBox6.BackgroundImage)
+                Raise(options.PictureBox1, "OnClick", EventArgs.Empty)
+                Assert.Null(options.PictureBox1.BackgroundImage)
+                Assert.Null(options.PictureBox6.BackgroundImage)
+                options.DeployPackage()
+                ' Options 0 and 1 are skipped; option 2 (account 3) is the first to take the slot.
+                Assert.Equal(3UI, slot.bwy)
+                Assert.True(CBool(options.PictureBox1.Tag))
+                Assert.True(CBool(options.PictureBox6.Tag))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACustomPedChosenInTheDialogBecomesTheCharacterModel()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            Dim seen As New List(Of String)
+            ' While the dialogs are open, the user picks model ABCD in the ped list and presses OK,
+            ' then closes the message that confirms it.
+            Using answer As New Timer With {.Interval = 50}
+                AddHandler answer.Tick, Sub()
+                                            For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                If TypeOf open Is LineHelper Then
+                                                    Dim list As ListBox = open.Controls.OfType(Of ListBox)().Single()
+                                                    list.SelectedIndex = list.Items.Add("0000ABCD")
+                                                    seen.Add("ped")
+                                                    open.DialogResult = DialogResult.OK
+                                                ElseIf open IsNot launcher AndAlso open IsNot editor AndAlso open.Modal Then
+                                                    seen.Add("message")
+                                                    open.Close()
+                                                End If
+                                            Next
+                                        End Sub
+                answer.Start()
+                Raise(page.Button_CustomPed, "OnClick", EventArgs.Empty)
+            End Using
+            Assert.Equal({"ped", "message"}, seen)
+            Assert.Equal(&HABCDUI, editor.Save.SaveGame.PedModel)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextThatIsNotANumberInAnOutfitListIsNotWritten()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = SaveWithOutfitValues()
+            Dim page As VectorContext = OpenPage(editor, file)
+            Dim outfits As ClientScope = ShowTab(Of ClientScope)(page, page.TabItem_CustomOutfits)
+            EditCell(outfits.AdvTree_PW_PL, 0, "abc")
+            EditCell(outfits.AdvTree_PS_PL, 1, "")
+            Assert.Equal({5, 6}, editor.Save.Paths.bvi.lastCaption)
+            Assert.Equal({7, 8}, editor.Save.Paths.bvl.lastCaption)
+        End Using
+    End Sub
+
+End Class
