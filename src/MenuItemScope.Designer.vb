@@ -159,7 +159,7 @@ Partial Class MenuItemScope
         Me.LocationsDataGridView.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.LocationsDataGridView.RowHeadersVisible = False
         Me.LocationsDataGridView.SelectAllSignVisible = False
-        Me.LocationsDataGridView.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.LocationsDataGridView.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.LocationsDataGridView.Size = New System.Drawing.Size(1244, 511)
         Me.LocationsDataGridView.TabIndex = 35
         '

@@ -197,30 +197,150 @@ Public Class BlockPageTests
         End Using
     End Sub
 
+    ' J48: the bookmarks page lists the bookmark and checkpoint hash of its key first, then the records of the save's
+    ' partition groups in group order, each with its hash in eight hex digits; the header counts the rows.
     <Fact>
-    Public Sub Explore()
-        Dim msgs As New List(Of String)
+    Public Sub TheBookmarksPageListsTheKeyHashesAndThePartitionRecords()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            editor.CloneTreeNode(WriteTemp(BuildPhotoSave(5)))
-            Try
-                Dim page As PcitureStream = FindPage(Of PcitureStream)(editor.Panel_Pages)
-                Dim h As IntPtr = page.BlocksListView.Handle
-                page.BlocksListView.Items(0).Selected = True
-                msgs.Add("sel " & page.BlocksListView.SelectedItems.Count & " " & page.BlocksListView.Items(0).Selected & " " & page.BlocksListView.IsHandleCreated)
-                Click(page, "BlocksListView_SelectedIndexChanged")
-                msgs.Add("tip " & (page.SuperTooltip.GetSuperTooltip(page.ExtractButton) Is Nothing))
-            Catch ex As Exception
-                msgs.Add(ex.ToString())
-            End Try
-            Try
-                Dim bm As BookmarkScope = Nothing
-                msgs.Add(String.Join(";", Answering(DialogResult.Cancel, Sub() bm = New BookmarkScope(editor, "x"))))
-                msgs.Add("bm rows " & bm.DataGridViewX1.Rows.Count)
-            Catch ex As Exception
-                msgs.Add(ex.ToString())
-            End Try
+            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            Dim records As New Dictionary(Of UShort, Emulator.StoreLayout.SolutionScope)
+            Dim groups As Integer() = {113821, 113804, 113889}
+            For i As Integer = 0 To groups.Length - 1
+                records.Add(CUShort(i), New Emulator.StoreLayout.SolutionScope() With {.GroupId = ServerToken.GetHash(Hidden(groups(i))), .bwy = CUInt(&HA0 + i), .bxa = {CByte(i Mod 2), 0, 0, 0}, .Prealloc = New Byte(15) {}, .HashGroupId = New Byte(15) {}, .NameData = New Byte(15) {}})
+            Next
+            editor.Save.Editor.SpNmDctnry.Add(7UI, records)
+            Dim page As BookmarkScope = Nothing
+            Assert.Single(Answering(DialogResult.Cancel, Sub() page = New BookmarkScope(editor, "key")))
+            Assert.Equal({"00000000", "00000000", "000000A1", "000000A0", "000000A2"}, page.DataGridViewX1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
+            Assert.Equal("5", page.DataGridViewX1.Columns(0).HeaderText)
         End Using
-        IO.File.WriteAllText("/tmp/explore.txt", String.Join(vbLf, msgs))
+    End Sub
+
+    ' J49: an id applied to a profile goes into the map, the map is saved in its data file (a big-endian count, then per
+    ' entry the key, a 16-bit length and the ASCII text, its bytes reversed as the big-endian writer writes arrays), and a
+    ' new page reads it back: the same key is then known.
+    <Fact>
+    Public Sub TheProfileMapIsSavedInItsDataFileAndReadBack()
+        Dim dataFile As String = AppDomain.CurrentDomain.BaseDirectory & Hidden(36138)
+        IO.File.Delete(dataFile)
+        Try
+            Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+                editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+                Dim page As DriveLayout = FindPage(Of DriveLayout)(editor.Panel_Pages)
+                page.TextBoxX3.Text = "0000ABCD"
+                page.TextBoxX2.Text = "snap1"
+                Assert.Equal({Hidden(36403)}, Answering(DialogResult.OK, Sub() Click(page, "ButtonX4_Click")))
+                Assert.Equal({Hidden(36191)}, Answering(DialogResult.OK, Sub() Click(page, "ButtonX2_Click")))
+                Assert.Equal(New Byte() {0, 0, 0, 1, 0, 0, &HAB, &HCD, 0, 5, &H31, &H70, &H61, &H6E, &H73}, IO.File.ReadAllBytes(dataFile))
+                Using again As New DriveLayout(editor)
+                    again.TextBoxX3.Text = "ABCD"
+                    again.TextBoxX2.Text = "snap2"
+                    Assert.Equal({Hidden(36367)}, Answering(DialogResult.OK, Sub() Click(again, "ButtonX4_Click")))
+                    Answering(DialogResult.OK, Sub() Click(again, "ButtonX2_Click"))
+                End Using
+                Assert.Equal(New Byte() {0, 0, 0, 1, 0, 0, &HAB, &HCD, 0, 5, &H32, &H70, &H61, &H6E, &H73}, IO.File.ReadAllBytes(dataFile))
+            End Using
+        Finally
+            IO.File.Delete(dataFile)
+        End Try
+    End Sub
+
+    ' J50: pasted locations are listed, a confirmed delete removes the selected one, the current location is added with
+    ' the values the list was made with, and closing the list's window stores the locations: a new list shows them.
+    <Fact>
+    Public Sub SavedLocationsArePastedDeletedAddedAndStoredWhenTheWindowCloses()
+        Dim settings As String = SelectionContext.FilePath
+        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
+        Try
+            Dim scope As New MenuItemScope(1.5F, 2.5F, 3.5F, 4.5F)
+            Clipboard.SetText("Camp,10,20,30,40")
+            Click(scope, "ButtonItem1_Click")
+            Clipboard.SetText("Fort" & vbTab & "5" & vbTab & "6" & vbTab & "7" & vbTab & "8")
+            Click(scope, "ButtonItem1_Click")
+            Dim rows As DataGridViewRowCollection = scope.LocationsDataGridView.Rows
+            Assert.Equal({"Camp", "Fort"}, rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            Assert.Equal({10.0, 20.0, 30.0, 40.0}, Enumerable.Range(1, 4).Select(Function(i) CDbl(rows(0).Cells(i).Value)))
+            Dim handle As IntPtr = scope.LocationsDataGridView.Handle
+            scope.LocationsDataGridView.ClearSelection()
+            rows(1).Selected = True
+            Assert.Single(Answering(DialogResult.Yes, Sub() Click(scope, "DeleteButton_Click")))
+            Click(scope, "AddCurrentLocationButton_Click")
+            Dim added As DataGridViewRow = rows.Cast(Of DataGridViewRow)().Last(Function(r) Not r.IsNewRow)
+            Assert.Equal({1.5, 2.5, 3.5, 4.5}, Enumerable.Range(1, 4).Select(Function(i) CDbl(added.Cells(i).Value)))
+            Assert.DoesNotContain("Fort", rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+            Dim window As Form = scope.ProcessProject()
+            window.Show()
+            window.Close()
+            Assert.True(scope.IsDisposed)
+            Using reloaded As New MenuItemScope(0, 0, 0, 0)
+                Dim names As String() = reloaded.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+                Assert.Contains("Camp", names)
+                Assert.DoesNotContain("Fort", names)
+                Dim camp As DataGridViewRow = reloaded.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "Camp")
+                Assert.Equal({10.0, 20.0, 30.0, 40.0}, Enumerable.Range(1, 4).Select(Function(i) CDbl(camp.Cells(i).Value)))
+            End Using
+        Finally
+            SelectionContext.FilePath = settings
+        End Try
+    End Sub
+
+    ' J51: a profile entry tile switched on adds its entry to the save's profile entries, a value applied through it is the
+    ' entry's value, the counter of its list counts the list's files the save holds, and switched off the entry is gone.
+    <Fact>
+    Public Sub AProfileEntryTileTogglesItsEntryAndItsListCountsIt()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), window As New Form()
+            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            Dim key As UInteger = Jenkins.OneAtATime("data\photo.bin")
+            Dim list As New XmlFileDictionary(editor, "Files", 2)
+            window.Controls.Add(list)
+            XmlFileLists.GetFiles(window).Add("photo", New WindowStack("\Data\Photo.bin"))
+            XmlFileLists.GetFiles(window).Add("other", New WindowStack("\Data\Other.bin"))
+            Dim tile As New OptionsDictionary(editor, "Photo", New WindowStack("0x" & key.ToString("X8")))
+            list.Controls.Add(tile)
+            tile.SetPresent(True)
+            Assert.True(tile.IsEnabled())
+            Assert.True(tile.Apply(3))
+            Assert.Equal(3UI, editor.Profile.Entries.Find(key).Value)
+            Assert.Equal(3UI, tile.GetValue())
+            tile.UpdateImage()
+            tile.RefreshParent()
+            Assert.Equal("12", list.Label_Count.Text)
+            tile.SetPresent(False)
+            Assert.Null(editor.Profile.Entries.Find(key))
+            Assert.False(tile.IsEnabled())
+            Assert.False(tile.SetValue(1))
+            tile.RefreshParent()
+            Assert.Equal("02", list.Label_Count.Text)
+        End Using
+    End Sub
+
+    ' J53: the slot list offers twenty slots, the last the autosave, and Submit closes the dialog with OK.
+    <Fact>
+    Public Sub TheLastSaveSlotIsTheAutosaveAndSubmitAnswersOk()
+        Using dialog As New TreeNodeManager()
+            Assert.Equal(20, dialog.SaveSlotComboBox.Items.Count)
+            dialog.SaveSlotComboBox.SelectedIndex = 19
+            Assert.Equal("Slot 20 - (AutoSave)", dialog.SaveSlotComboBox.Text)
+            Assert.Equal("SRDR30019", dialog.ckv())
+            Click(dialog, "OKButtonX_Click")
+            Assert.Equal(DialogResult.OK, dialog.DialogResult)
+        End Using
+    End Sub
+
+    ' J54: the hash box takes hex digits of either case and backspace, and refuses any other key; Submit answers OK.
+    <Fact>
+    Public Sub TheHashEntryRefusesKeysThatAreNotHexAndSubmitAnswersOk()
+        Using dialog As New StreamStream()
+            Dim refused As Func(Of Char, Boolean) = Function(key)
+                                                        Dim args As New KeyPressEventArgs(key)
+                                                        dialog.GetType().GetMethod("TextBox_Hash_KeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dialog, New Object() {dialog.TextBox_Hash, args})
+                                                        Return args.Handled
+                                                    End Function
+            Assert.All("0189abcdefABCDEF" & vbBack, Sub(key) Assert.False(refused(key), key))
+            Assert.All("gGxz -.", Sub(key) Assert.True(refused(key), key))
+            Click(dialog, "Button_Submit_Click")
+            Assert.Equal(DialogResult.OK, dialog.DialogResult)
+        End Using
     End Sub
 
 End Class
