@@ -86,7 +86,7 @@ End Class
 Friend NotInheritable Class CommandTree
     Protected Friend Shared ReadOnly lastCaption As CommandTree
     Friend Shared Function ProcessProject() As Global.System.Drawing.Color
-        Return Global.System.Drawing.Color.Transparent
+        Return Global.System.Drawing.Color.White
     End Function
 End Class
 Friend NotInheritable Class CommandTreeRegistryOptions

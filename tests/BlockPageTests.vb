@@ -140,7 +140,7 @@ Public Class BlockPageTests
     ' entries whose text holds it.
     <Fact>
     Public Sub TheBlocksPageListsBlocksAndEntriesAndASearchNarrowsThem()
-        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
             editor.CloneTreeNode(WriteTemp(BuildPhotoSave(5)))
             Dim page As NodeLoader = FindPage(Of NodeLoader)(editor.Panel_Pages)
             Assert.Equal({"save", "photos"}, page.AdvTree_Blocks.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) n.Text))
@@ -162,7 +162,7 @@ Public Class BlockPageTests
     ' the new bytes.
     <Fact>
     Public Sub AReplacedEntryIsInTheSavedFile()
-        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
             Dim file As String = WriteTemp(BuildPhotoSave(5))
             editor.CloneTreeNode(file)
             Dim page As NodeLoader = FindPage(Of NodeLoader)(editor.Panel_Pages)
@@ -186,7 +186,7 @@ Public Class BlockPageTests
     ' J47: declining the replace warning leaves the entry as it was.
     <Fact>
     Public Sub DecliningTheReplaceWarningChangesNothing()
-        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
             editor.CloneTreeNode(WriteTemp(BuildPhotoSave(5)))
             Dim page As NodeLoader = FindPage(Of NodeLoader)(editor.Panel_Pages)
             Click(page, "AdvTree_Blocks_NodeClick", New DevComponents.AdvTree.TreeNodeMouseEventArgs(page.AdvTree_Blocks.Nodes(1), MouseButtons.Left, 1, 0, 0))
@@ -201,7 +201,7 @@ Public Class BlockPageTests
     ' partition groups in group order, each with its hash in eight hex digits; the header counts the rows.
     <Fact>
     Public Sub TheBookmarksPageListsTheKeyHashesAndThePartitionRecords()
-        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
             editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
             Dim records As New Dictionary(Of UShort, Emulator.StoreLayout.SolutionScope)
             Dim groups As Integer() = {113821, 113804, 113889}
@@ -224,9 +224,9 @@ Public Class BlockPageTests
         Dim dataFile As String = AppDomain.CurrentDomain.BaseDirectory & Hidden(36138)
         IO.File.Delete(dataFile)
         Try
-            Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
                 editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
-                Dim page As DriveLayout = FindPage(Of DriveLayout)(editor.Panel_Pages)
+                Dim page As New DriveLayout(editor)
                 page.TextBoxX3.Text = "0000ABCD"
                 page.TextBoxX2.Text = "snap1"
                 Assert.Equal({Hidden(36403)}, Answering(DialogResult.OK, Sub() Click(page, "ButtonX4_Click")))
@@ -288,7 +288,7 @@ Public Class BlockPageTests
     ' entry's value, the counter of its list counts the list's files the save holds, and switched off the entry is gone.
     <Fact>
     Public Sub AProfileEntryTileTogglesItsEntryAndItsListCountsIt()
-        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), window As New Form()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1), window As New Form()
             editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
             Dim key As UInteger = Jenkins.OneAtATime("data\photo.bin")
             Dim list As New XmlFileDictionary(editor, "Files", 2)
@@ -340,6 +340,20 @@ Public Class BlockPageTests
             Assert.All("gGxz -.", Sub(key) Assert.True(refused(key), key))
             Click(dialog, "Button_Submit_Click")
             Assert.Equal(DialogResult.OK, dialog.DialogResult)
+        End Using
+    End Sub
+
+    ' The text window takes its caption, and the Submit button's text when one is given; Submit answers OK.
+    <Fact>
+    Public Sub TheTextWindowTakesItsCaptionAndButtonTextAndSubmitAnswersOk()
+        Using window As New DriveTree(SystemIcons.Information, "Caption", "Apply")
+            Assert.Equal("Caption", window.Text)
+            Assert.Equal("Apply", window.Button_Submit.Text)
+            Click(window, "Button_Submit_Click")
+            Assert.Equal(DialogResult.OK, window.DialogResult)
+        End Using
+        Using window As New DriveTree(Nothing, "Caption")
+            Assert.Equal(Hidden(15724), window.Button_Submit.Text)
         End Using
     End Sub
 
