@@ -80,10 +80,10 @@ Partial Class DriveLayout
         Me.TextBoxX1.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
         Me.TextBoxX1.DisabledBackColor = System.Drawing.Color.White
         Me.TextBoxX1.ForeColor = System.Drawing.Color.Black
-        Me.TextBoxX1.Location = New System.Drawing.Point(0, 0)
+        Me.TextBoxX1.Location = New System.Drawing.Point(0, 26)
         Me.TextBoxX1.Multiline = True
         Me.TextBoxX1.Name = "TextBoxX1"
-        Me.TextBoxX1.Size = New System.Drawing.Size(917, 440)
+        Me.TextBoxX1.Size = New System.Drawing.Size(305, 26)
         Me.TextBoxX1.TabIndex = 3
         '
         'ButtonX3
@@ -150,11 +150,11 @@ Partial Class DriveLayout
         Me.DataGridViewX1.DefaultCellStyle = DataGridViewCellStyle2
         Me.DataGridViewX1.EnableHeadersVisualStyles = False
         Me.DataGridViewX1.GridColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(229, Byte), Integer))
-        Me.DataGridViewX1.Location = New System.Drawing.Point(0, 0)
+        Me.DataGridViewX1.Location = New System.Drawing.Point(0, 52)
         Me.DataGridViewX1.MultiSelect = False
         Me.DataGridViewX1.Name = "DataGridViewX1"
         Me.DataGridViewX1.RowHeadersVisible = False
-        Me.DataGridViewX1.Size = New System.Drawing.Size(917, 440)
+        Me.DataGridViewX1.Size = New System.Drawing.Size(917, 388)
         Me.DataGridViewX1.TabIndex = 2
         '
         'Column1
@@ -193,10 +193,10 @@ Partial Class DriveLayout
         Me.TextBoxX3.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
         Me.TextBoxX3.DisabledBackColor = System.Drawing.Color.White
         Me.TextBoxX3.ForeColor = System.Drawing.Color.Black
-        Me.TextBoxX3.Location = New System.Drawing.Point(912, 223)
+        Me.TextBoxX3.Location = New System.Drawing.Point(305, 26)
         Me.TextBoxX3.Multiline = True
         Me.TextBoxX3.Name = "TextBoxX3"
-        Me.TextBoxX3.Size = New System.Drawing.Size(917, 440)
+        Me.TextBoxX3.Size = New System.Drawing.Size(306, 26)
         Me.TextBoxX3.TabIndex = 4
         Me.TextBoxX3.WatermarkText = "ProfileSGID"
         '
@@ -210,10 +210,10 @@ Partial Class DriveLayout
         Me.TextBoxX2.Border.CornerType = DevComponents.DotNetBar.eCornerType.Rounded
         Me.TextBoxX2.DisabledBackColor = System.Drawing.Color.White
         Me.TextBoxX2.ForeColor = System.Drawing.Color.Black
-        Me.TextBoxX2.Location = New System.Drawing.Point(912, 0)
+        Me.TextBoxX2.Location = New System.Drawing.Point(611, 26)
         Me.TextBoxX2.Multiline = True
         Me.TextBoxX2.Name = "TextBoxX2"
-        Me.TextBoxX2.Size = New System.Drawing.Size(917, 440)
+        Me.TextBoxX2.Size = New System.Drawing.Size(306, 26)
         Me.TextBoxX2.TabIndex = 4
         Me.TextBoxX2.WatermarkText = "SnapId"
         '
