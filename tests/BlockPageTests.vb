@@ -90,9 +90,10 @@ Public Class BlockPageTests
     End Sub
 
     ' J46: what the export and replace buttons do without their file dialogs: a selection names its pictures in the
-    ' buttons' tips, and an export with nothing selected only sets the status back.
+    ' buttons' tips, an export with nothing selected only sets the status back, and a replace with nothing selected asks
+    ' for one photo.
     <Fact>
-    Public Sub SelectedPhotosAreNamedInTheButtonTipsAndAnExportOfNothingOnlyResetsTheStatus()
+    Public Sub SelectedPhotosAreNamedInTheButtonTipsAndNothingSelectedIsNeitherExportedNorReplaced()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(WriteTemp(BuildPhotoSave(5)))
             Dim page As PcitureStream = FindPage(Of PcitureStream)(editor.Panel_Pages)
@@ -111,6 +112,8 @@ Public Class BlockPageTests
             first.Selected = False
             second.Selected = False
             Click(page, "ExtractButton_Click")
+            Assert.Equal("就绪", editor.StatusLabel.Text)
+            Assert.Equal({"错误"}, Answering(DialogResult.OK, Sub() Click(page, "ReplaceButton_Click")))
             Assert.Equal("就绪", editor.StatusLabel.Text)
         End Using
     End Sub
@@ -155,6 +158,14 @@ Public Class BlockPageTests
                 Threading.Thread.Sleep(10)
             End While
             Assert.Equal({"000002587"}, page.AdvTree_Entries.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) n.Text))
+            page.TextBox_Search.Text = "zz"
+            deadline = DateTime.Now.AddSeconds(5)
+            While page.LabelX1.Text <> "0" AndAlso DateTime.Now < deadline
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            End While
+            Assert.Empty(page.AdvTree_Entries.Nodes)
+            Assert.True(page.Label_Panel_Empty.Visible)
         End Using
     End Sub
 
@@ -242,6 +253,47 @@ Public Class BlockPageTests
             End Using
         Finally
             IO.File.Delete(dataFile)
+        End Try
+    End Sub
+
+    ' J49: without a data file the export opens no dialog; a confirmed reload reads the file again, so an id applied but not
+    ' saved is forgotten.
+    <Fact>
+    Public Sub WithoutADataFileTheExportDoesNothingAndAReloadForgetsAnIdNotSaved()
+        Dim dataFile As String = AppDomain.CurrentDomain.BaseDirectory & Hidden(36138)
+        IO.File.Delete(dataFile)
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
+            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            Using page As New DriveLayout(editor)
+                Assert.Empty(Answering(DialogResult.OK, Sub() Click(page, "ButtonX3_Click")))
+                page.TextBoxX3.Text = "12"
+                page.TextBoxX2.Text = "snap"
+                Assert.Equal({Hidden(36403)}, Answering(DialogResult.OK, Sub() Click(page, "ButtonX4_Click")))
+                Assert.Equal({Hidden(36220), Hidden(36302)}, Answering(DialogResult.Yes, Sub() Click(page, "ButtonX1_Click")))
+                Assert.Equal({Hidden(36403)}, Answering(DialogResult.OK, Sub() Click(page, "ButtonX4_Click")))
+            End Using
+        End Using
+        Assert.False(IO.File.Exists(dataFile))
+    End Sub
+
+    ' J50: a pasted location short of fields is added with zeros for the rest after a warning; one with a field that is not
+    ' a number is not added.
+    <Fact>
+    Public Sub APastedLocationShortOfFieldsIsAddedAfterAWarningAndOneNotANumberIsNot()
+        Dim settings As String = SelectionContext.FilePath
+        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
+        Try
+            Using scope As New MenuItemScope(0, 0, 0, 0)
+                Clipboard.SetText("Short,7")
+                Assert.Single(Answering(DialogResult.OK, Sub() Click(scope, "ButtonItem1_Click")))
+                Clipboard.SetText("Bad,x,1,2,3")
+                Assert.Empty(Answering(DialogResult.OK, Sub() Click(scope, "ButtonItem1_Click")))
+                Dim rows As DataGridViewRow() = scope.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToArray()
+                Assert.Equal({"Short"}, rows.Select(Function(r) CStr(r.Cells(0).Value)))
+                Assert.Equal({7.0, 0.0, 0.0, 0.0}, Enumerable.Range(1, 4).Select(Function(i) CDbl(rows(0).Cells(i).Value)))
+            End Using
+        Finally
+            SelectionContext.FilePath = settings
         End Try
     End Sub
 
