@@ -872,6 +872,13 @@ Namespace DevComponents.AdvTree
             Return n.TileLabel
         End Function
 
+        ''' <summary>The colour of node text: the NodeStyle's TextColor when it sets one, else ForeColor.</summary>
+        Private ReadOnly Property NodeForeColor As Color
+            Get
+                Return If(NodeStyle IsNot Nothing AndAlso Not NodeStyle.TextColor.IsEmpty, NodeStyle.TextColor, ForeColor)
+            End Get
+        End Property
+
         Private Sub UpdateTile(ByVal n As Node)
             Dim lbl As Label = n.TileLabel
             Dim sel As Boolean = _selected.Contains(n)
@@ -880,7 +887,7 @@ Namespace DevComponents.AdvTree
             lbl.Image = n.Image
             lbl.Padding = New Padding(If(n.Image Is Nothing, 4, n.Image.Width + 8), 0, 4, 0)
             lbl.BackColor = If(sel, SystemColors.Highlight, Color.Transparent)
-            lbl.ForeColor = If(sel, SystemColors.HighlightText, ForeColor)
+            lbl.ForeColor = If(sel, SystemColors.HighlightText, NodeForeColor)
         End Sub
 
         '---- tree view rows ----
@@ -946,7 +953,7 @@ Namespace DevComponents.AdvTree
                 If y > clientH Then Exit For
                 Dim n As Node = _rows(i)
                 Dim sel As Boolean = _selected.Contains(n)
-                Dim fore As Color = If(sel, SystemColors.HighlightText, ForeColor)
+                Dim fore As Color = If(sel, SystemColors.HighlightText, NodeForeColor)
                 If sel Then g.FillRectangle(SystemBrushes.Highlight, ox, y, Math.Max(_treePane.AutoScrollMinSize.Width, _treePane.ClientSize.Width), rowH)
                 For c As Integer = 0 To Math.Min(cols.Count, n.Cells.Count) - 1
                     Dim x As Integer = cols(c).X + ox, w As Integer = cols(c).Width

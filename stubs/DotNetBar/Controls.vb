@@ -13,6 +13,8 @@ Namespace DevComponents.DotNetBar
 
         Public Sub New()
             TextImageRelation = TextImageRelation.ImageBeforeText
+            ' A ButtonX draws its own face (its ColorTable), so it does not take its parent's background.
+            BackColor = SystemColors.Control
         End Sub
 
         Public Property ColorTable As eButtonColor
