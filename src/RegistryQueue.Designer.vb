@@ -50,7 +50,7 @@ Partial Class RegistryQueue
         Me.StatusPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.StatusPanel.Location = New System.Drawing.Point(0, 607)
         Me.StatusPanel.Name = "StatusPanel"
-        Me.StatusPanel.Size = New System.Drawing.Size(1004, 33)
+        Me.StatusPanel.Size = New System.Drawing.Size(1336, 33)
         Me.StatusPanel.Style.Alignment = System.Drawing.StringAlignment.Center
         Me.StatusPanel.Style.BackColor1.Color = System.Drawing.Color.White
         Me.StatusPanel.Style.BackColor2.Color = System.Drawing.Color.White
@@ -67,7 +67,7 @@ Partial Class RegistryQueue
         Me.StatusLabel.Location = New System.Drawing.Point(33, 0)
         Me.StatusLabel.Name = "StatusLabel"
         Me.StatusLabel.PaddingLeft = 6
-        Me.StatusLabel.Size = New System.Drawing.Size(971, 33)
+        Me.StatusLabel.Size = New System.Drawing.Size(1303, 33)
         Me.StatusLabel.TabIndex = 1
         '
         'StatusIconPanel
@@ -93,7 +93,7 @@ Partial Class RegistryQueue
         Me.MenuPanel.Dock = System.Windows.Forms.DockStyle.Left
         Me.MenuPanel.Location = New System.Drawing.Point(0, 0)
         Me.MenuPanel.Name = "MenuPanel"
-        Me.MenuPanel.Size = New System.Drawing.Size(240, 607)
+        Me.MenuPanel.Size = New System.Drawing.Size(240, 778)
         Me.MenuPanel.Style.BackColor1.Color = System.Drawing.Color.White
         Me.MenuPanel.Style.BackColor2.Color = System.Drawing.Color.White
         Me.MenuPanel.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
@@ -109,7 +109,7 @@ Partial Class RegistryQueue
         Me.Panel_Pages.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel_Pages.Location = New System.Drawing.Point(0, 330)
         Me.Panel_Pages.Name = "Panel_Pages"
-        Me.Panel_Pages.Size = New System.Drawing.Size(240, 277)
+        Me.Panel_Pages.Size = New System.Drawing.Size(240, 448)
         Me.Panel_Pages.Style.BackColor1.Color = System.Drawing.Color.Transparent
         Me.Panel_Pages.Style.BackColor2.Color = System.Drawing.Color.Transparent
         Me.Panel_Pages.TabIndex = 1
@@ -135,7 +135,7 @@ Partial Class RegistryQueue
         Me.Panel_Host.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel_Host.Location = New System.Drawing.Point(240, 0)
         Me.Panel_Host.Name = "Panel_Host"
-        Me.Panel_Host.Size = New System.Drawing.Size(764, 607)
+        Me.Panel_Host.Size = New System.Drawing.Size(1096, 778)
         Me.Panel_Host.Style.BackColor1.Color = System.Drawing.Color.White
         Me.Panel_Host.Style.BackColor2.Color = System.Drawing.Color.White
         Me.Panel_Host.Style.GradientAngle = 90
@@ -150,7 +150,7 @@ Partial Class RegistryQueue
         Me.LoadingPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LoadingPanel.Location = New System.Drawing.Point(0, 0)
         Me.LoadingPanel.Name = "LoadingPanel"
-        Me.LoadingPanel.Size = New System.Drawing.Size(1004, 607)
+        Me.LoadingPanel.Size = New System.Drawing.Size(1336, 778)
         Me.LoadingPanel.Style.BackColor1.Color = System.Drawing.Color.White
         Me.LoadingPanel.Style.BackColor2.Color = System.Drawing.Color.White
         Me.LoadingPanel.Style.GradientAngle = 90
@@ -176,7 +176,7 @@ Partial Class RegistryQueue
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1004, 640)
+        Me.ClientSize = New System.Drawing.Size(1336, 811)
         Me.Controls.Add(Me.Panel_Host)
         Me.Controls.Add(Me.MenuPanel)
         Me.Controls.Add(Me.LoadingPanel)
