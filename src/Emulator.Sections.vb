@@ -1,4 +1,4 @@
-Partial Public NotInheritable Class Emulator
+﻿Partial Public NotInheritable Class Emulator
 
     ''' <summary>
     ''' The blocks of the opened save; sections reach their block through ProcessProject(index).
@@ -154,6 +154,7 @@ Partial Public NotInheritable Class Emulator
     Public Sub Save()
         axg.SaveSettings()
         axi.cnh()
+        axb.Pack()
         axh.ProcessProject()
         aww.Save()
         awx.Save()
@@ -593,6 +594,30 @@ Partial Public NotInheritable Class Emulator
             bpm = New Dictionary(Of UInteger, Dictionary(Of UShort, SolutionScope))()
             bpn = New Dictionary(Of UInteger, String)()
             firstGenerator = New Dictionary(Of UInteger, String)()
+            ' The slot records of the header entry Pack writes back, in the order its new-slot branch
+            ' appends them: bwx and bxb keep the places of bwy and bxc, the group is bwy, the key
+            ' propStoreAvailable.
+            Dim header As Integer = bpk.ProcessProject(AspectResolver.ProcessProject(82831))
+            If bpk.Entries.ContainsKey(header) Then
+                Dim reader As IconToken.DirectoryFactory = bpk.Entries(header).ProcessProject(True)
+                While reader.DeployPackage + 20 <= reader.ProcessProject()
+                    Dim slot As New SolutionScope()
+                    slot.lastCaption = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                    slot.firstGenerator = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                    slot.bwv = New Byte() {}
+                    slot.firstOutput = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                    slot.propStoreAvailable = reader.clw(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                    slot.bww = New Byte() {}
+                    slot.bwx = reader.DeployPackage
+                    slot.bwy = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                    slot.bwz = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                    slot.bxa = New Byte() {}
+                    slot.bxb = reader.DeployPackage
+                    slot.bxc = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                    If Not bpm.ContainsKey(slot.bwy) Then bpm.Add(slot.bwy, New Dictionary(Of UShort, SolutionScope)())
+                    If Not bpm(slot.bwy).ContainsKey(slot.propStoreAvailable) Then bpm(slot.bwy).Add(slot.propStoreAvailable, slot)
+                End While
+            End If
         End Sub
 
         ''' <summary>

@@ -1,0 +1,186 @@
+Imports System.Reflection
+Imports RedDeadRedemptionSaveEditor
+
+' The inventory page (DeploymentDictionary with its StoreType tiles), the item list (DockingPaneResolver),
+' the weapons page (DockingPaneInfo with NodeEventArgs and ContextHelper) and the cards (PluginLayout,
+' PathHelper), each created as the editor creates it on a built save, driven through the handler a user
+' triggers, and checked on the save written and loaded again.
+Public Class InventoryPageTests
+
+#Region "Built saves, the editor and the user's actions"
+
+    ''' <summary>
+    ''' One slot record of the header entry (section 6), big-endian, in the order StoreLayout reads it.
+    ''' </summary>
+    Private Shared Function Slot(ByVal key As UShort, ByVal item As UInteger, ByVal place As UInteger, ByVal count As UInteger) As Byte()
+        Dim parts As New List(Of Byte())
+        parts.Add(BitConverter.GetBytes(CUShort(0)))
+        parts.Add(BitConverter.GetBytes(CUShort(0)))
+        parts.Add(BitConverter.GetBytes(CUShort(0)))
+        parts.Add(BitConverter.GetBytes(key))
+        parts.Add(BitConverter.GetBytes(item))
+        parts.Add(BitConverter.GetBytes(place))
+        parts.Add(BitConverter.GetBytes(count))
+        Return parts.SelectMany(Function(part) part.Reverse()).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The built save of SaveModelTests with the given entries' bytes replaced.
+    ''' </summary>
+    Private Shared Function BuildSave(ByVal entries As Dictionary(Of Integer, Byte())) As Byte()
+        Dim blocks As Emulator.FileQueue() = SaveFile.Read(SaveModelTests.BuildSave())
+        For Each entry As KeyValuePair(Of Integer, Byte()) In entries
+            blocks(0).GetStack().Entries(entry.Key).Data = entry.Value
+        Next
+        Return SaveFile.Write(blocks)
+    End Function
+
+    ''' <summary>
+    ''' Two items (&H1111 x3 and &H2222 x5) and one empty slot.
+    ''' </summary>
+    Private Shared Function InventorySave() As Byte()
+        Return BuildSave(New Dictionary(Of Integer, Byte()) From {{6, Slot(1, &H1111UI, &HA1UI, 3).Concat(Slot(2, &H2222UI, &HA2UI, 5)).Concat(Slot(3, 0UI, 0UI, 0)).ToArray()}})
+    End Function
+
+    Private Shared Function WriteTemp(ByVal data As Byte()) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(file, data)
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' The editor with the save opened from a file, as the menu's open entry does.
+    ''' </summary>
+    Private Shared Function OpenEditor(ByVal launcher As VectorService, ByVal data As Byte(), ByRef file As String) As RegistryQueue
+        Dim editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+        file = WriteTemp(data)
+        editor.CloneTreeNode(file)
+        Assert.NotNull(editor.Save)
+        Return editor
+    End Function
+
+    ''' <summary>
+    ''' The page of this class the editor created for the open save.
+    ''' </summary>
+    Private Shared Function FindPage(Of T As Control)(ByVal editor As RegistryQueue) As T
+        Dim pages As List(Of Control) = CType(GetType(RegistryQueue).GetField("pages", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(editor), List(Of Control))
+        Return pages.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>
+    ''' Runs the handler a user's click (or other event) runs.
+    ''' </summary>
+    Private Shared Sub Raise(ByVal target As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, New Object() {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function Field(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+
+    ''' <summary>
+    ''' Answers the modal windows the next action opens, one answer per window in the order they open
+    ''' (a message box or a dialog of the program), then runs the action.
+    ''' </summary>
+    Private Shared Sub Answering(ByVal answers As Global.System.Action(Of Form)(), ByVal action As Global.System.Action)
+        Dim pending As New Queue(Of Global.System.Action(Of Form))(answers)
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Using timer As New Timer() With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each window As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                           If pending.Count > 0 AndAlso window.Visible AndAlso seen.Add(window) Then pending.Dequeue()(window)
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Assert.Empty(pending)
+    End Sub
+
+    Private Shared Function Reply(ByVal result As DialogResult) As Global.System.Action(Of Form)
+        Return Sub(window) window.DialogResult = result
+    End Function
+
+    ''' <summary>
+    ''' Lets the page's timers run for a while (the search waits for the typing to stop).
+    ''' </summary>
+    Private Shared Sub Wait(ByVal milliseconds As Integer)
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        While watch.ElapsedMilliseconds < milliseconds
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' Saves as the editor's save does and opens the written file again.
+    ''' </summary>
+    Private Shared Function SaveAndReload(ByVal editor As RegistryQueue, ByVal file As String) As Emulator
+        editor.GenerateConfig()
+        Assert.NotEqual(Drawing.Color.Firebrick, editor.StatusLabel.ForeColor)
+        Return SaveModelTests.Open(IO.File.ReadAllBytes(file))
+    End Function
+
+    Private Shared Function Tiles(ByVal page As DeploymentDictionary) As List(Of StoreType)
+        Return CType(Field(page, "filteredNodes"), List(Of StoreType))
+    End Function
+
+#End Region
+
+#Region "J36 inventory"
+
+    <Fact>
+    Public Sub InventoryACountRaisedOnItsTileIsSavedAndLoadsAgain()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Assert.Equal({&H1111UI, &H2222UI}, Tiles(page).Select(Function(tile) tile.ID).OrderBy(Function(id) id))
+            Dim tile1 As StoreType = Tiles(page).Single(Function(tile) tile.ID = &H1111UI)
+            Raise(tile1, "Label_Increase_Click")
+            Raise(tile1, "Label_Increase_Click")
+            Raise(Tiles(page).Single(Function(tile) tile.ID = &H2222UI), "Label_Decrease_Click")
+            Dim saved As Emulator = SaveAndReload(editor, file)
+            Assert.Equal(5, saved.Inventory.GetCount(&H1111UI))
+            Assert.Equal(4, saved.Inventory.GetCount(&H2222UI))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InventoryMaxAllAfterYesSetsEveryItemToItsMaximumAndNoChangesNothing()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Answering({Reply(DialogResult.No)}, Sub() Raise(page, "Button_MaxAll_Click"))
+            Assert.Equal({3UI, 5UI}, Tiles(page).Select(Function(tile) tile.Count).OrderBy(Function(count) count))
+            Answering({Reply(DialogResult.Yes)}, Sub() Raise(page, "Button_MaxAll_Click"))
+            Dim saved As Emulator = SaveAndReload(editor, file)
+            Assert.Equal(9999, saved.Inventory.GetCount(&H1111UI))
+            Assert.Equal(9999, saved.Inventory.GetCount(&H2222UI))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InventoryAnItemPickedInTheAddDialogIsPutInAnEmptySlotAndSaved()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            ' The item name table comes from the resource package, which is absent: the test gives it.
+            editor.Save.Editor.GetItems()(&H3333UI) = "Lasso"
+            Dim pick As Global.System.Action(Of Form) = Sub(window)
+                                              Dim picker As ProcessLoader = CType(window, ProcessLoader)
+                                              Dim row As DataGridViewRow = picker.Grid_Items.Rows.Cast(Of DataGridViewRow)().Single()
+                                              row.Cells(0).Value = True
+                                              row.Cells(2).Value = "7"
+                                              picker.Button_Add.PerformClick()
+                                          End Sub
+            Answering({pick, Reply(DialogResult.OK)}, Sub() Raise(page, "Button_Add_Click"))
+            Assert.Contains(Tiles(page), Function(tile) tile.ID = &H3333UI AndAlso tile.Count = 7UI)
+            Dim saved As Emulator = SaveAndReload(editor, file)
+            Assert.Equal(7, saved.Inventory.GetCount(&H3333UI))
+            Assert.Equal(3, saved.Inventory.GetCount(&H1111UI))
+        End Using
+    End Sub
+
+#End Region
+
+End Class
