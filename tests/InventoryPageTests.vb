@@ -181,6 +181,46 @@ Public Class InventoryPageTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub InventoryACountStaysBetweenZeroAndItsMaximum()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Dim other As StoreType = Tiles(page).Single(Function(tile) tile.ID = &H2222UI)
+            For i As Integer = 1 To 6
+                Raise(other, "Label_Decrease_Click")
+            Next
+            Raise(other, "Decrease_Timer_Tick")
+            Assert.Equal(0UI, other.Count)
+            Answering({Reply(DialogResult.Yes)}, Sub() Raise(page, "Button_MaxAll_Click"))
+            Dim full As StoreType = Tiles(page).Single(Function(tile) tile.ID = &H1111UI)
+            Raise(full, "Label_Increase_Click")
+            Raise(full, "Increase_Timer_Tick")
+            Assert.Equal(full.Maximum, full.Count)
+            Assert.True(editor.Save.Inventory.SetCount(&H2222UI, 12345UI))
+            Assert.Equal(9999, editor.Save.Inventory.GetCount(&H2222UI))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InventorySearchShowsOnlyTheTilesWhoseNameHoldsTheText()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Assert.Equal(2, page.AdvTree_Inventory.Nodes.Count)
+            page.TextBox_Search.Text = "2222"
+            Wait(800)
+            Assert.Equal({&H2222UI}, page.AdvTree_Inventory.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(node) CType(node.Tag, StoreType).ID))
+            page.TextBox_Search.Text = "no such item"
+            Wait(800)
+            Assert.Empty(page.AdvTree_Inventory.Nodes)
+            Assert.Equal("[ EMPTY ]", page.Label_Panel_Empty.Text)
+            ' The hidden tiles are still written on save.
+            Raise(Tiles(page).Single(Function(tile) tile.ID = &H1111UI), "Label_Increase_Click")
+            Assert.Equal(4, SaveAndReload(editor, file).Inventory.GetCount(&H1111UI))
+        End Using
+    End Sub
+
 #End Region
 
 End Class
