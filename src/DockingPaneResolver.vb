@@ -267,6 +267,7 @@ Public NotInheritable Class DockingPaneResolver
                 Dim targetCell As Cell = selectedNode.Cells(2)
                 Dim newValue As Integer = SolutionFactory.ProcessProject(NodeInvoker.ProcessProject(dialog))
                 targetCell.Text = newValue.ToString()
+                CType(selectedNode.Tag, Emulator.StoreLayout.SolutionScope).bxc = CUInt(newValue)
                 ServerToken.cis()
             Next
         End If

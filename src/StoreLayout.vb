@@ -334,13 +334,13 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Shared Function cmi() As UInteger()
             Dim ids As UInteger() = New UInteger(6) {}
-            ids(0) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn1"))
-            ids(1) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn2"))
-            ids(2) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn3"))
-            ids(3) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn4"))
-            ids(4) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn5"))
-            ids(5) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn6"))
-            ids(6) = ServerToken.cik(ServerToken.DeployPackage("SteamIDJohn7"))
+            ids(0) = ServerToken.cik(SelectionContext.CloneTreeNode(ServerToken.DeployPackage("SteamIDJohn1")))
+            ids(1) = ServerToken.cik(SelectionContext.CloneTreeNode(ServerToken.DeployPackage("SteamIDJohn2")))
+            ids(2) = ServerToken.cik(SelectionContext.CloneTreeNode(ServerToken.DeployPackage("SteamIDJohn3")))
+            ids(3) = ServerToken.cik(SelectionContext.CloneTreeNode(ServerToken.DeployPackage("SteamIDJohn4")))
+            ids(4) = ServerToken.cik(SelectionContext.CloneTreeNode(ServerToken.DeployPackage("SteamIDJohn5")))
+            ids(5) = ServerToken.cik(SelectionContext.CloneTreeNode(ServerToken.DeployPackage("SteamIDJohn6")))
+            ids(6) = ServerToken.cik(SelectionContext.CloneTreeNode(ServerToken.DeployPackage("SteamIDJohn7")))
             Return ids
         End Function
         ''' <summary>

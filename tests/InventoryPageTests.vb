@@ -223,4 +223,94 @@ Public Class InventoryPageTests
 
 #End Region
 
+#Region "J37 item list"
+
+    ''' <summary>
+    ''' The inventory page writes the counts of the items it lists on save, so the item list's own
+    ''' edits are made on items it does not list (a count of 0): &H5555 and &H6666 beside &H1111 x3.
+    ''' </summary>
+    Private Shared Function ItemListSave() As Byte()
+        Return BuildSave(New Dictionary(Of Integer, Byte()) From {{6, Slot(1, &H1111UI, &HA1UI, 3).Concat(Slot(2, &H5555UI, &HA5UI, 0)).Concat(Slot(3, &H6666UI, &HA6UI, 0)).ToArray()}})
+    End Function
+
+    Private Shared Function ItemNode(ByVal page As DockingPaneResolver, ByVal item As UInteger) As DevComponents.AdvTree.Node
+        Return page.AdvTree_Inventory.Nodes.Cast(Of DevComponents.AdvTree.Node)().Single(Function(node) CType(node.Tag, Emulator.StoreLayout.SolutionScope).bwy = item)
+    End Function
+
+    <Fact>
+    Public Sub ItemListAValueEditedInItsCellIsSavedAndLoadsAgain()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, ItemListSave(), file)
+            Dim page As DockingPaneResolver = FindPage(Of DockingPaneResolver)(editor)
+            Dim node As DevComponents.AdvTree.Node = ItemNode(page, &H6666UI)
+            Raise(page, "AdvTree_Inventory_AfterCellEdit", New DevComponents.AdvTree.CellEditEventArgs(node.Cells(2), "42"))
+            Assert.Equal(42, SaveAndReload(editor, file).Inventory.GetCount(&H6666UI))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ItemListSetAllSelectedGivesEverySelectedItemTheDialogsValue()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, ItemListSave(), file)
+            Dim page As DockingPaneResolver = FindPage(Of DockingPaneResolver)(editor)
+            page.AdvTree_Inventory.SelectNode(ItemNode(page, &H5555UI), DevComponents.AdvTree.eTreeAction.Code)
+            Dim enter As Global.System.Action(Of Form) = Sub(window)
+                                                             CType(window, PluginSite).IntegerInput1.Value = 1
+                                                             Raise(window, "Button_Submit_Click")
+                                                         End Sub
+            Answering({enter}, Sub() Raise(page, "ButtonItem_SetAllSelected_Click"))
+            Assert.Equal("1", ItemNode(page, &H5555UI).Cells(2).Text)
+            Dim saved As Emulator = SaveAndReload(editor, file)
+            Assert.Equal(1, saved.Inventory.GetCount(&H5555UI))
+            Assert.Equal(0, saved.Inventory.GetCount(&H6666UI))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The replace dialog drops the first seven names of the item name table (from the resource
+    ''' package, absent here, so the test gives one).
+    ''' </summary>
+    Private Shared Sub GiveItemNames(ByVal editor As RegistryQueue)
+        For i As UInteger = 1 To 8
+            editor.Save.Editor.GetItems()(&H9000UI + i) = "Item " & i.ToString()
+        Next
+    End Sub
+
+    Private Shared Function ReplaceWith(ByVal hashText As String) As Global.System.Action(Of Form)
+        Return Sub(window)
+                   CType(window, PluginSettings).TextBoxX1.Text = hashText
+                   Raise(window, "SubmitButton_Click")
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub ItemListAReplacedItemIsSavedUnderItsNewHash()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            GiveItemNames(editor)
+            Dim page As DockingPaneResolver = FindPage(Of DockingPaneResolver)(editor)
+            page.AdvTree_Inventory.SelectNode(ItemNode(page, &H1111UI), DevComponents.AdvTree.eTreeAction.Code)
+            Answering({ReplaceWith("4444")}, Sub() Raise(page, "ButtonItem_Replace_Click"))
+            Dim saved As Emulator = SaveAndReload(editor, file)
+            Assert.Equal(3, saved.Inventory.GetCount(&H4444UI))
+            Assert.Equal(0, saved.Inventory.GetCount(&H1111UI))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ItemListAReplaceWithTextThatIsNoHashIsRefused()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            GiveItemNames(editor)
+            Dim page As DockingPaneResolver = FindPage(Of DockingPaneResolver)(editor)
+            page.AdvTree_Inventory.SelectNode(ItemNode(page, &H1111UI), DevComponents.AdvTree.eTreeAction.Code)
+            Answering({ReplaceWith("ZZ")}, Sub() Raise(page, "ButtonItem_Replace_Click"))
+            Assert.NotNull(ItemNode(page, &H1111UI))
+            Assert.Equal(3, SaveAndReload(editor, file).Inventory.GetCount(&H1111UI))
+        End Using
+    End Sub
+
+#End Region
+
+
 End Class
