@@ -23,13 +23,13 @@ Public NotInheritable Class ContextHelper
                     If e.RowIndex = flags.bzc.Count() Then
                         ' Cell text is left-padded to 8 characters and cut to its first 8, so
                         ' "123456789" is read as 12345678.
-                        flags.bzb = CUInt(CStr(Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(
+                        flags.bzb = CUInt("&H" & CStr(Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(
                             e.ColumnIndex).Value).PadLeft(8, "0"c).Substring(0, 8))
                         Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(e.ColumnIndex).Value =
                             flags.bzb.ToString("X").PadLeft(8, "0"c)
 
                     Else
-                        flags.bzc(e.RowIndex) = CUInt(CStr(
+                        flags.bzc(e.RowIndex) = CUInt("&H" & CStr(
                             Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(e.ColumnIndex).Value).PadLeft(8, "0"c).Substring(0, 8))
                         Me.DataGridView_WeaponFlags.Rows.Item(e.RowIndex).Cells(e.ColumnIndex).Value =
                             flags.bzc(e.RowIndex).ToString("X").PadLeft(8, "0"c)

@@ -53,7 +53,7 @@ Partial Public NotInheritable Class RegistryQueue
     Private Shared ReadOnly pagesRdr2 As String(,) = {
         {"VectorContext", "Character", "SearchPage", "GenerateConfig"},
         {"DeploymentDictionary", "Inventory", "CloneTreeNode", "ReduceImage"},
-        {"DockingPaneInfo", "Weapons", "CommitWeapons", ""},
+        {"DockingPaneInfo", "Weapons", "", "CommitWeapons"},
         {"DockingPaneResolver", "Items", "", "CloneTreeNode"},
         {"ProjectDictionary", "Horses", "", "PrintForm"},
         {"FunctionStream", "Camp", "DeployPackage", "CloneTreeNode"},

@@ -85,16 +85,36 @@ Public Class InventoryPageTests
     Private Shared Sub Answering(ByVal answers As Global.System.Action(Of Form)(), ByVal action As Global.System.Action)
         Dim pending As New Queue(Of Global.System.Action(Of Form))(answers)
         Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim unexpected As New List(Of String)
+        Dim failures As New List(Of Exception)
         Using timer As New Timer() With {.Interval = 50}
             AddHandler timer.Tick, Sub()
                                        For Each window As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                           If pending.Count > 0 AndAlso window.Visible AndAlso seen.Add(window) Then pending.Dequeue()(window)
+                                           If window.Visible AndAlso seen.Add(window) Then
+                                               If pending.Count > 0 Then
+                                                   ' Answered after this tick, so a window the answer opens is answered too.
+                                                   Dim answer As Global.System.Action(Of Form) = pending.Dequeue()
+                                                   window.BeginInvoke(New MethodInvoker(Sub()
+                                                                                            Try
+                                                                                                answer(window)
+                                                                                            Catch ex As Exception
+                                                                                                failures.Add(ex)
+                                                                                                window.DialogResult = DialogResult.Cancel
+                                                                                            End Try
+                                                                                        End Sub))
+                                               Else
+                                                   unexpected.Add(window.Text)
+                                                   window.DialogResult = DialogResult.Cancel
+                                               End If
+                                           End If
                                        Next
                                    End Sub
             timer.Start()
             action()
         End Using
+        If failures.Count > 0 Then Throw New Exception("The answer to a window failed.", failures(0))
         Assert.Empty(pending)
+        Assert.Empty(unexpected)
     End Sub
 
     Private Shared Function Reply(ByVal result As DialogResult) As Global.System.Action(Of Form)
@@ -312,5 +332,64 @@ Public Class InventoryPageTests
 
 #End Region
 
+
+#Region "J38 weapons"
+
+    ''' <summary>
+    ''' One weapon record of section &HA (64 bytes, big-endian): its hash at byte 16, its default
+    ''' flags at 28 and its eight flags from 32.
+    ''' </summary>
+    Private Shared Function Weapon(ByVal hash As UInteger, ByVal defaultFlags As UInteger, ByVal flags As UInteger()) As Byte()
+        Dim record As Byte() = New Byte(63) {}
+        Dim put As Global.System.Action(Of Integer, UInteger) = Sub(at, value) BitConverter.GetBytes(value).Reverse().ToArray().CopyTo(record, at)
+        put(16, hash)
+        put(28, defaultFlags)
+        For i As Integer = 0 To 7
+            put(32 + 4 * i, flags(i))
+        Next
+        Return record
+    End Function
+
+    ''' <summary>
+    ''' The weapon names come from the resource package, absent here: the test gives two.
+    ''' </summary>
+    Private Shared Sub GiveWeaponNames(ByVal weapons As Emulator.MenuLoader)
+        Dim titles As Dictionary(Of ToolbarDictionary, WindowStack) = CType(Field(weapons, "titles"), Dictionary(Of ToolbarDictionary, WindowStack))
+        titles.Add(New ToolbarDictionary(&HAAAA0001UI), New WindowStack("Revolver"))
+        titles.Add(New ToolbarDictionary(&HBBBB0002UI), New WindowStack("Rifle"))
+    End Sub
+
+    <Fact>
+    Public Sub WeaponsASwappedWeaponAndAnEditedFlagAreSavedAndLoadAgain()
+        Dim file As String = Nothing
+        Dim data As Byte() = BuildSave(New Dictionary(Of Integer, Byte()) From {{&HA, Weapon(&HAAAA0001UI, 7, {1, 2, 3, 4, 5, 6, 7, 8})}})
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, data, file)
+            GiveWeaponNames(editor.Save.Weapons)
+            Using page As New DockingPaneInfo(editor)
+                Dim row As NodeEventArgs = CType(page.AdvTree_Weapons.Nodes(0).HostedControl, NodeEventArgs)
+                Assert.Equal("Revolver", row.Label_CurrentWeapon.Text)
+                row.ComboBox_WeaponNew.SelectedItem = "Rifle"
+                Dim editFlag As Global.System.Action(Of Form) = Sub(window)
+                                                                    Dim grid As DataGridView = CType(window, ContextHelper).DataGridView_WeaponFlags
+                                                                    Assert.Equal(9, grid.Rows.Count)
+                                                                    Assert.Equal("00000002", grid.Rows(1).Cells(1).Value)
+                                                                    grid.Rows(1).Cells(1).Value = "000000FF"
+                                                                    Raise(window, "DataGridView_CellClick", New DataGridViewCellEventArgs(1, 1))
+                                                                    grid.Rows(8).Cells(1).Value = "00000010"
+                                                                    Raise(window, "DataGridView_CellClick", New DataGridViewCellEventArgs(1, 8))
+                                                                    window.DialogResult = DialogResult.OK
+                                                                End Sub
+                Answering({editFlag}, Sub() Raise(row, "FlagsButton_Click"))
+            End Using
+            Dim saved As Emulator.MenuLoader.ProcessTree = SaveAndReload(editor, file).Weapons.ProcessProject().Single()
+            ' The editor's own weapons page stays usable after the save.
+            Assert.False(FindPage(Of DockingPaneInfo)(editor).IsDisposed)
+            Assert.Equal(&HBBBB0002UI, saved.byx.ProcessProject())
+            Assert.Equal({1UI, &HFFUI, 3UI, 4UI, 5UI, 6UI, 7UI, 8UI}, saved.bzc)
+            Assert.Equal(&H10UI, saved.bzb)
+        End Using
+    End Sub
+
+#End Region
 
 End Class
