@@ -155,6 +155,7 @@
         axg.SaveSettings()
         axi.cnh()
         axb.Pack()
+        axj.Save()
         axh.ProcessProject()
         aww.Save()
         awx.Save()
@@ -206,6 +207,47 @@
         Private ReadOnly activators As New Dictionary(Of String, HashSet(Of UInteger))()
         Public Sub New(ByVal emulator As Emulator)
             owner = emulator
+            ' The card sets of section &HB, big-endian, 8 bytes each: the set id, then a flag word with
+            ' bit n for the collected card n (0 to 11) and bit 31 for the unlocked set.
+            Dim entry As BitmapStack.StubFactory = GetEntry()
+            If entry IsNot Nothing Then
+                Dim reader As IconToken.DirectoryFactory = entry.ProcessProject(True)
+                While reader.DeployPackage + 8 <= reader.ProcessProject()
+                    Dim cardSet As New ActivityResolver(CInt(reader.clu(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)))
+                    Dim flags As UInteger = reader.clu(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+                    For index As Integer = 0 To 11
+                        cardSet.SetCollected(index, (flags And (1UI << index)) <> 0)
+                    Next
+                    If (flags And &H80000000UI) <> 0 Then unlocked.Add(cardSet.Id)
+                    Sets.Add(cardSet)
+                End While
+            End If
+        End Sub
+
+        Private Function GetEntry() As BitmapStack.StubFactory
+            Dim stack As BitmapStack = owner.ProcessProject(0).GetStack()
+            Dim id As Integer = stack.ProcessProject(AspectResolver.ProcessProject(82906))
+            Return If(stack.Entries.ContainsKey(id), stack.Entries(id), Nothing)
+        End Function
+
+        ''' <summary>
+        ''' Writes the card sets back into their entry in the layout the constructor reads.
+        ''' </summary>
+        Public Sub Save()
+            Dim entry As BitmapStack.StubFactory = GetEntry()
+            If entry Is Nothing Then Return
+            Dim writer As New IconToken.VectorDesigner()
+            For Each cardSet As ActivityResolver In Sets
+                Dim flags As UInteger = If(unlocked.Contains(cardSet.Id), &H80000000UI, 0UI)
+                For index As Integer = 0 To 11
+                    If cardSet.GetCollected(index) Then flags = flags Or (1UI << index)
+                Next
+                writer.ProcessProject(CUInt(cardSet.Id), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                writer.ProcessProject(flags, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            Next
+            writer.Flush()
+            entry.bwf = writer.cmb()
+            writer.ProcessProject(True)
         End Sub
 
         ''' <summary>

@@ -60,6 +60,7 @@ Partial Public NotInheritable Class RegistryQueue
         {"QueueProvider", "World", "DeployPackage", ""},
         {"AspectDesigner", "Activities", "DeployPackage", "CloneTreeNode"},
         {"IconContext", "Compendium", "", ""},
+        {"DirectoryManager", "Cards", "", "ReduceImage"},
         {"Outline", "Statistics", "DeployPackage", "ReduceImage"},
         {"DriveLayout", "Profiles", "SearchPage", "GenerateConfig"},
         {"PcitureStream", "Photos", "", "Reset"},

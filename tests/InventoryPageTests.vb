@@ -392,4 +392,42 @@ Public Class InventoryPageTests
 
 #End Region
 
+#Region "J52 cards"
+
+    ''' <summary>
+    ''' One card set of section &HB (big-endian): its id, then bit n for the collected card n and bit
+    ''' 31 for the unlocked set.
+    ''' </summary>
+    Private Shared Function CardSet(ByVal id As UInteger, ByVal flags As UInteger) As Byte()
+        Return BitConverter.GetBytes(id).Reverse().Concat(BitConverter.GetBytes(flags).Reverse()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub CardsAnUnlockedSetAndACollectedCardAreSavedAndLoadAgain()
+        Dim file As String = Nothing
+        Dim data As Byte() = BuildSave(New Dictionary(Of Integer, Byte()) From {{&HB, CardSet(3, &H1UI).Concat(CardSet(4, &H80000FFFUI)).ToArray()}})
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, data, file)
+            Dim page As DirectoryManager = FindPage(Of DirectoryManager)(editor)
+            Dim tiles As PluginLayout() = page.CardTree.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(node) CType(node.Tag, PluginLayout)).ToArray()
+            Assert.Equal(2, tiles.Length)
+            Assert.False(tiles(0).SwitchButton_Unlocked.Value)
+            Assert.True(tiles(1).SwitchButton_Unlocked.Value)
+            tiles(0).SwitchButton_Unlocked.Value = True
+            ' A click on the set shows its header and its twelve cards.
+            Raise(tiles(0), "MainPanel_Click")
+            Dim cards As PathHelper() = page.CardTree.Nodes.Cast(Of DevComponents.AdvTree.Node)().Skip(1).Select(Function(node) CType(node.Tag, PathHelper)).ToArray()
+            Assert.Equal(12, cards.Length)
+            Assert.True(cards(0).SwitchButton_Completed.Value)
+            cards(5).SwitchButton_Completed.Value = True
+            cards(0).SwitchButton_Completed.Value = False
+            Assert.Equal("1", tiles(0).Label_CardCollected.Text.Substring(0, 1))
+            Dim saved As Emulator = SaveAndReload(editor, file)
+            Assert.True(saved.Cards.IsUnlocked(3))
+            Assert.Equal({False, False, False, False, False, True, False, False, False, False, False, False}, Enumerable.Range(0, 12).Select(Function(i) saved.Cards.Sets(0).GetCollected(i)))
+            Assert.Equal(12, saved.Cards.Sets(1).CollectedCount)
+        End Using
+    End Sub
+
+#End Region
+
 End Class
