@@ -946,7 +946,7 @@ Namespace DevComponents.AdvTree
                 If y > clientH Then Exit For
                 Dim n As Node = _rows(i)
                 Dim sel As Boolean = _selected.Contains(n)
-                Dim fore As Color = If(sel, SystemColors.HighlightText, ForeColor)
+                Dim fore As Color = If(sel, SystemColors.HighlightText, If(NodeStyle IsNot Nothing AndAlso Not NodeStyle.TextColor.IsEmpty, NodeStyle.TextColor, ForeColor))
                 If sel Then g.FillRectangle(SystemBrushes.Highlight, ox, y, Math.Max(_treePane.AutoScrollMinSize.Width, _treePane.ClientSize.Width), rowH)
                 For c As Integer = 0 To Math.Min(cols.Count, n.Cells.Count) - 1
                     Dim x As Integer = cols(c).X + ox, w As Integer = cols(c).Width
