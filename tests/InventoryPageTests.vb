@@ -122,15 +122,16 @@ Public Class InventoryPageTests
     End Function
 
     ''' <summary>
-    ''' Lets the page's timers run for a while (the search waits for the typing to stop).
+    ''' Lets the page's timers run until the condition holds (the search waits for the typing to stop).
     ''' </summary>
-    Private Shared Sub Wait(ByVal milliseconds As Integer)
+    Private Shared Function WaitUntil(ByVal condition As Func(Of Boolean)) As Boolean
         Dim watch As Stopwatch = Stopwatch.StartNew()
-        While watch.ElapsedMilliseconds < milliseconds
+        While Not condition() AndAlso watch.ElapsedMilliseconds < 10000
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End While
-    End Sub
+        Return condition()
+    End Function
 
     ''' <summary>
     ''' Saves as the editor's save does and opens the written file again.
@@ -229,10 +230,10 @@ Public Class InventoryPageTests
             Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
             Assert.Equal(2, page.AdvTree_Inventory.Nodes.Count)
             page.TextBox_Search.Text = "2222"
-            Wait(800)
+            Assert.True(WaitUntil(Function() page.AdvTree_Inventory.Nodes.Count = 1))
             Assert.Equal({&H2222UI}, page.AdvTree_Inventory.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(node) CType(node.Tag, StoreType).ID))
             page.TextBox_Search.Text = "no such item"
-            Wait(800)
+            Assert.True(WaitUntil(Function() page.AdvTree_Inventory.Nodes.Count = 0))
             Assert.Empty(page.AdvTree_Inventory.Nodes)
             Assert.Equal("[ EMPTY ]", page.Label_Panel_Empty.Text)
             ' The hidden tiles are still written on save.
