@@ -431,4 +431,49 @@ Public Class InventoryPageTests
 
 #End Region
 
+#Region "The slot and card set records the pages rest on"
+
+    <Fact>
+    Public Sub SlotsAndCardSetsAreWrittenBackInPlaceAndUnchangedOnesGiveTheSameBytes()
+        Dim header As Byte() = Slot(1, &H1111UI, &HA1UI, 3).Concat(Slot(2, &H2222UI, &HA2UI, 5)).Concat({CByte(9), CByte(9), CByte(9)}).ToArray()
+        Dim built As Byte() = BuildSave(New Dictionary(Of Integer, Byte()) From {{6, header}, {&HB, CardSet(3, &H80000001UI)}})
+        Dim model As Emulator = SaveModelTests.Open(built)
+        ' A trailing part shorter than a record is no slot.
+        Assert.Equal({&H1111UI, &H2222UI}, model.Inventory.GetItemIds().OrderBy(Function(id) id))
+        Assert.Equal(built, SaveModelTests.SaveBack(model))
+        Assert.True(model.Inventory.SetCount(&H2222UI, 1234UI))
+        Dim entry As Byte() = SaveFile.Read(SaveModelTests.SaveBack(model))(0).GetStack().Entries(6).Data
+        Dim expected As Byte() = CType(header.Clone(), Byte())
+        BitConverter.GetBytes(1234UI).Reverse().ToArray().CopyTo(expected, 36)
+        Assert.Equal(expected, entry)
+        ' An item the slots do not hold is not counted.
+        Assert.False(model.Inventory.SetCount(&H3333UI, 1UI))
+    End Sub
+
+    <Fact>
+    Public Sub InventoryAPickedItemIsRefusedWhenNoSlotIsFree()
+        Dim file As String = Nothing
+        Dim full As Byte() = BuildSave(New Dictionary(Of Integer, Byte()) From {{6, Slot(1, &H1111UI, &HA1UI, 3)}})
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, full, file)
+            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            editor.Save.Editor.GetItems()(&H3333UI) = "Lasso"
+            Dim message As String = Nothing
+            Dim pick As Global.System.Action(Of Form) = Sub(window)
+                                                            Dim picker As ProcessLoader = CType(window, ProcessLoader)
+                                                            picker.Grid_Items.Rows(0).Cells(0).Value = True
+                                                            Raise(picker, "Button_Add_Click")
+                                                        End Sub
+            Dim warning As Global.System.Action(Of Form) = Sub(window)
+                                                               message = window.Text
+                                                               window.DialogResult = DialogResult.OK
+                                                           End Sub
+            Answering({pick, warning}, Sub() Raise(page, "Button_Add_Click"))
+            Assert.Equal("Add Items", message)
+            Assert.DoesNotContain(Tiles(page), Function(tile) tile.ID = &H3333UI)
+            Assert.Equal(0, SaveAndReload(editor, file).Inventory.GetCount(&H3333UI))
+        End Using
+    End Sub
+
+#End Region
+
 End Class
