@@ -1,4 +1,4 @@
-﻿Partial Public NotInheritable Class Emulator
+Partial Public NotInheritable Class Emulator
 
     ''' <summary>
     ''' The blocks of the opened save; sections reach their block through ProcessProject(index).
