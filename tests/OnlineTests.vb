@@ -91,6 +91,22 @@ Public Class OnlineTests
         Return String.Join(vbTab, {id, Hex(title), Hex("About " & title), "rider", Hex("2026-12-19"), "5", "2", "40", "u7"})
     End Function
 
+    ''' <summary>
+    ''' Signs the editor's account in as userId. The program has no sign-in service (its stand-in is
+    ''' never signed in), so the account's state is set directly to reach the signed-in paths.
+    ''' </summary>
+    Private Shared Sub SignIn(ByVal editor As RegistryQueue, ByVal userId As String)
+        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        GetType(RegistryQueue.AccountInfo).GetField("_UserId", flags).SetValue(editor.Account, userId)
+        GetType(RegistryQueue.AccountInfo).GetField("_IsLoggedIn", flags).SetValue(editor.Account, True)
+    End Sub
+
+    ''' <summary>Opens the details of the browser's row as a double click on it does.</summary>
+    Private Shared Function OpenDetails(ByVal browser As PathEditor, ByVal row As Integer) As AspectType
+        Invoke(browser, "DataGridView_CellContentDoubleClick", Nothing, New DataGridViewCellEventArgs(0, row))
+        Return browser.Panel_Host.Controls.OfType(Of AspectType)().Single()
+    End Function
+
     <Fact>
     Public Sub TheCommunityEntryWithNoReachableServerOpensNothing()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
@@ -233,6 +249,74 @@ Public Class OnlineTests
         Assert.Equal(Hidden(91668), failure.Message)
         Assert.False(ReferenceResolver.ProcessProject("a", "b", "c", "d", "e", "f", "g", "h", "i", Nothing, failure))
         Assert.Equal(Hidden(91619), failure.Message)
+    End Sub
+
+    <Fact>
+    Public Sub SignedInTheDetailsAskTheVoteAndTheRecordAndWithNoAnswerLeaveTheVoteButtons()
+        WithFavourites({SharedFile("f2", "All horses")},
+            Sub()
+                Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
+                    Invoke(browser, "MyFavoritesButton_Click", Nothing, EventArgs.Empty)
+                    SignIn(editor, "u9")
+                    UnreachableHost.Clear()
+                    Dim details As AspectType = OpenDetails(browser, 0)
+                    ' The file's vote state and the user's record of it are asked for, each with the
+                    ' file id and the user id, and refused.
+                    Assert.Equal({Request(92060, "f2", "u9"), Request(92493, "f2", "u9")}, UnreachableHost.Sent)
+                    ' No vote state: neither vote button is switched off or renamed.
+                    Assert.True(details.LikeButton.Enabled)
+                    Assert.True(details.DislikeButton.Enabled)
+                    Assert.NotEqual(Hidden(95120), details.LikeButton.Text)
+                    Assert.NotEqual(Hidden(95137), details.DislikeButton.Text)
+                    ' The refused record comes back as the fallback record, which the page takes as a
+                    ' record: its button gets the record's text.
+                    Assert.Equal(Hidden(95162), ClientScopeSelectionSite.ProcessProject(details).Text)
+                    Assert.True(ClientScopeSelectionSite.ProcessProject(details).Enabled)
+                    Click(details.BackButton)
+
+                    ' The uploader opening the own file: the vote buttons and the record's button are off.
+                    SignIn(editor, "u7")
+                    details = OpenDetails(browser, 0)
+                    Assert.False(details.LikeButton.Enabled)
+                    Assert.False(details.DislikeButton.Enabled)
+                    Assert.False(ClientScopeSelectionSite.ProcessProject(details).Enabled)
+                    Assert.Equal(4, UnreachableHost.Sent.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheDetailsPictureButtonShowsTheStoredStateOrTheDefaultPicture()
+        WithFavourites({SharedFile("f1", "Camp 100%"), SharedFile("f2", "All horses")},
+            Sub()
+                Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), browser As New PathEditor(editor)
+                    Invoke(browser, "MyFavoritesButton_Click", Nothing, EventArgs.Empty)
+                    ' A stored value for f2 that carries the reply marker.
+                    Assert.True(SelectionContext.ReduceImage("f2", "stored " & Hidden(3473), True))
+                    Dim details As AspectType = OpenDetails(browser, 0)
+                    Dim button As DevComponents.DotNetBar.ButtonX = TextFileQueueSelectionSite.ProcessProject(details)
+                    ' Nothing stored for f1: the default text and the image list's fifth picture.
+                    Assert.Equal(Hidden(95303), button.Text)
+                    Assert.Same(GetType(AspectType).GetField("_ExtractedImageDds", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(details), button.Image)
+                    Click(details.BackButton)
+                    details = OpenDetails(browser, 1)
+                    button = TextFileQueueSelectionSite.ProcessProject(details)
+                    Assert.Equal(Hidden(95262), button.Text)
+                    Assert.Same(details.BackButton.Image, button.Image)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheFileActionRequestsAreBuiltAndRefusedWithTheirFallbacks()
+        ' The web API's requests that no page sends (the details page's action handlers are not in
+        ' the program): each carries its values in order and, with no answer, gives its fallback.
+        Assert.Equal(TemplateProvider.ProcessProject(98832), ReferenceResolver.ckp("id", "user"))
+        Assert.Equal(TemplateProvider.ProcessProject(98880), ReferenceResolver.DeployPackage("id", "user"))
+        Assert.False(ReferenceResolver.ProcessProject("id"))
+        Assert.False(ReferenceResolver.ProcessProject("id", "a", "b", "c"))
+        Assert.Equal(CByte(TemplateProvider.ProcessProject(99000)), ReferenceResolver.DeployPackage("id", "a", "b", "c"))
+        Assert.Equal({Request(92151, "id", "user"), Request(92200, "id", "user"), Request(92257, "id"), Request(92322, "id", "a", "b", "c"), Request(92379, "id", "a", "b", "c")}, UnreachableHost.Sent)
     End Sub
 
     <Fact>
