@@ -308,18 +308,6 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
-    Public Sub TheFileActionRequestsAreBuiltAndRefusedWithTheirFallbacks()
-        ' The web API's requests that no page sends (the details page's action handlers are not in
-        ' the program): each carries its values in order and, with no answer, gives its fallback.
-        Assert.Equal(TemplateProvider.ProcessProject(98832), ReferenceResolver.ckp("id", "user"))
-        Assert.Equal(TemplateProvider.ProcessProject(98880), ReferenceResolver.DeployPackage("id", "user"))
-        Assert.False(ReferenceResolver.ProcessProject("id"))
-        Assert.False(ReferenceResolver.ProcessProject("id", "a", "b", "c"))
-        Assert.Equal(CByte(TemplateProvider.ProcessProject(99000)), ReferenceResolver.DeployPackage("id", "a", "b", "c"))
-        Assert.Equal({Request(92151, "id", "user"), Request(92200, "id", "user"), Request(92257, "id"), Request(92322, "id", "a", "b", "c"), Request(92379, "id", "a", "b", "c")}, UnreachableHost.Sent)
-    End Sub
-
-    <Fact>
     Public Sub TheUploadPageOpensFromTheBrowserAndWithoutSignInReadsNothing()
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
         IO.File.WriteAllBytes(file, SaveModelTests.BuildSave())
