@@ -197,7 +197,7 @@ Partial Public NotInheritable Class Emulator
 
             Public Function ProcessProject(ByVal lastCaption As Integer) As String
                 Dim names As String = ""
-                Return names.Split(","c)(lastCaption)
+                Return names.Split(","c).ElementAtOrDefault(lastCaption)
             End Function
 
             Public Sub ProcessProject(ByVal lastCaption As IconToken.VectorDesigner)

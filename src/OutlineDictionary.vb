@@ -23,7 +23,7 @@ Partial Public NotInheritable Class OutlineDictionary
     Private thirdAdded As New Dictionary(Of String, Integer)
     Private rootNodes As New List(Of Node)
     Private firstValues As String() = "".Split("|"c)
-    Private firstEntries As String() = "".Split("|"c)
+    Private firstEntries As String() = "".Split(New Char() {"|"c}, StringSplitOptions.RemoveEmptyEntries)
     Private placeEntries As String() = "".Split("|"c)
     Private secondEntries As String() = "".Split("|"c)
     Private fourthEntries As String() = "".Split("|"c)
@@ -259,7 +259,7 @@ Partial Public NotInheritable Class OutlineDictionary
         Dim pack = ServerToken.OpenResource("")
         If pack IsNot Nothing Then
             ' The lookup name is lowercased first, so callers may pass any casing.
-            name = name.ToLower().Replace("", "").Replace("", "").Replace("", "") & ""
+            name = Replace(Replace(Replace(name.ToLower(), "", ""), "", ""), "", "") & ""
             If pack.HasImage(name) Then
                 Dim entry = pack.GetImage(name)
                 imageSize = New Size(64, 64)

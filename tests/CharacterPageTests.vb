@@ -165,19 +165,23 @@ Public Class CharacterPageTests
     <Fact>
     Public Sub AGameAttributeEditedInTheListSurvivesSaveAndLoad()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            ' Two attributes: the second is named past the end of the (hidden) name list.
             Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
-            model.SaveGame.containersSize.lastCaption.Add(New Emulator.PartitionConverter.PcitureHelper.DeviceScope(New IconToken.DirectoryFactory(New Byte(255) {})))
+            For Each attribute As Integer In {1, 2}
+                model.SaveGame.containersSize.lastCaption.Add(New Emulator.PartitionConverter.PcitureHelper.DeviceScope(New IconToken.DirectoryFactory(New Byte(255) {})))
+            Next
             Dim file As String = WriteTemp(SaveModelTests.SaveBack(model))
             Dim page As VectorContext = OpenPage(editor, file)
             Dim attributes As ClientDesigner = ShowTab(Of ClientDesigner)(page, page.TabItem_Bounties)
-            Dim entry As DevComponents.AdvTree.Node = attributes.AdvTree_Items.Nodes(0)
+            Assert.Equal(2, attributes.AdvTree_Items.Nodes.Count)
+            Dim entry As DevComponents.AdvTree.Node = attributes.AdvTree_Items.Nodes(1)
             entry.Nodes(0).Text = "77"
             entry.Nodes(6).Text = "3"
             editor.GenerateConfig()
-            Dim saved As Emulator.PartitionConverter.PcitureHelper.DeviceScope = SaveModelTests.Open(IO.File.ReadAllBytes(file)).SaveGame.containersSize.lastCaption.Single()
-            Assert.Equal(77, saved.firstGenerator)
-            Assert.Equal(3, saved.dataList)
-            Assert.Equal(0, saved.firstOutput)
+            Dim saved As List(Of Emulator.PartitionConverter.PcitureHelper.DeviceScope) = SaveModelTests.Open(IO.File.ReadAllBytes(file)).SaveGame.containersSize.lastCaption
+            Assert.Equal({0, 77}, saved.Select(Function(attribute) attribute.firstGenerator))
+            Assert.Equal({0, 3}, saved.Select(Function(attribute) attribute.dataList))
+            Assert.Equal(0, saved(1).firstOutput)
         End Using
     End Sub
 
@@ -264,6 +268,23 @@ Public Class CharacterPageTests
             EditCell(outfits.AdvTree_PS_PL, 1, "")
             Assert.Equal({5, 6}, editor.Save.Paths.bvi.lastCaption)
             Assert.Equal({7, 8}, editor.Save.Paths.bvl.lastCaption)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStarsOfAChosenCollectionsTileSetTheSavesValue()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+            Dim page As VectorContext = OpenPage(editor, file)
+            Dim collections As OutlineDictionary = ShowTab(Of OutlineDictionary)(page, page.TabItem_ModelEditor)
+            Dim stars As AssistantTree = Find(Of AssistantTree)(collections)
+            ' The first category tile (its name a placeholder) is clicked; its stars are 12 pixels
+            ' each, so x 30 is 3 stars.
+            Dim tile As AspectLayout = CType(collections.AdvTree_Items.Nodes(0).HostedControl, AspectLayout)
+            Raise(tile.Label_Name, "OnClick", EventArgs.Empty)
+            Raise(stars.PictureBox_Slider, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 30, 5, 0))
+            editor.GenerateConfig()
+            Assert.Equal(3, SaveModelTests.Open(IO.File.ReadAllBytes(file)).SaveGame.dataList)
         End Using
     End Sub
 
