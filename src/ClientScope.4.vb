@@ -213,6 +213,8 @@ Partial Public NotInheritable Class ClientScope
         AddHandler Me.Input_PW_7.ValueChanged, AddressOf UpdateSelection
         AddHandler Me.AdvTree_PS_PL.AfterCellEdit, AddressOf ApplyListCellValue
         AddHandler Me.AdvTree_PW_PL.AfterCellEdit, AddressOf ApplyItemCellValue
+        AddHandler Me.ComboBox_OutfitSelect.SelectedIndexChanged, AddressOf ProcessProject
+        AddHandler Me.ComboBox_Items.SelectedIndexChanged, AddressOf DeployPackage
         Me.ResumeLayout(False)
     End Sub
 

@@ -288,4 +288,36 @@ Public Class CharacterPageTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AnItemChosenInTheCustomOutfitsListsShowsTheNameOfTheOutfitsSwatch()
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        Dim zeros As New IconToken.DirectoryFactory(New Byte(255) {})
+        ' The current outfit (bvk) and one saved outfit (bvj) each hold item 0 with its own swatch.
+        model.Paths.bvk.cdl.Add(New Emulator.PathSerializer.MethodProvider.ResourceTable(zeros, 0) With {.cfs = &HABCDUI})
+        model.Paths.bvj.Add(New Emulator.PathSerializer.MethodProvider(New IconToken.DirectoryFactory(New Byte(255) {})))
+        model.Paths.bvj(0).cdl.Add(New Emulator.PathSerializer.MethodProvider.ResourceTable(zeros, 0) With {.cfs = &H1234UI})
+        Dim file As String = WriteTemp(SaveModelTests.SaveBack(model))
+        ' The item's name table (a file named after the item in the program's folder) names both swatches.
+        Dim item As String = model.Paths.bvk.cdl(0).ProcessProject()
+        Dim table As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, item)
+        IO.File.WriteAllLines(table, {"0000ABCDCurrent", "00001234Saved"})
+        Try
+            Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+                Dim page As VectorContext = OpenPage(editor, file)
+                Dim outfits As ClientScope = ShowTab(Of ClientScope)(page, page.TabItem_CustomOutfits)
+                ' With no outfit chosen, the item is read from the current outfit.
+                outfits.ComboBox_Items.Items.Add(item)
+                outfits.ComboBox_Items.SelectedIndex = 0
+                Dim tile As DevComponents.DotNetBar.Metro.MetroTileItem = CType(GetType(ClientScope).GetField("pr", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(outfits), DevComponents.DotNetBar.Metro.MetroTileItem)
+                Assert.Equal("Current", tile.TitleText)
+                ' Choosing saved outfit 0 reads the item from that outfit.
+                outfits.ComboBox_OutfitSelect.Items.Add("1")
+                outfits.ComboBox_OutfitSelect.SelectedIndex = 0
+                Assert.Equal("Saved", tile.TitleText)
+            End Using
+        Finally
+            IO.File.Delete(table)
+        End Try
+    End Sub
+
 End Class
