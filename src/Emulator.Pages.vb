@@ -74,6 +74,9 @@ Partial Public NotInheritable Class Emulator
             For Each context As StreamDictionary.DriveQueue.EmulatorContext In contexts
                 Dim name As String = Nothing
                 If Not names.TryGetValue(context.cpd(), name) Then name = context.cpd().ToString("X8")
+                ' The table of each entry's parts and codes is not in the files: a record read from
+                ' the save is handed empty ones (no parts) instead of none, which its progress reads.
+                context.ProcessProject("", "")
                 entries.Add(New CompendiumEntry(name, context))
             Next
         End Sub

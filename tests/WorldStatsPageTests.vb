@@ -4,9 +4,9 @@ Imports RedDeadRedemptionSaveEditor
 ' on a built save; each edit is checked in the save model.
 Public Class WorldStatsPageTests
 
-    Private Shared Function OpenEditor(ByVal launcher As VectorService, ByVal layout As RegistryQueue.EditorLayout) As RegistryQueue
+    Private Shared Function OpenEditor(ByVal launcher As VectorService, ByVal layout As RegistryQueue.EditorLayout, Optional ByVal data As Byte() = Nothing) As RegistryQueue
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
-        IO.File.WriteAllBytes(file, SaveModelTests.BuildSave())
+        IO.File.WriteAllBytes(file, If(data, SaveModelTests.BuildSave()))
         Dim editor As New RegistryQueue(launcher, layout)
         editor.CloneTreeNode(file)
         Assert.NotNull(editor.Save)
@@ -27,17 +27,24 @@ Public Class WorldStatsPageTests
     End Function
 
     ''' <summary>
-    ''' Adds compendium records (of zeros, with no parts) to the open save's compendium section,
-    ''' which reads none from a built save.
+    ''' The built save with compendium records (of 56 bytes, zeros but for their ids 1, 2, ...) in
+    ''' the compendium section's entry.
     ''' </summary>
-    Private Shared Function AddCompendiumRecords(ByVal save As Emulator, ByVal count As Integer) As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext)
-        Dim section As Emulator.StreamDictionary = DirectCast(GetType(Emulator).GetField("axe", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(save), Emulator.StreamDictionary)
-        For index As Integer = 1 To count
-            Dim record As New Emulator.StreamDictionary.DriveQueue.EmulatorContext(New IconToken.DirectoryFactory(New Byte(55) {}))
-            record.ProcessProject("", "")
-            section.Contexts.Add(record)
+    Private Shared Function BuildWithCompendium(ByVal count As Integer) As Byte()
+        Dim blocks As Emulator.FileQueue() = SaveFile.Read(SaveModelTests.BuildSave())
+        Dim records As Byte() = New Byte(56 * count - 1) {}
+        For index As Integer = 0 To count - 1
+            records(56 * index + 3) = CByte(index + 1)
         Next
-        Return section.Contexts
+        blocks(0).GetStack().Entries(7).Data = records
+        Return SaveFile.Write(blocks)
+    End Function
+
+    ''' <summary>
+    ''' The compendium records of the editor's file as saved, read again.
+    ''' </summary>
+    Private Shared Function SavedCompendium(ByVal editor As RegistryQueue) As Emulator.StreamDictionary.DriveQueue.EmulatorContext()
+        Return SaveModelTests.Open(IO.File.ReadAllBytes(editor.SaveFile.Path)).Compendium.GetEntries().Select(Function(entry) entry.Context).ToArray()
     End Function
 
     ''' <summary>
@@ -170,55 +177,52 @@ Public Class WorldStatsPageTests
     End Sub
 
     <Fact>
-    Public Sub ACompendiumTileSelectedInTheListIsEditedByTheDiscoveredStudiedAndUnlockedSwitches()
-        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim records As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext) = AddCompendiumRecords(editor.Save, 2)
-            Using page As New IconContext(editor)
-                Dim list As SolutionResolver = OpenEntryList(page)
-                Dim tiles As PaneLoader() = list.AdvTree_Compendium.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) DirectCast(n.HostedControl, PaneLoader)).ToArray()
-                Assert.Equal(2, tiles.Length)
-                tiles(1).SelectNode(False)
-                page.Switch_Discovered.Value = True
-                page.Switch_Studied.Value = True
-                page.SwitchButton_Unlocked.Value = True
-                Assert.True(records(1).IsFlagSet)
-                Assert.Equal(CByte(1), records(1).SecondaryValue)
-                Assert.Equal(CByte(1), records(1).PrimaryValue)
-                Assert.False(records(0).IsFlagSet Or records(0).SecondaryValue > 0 Or records(0).PrimaryValue > 0)
-                ' Selecting the other tile shows its values and writes nothing into it.
-                tiles(0).SelectNode(False)
-                Assert.False(page.Switch_Discovered.Value Or page.Switch_Studied.Value Or page.SwitchButton_Unlocked.Value)
-                Assert.False(records(0).IsFlagSet)
-                page.Switch_Studied.Value = True
-                page.Switch_Studied.Value = False
-                Assert.Equal(CByte(0), records(0).SecondaryValue)
-                Assert.Equal(CByte(1), records(1).SecondaryValue)
-            End Using
+    Public Sub ACompendiumTileSelectedInTheListIsEditedByTheSwitchesAndTheEditIsSavedAndLoadsAgain()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithCompendium(2))
+            Dim page As IconContext = FindPage(Of IconContext)(editor)
+            Assert.NotNull(page)
+            Dim tiles As PaneLoader() = OpenEntryList(page).AdvTree_Compendium.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) DirectCast(n.HostedControl, PaneLoader)).ToArray()
+            Assert.Equal({1UI, 2UI}, tiles.Select(Function(t) t.Context.cpd()))
+            tiles(1).SelectNode(False)
+            page.Switch_Discovered.Value = True
+            page.Switch_Studied.Value = True
+            page.SwitchButton_Unlocked.Value = True
+            ' Selecting the other tile shows its values and writes nothing into it.
+            tiles(0).SelectNode(False)
+            Assert.False(page.Switch_Discovered.Value Or page.Switch_Studied.Value Or page.SwitchButton_Unlocked.Value)
+            page.Switch_Studied.Value = True
+            page.Switch_Studied.Value = False
+            editor.GenerateConfig()
+            Dim saved As Emulator.StreamDictionary.DriveQueue.EmulatorContext() = SavedCompendium(editor)
+            Assert.Equal({1UI, 2UI}, saved.Select(Function(r) r.cpd()))
+            Assert.True(saved(1).IsFlagSet)
+            Assert.Equal(CByte(1), saved(1).SecondaryValue)
+            Assert.Equal(CByte(1), saved(1).PrimaryValue)
+            Assert.False(saved(0).IsFlagSet Or saved(0).SecondaryValue > 0 Or saved(0).PrimaryValue > 0)
         End Using
     End Sub
 
     <Fact>
-    Public Sub ApplyAllMarksEveryCompendiumEntryAndClearsThemAgain()
-        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim records As List(Of Emulator.StreamDictionary.DriveQueue.EmulatorContext) = AddCompendiumRecords(editor.Save, 3)
-            Using page As New IconContext(editor)
-                Dim list As SolutionResolver = OpenEntryList(page)
-                For Each value As Boolean In {True, False}
-                    list.ApplyAll(value)
-                    Do While page.Worker.IsBusy
-                        Application.DoEvents()
-                    Loop
+    Public Sub ApplyAllMarksEveryCompendiumEntryAndClearsThemAgainInTheSavedFile()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithCompendium(3))
+            Dim page As IconContext = FindPage(Of IconContext)(editor)
+            Dim list As SolutionResolver = OpenEntryList(page)
+            For Each value As Boolean In {True, False}
+                list.ApplyAll(value)
+                Do While page.Worker.IsBusy
                     Application.DoEvents()
-                    Dim marked As Byte = CByte(If(value, 1, 0))
-                    Assert.All(records, Sub(r)
-                                            Assert.Equal(value, r.IsFlagSet)
-                                            Assert.Equal(marked, r.PrimaryValue)
-                                            Assert.Equal(marked, r.SecondaryValue)
-                                            Assert.Equal(CUInt(marked), r.StoredCount)
-                                        End Sub)
-                Next
-                Assert.Equal(3, list.AdvTree_Compendium.Nodes.Count)
-            End Using
+                Loop
+                Application.DoEvents()
+                editor.GenerateConfig()
+                Dim marked As Byte = CByte(If(value, 1, 0))
+                Assert.All(SavedCompendium(editor), Sub(r)
+                                                        Assert.Equal(value, r.IsFlagSet)
+                                                        Assert.Equal(marked, r.PrimaryValue)
+                                                        Assert.Equal(marked, r.SecondaryValue)
+                                                        Assert.Equal(CUInt(marked), r.StoredCount)
+                                                    End Sub)
+            Next
+            Assert.Equal(3, list.AdvTree_Compendium.Nodes.Count)
         End Using
     End Sub
 
