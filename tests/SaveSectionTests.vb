@@ -108,6 +108,22 @@ Public Class SaveSectionTests
         Assert.Equal(record, writer.cmb())
     End Sub
 
+    ' --- Settings table of the entries section (ContextCollection.AssistantConverter: com reads it, CloneTreeNode writes it) ---
+
+    <Fact>
+    Public Sub ASettingsTableChangeIsWrittenByTheTablesWriterWhereItsReaderReadsIt()
+        Dim table As Byte() = Pattern(68 * 3)
+        Dim model As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{4, table}}))
+        Dim converter As Emulator.ContextCollection.AssistantConverter = model.Contexts.ProcessProject
+        Assert.Equal(3, converter.bwu.Count)
+        converter.bwu(1).wrapperMap = &HDEADBEEFUI
+        converter.CloneTreeNode()
+        ' A record: two UInt32, two UInt64, two UInt32, 16 bytes, the UInt32 changed here, 16 bytes.
+        Dim expected As Byte() = CType(table.Clone(), Byte())
+        BigEndian(&HDEADBEEF).CopyTo(expected, 68 + 48)
+        Assert.Equal(expected, EntryOf(SaveModelTests.SaveBack(model), 4))
+    End Sub
+
     ' --- Partitions (PartitionOptions, entry 9: records of 304 bytes) ---
 
     <Fact>
