@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports RedDeadRedemptionSaveEditor
 
 ' The horses, activities and camp pages as the editor creates them on a built save: a value edited in a page is
@@ -71,10 +72,18 @@ Public Class HorseCampPageTests
     ''' given a breed value and its tack and cleanliness entries by the test.
     ''' </summary>
     Private Shared Function SaveWithHorses(ParamArray setups As Action(Of Emulator.PartitionConverter.PcitureSet)()) As String
-        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
-        For Each setup In setups
-            Dim horse As New Emulator.PartitionConverter.PcitureSet(Zeros(), model.ProcessProject().bte.Count)
-            setup(horse)
+        Return SaveWithHorses(SaveModelTests.Open(SaveModelTests.BuildSave()), Nothing, setups)
+    End Function
+
+    ''' <summary>
+    ''' The same, into a model the test opened, with the horses named (a name of Nothing: no name).
+    ''' </summary>
+    Private Shared Function SaveWithHorses(ByVal model As Emulator, ByVal names As String(), ByVal setups As Action(Of Emulator.PartitionConverter.PcitureSet)()) As String
+        For index As Integer = 0 To setups.Length - 1
+            Dim record As Byte() = New Byte(4095) {}
+            If names IsNot Nothing AndAlso names(index) IsNot Nothing Then Text.Encoding.UTF8.GetBytes(names(index)).CopyTo(record, 0)
+            Dim horse As New Emulator.PartitionConverter.PcitureSet(New IconToken.DirectoryFactory(record), model.ProcessProject().bte.Count)
+            setups(index)(horse)
             model.ProcessProject().bte.Add(horse)
         Next
         SaveModelTests.SaveBack(model)
@@ -137,6 +146,90 @@ Public Class HorseCampPageTests
             Assert.Equal(0, horse.firstOutput)
             Assert.Equal(0, horse.ccd(0).lastCaption)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A built save whose partition entry (9) holds one record of 304 bytes per bundle name: a 112-byte
+    ''' header, the name in the next 128 bytes, then the entry hashes; all zeros but the name.
+    ''' </summary>
+    Private Shared Function SaveWithBundles(ParamArray names As String()) As Emulator
+        Dim records As Byte() = New Byte(304 * names.Length - 1) {}
+        For index As Integer = 0 To names.Length - 1
+            Text.Encoding.UTF8.GetBytes(names(index)).CopyTo(records, index * 304 + 112)
+        Next
+        Dim blocks As Emulator.FileQueue() = SaveFile.Read(SaveModelTests.BuildSave())
+        blocks(0).GetStack().Entries(9).Data = records
+        Return SaveModelTests.Open(SaveFile.Write(blocks))
+    End Function
+
+    ''' <summary>
+    ''' Answers the modal windows an action opens, as the user does: the name dialog takes the next name
+    ''' and its submit button, a message box is closed and its text kept; any other dialog is handed to
+    ''' Other (its caption kept in Dialogs) and closed.
+    ''' </summary>
+    Private NotInheritable Class Answerer
+        Implements IDisposable
+        Private ReadOnly names As Queue(Of String)
+        Private ReadOnly answered As New HashSet(Of Form)
+        Friend ReadOnly Messages As New List(Of String)
+        Friend ReadOnly Dialogs As New List(Of String)
+        Friend Other As Action(Of Form)
+        Private WithEvents Clock As New Timer() With {.Interval = 50}
+
+        Sub New(ParamArray entered As String())
+            names = New Queue(Of String)(entered)
+            Clock.Start()
+        End Sub
+
+        Private Sub Answer(sender As Object, e As EventArgs) Handles Clock.Tick
+            For Each window As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                If Not window.Visible OrElse Not window.Modal OrElse Not answered.Add(window) Then Continue For
+                Dim naming As PartitionInvoker = TryCast(window, PartitionInvoker)
+                If naming IsNot Nothing Then
+                    Dialogs.Add(naming.TextBox_Name.Text)
+                    naming.TextBox_Name.Text = names.Dequeue()
+                    naming.Button_Submit.PerformClick()
+                ElseIf window.GetType().Name = "MessageBoxForm" Then
+                    Messages.Add(CStr(window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window)))
+                    window.Close()
+                Else
+                    Dialogs.Add(window.Text)
+                    If Other IsNot Nothing Then Other(window)
+                    If window.Visible Then window.Close()
+                End If
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Clock.Dispose()
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Clicks an enabled button of a page that is not on screen, as the user's click does.
+    ''' </summary>
+    Private Shared Sub Click(ByVal button As Control)
+        Assert.True(button.Enabled)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(button, New Object() {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub AHorseRenamedInTheHorsesPageRenamesItsBundleAndBothAreSavedAndLoadAgain()
+        Dim file As String = SaveWithHorses(SaveWithBundles("Other", "Bob"), {"Bob"}, {AddressOf FullHorse})
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer("Star")
+            editor.CloneTreeNode(file)
+            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            page.ComboBox_Mount.SelectedIndex = 0
+            Click(page.Button_Rename)
+            Assert.StartsWith("Bob", answers.Dialogs.Single())
+            ' The done message names the old name, then the new one.
+            Assert.StartsWith("Bob", answers.Messages.Single())
+            Assert.EndsWith("Star", answers.Messages.Single())
+            editor.GenerateConfig()
+        End Using
+        Dim saved As Emulator = SaveModelTests.Open(IO.File.ReadAllBytes(file))
+        Assert.Equal("Star", saved.ProcessProject().bte(0).coz().TrimEnd(ChrW(0)))
+        Assert.Equal({"Other", "Star"}, saved.Partitions.cmz().Select(Function(bundle) bundle.ProcessProject().TrimEnd(ChrW(0))))
     End Sub
 
 End Class
