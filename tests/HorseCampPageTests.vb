@@ -232,4 +232,43 @@ Public Class HorseCampPageTests
         Assert.Equal({"Other", "Star"}, saved.Partitions.cmz().Select(Function(bundle) bundle.ProcessProject().TrimEnd(ChrW(0))))
     End Sub
 
+    <Fact>
+    Public Sub ARenameToANameAnotherHorseOrBundleHasIsRefusedAndChangesNothing()
+        Dim file As String = SaveWithHorses(SaveWithBundles("Bob", "Kit", "Spare"), {"Bob", "Kit"}, {AddressOf FullHorse, AddressOf FullHorse})
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer("Kit", "Spare")
+            editor.CloneTreeNode(file)
+            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            page.ComboBox_Mount.SelectedIndex = 0
+            Click(page.Button_Rename)
+            Click(page.Button_Rename)
+            Assert.Equal(2, answers.Dialogs.Count)
+            ' Each refusal names the name asked for, and is not the done message (which starts with the old name).
+            Assert.Equal(2, answers.Messages.Count)
+            Assert.EndsWith("Kit", answers.Messages(0))
+            Assert.EndsWith("Spare", answers.Messages(1))
+            Assert.DoesNotContain(answers.Messages, Function(text) text.StartsWith("Bob"))
+            editor.GenerateConfig()
+        End Using
+        Dim saved As Emulator = SaveModelTests.Open(IO.File.ReadAllBytes(file))
+        Assert.Equal({"Bob", "Kit"}, saved.ProcessProject().bte.Select(Function(horse) horse.coz().TrimEnd(ChrW(0))))
+        Assert.Equal({"Bob", "Kit", "Spare"}, saved.Partitions.cmz().Select(Function(bundle) bundle.ProcessProject().TrimEnd(ChrW(0))))
+    End Sub
+
+    <Fact>
+    Public Sub AHorseWhoseNameIsNotExactlyOneBundleIsNotRenamedAndNoNameIsAskedAndTheListWarnsOfIt()
+        Dim file As String = SaveWithHorses(SaveWithBundles("Kit", "Kit"), {"Bob", "Kit"}, {AddressOf FullHorse, AddressOf FullHorse})
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer()
+            editor.CloneTreeNode(file)
+            ' Listing the horses warns once that the names are not unique.
+            Assert.Single(answers.Messages)
+            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            For index As Integer = 0 To 1
+                page.ComboBox_Mount.SelectedIndex = index
+                Click(page.Button_Rename)
+            Next
+            Assert.Empty(answers.Dialogs)
+            Assert.Equal(3, answers.Messages.Count)
+        End Using
+    End Sub
+
 End Class
