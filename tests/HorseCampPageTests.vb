@@ -164,8 +164,8 @@ Public Class HorseCampPageTests
 
     ''' <summary>
     ''' Answers the modal windows an action opens, as the user does: the name dialog takes the next name
-    ''' and its submit button, a message box is closed and its text kept; any other dialog is handed to
-    ''' Other (its caption kept in Dialogs) and closed.
+    ''' and its submit button, a message box is closed and its text kept; any other dialog (its caption
+    ''' kept in Dialogs) is handed to Other, which answers it, or else closed.
     ''' </summary>
     Private NotInheritable Class Answerer
         Implements IDisposable
@@ -194,8 +194,7 @@ Public Class HorseCampPageTests
                     window.Close()
                 Else
                     Dialogs.Add(window.Text)
-                    If Other IsNot Nothing Then Other(window)
-                    If window.Visible Then window.Close()
+                    If Other IsNot Nothing Then Other(window) Else window.Close()
                 End If
             Next
         End Sub
@@ -268,6 +267,96 @@ Public Class HorseCampPageTests
             Next
             Assert.Empty(answers.Dialogs)
             Assert.Equal(3, answers.Messages.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSettingsButtonShowsThePictureSetDialogOfTheChosenHorseAndReleasesIt()
+        Dim file As String = SaveWithHorses(SaveWithBundles("Bob"), {"Bob"}, {AddressOf FullHorse})
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer()
+            Dim shown As Form = Nothing
+            answers.Other = Sub(window)
+                                shown = window
+                                window.Close()
+                            End Sub
+            editor.CloneTreeNode(file)
+            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            page.ComboBox_Mount.SelectedIndex = 0
+            Click(page.Button_Settings)
+            Assert.IsType(Of EmulatorManager)(shown)
+            ' Its caption ends with the horse's name (as the save holds it, padded).
+            Assert.EndsWith("Bob", shown.Text.TrimEnd(ChrW(0)))
+            Assert.True(shown.IsDisposed)
+            Assert.Empty(answers.Messages)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A built save with one five finger fillet record: a score, a value and a time of 90 seconds.
+    ''' </summary>
+    Private Shared Function SaveWithFiveFingerFillet() As String
+        Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        With model.ProcessProject().brj
+            .lastCaption.Add(3)
+            .firstGenerator.Add(250)
+            .firstOutput.Add(90)
+        End With
+        SaveModelTests.SaveBack(model)
+        Return model.Container.Path
+    End Function
+
+    ''' <summary>
+    ''' Double-clicks a cell of the grid, as the user does.
+    ''' </summary>
+    Private Shared Sub DoubleClick(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(column, row)})
+    End Sub
+
+    <Fact>
+    Public Sub ATimeEnteredInTheTimeDialogOfAFiveFingerFilletRecordIsShownSavedAndLoadsAgain()
+        Dim file As String = SaveWithFiveFingerFillet()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer()
+            Dim shown As Form = Nothing
+            Dim opened As Decimal() = Nothing
+            answers.Other = Sub(window)
+                                shown = window
+                                ' The dialog's boxes in their order: hours, minutes, seconds, milliseconds.
+                                Dim boxes As NumericUpDown() = window.Controls.OfType(Of NumericUpDown)().OrderBy(Function(box) box.TabIndex).ToArray()
+                                opened = boxes.Select(Function(box) box.Value).ToArray()
+                                boxes(0).Value = 1 : boxes(1).Value = 2 : boxes(2).Value = 3 : boxes(3).Value = 4
+                                window.AcceptButton.PerformClick()
+                            End Sub
+            editor.CloneTreeNode(file)
+            Dim grid As DataGridView = FindPage(Of AspectDesigner)(editor.Panel_Pages).DataGridView_FiveFingerFillet
+            Assert.Equal(1, grid.Rows.Count)
+            DoubleClick(grid, 0, 2)
+            Assert.IsType(Of StreamProvider)(shown)
+            Assert.Equal({0D, 1D, 30D, 0D}, opened)
+            Assert.StartsWith("1:2:3", CStr(grid.Rows(0).Cells(2).Value))
+            editor.GenerateConfig()
+        End Using
+        With SaveModelTests.Open(IO.File.ReadAllBytes(file)).ProcessProject().brj
+            Assert.Equal({3723}, .firstOutput)
+            Assert.Equal({3}, .lastCaption)
+            Assert.Equal({250}, .firstGenerator)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub ADoubleClickOutsideTheTimeColumnOpensNoTimeDialogAndAnUnchangedTimeWritesNothing()
+        Dim file As String = SaveWithFiveFingerFillet()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer()
+            answers.Other = Sub(window) window.AcceptButton.PerformClick()
+            editor.CloneTreeNode(file)
+            Dim grid As DataGridView = FindPage(Of AspectDesigner)(editor.Panel_Pages).DataGridView_FiveFingerFillet
+            Dim before As Object = grid.Rows(0).Cells(2).Value
+            For Each column As Integer In {0, 1, 3}
+                DoubleClick(grid, 0, column)
+            Next
+            Assert.Empty(answers.Dialogs)
+            DoubleClick(grid, 0, 2)
+            Assert.Single(answers.Dialogs)
+            Assert.Equal(before, grid.Rows(0).Cells(2).Value)
         End Using
     End Sub
 
