@@ -164,7 +164,7 @@ Public Class HorseCampPageTests
 
     ''' <summary>
     ''' Answers the modal windows an action opens, as the user does: the name dialog takes the next name
-    ''' and its submit button, a message box is closed and its text kept; any other dialog (its caption
+    ''' and its submit button (a name of Nothing: the dialog is closed), a message box is closed and its text kept; any other dialog (its caption
     ''' kept in Dialogs) is handed to Other, which answers it, or else closed.
     ''' </summary>
     Private NotInheritable Class Answerer
@@ -187,8 +187,13 @@ Public Class HorseCampPageTests
                 Dim naming As PartitionInvoker = TryCast(window, PartitionInvoker)
                 If naming IsNot Nothing Then
                     Dialogs.Add(naming.TextBox_Name.Text)
-                    naming.TextBox_Name.Text = names.Dequeue()
-                    naming.Button_Submit.PerformClick()
+                    Dim name As String = names.Dequeue()
+                    If name Is Nothing Then
+                        naming.Close()
+                    Else
+                        naming.TextBox_Name.Text = name
+                        naming.Button_Submit.PerformClick()
+                    End If
                 ElseIf window.GetType().Name = "MessageBoxForm" Then
                     Messages.Add(CStr(window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window)))
                     window.Close()
@@ -232,15 +237,19 @@ Public Class HorseCampPageTests
     End Sub
 
     <Fact>
-    Public Sub ARenameToANameAnotherHorseOrBundleHasIsRefusedAndChangesNothing()
+    Public Sub ARenameClosedUnsubmittedToTheSameNameOrToANameAnotherHorseOrBundleHasChangesNothing()
         Dim file As String = SaveWithHorses(SaveWithBundles("Bob", "Kit", "Spare"), {"Bob", "Kit"}, {AddressOf FullHorse, AddressOf FullHorse})
-        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer("Kit", "Spare")
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer(Nothing, "Bob", "Kit", "Spare")
             editor.CloneTreeNode(file)
             Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
             page.ComboBox_Mount.SelectedIndex = 0
+            ' Closed, then the same name: no message.
             Click(page.Button_Rename)
             Click(page.Button_Rename)
-            Assert.Equal(2, answers.Dialogs.Count)
+            Assert.Empty(answers.Messages)
+            Click(page.Button_Rename)
+            Click(page.Button_Rename)
+            Assert.Equal(4, answers.Dialogs.Count)
             ' Each refusal names the name asked for, and is not the done message (which starts with the old name).
             Assert.Equal(2, answers.Messages.Count)
             Assert.EndsWith("Kit", answers.Messages(0))
