@@ -480,6 +480,9 @@ Partial Public NotInheritable Class RegistryQueue
                 pageRows.Add(row)
                 Dim tile As New ResourceTree(PageTable(row, 1), Nothing, Nothing, True, False, 11)
                 tile.Data = page
+                ' The menu is black; its tiles rest on white so their black text shows.
+                tile.NormalColor = Color.White
+                tile.ChangeBackColor(False)
                 AddHandler tile.NameLabel.Click, AddressOf PageTile_Click
                 pageTiles.Add(tile)
             End If
