@@ -7,6 +7,7 @@ Partial Class RegistryQueue
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
             If disposing Then
+                CloseFile()
                 If (Not components Is Nothing) Then
                     components.Dispose()
                 End If
