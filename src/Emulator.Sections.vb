@@ -160,6 +160,7 @@ Partial Public NotInheritable Class Emulator
         axe.Save()
         aww.Save()
         awx.Save()
+        awy.Save()
     End Sub
 
     ''' <summary>
@@ -814,12 +815,76 @@ Partial Public NotInheritable Class Emulator
     End Class
 
     Partial Public NotInheritable Class DeviceLoader
+        ''' <summary>
+        ''' Reads the world values of its entry, big-endian: eleven Int32 values, then three lists, each
+        ''' its Int32 count and its records. Only an entry read whole to its end is written back (bvo is
+        ''' set); another, such as one shorter than the 56 bytes of the values and counts, is kept as it is.
+        ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
             lastCaption = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(83121))))
-            bvo = emulator
             bvp = New List(Of ReferenceFactory)()
             bvq = New List(Of IconType)()
             bvr = New List(Of ContextManager)()
+            If emulator.ProcessProject(0).GetStack().Entries.ContainsKey(lastCaption) Then
+                Dim reader As IconToken.DirectoryFactory = emulator.ProcessProject(0).GetStack().Entries(lastCaption).ProcessProject(True)
+                If reader.ProcessProject() >= 56 Then
+                    firstGenerator = ReadValue(reader) : firstOutput = ReadValue(reader) : propStoreAvailable = ReadValue(reader) : wrapperMap = ReadValue(reader)
+                    lineDisposed = ReadValue(reader) : parentQuery = ReadValue(reader) : dataList = ReadValue(reader) : syncObjectEnabled = ReadValue(reader)
+                    sessionCache = ReadValue(reader) : parentOutput = ReadValue(reader) : captionInitialized = ReadValue(reader)
+                    Dim whole As Boolean = ReadRecords(reader, bvp, 16, Function(r) New ReferenceFactory() With {.lastCaption = ReadValue(r), .firstGenerator = ReadValue(r), .firstOutput = ReadValue(r), .cdp = ReadValue(r) <> 0}) AndAlso
+                        ReadRecords(reader, bvq, 12, Function(r) New IconType() With {.firstOutput = ReadValue(r), .propStoreAvailable = ReadValue(r), .wrapperMap = ReadValue(r)}) AndAlso
+                        ReadRecords(reader, bvr, 16, Function(r) New ContextManager() With {.lastCaption = ReadValue(r), .cdr = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian), .firstGenerator = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian), .firstOutput = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)})
+                    If whole AndAlso reader.Errors.Length = 0 AndAlso reader.DeployPackage = reader.ProcessProject() Then bvo = emulator
+                End If
+                reader.ProcessProject(False)
+            End If
+        End Sub
+
+        Private Shared Function ReadValue(ByVal reader As IconToken.DirectoryFactory) As Integer
+            Return reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+        End Function
+
+        ''' <summary>
+        ''' Reads a list's count, then its records while a whole record is left; True when all were read.
+        ''' </summary>
+        Private Shared Function ReadRecords(Of T)(ByVal reader As IconToken.DirectoryFactory, ByVal list As List(Of T), ByVal size As Integer, ByVal read As Func(Of IconToken.DirectoryFactory, T)) As Boolean
+            Dim count As Integer = ReadValue(reader)
+            While list.Count < count AndAlso reader.DeployPackage + size <= reader.ProcessProject()
+                list.Add(read(reader))
+            End While
+            Return list.Count = count
+        End Function
+
+        ''' <summary>
+        ''' Writes the values and lists back into their entry in the layout the constructor reads.
+        ''' </summary>
+        Public Sub Save()
+            If bvo Is Nothing Then Return
+            Dim writer As New IconToken.VectorDesigner()
+            For Each value As Integer In {firstGenerator, firstOutput, propStoreAvailable, wrapperMap, lineDisposed, parentQuery, dataList, syncObjectEnabled, sessionCache, parentOutput, captionInitialized, bvp.Count}
+                writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            Next
+            For Each record As ReferenceFactory In bvp
+                For Each value As Integer In {record.lastCaption, record.firstGenerator, record.firstOutput, If(record.cdp, 1, 0)}
+                    writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                Next
+            Next
+            writer.ProcessProject(bvq.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            For Each record As IconType In bvq
+                For Each value As Integer In {record.firstOutput, record.propStoreAvailable, record.wrapperMap}
+                    writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                Next
+            Next
+            writer.ProcessProject(bvr.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+            For Each record As ContextManager In bvr
+                writer.ProcessProject(record.lastCaption, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                For Each value As Single In {record.cdr, record.firstGenerator, record.firstOutput}
+                    writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                Next
+            Next
+            writer.Flush()
+            bvo.ProcessProject(0).GetStack().Entries(lastCaption).bwf = writer.cmb()
+            writer.ProcessProject(True)
         End Sub
         Partial Public NotInheritable Class ReferenceFactory
         End Class

@@ -48,6 +48,24 @@ Public Class WorldStatsPageTests
     End Function
 
     ''' <summary>
+    ''' The built save with the world section's entry (&H15) holding its eleven values and three list
+    ''' counts, all 0.
+    ''' </summary>
+    Private Shared Function BuildWithWorld() As Byte()
+        Dim blocks As Emulator.FileQueue() = SaveFile.Read(SaveModelTests.BuildSave())
+        blocks(0).GetStack().Entries(&H15).Data = New Byte(55) {}
+        Return SaveFile.Write(blocks)
+    End Function
+
+    ''' <summary>
+    ''' The world section of the editor's file as saved, read again.
+    ''' </summary>
+    Private Shared Function SavedWorld(ByVal editor As RegistryQueue) As Emulator.DeviceLoader
+        editor.GenerateConfig()
+        Return SaveModelTests.Open(IO.File.ReadAllBytes(editor.SaveFile.Path)).GetDeviceLoader()
+    End Function
+
+    ''' <summary>
     ''' The compendium page with its Weapons tab open: the list of every entry of the save.
     ''' </summary>
     Private Shared Function OpenEntryList(ByVal page As IconContext) As SolutionResolver
@@ -56,21 +74,44 @@ Public Class WorldStatsPageTests
     End Function
 
     <Fact>
-    Public Sub WorldValuesGoIntoTheSaveModelAndThePageOutlivesASave()
-        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+    Public Sub WorldValuesAreSavedAndLoadAgainAndThePageOutlivesASave()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithWorld())
             Dim world As QueueProvider = FindPage(Of QueueProvider)(editor)
             Assert.NotNull(world)
             world.Input_Beats_Regions_2.Value = 5
             world.Input_Deed_LastCompletedTime.Value = 6
             world.Input_Herb_2.Value = 7
             world.Input_Deed_GenericInt1.Value = 8
-            Dim device As Emulator.DeviceLoader = editor.Save.GetDeviceLoader()
+            Dim device As Emulator.DeviceLoader = SavedWorld(editor)
             Assert.Equal({5, 6, 7, 8}, {device.firstOutput, device.wrapperMap, device.firstGenerator, device.propStoreAvailable})
-            editor.GenerateConfig()
             Assert.False(world.IsDisposed)
             world.Input_Beats_Regions_2.Value = 9
-            Assert.Equal(9, editor.Save.GetDeviceLoader().firstOutput)
+            Assert.Equal(9, SavedWorld(editor).firstOutput)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AWholeWorldEntrySavedBackUnchangedGivesTheSameBytesAndOneNotReadWholeIsKeptAsItIs()
+        Dim model As Emulator = SaveModelTests.Open(BuildWithWorld())
+        Dim device As Emulator.DeviceLoader = model.GetDeviceLoader()
+        device.captionInitialized = 7
+        device.bvp.Add(New Emulator.DeviceLoader.ReferenceFactory() With {.cdp = True, .lastCaption = -2})
+        device.bvq.Add(New Emulator.DeviceLoader.IconType() With {.wrapperMap = 3})
+        device.bvr.Add(New Emulator.DeviceLoader.ContextManager() With {.cdr = 0.25F})
+        Dim saved As Byte() = SaveModelTests.SaveBack(model)
+        Dim again As Emulator = SaveModelTests.Open(saved)
+        Assert.Equal(7, again.GetDeviceLoader().captionInitialized)
+        Assert.Equal(-2, again.GetDeviceLoader().bvp.Single().lastCaption)
+        Assert.Equal(saved, SaveModelTests.SaveBack(again))
+        ' The last list counts one record the entry does not hold: the values are not written back.
+        Dim blocks As Emulator.FileQueue() = SaveFile.Read(BuildWithWorld())
+        Dim damaged As Byte() = New Byte(55) {}
+        damaged(55) = 1
+        blocks(0).GetStack().Entries(&H15).Data = damaged
+        Dim cut As Emulator = SaveModelTests.Open(SaveFile.Write(blocks))
+        Assert.Empty(cut.GetDeviceLoader().bvr)
+        cut.GetDeviceLoader().firstOutput = 5
+        Assert.Equal(damaged, SaveFile.Read(SaveModelTests.SaveBack(cut))(0).GetStack().Entries(&H15).Data)
     End Sub
 
     <Fact>
@@ -90,7 +131,7 @@ Public Class WorldStatsPageTests
 
     <Fact>
     Public Sub AWorldEntryChosenInItsListTakesTheEditsAndTheOtherEntryKeepsItsValues()
-        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithWorld())
             Dim entries As List(Of Emulator.DeviceLoader.ContextManager) = editor.Save.GetDeviceLoader().bvr
             entries.Add(New Emulator.DeviceLoader.ContextManager() With {.lastCaption = 1, .cdr = 1.5F})
             entries.Add(New Emulator.DeviceLoader.ContextManager() With {.lastCaption = 2, .firstGenerator = 2.5F, .firstOutput = 3.5F})
@@ -99,21 +140,20 @@ Public Class WorldStatsPageTests
                 Assert.Equal(2, world.Input_Vignettas_Camp_5.Value)
                 world.Input_Vignettas_Camp_5.Value = 20
                 world.Input_Vignettas_Ambient_15.Value = 4.5R
-                Assert.Equal(20, entries(1).lastCaption)
-                Assert.Equal(4.5F, entries(1).firstGenerator)
-                Assert.Equal(3.5F, entries(1).firstOutput)
                 world.ComboBox_Hurb.SelectedIndex = 0
                 Assert.Equal(1.5R, world.Input_Vignettas_Ambient_14.Value, 3)
-                Assert.Equal(1, entries(0).lastCaption)
-                Assert.Equal(0F, entries(0).firstGenerator)
-                Assert.Equal(20, entries(1).lastCaption)
+                Dim saved As List(Of Emulator.DeviceLoader.ContextManager) = SavedWorld(editor).bvr
+                Assert.Equal({1, 20}, saved.Select(Function(r) r.lastCaption).ToArray())
+                Assert.Equal({1.5F, 0F}, saved.Select(Function(r) r.cdr).ToArray())
+                Assert.Equal({0F, 4.5F}, saved.Select(Function(r) r.firstGenerator).ToArray())
+                Assert.Equal({0F, 3.5F}, saved.Select(Function(r) r.firstOutput).ToArray())
             End Using
         End Using
     End Sub
 
     <Fact>
     Public Sub AWorldRecordChosenInTheSecondListTakesItsSwitchAndValues()
-        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithWorld())
             Dim records As List(Of Emulator.DeviceLoader.ReferenceFactory) = editor.Save.GetDeviceLoader().bvp
             records.Add(New Emulator.DeviceLoader.ReferenceFactory() With {.cdp = True, .lastCaption = 3})
             records.Add(New Emulator.DeviceLoader.ReferenceFactory() With {.firstGenerator = 4})
@@ -127,16 +167,18 @@ Public Class WorldStatsPageTests
                 world.ComboBox_Vignettes_Ambient_2.SelectedIndex = 1
                 Assert.Equal(4, world.Input_Vignettas_Ambient_1.Value)
                 world.Input_Vignettas_Ambient_1.Value = 41
-                Assert.Equal({False, False}, records.Select(Function(r) r.cdp).ToArray())
-                Assert.Equal({40, 0}, records.Select(Function(r) r.firstOutput).ToArray())
-                Assert.Equal({0, 41}, records.Select(Function(r) r.firstGenerator).ToArray())
+                Dim saved As List(Of Emulator.DeviceLoader.ReferenceFactory) = SavedWorld(editor).bvp
+                Assert.Equal({False, False}, saved.Select(Function(r) r.cdp).ToArray())
+                Assert.Equal({40, 0}, saved.Select(Function(r) r.firstOutput).ToArray())
+                Assert.Equal({0, 41}, saved.Select(Function(r) r.firstGenerator).ToArray())
+                Assert.Equal({3, 0}, saved.Select(Function(r) r.lastCaption).ToArray())
             End Using
         End Using
     End Sub
 
     <Fact>
     Public Sub AWorldRecordChosenInTheThirdListTakesItsValues()
-        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithWorld())
             Dim records As List(Of Emulator.DeviceLoader.IconType) = editor.Save.GetDeviceLoader().bvq
             records.Add(New Emulator.DeviceLoader.IconType() With {.firstOutput = 1})
             records.Add(New Emulator.DeviceLoader.IconType() With {.wrapperMap = 2})
@@ -146,9 +188,10 @@ Public Class WorldStatsPageTests
                 Assert.Equal(2, world.Input_Vignettas_Camp_2.Value)
                 world.Input_Vignettas_Camp_1.Value = 10
                 world.Input_Beats_Track_3.Value = 11
-                Assert.Equal({1, 10}, records.Select(Function(r) r.firstOutput).ToArray())
-                Assert.Equal({0, 11}, records.Select(Function(r) r.propStoreAvailable).ToArray())
-                Assert.Equal({0, 2}, records.Select(Function(r) r.wrapperMap).ToArray())
+                Dim saved As List(Of Emulator.DeviceLoader.IconType) = SavedWorld(editor).bvq
+                Assert.Equal({1, 10}, saved.Select(Function(r) r.firstOutput).ToArray())
+                Assert.Equal({0, 11}, saved.Select(Function(r) r.propStoreAvailable).ToArray())
+                Assert.Equal({0, 2}, saved.Select(Function(r) r.wrapperMap).ToArray())
             End Using
         End Using
     End Sub
