@@ -160,8 +160,61 @@ Partial Public NotInheritable Class Emulator
         axe.Save()
         aww.Save()
         awx.Save()
+        awr.Save()
+        aws.Save()
+        awt.Save()
+        awu.Save()
+        awv.Save()
         awy.Save()
     End Sub
+
+    ''' <summary>
+    ''' Reads the entry of a section address (first block) with read when it holds at least head
+    ''' bytes; True when read gives True (every list got all its records) and the entry was read to
+    ''' its end without error. Big-endian, as the sections' writers write; an entry not read whole is
+    ''' kept as it is (its section does not write it back).
+    ''' </summary>
+    Friend Function ReadEntry(ByVal address As Integer, ByVal head As Integer, ByVal read As Func(Of IconToken.DirectoryFactory, Boolean)) As Boolean
+        If Not axn(0).GetStack().Entries.ContainsKey(address) Then Return False
+        Dim reader As IconToken.DirectoryFactory = axn(0).GetStack().Entries(address).ProcessProject(True)
+        ReadEntry = reader.ProcessProject() >= head AndAlso read(reader) AndAlso reader.Errors.Length = 0 AndAlso reader.DeployPackage = reader.ProcessProject()
+        reader.ProcessProject(False)
+    End Function
+
+    ''' <summary>
+    ''' Writes a section's entry with write.
+    ''' </summary>
+    Friend Sub WriteEntry(ByVal address As Integer, ByVal write As Action(Of IconToken.VectorDesigner))
+        Dim writer As New IconToken.VectorDesigner()
+        write(writer)
+        writer.Flush()
+        axn(0).GetStack().Entries(address).bwf = writer.cmb()
+        writer.ProcessProject(True)
+    End Sub
+
+    Friend Shared Function ReadEntryValue(ByVal reader As IconToken.DirectoryFactory) As Integer
+        Return reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
+    End Function
+
+    Friend Shared Sub WriteEntryValues(ByVal writer As IconToken.VectorDesigner, ByVal ParamArray values As Integer())
+        For Each value As Integer In values
+            writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads a list's count, then its records while a whole record (of at least size bytes) is left
+    ''' and read gives one; True when all were read.
+    ''' </summary>
+    Friend Shared Function ReadEntryRecords(Of T)(ByVal reader As IconToken.DirectoryFactory, ByVal list As List(Of T), ByVal size As Integer, ByVal read As Func(Of IconToken.DirectoryFactory, T)) As Boolean
+        Dim count As Integer = ReadEntryValue(reader)
+        While list.Count < count AndAlso reader.DeployPackage + size <= reader.ProcessProject()
+            Dim record As T = read(reader)
+            If record Is Nothing Then Return False
+            list.Add(record)
+        End While
+        Return list.Count = count
+    End Function
 
     ''' <summary>
     ''' The loading status LoadSave reports through cfu.
@@ -426,17 +479,63 @@ Partial Public NotInheritable Class Emulator
 
     Partial Public NotInheritable Class DomainFactory
         Private ReadOnly owner As Emulator
+        Private ReadOnly address As Integer = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(73503))))
+        ''' <summary>
+        ''' Reads the names of the world page's first list: their count, then each name as its byte
+        ''' length and its UTF-8 bytes.
+        ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
-            owner = emulator
+            If emulator.ReadEntry(address, 4, Function(reader) ReadEntryRecords(reader, bub, 4, Function(r) IconEditor.Read(r))) Then owner = emulator
+        End Sub
+        Public Sub Save()
+            If owner Is Nothing Then Return
+            owner.WriteEntry(address, Sub(writer)
+                                          WriteEntryValues(writer, bub.Count)
+                                          For Each item As IconEditor In bub
+                                              item.Write(writer)
+                                          Next
+                                      End Sub)
         End Sub
         Partial Public NotInheritable Class IconEditor
+            ''' <summary>
+            ''' One name; Nothing when its bytes run past the entry's end.
+            ''' </summary>
+            Friend Shared Function Read(ByVal reader As IconToken.DirectoryFactory) As IconEditor
+                Dim length As Integer = ReadEntryValue(reader)
+                If length < 0 OrElse reader.DeployPackage + length > reader.ProcessProject() Then Return Nothing
+                Return New IconEditor() With {.name = Global.System.Text.Encoding.UTF8.GetString(reader.ProcessProject(length, IconToken.DirectoryFactory.TreeNodeSite.LittleEndian))}
+            End Function
+            Friend Sub Write(ByVal writer As IconToken.VectorDesigner)
+                Dim bytes As Byte() = Global.System.Text.Encoding.UTF8.GetBytes(name)
+                WriteEntryValues(writer, bytes.Length)
+                writer.ProcessProject(bytes, IconToken.VectorDesigner.SelectionSerializer.LittleEndian)
+            End Sub
         End Class
     End Class
 
     Partial Public NotInheritable Class PageInvoker
         Private ReadOnly owner As Emulator
+        Private ReadOnly address As Integer = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(82955))))
+        ''' <summary>
+        ''' Reads twelve Int32 values (the four flags as 1 or 0), the list buj (its count and values),
+        ''' then the counts of the four lists the world page shows only by number.
+        ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
-            owner = emulator
+            If emulator.ReadEntry(address, 68, Function(reader)
+                                                   buf = ReadEntryValue(reader) <> 0 : bug = ReadEntryValue(reader) <> 0 : buh = ReadEntryValue(reader) <> 0 : bui = ReadEntryValue(reader) <> 0
+                                                   parentQuery = ReadEntryValue(reader) : dataList = ReadEntryValue(reader) : lineDisposed = ReadEntryValue(reader) : syncObjectEnabled = ReadEntryValue(reader)
+                                                   firstOutput = ReadEntryValue(reader) : wrapperMap = ReadEntryValue(reader) : propStoreAvailable = ReadEntryValue(reader) : firstGenerator = ReadEntryValue(reader)
+                                                   Return ReadEntryRecords(reader, buj, 4, AddressOf ReadEntryValue) AndAlso ReadEntryRecords(reader, bul, 0, Function(r) New EmulatorEditor()) AndAlso
+                                                       ReadEntryRecords(reader, bun, 0, Function(r) New Line()) AndAlso ReadEntryRecords(reader, buk, 0, Function(r) New MethodInfo()) AndAlso ReadEntryRecords(reader, bum, 0, Function(r) New TemplateToken())
+                                               End Function) Then owner = emulator
+        End Sub
+        Public Sub Save()
+            If owner Is Nothing Then Return
+            owner.WriteEntry(address, Sub(writer)
+                                          WriteEntryValues(writer, If(buf, 1, 0), If(bug, 1, 0), If(buh, 1, 0), If(bui, 1, 0), parentQuery, dataList, lineDisposed, syncObjectEnabled, firstOutput, wrapperMap, propStoreAvailable, firstGenerator, buj.Count)
+                                          WriteEntryValues(writer, buj.ToArray())
+                                          WriteEntryValues(writer, bul.Count, bun.Count, buk.Count, bum.Count)
+                                      End Sub)
         End Sub
         Public NotInheritable Class MethodInfo
         End Class
@@ -450,8 +549,37 @@ Partial Public NotInheritable Class Emulator
 
     Partial Public NotInheritable Class SelectionLoader
         Private ReadOnly owner As Emulator
+        Private ReadOnly address As Integer = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(82972))))
+        ''' <summary>
+        ''' Reads nine Int32 values (the four flags as 1 or 0), the table the world page shows (its row
+        ''' count, then per row one value of bur, dataList, parentQuery, wrapperMap, firstOutput, bus,
+        ''' propStoreAvailable and lineDisposed), then the counts of buq and bup.
+        ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
-            owner = emulator
+            If emulator.ReadEntry(address, 48, Function(reader)
+                                                   buu = ReadEntryValue(reader) <> 0 : but = ReadEntryValue(reader) <> 0 : buv = ReadEntryValue(reader) <> 0 : buw = ReadEntryValue(reader) <> 0
+                                                   firstGenerator = ReadEntryValue(reader) : bux = ReadEntryValue(reader) : bva = ReadEntryValue(reader) : buy = ReadEntryValue(reader) : buz = ReadEntryValue(reader)
+                                                   Return ReadEntryRecords(reader, bur, 32, AddressOf ReadRow) AndAlso ReadEntryRecords(reader, buq, 0, Function(r) New Path()) AndAlso ReadEntryRecords(reader, bup, 0, Function(r) New ContextToken())
+                                               End Function) Then owner = emulator
+        End Sub
+        ''' <summary>
+        ''' One table row: its bur value, the others go to their lists.
+        ''' </summary>
+        Private Function ReadRow(ByVal reader As IconToken.DirectoryFactory) As Integer
+            ReadRow = ReadEntryValue(reader)
+            For Each list As List(Of Integer) In {dataList, parentQuery, wrapperMap, firstOutput, bus, propStoreAvailable, lineDisposed}
+                list.Add(ReadEntryValue(reader))
+            Next
+        End Function
+        Public Sub Save()
+            If owner Is Nothing Then Return
+            owner.WriteEntry(address, Sub(writer)
+                                          WriteEntryValues(writer, If(buu, 1, 0), If(but, 1, 0), If(buv, 1, 0), If(buw, 1, 0), firstGenerator, bux, bva, buy, buz, bur.Count)
+                                          For index As Integer = 0 To bur.Count - 1
+                                              WriteEntryValues(writer, bur(index), dataList(index), parentQuery(index), wrapperMap(index), firstOutput(index), bus(index), propStoreAvailable(index), lineDisposed(index))
+                                          Next
+                                          WriteEntryValues(writer, buq.Count, bup.Count)
+                                      End Sub)
         End Sub
         Public NotInheritable Class ContextToken
         End Class
@@ -463,8 +591,25 @@ Partial Public NotInheritable Class Emulator
 
     Partial Public NotInheritable Class ConfigInvoker
         Private ReadOnly owner As Emulator
+        Private ReadOnly address As Integer = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(82989))))
+        ''' <summary>
+        ''' Reads the Int32 bve, the count of bvc, then the lists firstGenerator and bvd (each its count
+        ''' and values).
+        ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
-            owner = emulator
+            If emulator.ReadEntry(address, 16, Function(reader)
+                                                   bve = ReadEntryValue(reader)
+                                                   Return ReadEntryRecords(reader, bvc, 0, Function(r) New DirectoryResolver()) AndAlso ReadEntryRecords(reader, firstGenerator, 4, AddressOf ReadEntryValue) AndAlso ReadEntryRecords(reader, bvd, 4, AddressOf ReadEntryValue)
+                                               End Function) Then owner = emulator
+        End Sub
+        Public Sub Save()
+            If owner Is Nothing Then Return
+            owner.WriteEntry(address, Sub(writer)
+                                          WriteEntryValues(writer, bve, bvc.Count, firstGenerator.Count)
+                                          WriteEntryValues(writer, firstGenerator.ToArray())
+                                          WriteEntryValues(writer, bvd.Count)
+                                          WriteEntryValues(writer, bvd.ToArray())
+                                      End Sub)
         End Sub
         Public NotInheritable Class DirectoryResolver
         End Class
@@ -472,13 +617,20 @@ Partial Public NotInheritable Class Emulator
 
     Partial Public NotInheritable Class ActivatorToken
         Private ReadOnly owner As Emulator
+        Private ReadOnly address As Integer = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(83006))))
+        ''' <summary>
+        ''' Reads the count of bvg, the list the world page shows only by number.
+        ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
-            owner = emulator
+            If emulator.ReadEntry(address, 4, Function(reader) ReadEntryRecords(reader, bvg, 0, Function(r) New DatabaseService())) Then owner = emulator
+        End Sub
+        Public Sub Save()
+            If owner Is Nothing Then Return
+            owner.WriteEntry(address, Sub(writer) WriteEntryValues(writer, bvg.Count))
         End Sub
         Public NotInheritable Class DatabaseService
         End Class
     End Class
-
     Partial Public NotInheritable Class PartitionConverter
         Public PedModel As UInteger
         Public ReadOnly Character As New CharacterSet()
@@ -816,75 +968,47 @@ Partial Public NotInheritable Class Emulator
 
     Partial Public NotInheritable Class DeviceLoader
         ''' <summary>
-        ''' Reads the world values of its entry, big-endian: eleven Int32 values, then three lists, each
-        ''' its Int32 count and its records. Only an entry read whole to its end is written back (bvo is
-        ''' set); another, such as one shorter than the 56 bytes of the values and counts, is kept as it is.
+        ''' Reads the world values of its entry: eleven Int32 values, then three lists, each its count
+        ''' and its records (bvp: three Int32 and the flag cdp as 1 or 0; bvq: three Int32; bvr: an
+        ''' Int32 and three Single). Only an entry read whole is written back (bvo is set).
         ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
             lastCaption = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(83121))))
             bvp = New List(Of ReferenceFactory)()
             bvq = New List(Of IconType)()
             bvr = New List(Of ContextManager)()
-            If emulator.ProcessProject(0).GetStack().Entries.ContainsKey(lastCaption) Then
-                Dim reader As IconToken.DirectoryFactory = emulator.ProcessProject(0).GetStack().Entries(lastCaption).ProcessProject(True)
-                If reader.ProcessProject() >= 56 Then
-                    firstGenerator = ReadValue(reader) : firstOutput = ReadValue(reader) : propStoreAvailable = ReadValue(reader) : wrapperMap = ReadValue(reader)
-                    lineDisposed = ReadValue(reader) : parentQuery = ReadValue(reader) : dataList = ReadValue(reader) : syncObjectEnabled = ReadValue(reader)
-                    sessionCache = ReadValue(reader) : parentOutput = ReadValue(reader) : captionInitialized = ReadValue(reader)
-                    Dim whole As Boolean = ReadRecords(reader, bvp, 16, Function(r) New ReferenceFactory() With {.lastCaption = ReadValue(r), .firstGenerator = ReadValue(r), .firstOutput = ReadValue(r), .cdp = ReadValue(r) <> 0}) AndAlso
-                        ReadRecords(reader, bvq, 12, Function(r) New IconType() With {.firstOutput = ReadValue(r), .propStoreAvailable = ReadValue(r), .wrapperMap = ReadValue(r)}) AndAlso
-                        ReadRecords(reader, bvr, 16, Function(r) New ContextManager() With {.lastCaption = ReadValue(r), .cdr = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian), .firstGenerator = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian), .firstOutput = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)})
-                    If whole AndAlso reader.Errors.Length = 0 AndAlso reader.DeployPackage = reader.ProcessProject() Then bvo = emulator
-                End If
-                reader.ProcessProject(False)
-            End If
+            If emulator.ReadEntry(lastCaption, 56, Function(reader)
+                                                       firstGenerator = ReadEntryValue(reader) : firstOutput = ReadEntryValue(reader) : propStoreAvailable = ReadEntryValue(reader) : wrapperMap = ReadEntryValue(reader)
+                                                       lineDisposed = ReadEntryValue(reader) : parentQuery = ReadEntryValue(reader) : dataList = ReadEntryValue(reader) : syncObjectEnabled = ReadEntryValue(reader)
+                                                       sessionCache = ReadEntryValue(reader) : parentOutput = ReadEntryValue(reader) : captionInitialized = ReadEntryValue(reader)
+                                                       Return ReadEntryRecords(reader, bvp, 16, Function(r) New ReferenceFactory() With {.lastCaption = ReadEntryValue(r), .firstGenerator = ReadEntryValue(r), .firstOutput = ReadEntryValue(r), .cdp = ReadEntryValue(r) <> 0}) AndAlso
+                                                           ReadEntryRecords(reader, bvq, 12, Function(r) New IconType() With {.firstOutput = ReadEntryValue(r), .propStoreAvailable = ReadEntryValue(r), .wrapperMap = ReadEntryValue(r)}) AndAlso
+                                                           ReadEntryRecords(reader, bvr, 16, Function(r) New ContextManager() With {.lastCaption = ReadEntryValue(r), .cdr = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian), .firstGenerator = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian), .firstOutput = r.clx(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)})
+                                                   End Function) Then bvo = emulator
         End Sub
-
-        Private Shared Function ReadValue(ByVal reader As IconToken.DirectoryFactory) As Integer
-            Return reader.ProcessProject(IconToken.DirectoryFactory.TreeNodeSite.BigEndian)
-        End Function
-
-        ''' <summary>
-        ''' Reads a list's count, then its records while a whole record is left; True when all were read.
-        ''' </summary>
-        Private Shared Function ReadRecords(Of T)(ByVal reader As IconToken.DirectoryFactory, ByVal list As List(Of T), ByVal size As Integer, ByVal read As Func(Of IconToken.DirectoryFactory, T)) As Boolean
-            Dim count As Integer = ReadValue(reader)
-            While list.Count < count AndAlso reader.DeployPackage + size <= reader.ProcessProject()
-                list.Add(read(reader))
-            End While
-            Return list.Count = count
-        End Function
 
         ''' <summary>
         ''' Writes the values and lists back into their entry in the layout the constructor reads.
         ''' </summary>
         Public Sub Save()
             If bvo Is Nothing Then Return
-            Dim writer As New IconToken.VectorDesigner()
-            For Each value As Integer In {firstGenerator, firstOutput, propStoreAvailable, wrapperMap, lineDisposed, parentQuery, dataList, syncObjectEnabled, sessionCache, parentOutput, captionInitialized, bvp.Count}
-                writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-            Next
-            For Each record As ReferenceFactory In bvp
-                For Each value As Integer In {record.lastCaption, record.firstGenerator, record.firstOutput, If(record.cdp, 1, 0)}
-                    writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                Next
-            Next
-            writer.ProcessProject(bvq.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-            For Each record As IconType In bvq
-                For Each value As Integer In {record.firstOutput, record.propStoreAvailable, record.wrapperMap}
-                    writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                Next
-            Next
-            writer.ProcessProject(bvr.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-            For Each record As ContextManager In bvr
-                writer.ProcessProject(record.lastCaption, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                For Each value As Single In {record.cdr, record.firstGenerator, record.firstOutput}
-                    writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                Next
-            Next
-            writer.Flush()
-            bvo.ProcessProject(0).GetStack().Entries(lastCaption).bwf = writer.cmb()
-            writer.ProcessProject(True)
+            bvo.WriteEntry(lastCaption, Sub(writer)
+                                            WriteEntryValues(writer, firstGenerator, firstOutput, propStoreAvailable, wrapperMap, lineDisposed, parentQuery, dataList, syncObjectEnabled, sessionCache, parentOutput, captionInitialized, bvp.Count)
+                                            For Each record As ReferenceFactory In bvp
+                                                WriteEntryValues(writer, record.lastCaption, record.firstGenerator, record.firstOutput, If(record.cdp, 1, 0))
+                                            Next
+                                            WriteEntryValues(writer, bvq.Count)
+                                            For Each record As IconType In bvq
+                                                WriteEntryValues(writer, record.firstOutput, record.propStoreAvailable, record.wrapperMap)
+                                            Next
+                                            WriteEntryValues(writer, bvr.Count)
+                                            For Each record As ContextManager In bvr
+                                                WriteEntryValues(writer, record.lastCaption)
+                                                For Each value As Single In {record.cdr, record.firstGenerator, record.firstOutput}
+                                                    writer.ProcessProject(value, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                                                Next
+                                            Next
+                                        End Sub)
         End Sub
         Partial Public NotInheritable Class ReferenceFactory
         End Class

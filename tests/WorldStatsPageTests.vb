@@ -114,6 +114,42 @@ Public Class WorldStatsPageTests
         Assert.Equal(damaged, SaveFile.Read(SaveModelTests.SaveBack(cut))(0).GetStack().Entries(&H15).Data)
     End Sub
 
+    ''' <summary>
+    ''' Int32 values big-endian, as the world sections store them.
+    ''' </summary>
+    Private Shared Function BigEndian(ByVal ParamArray values As Integer()) As Byte()
+        Return values.SelectMany(Function(value) BitConverter.GetBytes(value).Reverse()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TheWorldPageShowsTheListsAndValuesOfTheSaveAndSavingWritesThemBackUnchanged()
+        Dim names As Byte() = BigEndian(2, 5).Concat(Text.Encoding.UTF8.GetBytes("Alpha")).Concat(BigEndian(3)).Concat(Text.Encoding.UTF8.GetBytes("Bé")).ToArray()
+        Dim sections As New Dictionary(Of Integer, Byte()) From {
+            {&HE, names},
+            {&HF, BigEndian(1, 0, 1, 0, 11, 12, 13, 14, 15, 16, 17, 18, 2, 5, 6, 3, 0, 0, 0)},
+            {&H10, BigEndian(0, 1, 0, 0, 21, 22, 23, 24, 25, 1, 1, 2, 3, 4, 5, 6, 7, 8, 0, 0)},
+            {&H11, BigEndian(42, 2, 1, 7, 0)},
+            {&H12, BigEndian(3)}}
+        Dim blocks As Emulator.FileQueue() = SaveFile.Read(SaveModelTests.BuildSave())
+        For Each section As KeyValuePair(Of Integer, Byte()) In sections
+            blocks(0).GetStack().Entries(section.Key).Data = section.Value
+        Next
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, SaveFile.Write(blocks))
+            Dim world As QueueProvider = FindPage(Of QueueProvider)(editor)
+            Assert.Equal({"Alpha", "Bé"}, world.ComboBox_Deeds.Items.Cast(Of Object)().Select(Function(item) CStr(item)).ToArray())
+            Assert.Equal({6, 2, 3}, {editor.Save.GetPageInvoker().buj(1), editor.Save.GetSelectionLoader().dataList(0), editor.Save.GetSelectionLoader().parentQuery(0)})
+            Assert.True(editor.Save.GetPageInvoker().buf)
+            Assert.Equal(1, world.AdvTree_Shops_Shops.Nodes.Count)
+            Assert.Equal(42, world.Input_Regions_Main_1.Value)
+            Assert.Equal(3, world.ComboBox_Vignettes_Camp.Items.Count)
+            editor.GenerateConfig()
+            Dim saved As Emulator.FileQueue() = SaveFile.Read(IO.File.ReadAllBytes(editor.SaveFile.Path))
+            For Each section As KeyValuePair(Of Integer, Byte()) In sections
+                Assert.Equal(section.Value, saved(0).GetStack().Entries(section.Key).Data)
+            Next
+        End Using
+    End Sub
+
     <Fact>
     Public Sub NumericSettingsAreWrittenIntoTheSettingsSectionAndSurviveSaveAndLoad()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2), window As New ComponentTree(editor)
