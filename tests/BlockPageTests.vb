@@ -22,24 +22,7 @@ Public Class BlockPageTests
         Return New Byte() {&HFF, &HD8, CByte(i), 1, 2, 3, 4}
     End Function
 
-    Private Shared Function WriteTemp(ByVal data As Byte()) As String
-        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
-        IO.File.WriteAllBytes(file, data)
-        Return file
-    End Function
 
-    ''' <summary>
-    ''' The page of type T the editor created for the open save (the Data of its menu tile).
-    ''' </summary>
-    Private Shared Function FindPage(Of T As Control)(ByVal host As Control) As T
-        For Each child As Control In host.Controls
-            Dim tile As ResourceTree = TryCast(child, ResourceTree)
-            If tile IsNot Nothing AndAlso TypeOf tile.Data Is T Then Return CType(tile.Data, T)
-            Dim found As T = FindPage(Of T)(child)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
 
 
     ''' <summary>
@@ -78,14 +61,14 @@ Public Class BlockPageTests
     <Fact>
     Public Sub ThePhotosPageListsThePicturesOfTheSaveButTheLastAndNoneUnderFour()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            editor.CloneTreeNode(WriteTemp(BuildPhotoSave(5)))
-            Dim page As PcitureStream = FindPage(Of PcitureStream)(editor.Panel_Pages)
+            editor.CloneTreeNode(EditorTests.WriteTemp(BuildPhotoSave(5)))
+            Dim page As PcitureStream = EditorTests.FindPage(Of PcitureStream)(editor)
             Dim rows As ListViewItem() = page.BlocksListView.Items.Cast(Of ListViewItem)().ToArray()
             Assert.Equal({"photos_00000100", "photos_00000101", "photos_00000102", "photos_00000103"}, rows.Select(Function(r) r.Text).OrderBy(Function(t) t))
             Assert.All(rows, Sub(r) Assert.Equal(Picture(Convert.ToInt32(r.Text.Substring(7), 16) - &H100), CType(r.Tag, StoreHelper).Data))
             Assert.All(rows, Sub(r) Assert.Equal("7", r.SubItems(1).Text))
-            editor.CloneTreeNode(WriteTemp(BuildPhotoSave(3)))
-            Assert.Empty(FindPage(Of PcitureStream)(editor.Panel_Pages).BlocksListView.Items)
+            editor.CloneTreeNode(EditorTests.WriteTemp(BuildPhotoSave(3)))
+            Assert.Empty(EditorTests.FindPage(Of PcitureStream)(editor).BlocksListView.Items)
         End Using
     End Sub
 
@@ -95,8 +78,8 @@ Public Class BlockPageTests
     <Fact>
     Public Sub SelectedPhotosAreNamedInTheButtonTipsAndNothingSelectedIsNeitherExportedNorReplaced()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            editor.CloneTreeNode(WriteTemp(BuildPhotoSave(5)))
-            Dim page As PcitureStream = FindPage(Of PcitureStream)(editor.Panel_Pages)
+            editor.CloneTreeNode(EditorTests.WriteTemp(BuildPhotoSave(5)))
+            Dim page As PcitureStream = EditorTests.FindPage(Of PcitureStream)(editor)
             Dim first As ListViewItem = page.BlocksListView.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "photos_00000100")
             Dim second As ListViewItem = page.BlocksListView.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "photos_00000101")
             Dim handle As IntPtr = page.BlocksListView.Handle
@@ -123,14 +106,14 @@ Public Class BlockPageTests
     <Fact>
     Public Sub AReplacedPhotoIsInTheSavedFile()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim file As String = WriteTemp(BuildPhotoSave(5))
+            Dim file As String = EditorTests.WriteTemp(BuildPhotoSave(5))
             editor.CloneTreeNode(file)
-            Dim page As PcitureStream = FindPage(Of PcitureStream)(editor.Panel_Pages)
+            Dim page As PcitureStream = EditorTests.FindPage(Of PcitureStream)(editor)
             Dim row As ListViewItem = page.BlocksListView.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "photos_00000102")
             Dim replacement As Byte() = {&HFF, &HD8, 9, 9, 9}
             CType(row.Tag, StoreHelper).Data = replacement
             editor.RefreshSave(editor.CurrentSave.Container)
-            Assert.Equal(replacement, FindPage(Of PcitureStream)(editor.Panel_Pages).BlocksListView.Items.Cast(Of ListViewItem)().Select(Function(r) CType(r.Tag, StoreHelper)).First(Function(p) p.Name = "photos_00000102").Data)
+            Assert.Equal(replacement, EditorTests.FindPage(Of PcitureStream)(editor).BlocksListView.Items.Cast(Of ListViewItem)().Select(Function(r) CType(r.Tag, StoreHelper)).First(Function(p) p.Name = "photos_00000102").Data)
             editor.GenerateConfig()
             Dim saved As New SaveFile(file)
             Assert.True(saved.Load(), saved.LastError)
@@ -144,8 +127,8 @@ Public Class BlockPageTests
     <Fact>
     Public Sub TheBlocksPageListsBlocksAndEntriesAndASearchNarrowsThem()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
-            editor.CloneTreeNode(WriteTemp(BuildPhotoSave(5)))
-            Dim page As NodeLoader = FindPage(Of NodeLoader)(editor.Panel_Pages)
+            editor.CloneTreeNode(EditorTests.WriteTemp(BuildPhotoSave(5)))
+            Dim page As NodeLoader = EditorTests.FindPage(Of NodeLoader)(editor)
             Assert.Equal({"save", "photos"}, page.AdvTree_Blocks.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) n.Text))
             Assert.Equal(&H16, page.AdvTree_Entries.Nodes.Count)
             Click(page, "AdvTree_Blocks_NodeClick", New DevComponents.AdvTree.TreeNodeMouseEventArgs(page.AdvTree_Blocks.Nodes(1), MouseButtons.Left, 1, 0, 0))
@@ -174,9 +157,9 @@ Public Class BlockPageTests
     <Fact>
     Public Sub AReplacedEntryIsInTheSavedFile()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
-            Dim file As String = WriteTemp(BuildPhotoSave(5))
+            Dim file As String = EditorTests.WriteTemp(BuildPhotoSave(5))
             editor.CloneTreeNode(file)
-            Dim page As NodeLoader = FindPage(Of NodeLoader)(editor.Panel_Pages)
+            Dim page As NodeLoader = EditorTests.FindPage(Of NodeLoader)(editor)
             Click(page, "AdvTree_Blocks_NodeClick", New DevComponents.AdvTree.TreeNodeMouseEventArgs(page.AdvTree_Blocks.Nodes(1), MouseButtons.Left, 1, 0, 0))
             page.AdvTree_Entries.SelectNode(page.AdvTree_Entries.Nodes(1), DevComponents.AdvTree.eTreeAction.Mouse)
             Dim tag As Object() = CType(page.AdvTree_Entries.SelectedNode.Tag, Object())
@@ -198,8 +181,8 @@ Public Class BlockPageTests
     <Fact>
     Public Sub DecliningTheReplaceWarningChangesNothing()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
-            editor.CloneTreeNode(WriteTemp(BuildPhotoSave(5)))
-            Dim page As NodeLoader = FindPage(Of NodeLoader)(editor.Panel_Pages)
+            editor.CloneTreeNode(EditorTests.WriteTemp(BuildPhotoSave(5)))
+            Dim page As NodeLoader = EditorTests.FindPage(Of NodeLoader)(editor)
             Click(page, "AdvTree_Blocks_NodeClick", New DevComponents.AdvTree.TreeNodeMouseEventArgs(page.AdvTree_Blocks.Nodes(1), MouseButtons.Left, 1, 0, 0))
             page.AdvTree_Entries.SelectNode(page.AdvTree_Entries.Nodes(0), DevComponents.AdvTree.eTreeAction.Mouse)
             Dim answered As List(Of String) = Answering(DialogResult.No, Sub() Click(page, "Button_Replace_Click"))
@@ -213,7 +196,7 @@ Public Class BlockPageTests
     <Fact>
     Public Sub TheBookmarksPageListsTheKeyHashesAndThePartitionRecords()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
-            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            editor.CloneTreeNode(EditorTests.WriteTemp(SaveModelTests.BuildSave()))
             Dim records As New Dictionary(Of UShort, Emulator.StoreLayout.SolutionScope)
             Dim groups As Integer() = {113821, 113804, 113889}
             For i As Integer = 0 To groups.Length - 1
@@ -236,7 +219,7 @@ Public Class BlockPageTests
         IO.File.Delete(dataFile)
         Try
             Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
-                editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+                editor.CloneTreeNode(EditorTests.WriteTemp(SaveModelTests.BuildSave()))
                 Dim page As New DriveLayout(editor)
                 page.TextBoxX3.Text = "0000ABCD"
                 page.TextBoxX2.Text = "snap1"
@@ -263,7 +246,7 @@ Public Class BlockPageTests
         Dim dataFile As String = AppDomain.CurrentDomain.BaseDirectory & Hidden(36138)
         IO.File.Delete(dataFile)
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
-            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            editor.CloneTreeNode(EditorTests.WriteTemp(SaveModelTests.BuildSave()))
             Using page As New DriveLayout(editor)
                 Assert.Empty(Answering(DialogResult.OK, Sub() Click(page, "ButtonX3_Click")))
                 page.TextBoxX3.Text = "12"
@@ -341,7 +324,7 @@ Public Class BlockPageTests
     <Fact>
     Public Sub AProfileEntryTileTogglesItsEntryAndItsListCountsIt()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1), window As New Form()
-            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            editor.CloneTreeNode(EditorTests.WriteTemp(SaveModelTests.BuildSave()))
             Dim key As UInteger = Jenkins.OneAtATime("data\photo.bin")
             Dim list As New XmlFileDictionary(editor, "Files", 2)
             window.Controls.Add(list)

@@ -13,27 +13,13 @@ Public Class CharacterPageTests
         SelectionContext.FilePath = settingsFile
     End Sub
 
-    Private Shared Function WriteTemp(ByVal data As Byte()) As String
-        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
-        IO.File.WriteAllBytes(file, data)
-        Return file
-    End Function
-
-    Private Shared Function Find(Of T As Control)(ByVal root As Control) As T
-        For Each child As Control In root.Controls
-            Dim found As T = If(TryCast(child, T), Find(Of T)(child))
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>
     ''' The character page the editor shows first after opening the save in file.
     ''' </summary>
     Private Shared Function OpenPage(ByVal editor As RegistryQueue, ByVal file As String) As VectorContext
         editor.CloneTreeNode(file)
         Assert.NotNull(editor.Save)
-        Dim page As VectorContext = Find(Of VectorContext)(editor.Panel_Host)
+        Dim page As VectorContext = EditorTests.Find(Of VectorContext)(editor.Panel_Host)
         Assert.NotNull(page)
         Return page
     End Function
@@ -43,7 +29,7 @@ Public Class CharacterPageTests
     ''' </summary>
     Private Shared Function ShowTab(Of T As Control)(ByVal page As VectorContext, ByVal tab As DevComponents.DotNetBar.SuperTabItem) As T
         page.TabStrip.SelectedTab = tab
-        Dim shown As T = Find(Of T)(page.TabPanel)
+        Dim shown As T = EditorTests.Find(Of T)(page.TabPanel)
         Assert.NotNull(shown)
         Return shown
     End Function
@@ -68,7 +54,7 @@ Public Class CharacterPageTests
         Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
         model.Paths.bvi.lastCaption.AddRange({5, 6})
         model.Paths.bvl.lastCaption.AddRange({7, 8})
-        Return WriteTemp(SaveModelTests.SaveBack(model))
+        Return EditorTests.WriteTemp(SaveModelTests.SaveBack(model))
     End Function
 
     ''' <summary>
@@ -96,7 +82,7 @@ Public Class CharacterPageTests
     <Fact>
     Public Sub MoneyTypedOnThePageIsSetInTheSaveModelWithinTheInputsRange()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            Dim page As VectorContext = OpenPage(editor, EditorTests.WriteTemp(SaveModelTests.BuildSave()))
             page.MoneyInput.Value = 1234.5
             editor.GenerateConfig()
             Assert.Equal(1234.5, editor.Save.GetMoney())
@@ -110,7 +96,7 @@ Public Class CharacterPageTests
     <Fact>
     Public Sub AnOutfitPartClickedInTheModelViewIsSetOnTheCharacter()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            Dim page As VectorContext = OpenPage(editor, EditorTests.WriteTemp(SaveModelTests.BuildSave()))
             ' The outfit slot sits where the page placed it (its Tag).
             Dim outfit As EmulatorSite = page.PanelEx2.Controls.OfType(Of EmulatorSite)().Single(Function(slot) CType(slot.Tag, Point) = page.PictureBox_Health.Location)
             ' A left click in the top left step of the scale picks step 1.
@@ -125,7 +111,7 @@ Public Class CharacterPageTests
     <Fact>
     Public Sub OnTheSecondModelALevelClickedIsStoredAndAnInfinitePartSetsItsFlag()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            Dim page As VectorContext = OpenPage(editor, EditorTests.WriteTemp(SaveModelTests.BuildSave()))
             page.Switch_Systems.Value = True
             Dim slots As EmulatorLayout() = page.PanelEx2.Controls.OfType(Of EmulatorLayout)().ToArray()
             Dim outfit As EmulatorLayout = slots.Single(Function(slot) CType(slot.Tag, Point) = page.PictureBox_Health.Location)
@@ -170,7 +156,7 @@ Public Class CharacterPageTests
             For Each attribute As Integer In {1, 2}
                 model.SaveGame.containersSize.lastCaption.Add(New Emulator.PartitionConverter.PcitureHelper.DeviceScope(New IconToken.DirectoryFactory(New Byte(255) {})))
             Next
-            Dim file As String = WriteTemp(SaveModelTests.SaveBack(model))
+            Dim file As String = EditorTests.WriteTemp(SaveModelTests.SaveBack(model))
             Dim page As VectorContext = OpenPage(editor, file)
             Dim attributes As ClientDesigner = ShowTab(Of ClientDesigner)(page, page.TabItem_Bounties)
             Assert.Equal(2, attributes.AdvTree_Items.Nodes.Count)
@@ -189,8 +175,8 @@ Public Class CharacterPageTests
     Public Sub TheTickedGeneralOptionsGiveTheProfileSlotToTheFirstAccountOnSave()
         SetOptionAccounts()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim file As String = WriteTemp(SaveModelTests.BuildSave())
-            Dim options As MenuEditor = Find(Of MenuEditor)(OpenPage(editor, file))
+            Dim file As String = EditorTests.WriteTemp(SaveModelTests.BuildSave())
+            Dim options As MenuEditor = EditorTests.Find(Of MenuEditor)(OpenPage(editor, file))
             Assert.NotNull(options.PictureBox0.BackgroundImage)
             Dim slot As Emulator.StoreLayout.SolutionScope = AddSlot(editor.Save, 99UI, 1234UI, 1600000000UI)
             editor.GenerateConfig()
@@ -206,7 +192,7 @@ Public Class CharacterPageTests
     Public Sub AnOptionThatCannotBeAppliedStaysOffAndTheLastOptionNeedsAllSixOthers()
         SetOptionAccounts()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            editor.CloneTreeNode(WriteTemp(SaveModelTests.BuildSave()))
+            editor.CloneTreeNode(EditorTests.WriteTemp(SaveModelTests.BuildSave()))
             ' Account 1 (option 0) already has a slot, so option 0 cannot be applied.
             AddSlot(editor.Save, 1UI, 1UI, 0UI)
             Dim slot As Emulator.StoreLayout.SolutionScope = AddSlot(editor.Save, 99UI, 1234UI, 1600000000UI)
@@ -232,7 +218,7 @@ Public Class CharacterPageTests
     <Fact>
     Public Sub ACustomPedChosenInTheDialogBecomesTheCharacterModel()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim page As VectorContext = OpenPage(editor, WriteTemp(SaveModelTests.BuildSave()))
+            Dim page As VectorContext = OpenPage(editor, EditorTests.WriteTemp(SaveModelTests.BuildSave()))
             Dim seen As New List(Of String)
             ' While the dialogs are open, the user picks model ABCD in the ped list and presses OK,
             ' then closes the message that confirms it.
@@ -274,10 +260,10 @@ Public Class CharacterPageTests
     <Fact>
     Public Sub TheStarsOfAChosenCollectionsTileSetTheSavesValue()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+            Dim file As String = EditorTests.WriteTemp(SaveModelTests.BuildSave())
             Dim page As VectorContext = OpenPage(editor, file)
             Dim collections As OutlineDictionary = ShowTab(Of OutlineDictionary)(page, page.TabItem_ModelEditor)
-            Dim stars As AssistantTree = Find(Of AssistantTree)(collections)
+            Dim stars As AssistantTree = EditorTests.Find(Of AssistantTree)(collections)
             ' The first category tile (its name a placeholder) is clicked; its stars are 12 pixels
             ' each, so x 30 is 3 stars.
             Dim tile As AspectLayout = CType(collections.AdvTree_Items.Nodes(0).HostedControl, AspectLayout)
@@ -296,7 +282,7 @@ Public Class CharacterPageTests
         model.Paths.bvk.cdl.Add(New Emulator.PathSerializer.MethodProvider.ResourceTable(zeros, 0) With {.cfs = &HABCDUI})
         model.Paths.bvj.Add(New Emulator.PathSerializer.MethodProvider(New IconToken.DirectoryFactory(New Byte(255) {})))
         model.Paths.bvj(0).cdl.Add(New Emulator.PathSerializer.MethodProvider.ResourceTable(zeros, 0) With {.cfs = &H1234UI})
-        Dim file As String = WriteTemp(SaveModelTests.SaveBack(model))
+        Dim file As String = EditorTests.WriteTemp(SaveModelTests.SaveBack(model))
         ' The item's name table (a file named after the item in the program's folder) names both swatches.
         Dim item As String = model.Paths.bvk.cdl(0).ProcessProject()
         Dim table As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, item)

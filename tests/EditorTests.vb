@@ -3,7 +3,7 @@ Imports RedDeadRedemptionSaveEditor
 ' The editor window (RegistryQueue), created behind a launcher that is never shown: open, save, reopen.
 Public Class EditorTests
 
-    Private Shared Function WriteTemp(ByVal data As Byte()) As String
+    Friend Shared Function WriteTemp(ByVal data As Byte()) As String
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
         IO.File.WriteAllBytes(file, data)
         Return file
@@ -59,7 +59,7 @@ Public Class EditorTests
     Public Sub TheSecondKindOfFileOpensInItsHeaderPageAndABrokenOneIsRefused()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.DeployPackage(StubTests.BuildContainer("<Game><Level>3</Level></Game>", "Hi", "Desc", &H5337404EUI))
-            Dim header As PageService = FindPage(editor.Panel_Host)
+            Dim header As PageService = Find(Of PageService)(editor.Panel_Host)
             Assert.Equal("Hi", header.TextBox_TITLE.Text)
             Assert.Equal("Desc", header.TextBox_Description.Text)
             editor.DeployPackage(StubTests.BuildContainer("<Game/>", "Hi", "", 0UI))
@@ -74,12 +74,23 @@ Public Class EditorTests
         End Using
     End Sub
 
-    Private Shared Function FindPage(ByVal host As Control) As PageService
-        For Each child As Control In host.Controls
-            Dim page As PageService = If(TryCast(child, PageService), FindPage(child))
-            If page IsNot Nothing Then Return page
+    ''' <summary>
+    ''' The first control of type T under root.
+    ''' </summary>
+    Friend Shared Function Find(Of T As Control)(ByVal root As Control) As T
+        For Each child As Control In root.Controls
+            Dim found As T = If(TryCast(child, T), Find(Of T)(child))
+            If found IsNot Nothing Then Return found
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' The page of type T the editor created for the open save, shown or not.
+    ''' </summary>
+    Friend Shared Function FindPage(Of T As Control)(ByVal editor As RegistryQueue) As T
+        Dim pages As List(Of Control) = CType(GetType(RegistryQueue).GetField("pages", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(editor), List(Of Control))
+        Return pages.OfType(Of T)().Single()
     End Function
 
 End Class

@@ -5,35 +5,16 @@ Imports RedDeadRedemptionSaveEditor
 ' written into the save model when the editor saves, and the saved file loads again with it.
 Public Class HorseCampPageTests
 
-    Private Shared Function WriteTemp(ByVal data As Byte()) As String
-        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
-        IO.File.WriteAllBytes(file, data)
-        Return file
-    End Function
-
-    ''' <summary>
-    ''' The page the editor created for its menu tile (the tile's Data), whether shown or not.
-    ''' </summary>
-    Private Shared Function FindPage(Of T As Control)(ByVal host As Control) As T
-        For Each child As Control In host.Controls
-            Dim tile As ResourceTree = TryCast(child, ResourceTree)
-            If tile IsNot Nothing AndAlso TypeOf tile.Data Is T Then Return CType(tile.Data, T)
-            Dim found As T = FindPage(Of T)(child)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
     Private Shared Function Row(ByVal node As DevComponents.AdvTree.Node) As EditorOptions
         Return CType(node.Tag, EditorOptions)
     End Function
 
     <Fact>
     Public Sub ACampValueAndACampStateBitEditedInTheCampPageAreSavedAndLoadAgain()
-        Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+        Dim file As String = EditorTests.WriteTemp(SaveModelTests.BuildSave())
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(file)
-            Dim rows As DevComponents.AdvTree.NodeCollection = FindPage(Of FunctionStream)(editor.Panel_Pages).AdvTree_ActiveCampStates.Nodes
+            Dim rows As DevComponents.AdvTree.NodeCollection = EditorTests.FindPage(Of FunctionStream)(editor).AdvTree_ActiveCampStates.Nodes
             ' Value rows first (in save order), then the bit-set node with one switch per bit.
             Row(rows(2)).Control_Hash.Value = 42
             Row(rows(4).Nodes(3)).Control_Bool.Value = True
@@ -45,7 +26,7 @@ Public Class HorseCampPageTests
         Assert.NotEqual(0UI, CUInt(saved.ProcessProject().bsz.parentQuery))
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(file)
-            Dim rows As DevComponents.AdvTree.NodeCollection = FindPage(Of FunctionStream)(editor.Panel_Pages).AdvTree_ActiveCampStates.Nodes
+            Dim rows As DevComponents.AdvTree.NodeCollection = EditorTests.FindPage(Of FunctionStream)(editor).AdvTree_ActiveCampStates.Nodes
             Assert.Equal(42D, Row(rows(2)).Control_Hash.Value)
             Assert.True(Row(rows(4).Nodes(3)).Control_Bool.Value)
             Assert.False(Row(rows(4).Nodes(2)).Control_Bool.Value)
@@ -54,10 +35,10 @@ Public Class HorseCampPageTests
 
     <Fact>
     Public Sub AnActivityRecordAndARobberyValueEditedInTheActivitiesPageAreSavedAndLoadAgain()
-        Dim file As String = WriteTemp(SaveModelTests.BuildSave())
+        Dim file As String = EditorTests.WriteTemp(SaveModelTests.BuildSave())
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(file)
-            Dim page As AspectDesigner = FindPage(Of AspectDesigner)(editor.Panel_Pages)
+            Dim page As AspectDesigner = EditorTests.FindPage(Of AspectDesigner)(editor)
             Row(page.AdvTree_Tutorials.Nodes(0)).Control_Hash.Value = 7
             Row(page.AdvTree_Robberies_Home.Nodes(0)).Control_Hash.Value = 3
             editor.GenerateConfig()
@@ -109,7 +90,7 @@ Public Class HorseCampPageTests
         Dim file As String = SaveWithHorses(AddressOf FullHorse)
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(file)
-            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            Dim page As ProjectDictionary = EditorTests.FindPage(Of ProjectDictionary)(editor)
             Assert.Equal(1, page.ComboBox_Mount.Items.Count)
             page.ComboBox_Mount.SelectedIndex = 0
             page.SwitchButton_Sex.Value = Not page.SwitchButton_Sex.Value
@@ -132,7 +113,7 @@ Public Class HorseCampPageTests
             End Sub)
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(file)
-            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            Dim page As ProjectDictionary = EditorTests.FindPage(Of ProjectDictionary)(editor)
             Assert.Equal(2, page.ComboBox_Mount.Items.Count)
             For index As Integer = 0 To 1
                 page.ComboBox_Mount.SelectedIndex = index
@@ -222,7 +203,7 @@ Public Class HorseCampPageTests
         Dim file As String = SaveWithHorses(SaveWithBundles("Other", "Bob"), {"Bob"}, {AddressOf FullHorse})
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer("Star")
             editor.CloneTreeNode(file)
-            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            Dim page As ProjectDictionary = EditorTests.FindPage(Of ProjectDictionary)(editor)
             page.ComboBox_Mount.SelectedIndex = 0
             Click(page.Button_Rename)
             Assert.StartsWith("Bob", answers.Dialogs.Single())
@@ -241,7 +222,7 @@ Public Class HorseCampPageTests
         Dim file As String = SaveWithHorses(SaveWithBundles("Bob", "Kit", "Spare"), {"Bob", "Kit"}, {AddressOf FullHorse, AddressOf FullHorse})
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer(Nothing, "Bob", "Kit", "Spare")
             editor.CloneTreeNode(file)
-            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            Dim page As ProjectDictionary = EditorTests.FindPage(Of ProjectDictionary)(editor)
             page.ComboBox_Mount.SelectedIndex = 0
             ' Closed, then the same name: no message.
             Click(page.Button_Rename)
@@ -269,7 +250,7 @@ Public Class HorseCampPageTests
             editor.CloneTreeNode(file)
             ' Listing the horses warns once that the names are not unique.
             Assert.Single(answers.Messages)
-            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            Dim page As ProjectDictionary = EditorTests.FindPage(Of ProjectDictionary)(editor)
             For index As Integer = 0 To 1
                 page.ComboBox_Mount.SelectedIndex = index
                 Click(page.Button_Rename)
@@ -289,7 +270,7 @@ Public Class HorseCampPageTests
                                 window.Close()
                             End Sub
             editor.CloneTreeNode(file)
-            Dim page As ProjectDictionary = FindPage(Of ProjectDictionary)(editor.Panel_Pages)
+            Dim page As ProjectDictionary = EditorTests.FindPage(Of ProjectDictionary)(editor)
             page.ComboBox_Mount.SelectedIndex = 0
             Click(page.Button_Settings)
             Assert.IsType(Of EmulatorManager)(shown)
@@ -336,7 +317,7 @@ Public Class HorseCampPageTests
                                 window.AcceptButton.PerformClick()
                             End Sub
             editor.CloneTreeNode(file)
-            Dim grid As DataGridView = FindPage(Of AspectDesigner)(editor.Panel_Pages).DataGridView_FiveFingerFillet
+            Dim grid As DataGridView = EditorTests.FindPage(Of AspectDesigner)(editor).DataGridView_FiveFingerFillet
             Assert.Equal(1, grid.Rows.Count)
             DoubleClick(grid, 0, 2)
             Assert.IsType(Of StreamProvider)(shown)
@@ -357,7 +338,7 @@ Public Class HorseCampPageTests
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer()
             answers.Other = Sub(window) window.AcceptButton.PerformClick()
             editor.CloneTreeNode(file)
-            Dim grid As DataGridView = FindPage(Of AspectDesigner)(editor.Panel_Pages).DataGridView_FiveFingerFillet
+            Dim grid As DataGridView = EditorTests.FindPage(Of AspectDesigner)(editor).DataGridView_FiveFingerFillet
             Dim before As Object = grid.Rows(0).Cells(2).Value
             For Each column As Integer In {0, 1, 3}
                 DoubleClick(grid, 0, column)

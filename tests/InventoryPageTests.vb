@@ -42,30 +42,18 @@ Public Class InventoryPageTests
         Return BuildSave(New Dictionary(Of Integer, Byte()) From {{6, Slot(1, &H1111UI, &HA1UI, 3).Concat(Slot(2, &H2222UI, &HA2UI, 5)).Concat(Slot(3, 0UI, 0UI, 0)).ToArray()}})
     End Function
 
-    Private Shared Function WriteTemp(ByVal data As Byte()) As String
-        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
-        IO.File.WriteAllBytes(file, data)
-        Return file
-    End Function
 
     ''' <summary>
     ''' The editor with the save opened from a file, as the menu's open entry does.
     ''' </summary>
     Private Shared Function OpenEditor(ByVal launcher As VectorService, ByVal data As Byte(), ByRef file As String) As RegistryQueue
         Dim editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-        file = WriteTemp(data)
+        file = EditorTests.WriteTemp(data)
         editor.CloneTreeNode(file)
         Assert.NotNull(editor.Save)
         Return editor
     End Function
 
-    ''' <summary>
-    ''' The page of this class the editor created for the open save.
-    ''' </summary>
-    Private Shared Function FindPage(Of T As Control)(ByVal editor As RegistryQueue) As T
-        Dim pages As List(Of Control) = CType(GetType(RegistryQueue).GetField("pages", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(editor), List(Of Control))
-        Return pages.OfType(Of T)().Single()
-    End Function
 
     ''' <summary>
     ''' Runs the handler a user's click (or other event) runs.
@@ -154,7 +142,7 @@ Public Class InventoryPageTests
     Public Sub InventoryACountRaisedOnItsTileIsSavedAndLoadsAgain()
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
-            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
             Assert.Equal({&H1111UI, &H2222UI}, Tiles(page).Select(Function(tile) tile.ID).OrderBy(Function(id) id))
             Dim tile1 As StoreType = Tiles(page).Single(Function(tile) tile.ID = &H1111UI)
             Raise(tile1, "Label_Increase_Click")
@@ -170,7 +158,7 @@ Public Class InventoryPageTests
     Public Sub InventoryMaxAllAfterYesSetsEveryItemToItsMaximumAndNoChangesNothing()
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
-            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
             Answering({Reply(DialogResult.No)}, Sub() Raise(page, "Button_MaxAll_Click"))
             Assert.Equal({3UI, 5UI}, Tiles(page).Select(Function(tile) tile.Count).OrderBy(Function(count) count))
             Answering({Reply(DialogResult.Yes)}, Sub() Raise(page, "Button_MaxAll_Click"))
@@ -184,7 +172,7 @@ Public Class InventoryPageTests
     Public Sub InventoryAnItemPickedInTheAddDialogIsPutInAnEmptySlotAndSaved()
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
-            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
             ' The item name table comes from the resource package, which is absent: the test gives it.
             editor.Save.Editor.GetItems()(&H3333UI) = "Lasso"
             Dim pick As Global.System.Action(Of Form) = Sub(window)
@@ -206,7 +194,7 @@ Public Class InventoryPageTests
     Public Sub InventoryACountStaysBetweenZeroAndItsMaximum()
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
-            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
             Dim other As StoreType = Tiles(page).Single(Function(tile) tile.ID = &H2222UI)
             For i As Integer = 1 To 6
                 Raise(other, "Label_Decrease_Click")
@@ -227,7 +215,7 @@ Public Class InventoryPageTests
     Public Sub InventorySearchShowsOnlyTheTilesWhoseNameHoldsTheText()
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
-            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
             Assert.Equal(2, page.AdvTree_Inventory.Nodes.Count)
             page.TextBox_Search.Text = "2222"
             Assert.True(WaitUntil(Function() page.AdvTree_Inventory.Nodes.Count = 1))
@@ -262,7 +250,7 @@ Public Class InventoryPageTests
     Public Sub ItemListAValueEditedInItsCellIsSavedAndLoadsAgain()
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, ItemListSave(), file)
-            Dim page As DockingPaneResolver = FindPage(Of DockingPaneResolver)(editor)
+            Dim page As DockingPaneResolver = EditorTests.FindPage(Of DockingPaneResolver)(editor)
             Dim node As DevComponents.AdvTree.Node = ItemNode(page, &H6666UI)
             Raise(page, "AdvTree_Inventory_AfterCellEdit", New DevComponents.AdvTree.CellEditEventArgs(node.Cells(2), "42"))
             Assert.Equal(42, SaveAndReload(editor, file).Inventory.GetCount(&H6666UI))
@@ -273,7 +261,7 @@ Public Class InventoryPageTests
     Public Sub ItemListSetAllSelectedGivesEverySelectedItemTheDialogsValue()
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, ItemListSave(), file)
-            Dim page As DockingPaneResolver = FindPage(Of DockingPaneResolver)(editor)
+            Dim page As DockingPaneResolver = EditorTests.FindPage(Of DockingPaneResolver)(editor)
             page.AdvTree_Inventory.SelectNode(ItemNode(page, &H5555UI), DevComponents.AdvTree.eTreeAction.Code)
             Dim enter As Global.System.Action(Of Form) = Sub(window)
                                                              CType(window, PluginSite).IntegerInput1.Value = 1
@@ -309,7 +297,7 @@ Public Class InventoryPageTests
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
             GiveItemNames(editor)
-            Dim page As DockingPaneResolver = FindPage(Of DockingPaneResolver)(editor)
+            Dim page As DockingPaneResolver = EditorTests.FindPage(Of DockingPaneResolver)(editor)
             page.AdvTree_Inventory.SelectNode(ItemNode(page, &H1111UI), DevComponents.AdvTree.eTreeAction.Code)
             Answering({ReplaceWith("4444")}, Sub() Raise(page, "ButtonItem_Replace_Click"))
             Dim saved As Emulator = SaveAndReload(editor, file)
@@ -323,7 +311,7 @@ Public Class InventoryPageTests
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
             GiveItemNames(editor)
-            Dim page As DockingPaneResolver = FindPage(Of DockingPaneResolver)(editor)
+            Dim page As DockingPaneResolver = EditorTests.FindPage(Of DockingPaneResolver)(editor)
             page.AdvTree_Inventory.SelectNode(ItemNode(page, &H1111UI), DevComponents.AdvTree.eTreeAction.Code)
             Answering({ReplaceWith("ZZ")}, Sub() Raise(page, "ButtonItem_Replace_Click"))
             Assert.NotNull(ItemNode(page, &H1111UI))
@@ -384,7 +372,7 @@ Public Class InventoryPageTests
             End Using
             Dim saved As Emulator.MenuLoader.ProcessTree = SaveAndReload(editor, file).Weapons.ProcessProject().Single()
             ' The editor's own weapons page stays usable after the save.
-            Assert.False(FindPage(Of DockingPaneInfo)(editor).IsDisposed)
+            Assert.False(EditorTests.FindPage(Of DockingPaneInfo)(editor).IsDisposed)
             Assert.Equal(&HBBBB0002UI, saved.byx.ProcessProject())
             Assert.Equal({1UI, &HFFUI, 3UI, 4UI, 5UI, 6UI, 7UI, 8UI}, saved.bzc)
             Assert.Equal(&H10UI, saved.bzb)
@@ -408,7 +396,7 @@ Public Class InventoryPageTests
         Dim file As String = Nothing
         Dim data As Byte() = BuildSave(New Dictionary(Of Integer, Byte()) From {{&HB, CardSet(3, &H1UI).Concat(CardSet(4, &H80000FFFUI)).ToArray()}})
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, data, file)
-            Dim page As DirectoryManager = FindPage(Of DirectoryManager)(editor)
+            Dim page As DirectoryManager = EditorTests.FindPage(Of DirectoryManager)(editor)
             Dim tiles As PluginLayout() = page.CardTree.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(node) CType(node.Tag, PluginLayout)).ToArray()
             Assert.Equal(2, tiles.Length)
             Assert.False(tiles(0).SwitchButton_Unlocked.Value)
@@ -455,7 +443,7 @@ Public Class InventoryPageTests
         Dim file As String = Nothing
         Dim full As Byte() = BuildSave(New Dictionary(Of Integer, Byte()) From {{6, Slot(1, &H1111UI, &HA1UI, 3)}})
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, full, file)
-            Dim page As DeploymentDictionary = FindPage(Of DeploymentDictionary)(editor)
+            Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
             editor.Save.Editor.GetItems()(&H3333UI) = "Lasso"
             Dim message As String = Nothing
             Dim pick As Global.System.Action(Of Form) = Sub(window)

@@ -53,19 +53,11 @@ Public Class RibbonTests
         End Using
     End Function
 
-    Private Shared Function Find(Of T As Control)(ByVal host As Control) As T
-        For Each child As Control In host.Controls
-            Dim found As T = If(TryCast(child, T), Find(Of T)(child))
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>
     ''' Clicks the ribbon tab at index, as the user does.
     ''' </summary>
     Private Shared Sub ClickTab(ByVal editor As RegistryQueue, ByVal index As Integer)
-        Dim ribbon As DriveStream = Find(Of DriveStream)(editor)
+        Dim ribbon As DriveStream = EditorTests.Find(Of DriveStream)(editor)
         Dim tabs As List(Of ResourceTree) = CType(GetType(DriveStream).GetField("Tabs", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(ribbon), List(Of ResourceTree))
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tabs(index).NameLabel, New Object() {EventArgs.Empty})
     End Sub
@@ -87,7 +79,7 @@ Public Class RibbonTests
     Public Sub SaveWritesTheEditedTitleAndSettingIntoTheOpenFile()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer()
             Dim file As String = Open(editor)
-            Dim header As PageService = Find(Of PageService)(editor)
+            Dim header As PageService = EditorTests.Find(Of PageService)(editor)
             header.TextBox_TITLE.Text = "Changed"
             header.AdvTree_Settings.Nodes(0).Nodes(0).Nodes(0).Text = "9"
             ClickTab(editor, 0)
@@ -103,7 +95,7 @@ Public Class RibbonTests
         Dim target As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer(target)
             Dim file As String = Open(editor)
-            Find(Of PageService)(editor).TextBox_Description.Text = "Other"
+            EditorTests.Find(Of PageService)(editor).TextBox_Description.Text = "Other"
             ClickTab(editor, 1)
             Assert.Equal("Other", Reload(target).Description)
             Assert.Equal("Desc", Reload(file).Description)
@@ -130,7 +122,7 @@ Public Class RibbonTests
             Dim file As String = Open(editor)
             ClickTab(editor, 3)
             Assert.Empty(answers.Messages)
-            Assert.Equal(2, Find(Of PageService)(editor).PictureBox_Main.BackgroundImage.Width)
+            Assert.Equal(2, EditorTests.Find(Of PageService)(editor).PictureBox_Main.BackgroundImage.Width)
             ClickTab(editor, 3)
             ClickTab(editor, 0)
             Dim saved As Stub = Reload(file)

@@ -14,19 +14,6 @@ Public Class WorldStatsPageTests
     End Function
 
     ''' <summary>
-    ''' The page of this type among the pages of the editor's page menu.
-    ''' </summary>
-    Private Shared Function FindPage(Of T As Control)(ByVal editor As RegistryQueue) As T
-        For Each menu As TemplateEditor In editor.Panel_Pages.Controls.OfType(Of TemplateEditor)()
-            For Each node As DevComponents.AdvTree.Node In menu.MenuTree.Nodes
-                Dim tile As ResourceTree = TryCast(node.HostedControl, ResourceTree)
-                If tile IsNot Nothing AndAlso TypeOf tile.Data Is T Then Return DirectCast(tile.Data, T)
-            Next
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>
     ''' The built save with compendium records (of 56 bytes, zeros but for their ids 1, 2, ...) in
     ''' the compendium section's entry.
     ''' </summary>
@@ -76,7 +63,7 @@ Public Class WorldStatsPageTests
     <Fact>
     Public Sub WorldValuesAreSavedAndLoadAgainAndThePageOutlivesASave()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithWorld())
-            Dim world As QueueProvider = FindPage(Of QueueProvider)(editor)
+            Dim world As QueueProvider = EditorTests.FindPage(Of QueueProvider)(editor)
             Assert.NotNull(world)
             world.Input_Beats_Regions_2.Value = 5
             world.Input_Deed_LastCompletedTime.Value = 6
@@ -135,7 +122,7 @@ Public Class WorldStatsPageTests
             blocks(0).GetStack().Entries(section.Key).Data = section.Value
         Next
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, SaveFile.Write(blocks))
-            Dim world As QueueProvider = FindPage(Of QueueProvider)(editor)
+            Dim world As QueueProvider = EditorTests.FindPage(Of QueueProvider)(editor)
             Assert.Equal({"Alpha", "Bé"}, world.ComboBox_Deeds.Items.Cast(Of Object)().Select(Function(item) CStr(item)).ToArray())
             Assert.Equal({6, 2, 3}, {editor.Save.GetPageInvoker().buj(1), editor.Save.GetSelectionLoader().dataList(0), editor.Save.GetSelectionLoader().parentQuery(0)})
             Assert.True(editor.Save.GetPageInvoker().buf)
@@ -246,7 +233,7 @@ Public Class WorldStatsPageTests
             add(5UL, Emulator.TemplateContext.StoreLoader.Owners.John, 1, "With_Underscore", 9.0F)
             add(6UL, Emulator.TemplateContext.StoreLoader.Owners.Arthur, 1, Nothing, 10.0F)
             editor.Save.ProcessProject.bps().Add(Emulator.TemplateContext.StoreLoader.Types.General, stats)
-            Dim page As Outline = FindPage(Of Outline)(editor)
+            Dim page As Outline = EditorTests.FindPage(Of Outline)(editor)
             Dim shown = Function() page.DataGridView.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value) & "=" & CStr(r.Cells(2).Value)).ToArray()
             page.CharacterComboBox.SelectedIndex = 1
             Assert.Equal({"Distance=7", "Fishing=6"}, shown())
@@ -258,7 +245,7 @@ Public Class WorldStatsPageTests
     <Fact>
     Public Sub ACompendiumTileSelectedInTheListIsEditedByTheSwitchesAndTheEditIsSavedAndLoadsAgain()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithCompendium(2))
-            Dim page As IconContext = FindPage(Of IconContext)(editor)
+            Dim page As IconContext = EditorTests.FindPage(Of IconContext)(editor)
             Assert.NotNull(page)
             Dim tiles As PaneLoader() = OpenEntryList(page).AdvTree_Compendium.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) DirectCast(n.HostedControl, PaneLoader)).ToArray()
             Assert.Equal({1UI, 2UI}, tiles.Select(Function(t) t.Context.cpd()))
@@ -284,7 +271,7 @@ Public Class WorldStatsPageTests
     <Fact>
     Public Sub ApplyAllMarksEveryCompendiumEntryAndClearsThemAgainInTheSavedFile()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithCompendium(3))
-            Dim page As IconContext = FindPage(Of IconContext)(editor)
+            Dim page As IconContext = EditorTests.FindPage(Of IconContext)(editor)
             Dim list As SolutionResolver = OpenEntryList(page)
             For Each value As Boolean In {True, False}
                 list.ApplyAll(value)
