@@ -780,14 +780,12 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Public Sub Save()
             If owner Is Nothing Then Return
-            Dim writer As New IconToken.VectorDesigner()
-            Dim offset As UInteger
-            For Each context As DriveQueue.EmulatorContext In Contexts
-                context.ProcessProject(writer, offset)
-            Next
-            writer.Flush()
-            owner.ProcessProject(0).GetStack().Entries(lastCaption).bwf = writer.cmb()
-            writer.ProcessProject(True)
+            owner.WriteEntry(lastCaption, Sub(writer)
+                                              Dim offset As UInteger
+                                              For Each context As DriveQueue.EmulatorContext In Contexts
+                                                  context.ProcessProject(writer, offset)
+                                              Next
+                                          End Sub)
         End Sub
     End Class
 
