@@ -392,11 +392,14 @@ Public NotInheritable Class NodeLoader
                                 ' The save is marked modified before the entry changes, and it
                                 ' stays marked even if Rebuild returns False. The parent is
                                 ' unpacked before Data is replaced and the stack is rebuilt; keep
-                                ' this order.
+                                ' this order. The pages' edits go into the save first, and the save
+                                ' model reads the save again after the replace.
+                                MainEditor.CommitPages()
                                 MainEditor.SaveFile.SetModified()
                                 Entry.GetParent().Unpack(True)
                                 Entry.Data = Data
                                 If Stack.Rebuild() Then
+                                    MainEditor.RefreshSave(MainEditor.SaveFile, False)
                                     MainEditor.SetStatus("" & Entry.Id.ToString("").PadLeft(8, "0"c) & "", RegistryQueue.RegistryService.Success, IconProvider.AssistantInvoker.Information)
                                     MessageBox.Show("" & Entry.Id.ToString("").PadLeft(8, "0"c) & "", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                 End If

@@ -64,7 +64,8 @@ Partial Public NotInheritable Class RegistryQueue
         {"Outline", "Statistics", "DeployPackage", "ReduceImage"},
         {"DriveLayout", "Profiles", "SearchPage", "GenerateConfig"},
         {"PcitureStream", "Photos", "", "Reset"},
-        {"NodeLoader", "Blocks", "", "DeployPackage"}}
+        {"NodeLoader", "Blocks", "", "DeployPackage"},
+        {"ComponentTree", "Settings", "DeployPackage", "CloneTreeNode"}}
 
     Private Shared ReadOnly pagesRdr1 As String(,) = {
         {"PackageList", "Statistics", "CloneTreeNode", "ReduceImage"},
@@ -283,7 +284,9 @@ Partial Public NotInheritable Class RegistryQueue
     ''' Builds the save model from a container and creates the pages of the current layout again;
     ''' used after a page changed the container in place.
     ''' </summary>
-    Public Sub RefreshSave(ByVal container As SaveFile)
+    Public Sub RefreshSave(ByVal container As SaveFile, Optional ByVal commit As Boolean = True)
+        ' The pages' edits go into the container first, so the new pages show them.
+        If commit AndAlso container Is saveContainer Then CommitPages()
         CloseFile()
         ShowLoading(True, False)
         Dim failure As Exception = Nothing
@@ -354,10 +357,7 @@ Partial Public NotInheritable Class RegistryQueue
         ShowLoading(True, False)
         Dim saved As Boolean = False
         Try
-            For i As Integer = 0 To pages.Count - 1
-                CallByNameIfAny(pages(i), PageTable(pageRows(i), 2))
-            Next
-            If saveModel IsNot Nothing Then saveModel.Save()
+            CommitPages()
             saved = saveContainer.Save()
         Catch ex As Exception
             saveContainer.LastError = If(ex.InnerException, ex).Message
@@ -369,6 +369,21 @@ Partial Public NotInheritable Class RegistryQueue
         Else
             SetStatus(saveContainer.LastError, RegistryService.Error, CType(0, IconProvider.AssistantInvoker))
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Every page writes its edits into the save model, and the model writes its sections into the
+    ''' container (in memory).
+    ''' </summary>
+    Public Sub CommitPages()
+        For i As Integer = 0 To pages.Count - 1
+            CallByNameIfAny(pages(i), PageTable(pageRows(i), 2))
+        Next
+        If saveModel IsNot Nothing Then saveModel.Save()
+    End Sub
+
+    Private Sub SaveTile_Click(ByVal sender As Object, ByVal e As EventArgs)
+        GenerateConfig()
     End Sub
 
     ''' <summary>
@@ -474,6 +489,12 @@ Partial Public NotInheritable Class RegistryQueue
             Catch ex As Exception
                 page = Nothing
             End Try
+            If TypeOf page Is Form Then
+                ' A window shown as a page rests in the page host without its frame.
+                CType(page, Form).TopLevel = False
+                CType(page, Form).FormBorderStyle = FormBorderStyle.None
+                page.Visible = True
+            End If
             If page IsNot Nothing Then
                 page.Dock = DockStyle.Fill
                 pages.Add(page)
@@ -488,6 +509,12 @@ Partial Public NotInheritable Class RegistryQueue
             End If
             ServerToken.cis()
         Next
+        ' The last tile saves the open save.
+        Dim saveTile As New ResourceTree("Save", Nothing, Nothing, True, False, 11)
+        saveTile.NormalColor = Color.White
+        saveTile.ChangeBackColor(False)
+        AddHandler saveTile.NameLabel.Click, AddressOf SaveTile_Click
+        pageTiles.Add(saveTile)
         pagesMenu = New TemplateEditor(pageTiles.ToArray(), False, True, Nothing)
         Panel_Pages.Controls.Add(pagesMenu)
         If pageTiles.Count > 0 Then

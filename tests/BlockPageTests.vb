@@ -101,26 +101,33 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J46: the replace's steps after its file dialog: the new bytes go into the listed picture, the editor reloads the
-    ' container, and the saved file holds them.
+    ' J46: a photo replaced through its file dialog is in the saved file, and so is an edit made on another page
+    ' before the replace (the editor reloads the container after it).
     <Fact>
-    Public Sub AReplacedPhotoIsInTheSavedFile()
+    Public Sub AReplacedPhotoIsInTheSavedFileWithTheOtherPagesEdits()
+        Dim file As String = EditorTests.WriteTemp(BuildPhotoSave(5))
+        Dim replacement As Byte() = {&HFF, &HD8, 9, 9, 9}
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            Dim file As String = EditorTests.WriteTemp(BuildPhotoSave(5))
             editor.CloneTreeNode(file)
+            CampValue(editor).Control_Hash.Value = 42
             Dim page As PcitureStream = EditorTests.FindPage(Of PcitureStream)(editor)
-            Dim row As ListViewItem = page.BlocksListView.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "photos_00000102")
-            Dim replacement As Byte() = {&HFF, &HD8, 9, 9, 9}
-            CType(row.Tag, StoreHelper).Data = replacement
-            editor.RefreshSave(editor.CurrentSave.Container)
-            Assert.Equal(replacement, EditorTests.FindPage(Of PcitureStream)(editor).BlocksListView.Items.Cast(Of ListViewItem)().Select(Function(r) CType(r.Tag, StoreHelper)).First(Function(p) p.Name = "photos_00000102").Data)
+            Dim handle As IntPtr = page.BlocksListView.Handle
+            page.BlocksListView.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = "photos_00000102").Selected = True
+            Using answers As New RibbonTests.Answerer(EditorTests.WriteTemp(replacement))
+                Click(page, "ReplaceButton_Click")
+            End Using
             editor.GenerateConfig()
-            Dim saved As New SaveFile(file)
-            Assert.True(saved.Load(), saved.LastError)
-            Assert.Equal(replacement, saved.Blocks(1).GetStack().Entries(&H102).Data)
-            Assert.Equal(Picture(3), saved.Blocks(1).GetStack().Entries(&H103).Data)
         End Using
+        Dim saved As New SaveFile(file)
+        Assert.True(saved.Load(), saved.LastError)
+        Assert.Equal(replacement, saved.Blocks(1).GetStack().Entries(&H102).Data)
+        Assert.Equal(Picture(3), saved.Blocks(1).GetStack().Entries(&H103).Data)
+        Assert.Equal(42, SaveModelTests.Open(IO.File.ReadAllBytes(file)).ProcessProject().bsz.dataList)
     End Sub
+
+    Private Shared Function CampValue(ByVal editor As RegistryQueue) As EditorOptions
+        Return CType(EditorTests.FindPage(Of FunctionStream)(editor).AdvTree_ActiveCampStates.Nodes(2).HostedControl, EditorOptions)
+    End Function
 
     ' J47: the blocks page lists the blocks and the entries of the chosen one (id and length), and a search keeps the
     ' entries whose text holds it.
@@ -152,29 +159,26 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J47: the replace's steps after its warning and file dialog, on the entry the user selected: the saved file holds
-    ' the new bytes.
+    ' J47: an entry replaced through the replace's warning and file dialog is in the saved file; in the first block
+    ' (the one the save model reads) too, with the edits made on the pages before it.
     <Fact>
-    Public Sub AReplacedEntryIsInTheSavedFile()
-        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
-            Dim file As String = EditorTests.WriteTemp(BuildPhotoSave(5))
+    Public Sub AReplacedEntryOfTheFirstBlockIsInTheSavedFileWithThePagesEdits()
+        Dim file As String = EditorTests.WriteTemp(SaveModelTests.BuildSave())
+        Dim replacement As Byte() = {0, 0, 0, 5, 0, 0, 0, 3}
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(file)
+            CampValue(editor).Control_Hash.Value = 42
             Dim page As NodeLoader = EditorTests.FindPage(Of NodeLoader)(editor)
-            Click(page, "AdvTree_Blocks_NodeClick", New DevComponents.AdvTree.TreeNodeMouseEventArgs(page.AdvTree_Blocks.Nodes(1), MouseButtons.Left, 1, 0, 0))
-            page.AdvTree_Entries.SelectNode(page.AdvTree_Entries.Nodes(1), DevComponents.AdvTree.eTreeAction.Mouse)
-            Dim tag As Object() = CType(page.AdvTree_Entries.SelectedNode.Tag, Object())
-            Dim stack As Emulator.BitmapStack = CType(tag(0), Emulator.BitmapStack)
-            Dim entry As Emulator.BitmapStack.StubFactory = CType(tag(1), Emulator.BitmapStack.StubFactory)
-            Dim replacement As Byte() = {1, 2, 3}
-            editor.SaveFile.SetModified()
-            entry.GetParent().Unpack(True)
-            entry.Data = replacement
-            Assert.True(stack.Rebuild())
+            page.AdvTree_Entries.SelectNode(page.AdvTree_Entries.Nodes.Cast(Of DevComponents.AdvTree.Node)().First(Function(n) CType(CType(n.Tag, Object())(1), Emulator.BitmapStack.StubFactory).Id = &HB), DevComponents.AdvTree.eTreeAction.Mouse)
+            Using answers As New RibbonTests.Answerer(EditorTests.WriteTemp(replacement))
+                Click(page, "Button_Replace_Click")
+            End Using
             editor.GenerateConfig()
-            Dim saved As New SaveFile(file)
-            Assert.True(saved.Load(), saved.LastError)
-            Assert.Equal(replacement, saved.Blocks(1).GetStack().Entries(&H101).Data)
         End Using
+        Dim saved As New SaveFile(file)
+        Assert.True(saved.Load(), saved.LastError)
+        Assert.Equal(replacement, saved.Blocks(0).GetStack().Entries(&HB).Data)
+        Assert.Equal(42, SaveModelTests.Open(IO.File.ReadAllBytes(file)).ProcessProject().bsz.dataList)
     End Sub
 
     ' J47: declining the replace warning leaves the entry as it was.

@@ -22,7 +22,9 @@ Public Class EditorTests
             Assert.NotNull(editor.Save)
             Assert.NotEmpty(editor.Panel_Host.Controls.Cast(Of Control)())
             editor.Save.SaveGame.dataList = 77
-            editor.GenerateConfig()
+            ' The last tile of the page menu saves.
+            Dim tiles As List(Of ResourceTree) = CType(GetType(RegistryQueue).GetField("pageTiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(editor), List(Of ResourceTree))
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tiles.Last().NameLabel, New Object() {EventArgs.Empty})
             Assert.False(IsError(editor), editor.StatusLabel.Text)
             Assert.Equal(77, SaveModelTests.Open(IO.File.ReadAllBytes(file)).SaveGame.dataList)
         End Using

@@ -9,7 +9,7 @@ Public Class RibbonTests
     ''' Answers the modal windows while an action runs: a file dialog takes the next path and OK, a
     ''' message box is closed and its text kept.
     ''' </summary>
-    Private NotInheritable Class Answerer
+    Friend NotInheritable Class Answerer
         Implements IDisposable
         Private ReadOnly files As Queue(Of String)
         Private ReadOnly answered As New HashSet(Of Form)

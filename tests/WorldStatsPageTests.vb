@@ -139,13 +139,14 @@ Public Class WorldStatsPageTests
 
     <Fact>
     Public Sub NumericSettingsAreWrittenIntoTheSettingsSectionAndSurviveSaveAndLoad()
-        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2), window As New ComponentTree(editor)
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim window As ComponentTree = EditorTests.FindPage(Of ComponentTree)(editor)
             Dim rows As EditorOptions() = window.AdvTree_Settings.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) DirectCast(n.HostedControl, EditorOptions)).ToArray()
             Assert.Equal(8, rows.Length)
             rows(0).Control_Bool.Value = True
             rows(4).Control_Hash.Value = 250
-            window.DeployPackage()
-            Dim settings As Emulator.PartitionConverter = SaveModelTests.Open(SaveModelTests.SaveBack(editor.Save)).ProcessProject
+            editor.GenerateConfig()
+            Dim settings As Emulator.PartitionConverter = SaveModelTests.Open(IO.File.ReadAllBytes(editor.SaveFile.Path)).ProcessProject
             Assert.True(settings.btg.lastCaption)
             Assert.Equal(250, settings.bth.lastCaption)
             Assert.False(settings.bti.firstGenerator)
