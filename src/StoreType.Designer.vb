@@ -138,7 +138,7 @@ Partial Class StoreType
         'StoreType
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.White
         Me.Controls.Add(Me.MainPanel)
         Me.MaximumSize = New System.Drawing.Size(125, 80)

@@ -154,6 +154,22 @@ Public Class InventoryPageTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The tile is fixed at its designed 125x80, so its face and its + and - labels keep their
+    ''' designed places inside it whatever the system font.
+    ''' </summary>
+    <Fact>
+    Public Sub InventoryATilesFaceAndItsPlusAndMinusLieWithinTheTile()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            For Each tile As StoreType In Tiles(EditorTests.FindPage(Of DeploymentDictionary)(editor))
+                Assert.Equal(tile.ClientRectangle, tile.MainPanel.Bounds)
+                Assert.True(tile.ClientRectangle.Contains(tile.Label_Increase.Bounds))
+                Assert.True(tile.ClientRectangle.Contains(tile.Label_Decrease.Bounds))
+            Next
+        End Using
+    End Sub
+
     <Fact>
     Public Sub InventoryMaxAllAfterYesSetsEveryItemToItsMaximumAndNoChangesNothing()
         Dim file As String = Nothing
