@@ -9,8 +9,6 @@ Public NotInheritable Class DirectoryManager
 
     Public Sub New(ByVal owner As RegistryQueue)
         InitializeComponent()
-        ' PluginLayout finds this page through the tree's Tag.
-        CardTree.Tag = Me
         If owner IsNot Nothing AndAlso owner.Save IsNot Nothing AndAlso owner.Save.Cards IsNot Nothing Then
             For Each cardSet As Emulator.ServerDesigner.ActivityResolver In owner.Save.Cards.Sets
                 cardSets.Add(New PluginLayout(owner.Save, cardSet))
@@ -18,6 +16,14 @@ Public NotInheritable Class DirectoryManager
             Next
         End If
         ShowSets()
+    End Sub
+
+    ''' <summary>
+    ''' PluginLayout finds this page through the tree's Tag; it is set once the set tiles have
+    ''' loaded, so their Load leaves the sets shown.
+    ''' </summary>
+    Private Sub DirectoryManager_Load(sender As Object, e As EventArgs) Handles Me.Load
+        CardTree.Tag = Me
     End Sub
 
     Private Sub ShowSets()

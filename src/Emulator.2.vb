@@ -28,8 +28,8 @@ Partial Public NotInheritable Class Emulator
             ''' </summary>
             Private Function LoadEntries(ByVal source As Emulator) As Boolean
                 ' These four tables are passed to this helper before they are filled again below.
-                ' bwo is not among them: it is only read here, and it supplies the keys for the
-                ' snapshot taken at the end.
+                ' bwo is not among them: the loop below adds the entries it reads, and bwo supplies
+                ' the keys for the snapshot taken at the end.
                 ProjectEditorSelectionSite.ProcessProject(Me.firstGenerator)
                 ProjectEditorSelectionSite.ProcessProject(Me.bws)
                 ProjectEditorSelectionSite.ProcessProject(Me.bwt)
@@ -66,6 +66,8 @@ Partial Public NotInheritable Class Emulator
                         ' stored in the tables never keep the flag values that were on disk.
                         entry.cdw = TemplateProvider.ProcessProject(134200) <> 0
                         entry.cdv = TemplateProvider.ProcessProject(134204) <> 0
+                        ' An entry read under a key bwo does not track yet is tracked from here on.
+                        If Not PluginLoaderSelectionSite.ProcessProject(Me.bwo, entry.firstOutput) Then MenuItemDictionarySelectionSite.ProcessProject(Me.bwo, entry.firstOutput, entry)
                         ' bwp keeps the lastCaption of the first entry unless a nonzero value was
                         ' already in place.
                         If Me.bwp = 0 Then

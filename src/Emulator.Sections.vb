@@ -758,19 +758,24 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Private ReadOnly lastCaption As Integer
         ''' <summary>
-        ''' Set only when every record of the entry was read whole; Save writes back only then.
+        ''' Set only when the entry was read without error; Save writes back only then.
         ''' </summary>
         Private ReadOnly owner As Emulator
         ''' <summary>
-        ''' Reads the entry's EmulatorContext records one after another up to its end.
+        ''' The entry's trailing part shorter than a record (56 bytes), kept as it is.
+        ''' </summary>
+        Private ReadOnly rest As Byte()
+        ''' <summary>
+        ''' Reads the entry's EmulatorContext records one after another while a whole record is left.
         ''' </summary>
         Public Sub New(ByVal emulator As Emulator)
             lastCaption = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(82856))))
             If emulator.ProcessProject(0).GetStack().Entries.ContainsKey(lastCaption) Then
                 Dim reader As IconToken.DirectoryFactory = emulator.ProcessProject(0).GetStack().Entries(lastCaption).ProcessProject(True)
-                Do While reader.DeployPackage < reader.ProcessProject
+                Do While reader.DeployPackage + 56 <= reader.ProcessProject
                     Contexts.Add(New DriveQueue.EmulatorContext(reader))
                 Loop
+                rest = reader.ProcessProject(CInt(reader.ProcessProject - reader.DeployPackage), IconToken.DirectoryFactory.TreeNodeSite.LittleEndian)
                 If reader.Errors.Length = 0 Then owner = emulator
                 reader.ProcessProject(False)
             End If
@@ -785,6 +790,7 @@ Partial Public NotInheritable Class Emulator
                                               For Each context As DriveQueue.EmulatorContext In Contexts
                                                   context.ProcessProject(writer, offset)
                                               Next
+                                              writer.ProcessProject(rest, IconToken.VectorDesigner.SelectionSerializer.LittleEndian)
                                           End Sub)
         End Sub
     End Class

@@ -239,6 +239,30 @@ Public Class BlockPageTests
         End Try
     End Sub
 
+    ' Issue 22: the grid lists the profile entries of the save (records of 56 bytes in entry 4, the key at 24), and the
+    ' editor's save commits a row's id to its entry: the id of Hidden(36211) clears the entry's flag, any other sets it.
+    <Fact>
+    Public Sub TheProfilesGridListsTheSavesEntriesAndTheSaveCommitsAnAppliedId()
+        Dim blocks As Emulator.FileQueue() = SaveFile.Read(SaveModelTests.BuildSave())
+        Dim records As Byte() = New Byte(111) {}
+        records(27) = &H11
+        records(56 + 27) = &H22
+        blocks(0).GetStack().Entries(4).Data = records
+        Dim file As String = EditorTests.WriteTemp(SaveFile.Write(blocks))
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            editor.CloneTreeNode(file)
+            Dim page As DriveLayout = EditorTests.FindPage(Of DriveLayout)(editor)
+            Assert.Equal({Hidden(36161) & "00000011", Hidden(36161) & "00000022"}, page.DataGridViewX1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+            page.TextBoxX3.Text = "11"
+            page.TextBoxX2.Text = Hidden(36211)
+            Answering(DialogResult.OK, Sub() Click(page, "ButtonX4_Click"))
+            editor.GenerateConfig()
+            Assert.False(editor.Save.Contexts.ProcessProject.col(&H11UI).cdv)
+            Assert.True(editor.Save.Contexts.ProcessProject.col(&H22UI).cdv)
+        End Using
+        Assert.Equal({&H11UI, &H22UI}, SaveModelTests.Open(IO.File.ReadAllBytes(file)).Contexts.ProcessProject.ProcessProject.Select(Function(entry) entry.firstOutput))
+    End Sub
+
     ' J49: without a data file the export opens no dialog; a confirmed reload reads the file again, so an id applied but not
     ' saved is forgotten.
     <Fact>

@@ -397,6 +397,8 @@ Public Class InventoryPageTests
         Dim data As Byte() = BuildSave(New Dictionary(Of Integer, Byte()) From {{&HB, CardSet(3, &H1UI).Concat(CardSet(4, &H80000FFFUI)).ToArray()}})
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, data, file)
             Dim page As DirectoryManager = EditorTests.FindPage(Of DirectoryManager)(editor)
+            ' Shown for the first time (its controls created, the set tiles loaded), the page lists the sets.
+            page.CreateControl()
             Dim tiles As PluginLayout() = page.CardTree.Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(node) CType(node.Tag, PluginLayout)).ToArray()
             Assert.Equal(2, tiles.Length)
             Assert.False(tiles(0).SwitchButton_Unlocked.Value)

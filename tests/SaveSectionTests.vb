@@ -198,14 +198,6 @@ Public Class SaveSectionTests
         Assert.Equal({&H11UI, &H22UI, &H33UI}, reopened.Compendium.GetEntries().Select(Function(entry) entry.Context.cpd()))
     End Sub
 
-    <Fact>
-    Public Sub ACompendiumEntryEndingInAPartRecordIsNotWrittenBack()
-        Dim damaged As Byte() = New Byte(56 + 10 - 1) {}
-        Dim model As Emulator = SaveModelTests.Open(BuildWith(New Dictionary(Of Integer, Byte()) From {{7, damaged}}))
-        model.Compendium.GetEntries().First().Context.IsFlagSet = True
-        Assert.Equal(damaged, EntryOf(SaveModelTests.SaveBack(model), 7))
-    End Sub
-
     ' --- Paths (PathSerializer, entry &H13) ---
 
     <Fact>

@@ -15,11 +15,11 @@ Public Class WorldStatsPageTests
 
     ''' <summary>
     ''' The built save with compendium records (of 56 bytes, zeros but for their ids 1, 2, ...) in
-    ''' the compendium section's entry.
+    ''' the compendium section's entry, then rest bytes of 7.
     ''' </summary>
-    Private Shared Function BuildWithCompendium(ByVal count As Integer) As Byte()
+    Private Shared Function BuildWithCompendium(ByVal count As Integer, Optional ByVal rest As Integer = 0) As Byte()
         Dim blocks As Emulator.FileQueue() = SaveFile.Read(SaveModelTests.BuildSave())
-        Dim records As Byte() = New Byte(56 * count - 1) {}
+        Dim records As Byte() = New Byte(56 * count - 1) {}.Concat(Enumerable.Repeat(CByte(7), rest)).ToArray()
         For index As Integer = 0 To count - 1
             records(56 * index + 3) = CByte(index + 1)
         Next
@@ -265,6 +265,23 @@ Public Class WorldStatsPageTests
             Assert.Equal(CByte(1), saved(1).SecondaryValue)
             Assert.Equal(CByte(1), saved(1).PrimaryValue)
             Assert.False(saved(0).IsFlagSet Or saved(0).SecondaryValue > 0 Or saved(0).PrimaryValue > 0)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACompendiumEntryEndingInAPartOfARecordListsItsWholeRecordsAndSavesThePartAsItIs()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithCompendium(1, 10))
+            Dim page As IconContext = EditorTests.FindPage(Of IconContext)(editor)
+            Dim list As SolutionResolver = OpenEntryList(page)
+            ' Shown, the list's tiles load and select themselves: the part is no record, so no tile.
+            page.CreateControl()
+            Dim tile As PaneLoader = DirectCast(list.AdvTree_Compendium.Nodes.Cast(Of DevComponents.AdvTree.Node)().Single().HostedControl, PaneLoader)
+            tile.SelectNode(False)
+            page.Switch_Discovered.Value = True
+            editor.GenerateConfig()
+            Assert.True(SavedCompendium(editor).Single().IsFlagSet)
+            Dim entry As Byte() = SaveFile.Read(IO.File.ReadAllBytes(editor.SaveFile.Path))(0).GetStack().Entries(7).Data
+            Assert.Equal(Enumerable.Repeat(CByte(7), 10), entry.Skip(56))
         End Using
     End Sub
 
