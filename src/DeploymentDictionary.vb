@@ -17,6 +17,12 @@ Public NotInheritable Class DeploymentDictionary
     Private ReadOnly LoadedIcons As SortedDictionary(Of String, DevComponents.AdvTree.Node) = New SortedDictionary(Of String, DevComponents.AdvTree.Node)()
 
     ''' <summary>
+    ''' The count each tile last had in the save (loaded or written); CloneTreeNode writes only the
+    ''' counts changed since, so the item list's edits of the same items stay.
+    ''' </summary>
+    Private ReadOnly savedCounts As Dictionary(Of StoreType, UInteger) = New Dictionary(Of StoreType, UInteger)()
+
+    ''' <summary>
     ''' Frames of the loading animation.
     ''' </summary>
     Private ReadOnly icons As List(Of Image) = New List(Of Image)()
@@ -92,6 +98,7 @@ Public NotInheritable Class DeploymentDictionary
                                         Dim item As New StoreType(id, name, CUInt(count), editor.Save.Inventory.GetImage(id, False), False, editor.Save.Inventory.GetMaxCount(id))
                                         AddHandler item.ItemSelected, AddressOf Item_ValueChanged
                                         filteredNodes.Add(item)
+                                        savedCounts(item) = item.Count
                                         LoadedIcons.Add(name, item.GetNode(False))
                                     End If
                                 End If
@@ -146,7 +153,7 @@ Public NotInheritable Class DeploymentDictionary
     End Sub
 
     ''' <summary>
-    ''' Writes the amounts of all listed items back into the save.
+    ''' Writes the amounts of the listed items changed since the last write back into the save.
     ''' </summary>
     Public Sub CloneTreeNode()
         If filteredNodes IsNot Nothing Then
@@ -154,7 +161,10 @@ Public NotInheritable Class DeploymentDictionary
                 Try
                     ' The result is ignored. A failing item is skipped so the rest are still
                     ' written.
-                    Dim saved As Boolean = editor.Save.Inventory.SetCount(item.Id, item.Count)
+                    If Not savedCounts.ContainsKey(item) OrElse savedCounts(item) <> item.Count Then
+                        Dim saved As Boolean = editor.Save.Inventory.SetCount(item.Id, item.Count)
+                        savedCounts(item) = item.Count
+                    End If
                 Catch ex As Exception
                 End Try
                 Application.DoEvents()

@@ -139,9 +139,12 @@ Partial Public NotInheritable Class Emulator
                                 test = header.ProcessProject(SolutionItemItem.Value.firstOutput, TemplateProvider.ProcessProject(123032))
                                 test = header.ProcessProject(SolutionItemItem.Value.propStoreAvailable, TemplateProvider.ProcessProject(123036))
                                 test = header.ProcessProject(SolutionItemItem.Value.bww, TemplateProvider.ProcessProject(123040))
+                                ' The places of bwy and bxc are kept, so a later Pack writes the slot in place.
+                                SolutionItemItem.Value.bwx = header.DeployPackage
                                 test = header.ProcessProject(SolutionItemItem.Value.bwy, TemplateProvider.ProcessProject(123044))
                                 test = header.ProcessProject(SolutionItemItem.Value.bwz, TemplateProvider.ProcessProject(123048))
                                 test = header.ProcessProject(SolutionItemItem.Value.bxa, TemplateProvider.ProcessProject(123052))
+                                SolutionItemItem.Value.bxb = header.DeployPackage
                                 test = header.ProcessProject(SolutionItemItem.Value.bxc, TemplateProvider.ProcessProject(123056))
                                 header.Flush()
                             End If

@@ -23,10 +23,13 @@ Public NotInheritable Class Inventory
     End Function
 
     ''' <summary>
-    ''' Each item hash once, empty slots (hash 0) included.
+    ''' Each item hash once, empty slots (hash 0) included. The slots of the seven accounts of the
+    ''' general options (StoreLayout.cmi; 0 for an account not set) hold no item: left out, as the
+    ''' item list leaves them out.
     ''' </summary>
     Public Function GetItemIds() As UInteger()
-        Return GetSlots().Select(Function(slot) slot.bwy).Distinct().ToArray()
+        Dim accounts As UInteger() = Emulator.StoreLayout.cmi()
+        Return GetSlots().Select(Function(slot) slot.bwy).Where(Function(id) Not accounts.Contains(id)).Distinct().ToArray()
     End Function
 
     ''' <summary>

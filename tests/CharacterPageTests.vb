@@ -70,10 +70,11 @@ Public Class CharacterPageTests
 
     ''' <summary>
     ''' A slot record under an account that is none of the seven, named by the profile name and
-    ''' newer than the time the options test for: the slot an option hands to its account.
+    ''' newer than the time the options test for: the slot an option hands to its account. Its byte
+    ''' arrays are empty, as in a slot the reader or the options make (a 20-byte record, README).
     ''' </summary>
     Private Shared Function AddSlot(ByVal save As Emulator, ByVal account As UInteger, ByVal name As UInteger, ByVal time As UInteger) As Emulator.StoreLayout.SolutionScope
-        Dim slot As New Emulator.StoreLayout.SolutionScope With {.bwy = account, .bwz = name, .bxc = time, .bwv = New Byte(6) {}, .bww = New Byte(6) {}, .bxa = New Byte(6) {}}
+        Dim slot As New Emulator.StoreLayout.SolutionScope With {.bwy = account, .bwz = name, .bxc = time, .bwv = New Byte() {}, .bww = New Byte() {}, .bxa = New Byte() {}}
         If Not save.Editor.bpm.ContainsKey(account) Then save.Editor.bpm.Add(account, New Dictionary(Of UShort, Emulator.StoreLayout.SolutionScope)())
         save.Editor.bpm(account).Add(CUShort(save.Editor.bpm(account).Count), slot)
         Return slot
@@ -185,6 +186,24 @@ Public Class CharacterPageTests
             ' Options 0 to 5 ran and are done.
             Assert.All({options.PictureBox0, options.PictureBox1, options.PictureBox2, options.PictureBox3, options.PictureBox4, options.PictureBox5}, Sub(box) Assert.False(CBool(box.Tag)))
             Assert.NotEmpty(SaveFile.Read(IO.File.ReadAllBytes(file))(0).GetStack().Entries(6).Data)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AfterTheGeneralOptionsTheSlotEntryHoldsOneWholeRecordAndTheInventoryNoTileForIt()
+        SetOptionAccounts()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim file As String = EditorTests.WriteTemp(SaveModelTests.BuildSave())
+            OpenPage(editor, file)
+            AddSlot(editor.Save, 99UI, 1234UI, 1600000000UI)
+            ' Every option and each save packs the slots: the new slot is appended once.
+            editor.GenerateConfig()
+            editor.GenerateConfig()
+            Assert.Equal(20, SaveFile.Read(IO.File.ReadAllBytes(file))(0).GetStack().Entries(6).Data.Length)
+            ' Reopened, the slot is account 1's, and the inventory of this save without items stays empty.
+            OpenPage(editor, file)
+            Assert.Equal(3UI, editor.Save.Editor.bpm(1UI).Values.Single().bxc)
+            Assert.Empty(EditorTests.FindPage(Of DeploymentDictionary)(editor).AdvTree_Inventory.Nodes)
         End Using
     End Sub
 

@@ -235,8 +235,7 @@ Public Class InventoryPageTests
 #Region "J37 item list"
 
     ''' <summary>
-    ''' The inventory page writes the counts of the items it lists on save, so the item list's own
-    ''' edits are made on items it does not list (a count of 0): &H5555 and &H6666 beside &H1111 x3.
+    ''' Two items the inventory page does not list (a count of 0), &H5555 and &H6666, beside &H1111 x3.
     ''' </summary>
     Private Shared Function ItemListSave() As Byte()
         Return BuildSave(New Dictionary(Of Integer, Byte()) From {{6, Slot(1, &H1111UI, &HA1UI, 3).Concat(Slot(2, &H5555UI, &HA5UI, 0)).Concat(Slot(3, &H6666UI, &HA6UI, 0)).ToArray()}})
@@ -254,6 +253,22 @@ Public Class InventoryPageTests
             Dim node As DevComponents.AdvTree.Node = ItemNode(page, &H6666UI)
             Raise(page, "AdvTree_Inventory_AfterCellEdit", New DevComponents.AdvTree.CellEditEventArgs(node.Cells(2), "42"))
             Assert.Equal(42, SaveAndReload(editor, file).Inventory.GetCount(&H6666UI))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ItemListAnEditOfAnItemTheInventoryListsIsSavedBesideTheInventorysOwnEdits()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            Dim list As DockingPaneResolver = EditorTests.FindPage(Of DockingPaneResolver)(editor)
+            Raise(list, "AdvTree_Inventory_AfterCellEdit", New DevComponents.AdvTree.CellEditEventArgs(ItemNode(list, &H1111UI).Cells(2), "42"))
+            Raise(Tiles(EditorTests.FindPage(Of DeploymentDictionary)(editor)).Single(Function(tile) tile.ID = &H2222UI), "Label_Decrease_Click")
+            Dim saved As Emulator = SaveAndReload(editor, file)
+            Assert.Equal(42, saved.Inventory.GetCount(&H1111UI))
+            Assert.Equal(4, saved.Inventory.GetCount(&H2222UI))
+            ' After that save, the item list's edit of the item the inventory changed is kept too.
+            Raise(list, "AdvTree_Inventory_AfterCellEdit", New DevComponents.AdvTree.CellEditEventArgs(ItemNode(list, &H2222UI).Cells(2), "7"))
+            Assert.Equal(7, SaveAndReload(editor, file).Inventory.GetCount(&H2222UI))
         End Using
     End Sub
 
