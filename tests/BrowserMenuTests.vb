@@ -276,32 +276,51 @@ Public Class BrowserMenuTests
     End Sub
 
     ' J16: "Open folder" on a save tile selects the tile and starts the file manager on the save's
-    ' folder (on a machine without it the start fails with the system's error).
+    ' folder: the stand-in (stubs/Explorer, found on PATH) shows a window titled with that folder.
     <Fact>
-    Public Sub OpenFolderSelectsTheTileAndStartsTheFileManager()
-        Using profile As New Profile(), launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
-            profile.AddSave("0000", New Date(2020, 1, 1))
-            profile.AddSave("0001", New Date(2021, 1, 1))
-            Dim failure As Exception = Nothing
-            Dim selected As Boolean = False
-            Using New Driver(Sub(f)
-                                 Dim browser As DeviceProvider = TryCast(f, DeviceProvider)
-                                 If browser Is Nothing Then Return
-                                 Dim tile As MemoryType = Tiles(browser).Last()
-                                 Try
+    Public Sub OpenFolderSelectsTheTileAndShowsItsFolderInTheFileManager()
+        Dim previous As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "Explorer")) & Path.PathSeparator & previous)
+        Try
+            Using profile As New Profile(), launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+                profile.AddSave("0000", New Date(2020, 1, 1))
+                profile.AddSave("0001", New Date(2021, 1, 1))
+                Dim selected As Boolean = False
+                Using New Driver(Sub(f)
+                                     Dim browser As DeviceProvider = TryCast(f, DeviceProvider)
+                                     If browser Is Nothing Then Return
+                                     Dim tile As MemoryType = Tiles(browser).Last()
                                      Click(tile.OpenSaveButton.SubItems(0))
-                                 Catch ex As TargetInvocationException
-                                     failure = ex.InnerException
-                                 End Try
-                                 selected = browser.PCAdvTree.SelectedNode Is tile.OpenNode()
-                                 browser.DialogResult = DialogResult.OK
-                             End Sub)
-                ClickEntry(editor, BrowserEntry)
+                                     selected = browser.PCAdvTree.SelectedNode Is tile.OpenNode()
+                                     browser.DialogResult = DialogResult.OK
+                                 End Sub)
+                    ClickEntry(editor, BrowserEntry)
+                End Using
+                Assert.True(selected)
+                Dim window As String = ""
+                Dim waited As Stopwatch = Stopwatch.StartNew()
+                While window = "" AndAlso waited.Elapsed.TotalSeconds < 60
+                    Threading.Thread.Sleep(500)
+                    window = Xdotool("search --name " & Path.GetFileName(profile.Root))
+                End While
+                Assert.NotEqual("", window)
+                window = window.Split(ChrW(10))(0)
+                Dim title As String = Xdotool("getwindowname " & window)
+                Xdotool("windowkill " & window)
+                Assert.Equal(profile.Folder & "/", title)
             End Using
-            Assert.True(selected)
-            Assert.True(failure Is Nothing OrElse TypeOf failure Is ComponentModel.Win32Exception, If(failure Is Nothing, "", failure.ToString()))
-        End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", previous)
+        End Try
     End Sub
+
+    Private Shared Function Xdotool(ByVal arguments As String) As String
+        Using tool As Diagnostics.Process = Diagnostics.Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim output As String = tool.StandardOutput.ReadToEnd().Trim()
+            tool.WaitForExit()
+            Return output
+        End Using
+    End Function
 
     ' The export of a settings container tile writes the chosen file and reports it.
     <Fact>
