@@ -28,9 +28,6 @@ Public NotInheritable Class DriveStream
         ' least as many entries as titles or Images(i) throws.
         For i As Integer = TemplateProvider.ProcessProject(37764) To titles.Count - TemplateProvider.ProcessProject(37760) Step TemplateProvider.ProcessProject(37796)
             DriveLayoutRegistryOptions.ProcessProject(Tabs, New ResourceTree(titles(i), Images(i), titles(i), TemplateProvider.ProcessProject(37768) <> 0, TemplateProvider.ProcessProject(37772) <> 0, TemplateProvider.cfz(37776)))
-            ' The ribbon is black; its tabs rest on white so their black text shows.
-            Tabs(i).NormalColor = Color.White
-            Tabs(i).ChangeBackColor(False)
             ' Only index 0 is a fixed case; the others are compared with computed values, and a
             ' tab whose index matches no case gets no click handler.
             Select Case i

@@ -105,11 +105,6 @@ Public NotInheritable Class GroupStream
             ServerToken.cis()
 
         Next i
-        ' The menu is black; its entries rest on white so their black text shows.
-        For Each entry As ResourceTree In currentTreeNodes
-            entry.NormalColor = Color.White
-            entry.ChangeBackColor(False)
-        Next
         ' The editor is constructed only after the loop has finished adding entries.
         currentEditor = New TemplateEditor(FunctionScopeRegistryOptions.ProcessProject(currentTreeNodes), False, False, PcitureServiceSelectionSite.lastCaption)
         QueueList.ProcessProject(TreeNodeSettings.DeployPackage(ContextFactoryRegistryOptions.ProcessProject(Me)), currentEditor)

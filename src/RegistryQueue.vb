@@ -501,9 +501,6 @@ Partial Public NotInheritable Class RegistryQueue
                 pageRows.Add(row)
                 Dim tile As New ResourceTree(PageTable(row, 1), Nothing, Nothing, True, False, 11)
                 tile.Data = page
-                ' The menu is black; its tiles rest on white so their black text shows.
-                tile.NormalColor = Color.White
-                tile.ChangeBackColor(False)
                 AddHandler tile.NameLabel.Click, AddressOf PageTile_Click
                 pageTiles.Add(tile)
             End If
@@ -511,8 +508,6 @@ Partial Public NotInheritable Class RegistryQueue
         Next
         ' The last tile saves the open save.
         Dim saveTile As New ResourceTree("Save", Nothing, Nothing, True, False, 11)
-        saveTile.NormalColor = Color.White
-        saveTile.ChangeBackColor(False)
         AddHandler saveTile.NameLabel.Click, AddressOf SaveTile_Click
         pageTiles.Add(saveTile)
         pagesMenu = New TemplateEditor(pageTiles.ToArray(), False, True, Nothing)

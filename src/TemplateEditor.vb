@@ -19,6 +19,10 @@ Public Class TemplateEditor
         If FillParent = True Then
             Me.Dock = DockStyle.Fill
         End If
+        ' The menu is black; its tiles rest on white so their black text shows.
+        For Each tile As ResourceTree In TTemplates
+            tile.NormalColor = Color.White
+        Next
         LoadTree(TTemplates)
     End Sub
 
