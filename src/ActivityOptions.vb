@@ -156,10 +156,10 @@ Public Class ActivityOptions
                     End If
 
                 Else
-                    Throw New Exception(GetLanguageText(""))
+                    ownerForm.AddLog(GetLanguageText(""), MainForm.LogType.NewLine, IconHelper.IconType.Error)
                 End If
             Else
-                Throw New Exception(GetLanguageText(""))
+                ownerForm.AddLog(GetLanguageText(""), MainForm.LogType.NewLine, IconHelper.IconType.Error)
             End If
 
         End If
