@@ -52,7 +52,7 @@ Public NotInheritable Class AssistantTree
             For index As Integer = 1 To 24
                 Dim key As Integer = index * 12
                 If index = 1 Then
-                    Me.stars.Add(key, lightStars)
+                    Me.stars.Add(key, CropImage(lightStars, 0, 0, key, 18))
                 Else
                     Me.stars.Add(key, CropImage(lightStars, 0, 0, key, 18))
                 End If
