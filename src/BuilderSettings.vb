@@ -153,7 +153,9 @@ Public NotInheritable Class BuilderSettings
 											' top-level images first, then the folder count,
 											' then the folders.
 											Dim img As New BuilderSettings.SymbolConverter(packageReader, Me)
-											PcitureConverterRegistryOptions.ProcessProject(Me.imageTable, img.Name, img)
+											If Not EditorScopeRegistryOptions.ProcessProject(Me.imageTable, img.Name) Then
+												PcitureConverterRegistryOptions.ProcessProject(Me.imageTable, img.Name, img)
+											End If
 											ServerToken.cis()
 										Next
 									End If
@@ -161,7 +163,9 @@ Public NotInheritable Class BuilderSettings
 									If count > TemplateProvider.ProcessProject(80740) Then
 										For index As Integer = TemplateProvider.ProcessProject(80748) To count - TemplateProvider.ProcessProject(80744) Step TemplateProvider.ProcessProject(80752)
 											Dim folder As New BuilderSettings.DockingPaneEditor(packageReader, Me)
-											DeploymentServiceRegistryOptions.ProcessProject(Me.folderTable, folder.Name, folder)
+											If Not LineTokenRegistryOptions.ProcessProject(Me.folderTable, folder.Name) Then
+												DeploymentServiceRegistryOptions.ProcessProject(Me.folderTable, folder.Name, folder)
+											End If
 											ServerToken.cis()
 										Next
 									End If
@@ -893,7 +897,10 @@ Public NotInheritable Class BuilderSettings
 			' the fixed key below, so a real request for that same Size shares the entry.
 			If ReferenceSelectionSite.ProcessProject(compareSize, emptySize) Then
 				If ProcessSelectionSite.ProcessProject(Me.sizeCache, New Size(TemplateProvider.ProcessProject(120984), TemplateProvider.ProcessProject(120988))) Then
-					Return PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, New Size(TemplateProvider.ProcessProject(120992), TemplateProvider.ProcessProject(120996)))
+					If Me.ownerSettings.LoadedImages.Contains(PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, New Size(TemplateProvider.ProcessProject(120992), TemplateProvider.ProcessProject(120996)))) Then
+						Return PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, New Size(TemplateProvider.ProcessProject(120992), TemplateProvider.ProcessProject(120996)))
+					End If
+					Me.sizeCache.Remove(New Size(TemplateProvider.ProcessProject(120984), TemplateProvider.ProcessProject(120988)))
 				End If
 				Dim picture As Image = ServerToken.ProcessProject(Me.GetData(TemplateProvider.ProcessProject(121000) <> 0), loadError, imageStream)
 				If picture IsNot Nothing Then
@@ -906,7 +913,10 @@ Public NotInheritable Class BuilderSettings
 				End If
 			Else
 				If ProcessSelectionSite.ProcessProject(Me.sizeCache, requestedSize) Then
-					Return PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, requestedSize)
+					If Me.ownerSettings.LoadedImages.Contains(PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, requestedSize)) Then
+						Return PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, requestedSize)
+					End If
+					Me.sizeCache.Remove(requestedSize)
 				End If
 				Dim resized As Image = ServerToken.ProcessProject(Me.GetData(TemplateProvider.ProcessProject(121012) <> 0), loadError, imageStream)
 				If resized IsNot Nothing Then
