@@ -42,7 +42,7 @@ Public NotInheritable Class ClientDesigner
                 Dim X As DomainTable = CType(n.Tag, DomainTable)
                 X.Save()
 
-            Catch ex As Exception
+            Catch ex As InvalidCastException When Not TypeOf n.Tag Is DomainTable
             End Try
             Application.DoEvents()
         Next
@@ -56,10 +56,11 @@ Public NotInheritable Class ClientDesigner
                 Dim X As DomainTable = CType(n.Tag, DomainTable)
                 X.Reload()
 
-            Catch ex As Exception
+            Catch ex As InvalidCastException When Not TypeOf n.Tag Is DomainTable
             End Try
             Application.DoEvents()
         Next
+        AdvTree_Items.Nodes.AddRange(nodeList.ToArray())
         Me.Refresh()
     End Sub
 
