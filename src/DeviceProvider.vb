@@ -36,6 +36,7 @@ Public NotInheritable Class DeviceProvider
         Me.ClearSaves()
         PCSavesSorted = DatabaseTokenRegistryOptions.ProcessProject()
         PCSavesSorted2 = DatabaseTokenRegistryOptions.ProcessProject()
+        allSavedGames.Clear()
         DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)))
         BitmapStreamRegistryOptions.ProcessProject(PCSavesSorted)
         BitmapStreamRegistryOptions.ProcessProject(PCSavesSorted2)
@@ -50,9 +51,9 @@ Public NotInheritable Class DeviceProvider
             ' together by date.
             AddAppInitialization(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65204), Environment.SpecialFolder)), AspectResolver.ProcessProject(58518))
             AddAppInitialization(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65208), Environment.SpecialFolder)), AspectResolver.ProcessProject(58518))
-            ' The second dictionary is only listed inside this branch, so its saves show only when
-            ' the first dictionary passes this count check.
-            If OutlineStreamRegistryOptions.ProcessProject(PCSavesSorted) > TemplateProvider.ProcessProject(65212) Then
+            ' This branch runs when either dictionary holds saves. The second dictionary is listed
+            ' inside it, after the first.
+            If OutlineStreamRegistryOptions.ProcessProject(PCSavesSorted) > TemplateProvider.ProcessProject(65212) OrElse OutlineStreamRegistryOptions.ProcessProject(PCSavesSorted2) > TemplateProvider.ProcessProject(65216) Then
                 Dim savedGames3 As List(Of Node) = TreeNodeHelper.ProcessProject()
                 ComponentProvider.ProcessProject(savedGames3, DatabaseHelperRegistryOptions.ProcessProject(PCSavesSorted).ToArray())
                 RegistryEditorRegistryOptions.ProcessProject(savedGames3)
