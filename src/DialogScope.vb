@@ -27,6 +27,7 @@ Public NotInheritable Class DialogScope
                     End If
                 End If
             Catch ex As Exception
+                Me.DialogResult = DialogResult.Abort
             End Try
         End If
 
