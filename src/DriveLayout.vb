@@ -156,7 +156,7 @@ Public NotInheritable Class DriveLayout
                 LoadProfiles()
                 MessageBox.Show(AspectResolver.ProcessProject(36229), AspectResolver.ProcessProject(36302), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, AspectResolver.ProcessProject(36220), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End If
@@ -205,7 +205,7 @@ Public NotInheritable Class DriveLayout
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, AspectResolver.ProcessProject(36403), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
