@@ -123,7 +123,7 @@ Partial Public NotInheritable Class EditorOptions : Inherits UserControl
                 ' nothing changed.
                 Return Me.Control_Double.Value
             Else
-                If Me.Control_Double.Value <> ValueSingle Then
+                If CSng(Me.Control_Double.Value.ToString).ToString <> ValueSingle.ToString Then
                     Return CSng(Me.Control_Double.Value.ToString)
                 End If
             End If
