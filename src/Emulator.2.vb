@@ -147,9 +147,9 @@ Partial Public NotInheritable Class Emulator
                                     PluginEventArgsSelectionSite.ProcessProject(Me.bwo, item.firstOutput).cdw = TemplateProvider.ProcessProject(134336) <> 0
                                     PluginEventArgsSelectionSite.ProcessProject(Me.bwo, item.firstOutput).cdv = TemplateProvider.ProcessProject(134340) <> 0
                                 End If
-                                ' After this loop, bwq holds the cds of the last entry that was
-                                ' enumerated.
-                                Me.bwq = item.cds
+                                ' After this loop, bwq is one more than the cds of the last entry
+                                ' that was enumerated.
+                                Me.bwq = ClientInvokerSelectionSite.ProcessProject(MenuServiceSelectionSite.ProcessProject(New Decimal(item.cds), Decimal.One))
                                 ServerToken.cis()
                             End While
                         Finally
