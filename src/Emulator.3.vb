@@ -88,11 +88,14 @@ Partial Public NotInheritable Class Emulator
                                 Next
                             End If
                         Catch ex As Exception
+                            System.Diagnostics.Trace.TraceError(ex.ToString())
                         End Try
                     End If
                     ServerToken.cis()
                 Next
             Catch ex As Exception
+                System.Diagnostics.Trace.TraceError(ex.ToString())
+                Return
             End Try
             Try
                 BookmarkSite.ProcessProject.ProcessProject.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(112574)), TemplateProvider.ProcessProject(122968), TemplateProvider.ProcessProject(122972), TemplateProvider.ProcessProject(122976) <> 0)
