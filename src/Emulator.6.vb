@@ -192,6 +192,7 @@ Partial Public NotInheritable Class Emulator
                 ' Saves Categories '
                 Dim writer As IconToken.VectorDesigner = ProcessProviderRegistryOptions.ProcessProject(SolutionSettingsRegistryOptions.ProcessProject(parent_Emu.axn, TemplateProvider.ProcessProject(124468)).ProcessProject().ProcessProject, fileIndex).ProcessProject()
                 writer.DeployPackage = TemplateProvider.ProcessProject(124472)
+                Dim saveError As System.Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
                 Try
                     For i As Integer = TemplateProvider.ProcessProject(124480) To FileSerializerSelectionSite.ProcessProject(categories) - TemplateProvider.ProcessProject(124476) Step TemplateProvider.ProcessProject(124508)
                         ' Each category moves the writer back to its own recorded place. Writing
@@ -217,9 +218,13 @@ Partial Public NotInheritable Class Emulator
                     ' Save Categories '
                     ProcessProviderRegistryOptions.ProcessProject(SolutionSettingsRegistryOptions.ProcessProject(parent_Emu.axn, TemplateProvider.ProcessProject(124512)).ProcessProject().ProcessProject, fileIndex).bwf = writer.cmb()
                 Catch ex As Exception
+                    saveError = System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
                 End Try
                 ' Runs whether or not the save succeeded, so the writer is closed on both paths.
                 Dim closed As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124516) <> 0)
+                If saveError IsNot Nothing Then
+                    saveError.Throw()
+                End If
             End If
         End Sub
         ''' <summary>
