@@ -11,6 +11,7 @@ Partial Public NotInheritable Class Emulator
                 Dim index = 0
                 While index < ActivatorTreeSelectionSite.ProcessProject(saveFiles)
                     Dim fileName As String = ServerToken.GenerateConfig(saveFiles(index))
+                    Try
                     If Not TemplateManager.ProcessProject(fileName) Then
                         If DomainLoader.ProcessProject(fileName, AspectResolver.ProcessProject(41003)) Then
                             fileName = AssemblyCollection.DeployPackage(fileName, New Char() {"\"c})(TemplateProvider.ProcessProject(126396))
@@ -24,6 +25,8 @@ Partial Public NotInheritable Class Emulator
                             End If
                         End If
                     End If
+                    Catch entryEx As Exception
+                    End Try
                     fileName = ConfigAttributeSelectionSite.lastCaption
                     ServerToken.cis()
                     index += 1
