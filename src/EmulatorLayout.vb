@@ -92,7 +92,7 @@ Public NotInheritable Class EmulatorLayout
         Catch ex As Exception
             PictureBox.Image = Nothing
         End Try
-        If PictureBox.Image Is Nothing Then PictureBox.Image = ImageItems(0)
+        If PictureBox.Image Is Nothing AndAlso ImageItems IsNot Nothing Then PictureBox.Image = ImageItems(0)
     End Sub
 
     Private Sub PictureBox_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PictureBox.MouseDown
@@ -106,7 +106,7 @@ Public NotInheritable Class EmulatorLayout
         Catch ex As Exception
             PictureBox.Image = Nothing
         End Try
-        If PictureBox.Image Is Nothing Then PictureBox.Image = ImageItems(0)
+        If PictureBox.Image Is Nothing AndAlso ImageItems IsNot Nothing Then PictureBox.Image = ImageItems(0)
     End Sub
 
     Private Sub PictureBox_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles PictureBox.MouseLeave
@@ -120,7 +120,7 @@ Public NotInheritable Class EmulatorLayout
         Catch ex As Exception
             PictureBox.Image = Nothing
         End Try
-        If PictureBox.Image Is Nothing Then PictureBox.Image = ImageItems(0)
+        If PictureBox.Image Is Nothing AndAlso ImageItems IsNot Nothing Then PictureBox.Image = ImageItems(0)
     End Sub
 
     Private Function BuildTree(ByVal location As Point, Optional ByVal raise As Boolean = False) As Image
