@@ -19,10 +19,9 @@ Partial Public NotInheritable Class FunctionStream
                             If SubOptions IsNot Nothing Then SubOptions.DeployPackage()
                             ServerToken.cis()
                         Next
-                    Else
-                        Dim ChildOptions As EditorOptions = TryCast(Child.Tag, EditorOptions)
-                        If ChildOptions IsNot Nothing Then ChildOptions.DeployPackage()
                     End If
+                    Dim ChildOptions As EditorOptions = TryCast(Child.Tag, EditorOptions)
+                    If ChildOptions IsNot Nothing Then ChildOptions.DeployPackage()
                     ServerToken.cis()
                 Next
                 Dim Options As EditorOptions = TryCast(Item.Tag, EditorOptions)
