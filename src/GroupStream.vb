@@ -182,14 +182,14 @@ Public NotInheritable Class GroupStream
 
     ''' <summary>
     ''' Pending edits are saved before the dialog opens, and the tree is updated afterwards even
-    ''' if the dialog throws, because the Try swallows the exception.
+    ''' if the dialog throws, because the Try catches the exception and reports it.
     ''' </summary>
     Private Sub CloneTreeNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'Save any changes
         currentEditor.DeployPackage()
 
+        Dim iform As DeviceProvider = Nothing
         Try
-            Dim iform As DeviceProvider
             iform = New DeviceProvider(ProcessProject)
             Dim r As DialogResult = AssistantCollection.ProcessProject(iform, ProcessProject)
 
@@ -203,6 +203,11 @@ Public NotInheritable Class GroupStream
                 iform.ajh = ConfigAttributeSelectionSite.lastCaption
             End If
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, String.Empty, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+        Finally
+            If Not iform Is Nothing Then
+                iform.Dispose()
+            End If
         End Try
 
         'Update Tree
