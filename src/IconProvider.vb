@@ -100,8 +100,14 @@ Public NotInheritable Class IconProvider
             End If
             PictureBox.Image = LocalHost_Slides(MangedSlide_Counter)
             ' Stops the timer when the control is disposed, so no tick runs against a disposed
-            ' picture box.
-            AddHandler Me.Disposed, Sub() StopSlideshow()
+            ' picture box, and releases the cut slides.
+            AddHandler Me.Disposed, Sub()
+                                        StopSlideshow()
+                                        For Each Slide As Image In LocalHost_Slides
+                                            Slide.Dispose()
+                                        Next
+                                        LocalHost_Slides.Clear()
+                                    End Sub
             Timer.Start()
         End If
 
