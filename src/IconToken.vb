@@ -325,9 +325,9 @@ Public NotInheritable Class IconToken
         End Function
 
         ''' <summary>
-        ''' Builds the result in a List(Of Byte) and stops only when its count equals count
-        ''' exactly. Each chunk is read right after a Skip, so the skipped bytes are not part of
-        ''' the result.
+        ''' Builds the result in a List(Of Byte) and stops once its count reaches count or a
+        ''' chunk comes back empty, then trims it to count. Each chunk is read right after a
+        ''' Skip, so the skipped bytes are not part of the result.
         ''' </summary>
         Public Function ReadBytes(ByVal count As Integer, ByVal inChunks As Boolean) As Byte()
             Try
@@ -335,11 +335,14 @@ Public NotInheritable Class IconToken
                     Dim data As Byte() = ClientManagerSelectionSite.lastCaption
                     If inChunks Then
                         Dim buffer As List(Of Byte) = ReferenceScopeRegistryOptions.ProcessProject()
-                        While DialogAttributeRegistryOptions.ProcessProject(buffer) <> count
+                        While DialogAttributeRegistryOptions.ProcessProject(buffer) < count
                             Skip(TemplateProvider.ProcessProject(121144))
-                            TemplateInfoRegistryOptions.ProcessProject(buffer, XmlFileSerializerSelectionSite.ProcessProject(reader, TemplateProvider.ProcessProject(121148)))
+                            Dim chunk As Byte() = XmlFileSerializerSelectionSite.ProcessProject(reader, TemplateProvider.ProcessProject(121148))
+                            If chunk.Length = 0 Then Exit While
+                            TemplateInfoRegistryOptions.ProcessProject(buffer, chunk)
                             ServerToken.cis()
                         End While
+                        If buffer.Count > count Then buffer.RemoveRange(count, buffer.Count - count)
                         Return PcitureTableRegistryOptions.ProcessProject(buffer)
                     End If
                     data = XmlFileSerializerSelectionSite.ProcessProject(reader, count)
@@ -613,6 +616,10 @@ Public NotInheritable Class IconToken
                     Dim count As Integer = TemplateProvider.ProcessProject(121284)
                     Do
                         Try
+                            If searchPosition >= Length Then
+                                count = CInt(Length - oldPosition)
+                                Exit Do
+                            End If
                             Position = searchPosition
                             If PageProvider.ProcessProject(ReadHexString(TemplateProvider.ProcessProject(121288), CType(TemplateProvider.ProcessProject(121292), IconToken.DirectoryFactory.TreeNodeSite)), AspectResolver.ProcessProject(111280), TemplateProvider.ProcessProject(121296) <> 0) = 0 Then
                                 count += TemplateProvider.ProcessProject(121300)
@@ -662,8 +669,14 @@ Public NotInheritable Class IconToken
                     ' the remaining length. CInt limits the remainder to 2,147,483,647 bytes.
                     Dim remaining As String = ReadHexString(CInt(Length - startPosition), CType(TemplateProvider.ProcessProject(121320), IconToken.DirectoryFactory.TreeNodeSite))
                     If DomainLoader.ProcessProject(remaining, hex) Then
-                        Position = startPosition
-                        Return ActivityEventArgs.ProcessProject(remaining, hex) \ TemplateProvider.ProcessProject(121324) + startPosition
+                        Dim index As Integer = AddinServiceSelectionSite.ProcessProject(remaining, hex, 0)
+                        While index >= 0 AndAlso index Mod TemplateProvider.ProcessProject(121324) <> 0
+                            index = AddinServiceSelectionSite.ProcessProject(remaining, hex, index + 1)
+                        End While
+                        If index >= 0 Then
+                            Position = startPosition
+                            Return index \ TemplateProvider.ProcessProject(121324) + startPosition
+                        End If
                     End If
                     Position = startPosition
                 End If
@@ -1215,6 +1228,8 @@ Public NotInheritable Class IconToken
                             ' runs with a TemplateProvider flag, and the failure is not added
                             ' to exceptions.
                             Return data
+                        Else
+                            closed = True
                         End If
                     End If
                 End If
@@ -1245,13 +1260,13 @@ Public NotInheritable Class IconToken
                 If Not closed Then
                     If padded Then
                         ' lastBlock comes from the data length divided by blockSize, less a
-                        ' TemplateProvider value, rounded through StubTable. The loop includes
-                        ' lastBlock.
-                        Dim lastBlock As Integer = CInt(StubTable.ProcessProject(CInt(DirectoryConverterSelectionSite.ProcessProject(data)) / blockSize - TemplateProvider.cga(121584)))
+                        ' TemplateProvider value, rounded up so that a short last block is written
+                        ' too. The loop includes lastBlock.
+                        Dim lastBlock As Integer = CInt(Math.Ceiling(CInt(DirectoryConverterSelectionSite.ProcessProject(data)) / blockSize - TemplateProvider.cga(121584)))
                         Dim block As Integer = TemplateProvider.ProcessProject(121592)
                         While block <= lastBlock
                             RegistryHelperSelectionSite.ProcessProject(writer, MethodListSelectionSite.ProcessProject(CInt(blockSize - TemplateProvider.ProcessProject(121596)) + TemplateProvider.ProcessProject(121600)), TemplateProvider.ProcessProject(121604), CInt(blockSize))
-                            RegistryHelperSelectionSite.ProcessProject(writer, data, CInt(block * blockSize), CInt(blockSize))
+                            RegistryHelperSelectionSite.ProcessProject(writer, data, CInt(block * blockSize), CInt(Math.Min(blockSize, data.Length - block * blockSize)))
                             ServerToken.cis()
                             block += TemplateProvider.ProcessProject(121608)
                         End While
@@ -1269,13 +1284,14 @@ Public NotInheritable Class IconToken
         End Function
 
         ''' <summary>
-        ''' The default is LittleEndian, which writes data as given. BigEndian passes the
-        ''' caller's array to BookmarkFactory before writing.
+        ''' The default is LittleEndian, which writes data as given. BigEndian passes a copy of
+        ''' the caller's array to BookmarkFactory before writing.
         ''' </summary>
         Public Function WriteBytes(ByVal data As Byte(), Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.LittleEndian) As Boolean
             Try
                 If Not closed Then
                     If endian = IconToken.VectorDesigner.SelectionSerializer.BigEndian Then
+                        data = CType(data.Clone(), Byte())
                         BookmarkFactory.ProcessProject(data)
                     End If
                     RegistryHelperSelectionSite.ProcessProject(writer, data, TemplateProvider.ProcessProject(121628), CInt(DirectoryConverterSelectionSite.ProcessProject(data)))
@@ -1290,14 +1306,18 @@ Public NotInheritable Class IconToken
         End Function
 
         ''' <summary>
-        ''' For BigEndian the whole array goes through BookmarkFactory, not only the
-        ''' offset..count range that is written.
+        ''' For BigEndian only the offset..count range is copied and goes through
+        ''' BookmarkFactory before it is written.
         ''' </summary>
         Public Function WriteBytes(ByVal data As Byte(), ByVal offset As Integer, ByVal count As Integer, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.LittleEndian) As Boolean
             Try
                 If Not closed Then
                     If endian = IconToken.VectorDesigner.SelectionSerializer.BigEndian Then
-                        BookmarkFactory.ProcessProject(data)
+                        Dim part(count - 1) As Byte
+                        Array.Copy(data, offset, part, 0, count)
+                        BookmarkFactory.ProcessProject(part)
+                        data = part
+                        offset = 0
                     End If
                     RegistryHelperSelectionSite.ProcessProject(writer, data, offset, count)
                     Return TemplateProvider.ProcessProject(121640) <> 0
