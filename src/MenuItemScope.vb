@@ -32,9 +32,9 @@ Public NotInheritable Class MenuItemScope
 
         If String.IsNullOrEmpty(FileContent) = False Then
 
-            ' Content with no record separator at all gives an empty grid, even if it holds a
-            ' single record.
-            If FileContent.Contains(AspectResolver.ProcessProject(3473)) Then
+            ' Content with no record separator is read as a single record when it holds a field
+            ' separator.
+            If FileContent.Contains(AspectResolver.ProcessProject(3473)) OrElse FileContent.Contains(AspectResolver.ProcessProject(17979)) Then
 
                 For Each element As String In FileContent.Split(CChar(AspectResolver.ProcessProject(3473)))
 
@@ -54,10 +54,10 @@ Public NotInheritable Class MenuItemScope
                             Dim location_position_zCell As New DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell()
                             Dim location_headingCell As New DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell()
                             Location_NameCell.Value = Values(0)
-                            ' X and Y are required; CDbl throws on a missing or non-numeric field,
-                            ' and the constructor has no handler around this loop.
-                            location_position_xCell.Value = CDbl(Values(1))
-                            location_position_yCell.Value = CDbl(Values(2))
+                            ' X and Y stay empty when missing or non-numeric, so a damaged record
+                            ' still loads.
+                            If Values.Length > 1 AndAlso IsNumeric(Values(1)) Then location_position_xCell.Value = CDbl(Values(1))
+                            If Values.Length > 2 AndAlso IsNumeric(Values(2)) Then location_position_yCell.Value = CDbl(Values(2))
                             ' Z and heading are optional and stay empty when absent or
                             ' non-numeric, so three-field records still load.
                             If Values.Length > 3 AndAlso IsNumeric(Values(3)) Then location_position_zCell.Value = CDbl(Values(3))
@@ -105,7 +105,7 @@ Public NotInheritable Class MenuItemScope
 
                 If element.IsNewRow = False Then
 
-                    If Not element.Tag = False Then
+                    If element.Tag Is Nothing OrElse Not element.Tag = False Then
                         ' Names lose both separator strings so a name cannot split its record when
                         ' reloaded. Numbers go through CStr and come back through CDbl, both
                         ' culture-dependent, so the file reads back only under the same number
@@ -243,9 +243,9 @@ Public NotInheritable Class MenuItemScope
 
     ''' <summary>
     ''' Builds one row from split fields: name, X, Y, Z, heading. Missing trailing fields keep the
-    ''' default value, and the row is still added and True returned. Each missing check overwrites
-    ''' MissingInput, so only the last missing field is named. With just name and X, the heading's
-    ''' message is shown. A non-numeric field throws before the row is added, so the result is False
+    ''' default value, and the row is still added and True returned. Each missing check appends to
+    ''' MissingInput, so every missing field is named. A non-numeric field throws before the row
+    ''' is added, so the result is False
     ''' and no row or warning appears.
     ''' </summary>
     Private Function AddLocationRow(ByVal Values() As String, Optional ByVal ShowWarning As Boolean = True) As Boolean
@@ -274,22 +274,22 @@ Public NotInheritable Class MenuItemScope
                     If Values.Length > 1 Then
                         location_position_xCell.Value = CDbl(Values(1))
                     Else
-                        MissingInput = AspectResolver.ProcessProject(18293)
+                        MissingInput &= AspectResolver.ProcessProject(18293) & AspectResolver.ProcessProject(2522)
                     End If
                     If Values.Length > 2 Then
                         location_position_yCell.Value = CDbl(Values(2))
                     Else
-                        MissingInput = AspectResolver.ProcessProject(18326)
+                        MissingInput &= AspectResolver.ProcessProject(18326) & AspectResolver.ProcessProject(2522)
                     End If
                     If Values.Length > 3 Then
                         location_position_zCell.Value = CDbl(Values(3))
                     Else
-                        MissingInput = AspectResolver.ProcessProject(18353)
+                        MissingInput &= AspectResolver.ProcessProject(18353) & AspectResolver.ProcessProject(2522)
                     End If
                     If Values.Length > 4 Then
                         location_headingCell.Value = CDbl(Values(4))
                     Else
-                        MissingInput = AspectResolver.ProcessProject(17854)
+                        MissingInput &= AspectResolver.ProcessProject(17854) & AspectResolver.ProcessProject(2522)
                     End If
 
                     locationCell.Tag = True
