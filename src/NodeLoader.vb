@@ -319,14 +319,14 @@ Public NotInheritable Class NodeLoader
                         AdvTree_Entries.Enabled = False
 
                         For Each EntryNode As Node In AdvTree_Entries.SelectedNodes
+                            Dim SelectedEntry As Emulator.BitmapStack.StubFactory = Nothing
                             Try
-                                Dim SelectedEntry As Emulator.BitmapStack.StubFactory = TryCast(CType(EntryNode.Tag, Object())(1), Emulator.BitmapStack.StubFactory)
+                                SelectedEntry = TryCast(CType(EntryNode.Tag, Object())(1), Emulator.BitmapStack.StubFactory)
                                 If SelectedEntry IsNot Nothing Then
                                     Dim FilePath As String = FolderDialog.SelectedPath & "\" & "" & SelectedEntry.Id.ToString("").PadLeft(8, "0"c) & ""
                                     ' An entry counts as extracted only if WriteFile returns True
-                                    ' and the file then exists. If WriteFile returns False, the
-                                    ' entry is in neither list. An exception skips that entry and
-                                    ' the loop continues.
+                                    ' and the file then exists. If WriteFile returns False or
+                                    ' throws, the entry is listed as failed and the loop continues.
                                     If ServerToken.WriteFile(FilePath, SelectedEntry.Data, False) Then
                                         If My.Computer.FileSystem.FileExists(FilePath) Then
                                             ExtractedFiles = ExtractedFiles & "" & "" & SelectedEntry.Id.ToString("").PadLeft(8, "0"c) & ""
@@ -334,9 +334,14 @@ Public NotInheritable Class NodeLoader
                                         Else
                                             FailedFiles = FailedFiles & "" & "" & SelectedEntry.Id.ToString("").PadLeft(8, "0"c) & ""
                                         End If
+                                    Else
+                                        FailedFiles = FailedFiles & "" & "" & SelectedEntry.Id.ToString("").PadLeft(8, "0"c) & ""
                                     End If
                                 End If
                             Catch ex As Exception
+                                If SelectedEntry IsNot Nothing Then
+                                    FailedFiles = FailedFiles & "" & "" & SelectedEntry.Id.ToString("").PadLeft(8, "0"c) & ""
+                                End If
                             End Try
                             Application.DoEvents()
                         Next
