@@ -169,7 +169,11 @@ Public NotInheritable Class OptionsDictionary
                 Else
                     ' Any value other than 1, 2 or 3 shows the default image, not the plain item
                     ' image. That includes the 0 returned for a missing entry.
+                    Dim previous As Image = PictureBox1.BackgroundImage
                     PictureBox1.BackgroundImage = _defaultImage
+                    If previous IsNot Nothing AndAlso previous IsNot _itemImage AndAlso previous IsNot _defaultImage Then
+                        previous.Dispose()
+                    End If
                 End If
                 ServerToken.ReleaseMemory()
             Catch ex As Exception
