@@ -1,4 +1,5 @@
 Imports System.Globalization
+Imports System.Text.RegularExpressions
 Imports DevComponents.DotNetBar
 
 Public Class Outline
@@ -87,6 +88,7 @@ Public Class Outline
 
         'Lock form
         isLoading = True
+        DataGridView.Columns(1).Visible = showTypes
 
         'Ensure we have an emulator attached
         If activeEmulator IsNot Nothing AndAlso
@@ -159,7 +161,7 @@ Public Class Outline
                             ' left unchanged by it. For example, "PLAYER__ITEM_ID" becomes
                             ' "PLAYER_ITEM_ID", then "player item id", then "Player Item Id", and
                             ' finally "Player Item ID".
-                            statTypeCell.Value = CultureInfo.CurrentCulture.TextInfo.ToTitleCase(entry.Value.bxg.ToString().Replace("__", "_").Replace("_", " ").ToLower()).Replace("Id", "ID")
+                            statTypeCell.Value = Regex.Replace(CultureInfo.CurrentCulture.TextInfo.ToTitleCase(entry.Value.bxg.ToString().Replace("__", "_").Replace("_", " ").ToLower()), "\bId\b", "ID")
                             valueCell.Value = entry.Value.bxf
                             ' The Tag keeps the value as it was loaded, while the cell value can
                             ' be edited.
@@ -190,8 +192,12 @@ Public Class Outline
                 Application.DoEvents()
             Next
 
-            ' The key is always absent here, because a cached type returns early. From now on this
+            ' A call run through DoEvents above may already have cached this key or shown another
+            ' owner or type, and then it has filled the grid. From now on this
             ' list is reused as it is, so the filters above only apply on its first build.
+            If rowCache(owner).ContainsKey(storeType) OrElse activeOwner <> owner OrElse activeType <> storeType Then
+                Return True
+            End If
             rowCache(owner).Add(storeType, rows)
             DataGridView.Rows.Clear()
             DataGridView.Rows.AddRange(rows.ToArray())
