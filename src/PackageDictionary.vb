@@ -97,8 +97,8 @@ Public NotInheritable Class PackageDictionary
         End If
     End Sub
     ''' <summary>
-    ''' Duplicate group identifiers make Dictionary.Add throw, and the empty Catch swallows
-    ''' that. The import then changes nothing except resetting IsLoaded.
+    ''' Duplicate group identifiers make Dictionary.Add throw, and the Catch stores that error
+    ''' in Except. The import then changes nothing else except resetting IsLoaded.
     ''' </summary>
     Public Sub ImportFolder()
         _isLoaded = TemplateProvider.ProcessProject(80120) <> 0
@@ -110,6 +110,7 @@ Public NotInheritable Class PackageDictionary
                 _isLoaded = TemplateProvider.ProcessProject(80128) <> 0
             End If
         Catch e As Exception
+            _exception = e
         End Try
     End Sub
     ''' <summary>
@@ -339,7 +340,7 @@ Public NotInheritable Class PackageDictionary
         Dim done As Long = TemplateProvider.ProcessProject(80480)
         Dim writer As New IconToken.VectorDesigner
         Dim startWritten As Boolean = writer.ProcessProject(ServerToken.cit(TemplateProvider.ProcessProject(80484)), CType(TemplateProvider.ProcessProject(80488), IconToken.VectorDesigner.SelectionSerializer))
-        Dim countWritten As Boolean = writer.ProcessProject(CLng(_items.Count + _dataSize), CType(TemplateProvider.ProcessProject(80492), IconToken.VectorDesigner.SelectionSerializer))
+        Dim countWritten As Boolean = writer.ProcessProject(CLng(Enumerable.Count(_items.Values, Function(g) g.IsLoaded) + _dataSize), CType(TemplateProvider.ProcessProject(80492), IconToken.VectorDesigner.SelectionSerializer))
         Dim buffer As Byte()
         ' Enumerates over a snapshot array, so a SaveProgress handler that changes the groups
         ' does not break the loop.
@@ -413,8 +414,8 @@ Public NotInheritable Class PackageDictionary
                     If count <> TemplateProvider.ProcessProject(120800) Then
                         For i As Integer = TemplateProvider.ProcessProject(120804) To count Step TemplateProvider.ProcessProject(120832)
                             Try
-                                ' An item that throws is skipped, and reading goes on from
-                                ' wherever the reader stopped.
+                                ' An item that throws stops the read, because the reader
+                                ' can no longer be lined up with the stream.
                                 Dim name As String = directory.DeployPackage(directory.ProcessProject(CType(TemplateProvider.ProcessProject(120808), IconToken.DirectoryFactory.TreeNodeSite)), CType(TemplateProvider.ProcessProject(120812), IconToken.DirectoryFactory.TreeNodeSite))
                                 Dim data As Byte() = directory.ProcessProject(directory.ProcessProject(CType(TemplateProvider.ProcessProject(120816), IconToken.DirectoryFactory.TreeNodeSite)), CType(TemplateProvider.ProcessProject(120820), IconToken.DirectoryFactory.TreeNodeSite))
                                 ' The flag byte is present only when the length is above the
@@ -429,6 +430,7 @@ Public NotInheritable Class PackageDictionary
                                 End If
                                 Dim added As Boolean = AddItem(name, data)
                             Catch e As Exception
+                                Throw
                             End Try
                             ServerToken.cis()
                         Next
@@ -444,6 +446,7 @@ Public NotInheritable Class PackageDictionary
                 End If
             Catch e As Exception
                 _loaded = TemplateProvider.ProcessProject(120856) <> 0
+                Throw
             End Try
         End Sub
 #End Region
@@ -479,7 +482,7 @@ Public NotInheritable Class PackageDictionary
                         Dim sizeOpcode As Boolean = designer.ProcessProject(WindowScope.ProcessProject(_author), CType(TemplateProvider.ProcessProject(120684), IconToken.VectorDesigner.SelectionSerializer))
                         Dim sizeParameter As Boolean = designer.DeployPackage(_author, CType(TemplateProvider.ProcessProject(120688), IconToken.VectorDesigner.SelectionSerializer))
                         If _items.Count > TemplateProvider.ProcessProject(120692) Then
-                            Dim lengthOpcode As Boolean = designer.ProcessProject(Items.Count(), CType(TemplateProvider.ProcessProject(120696), IconToken.VectorDesigner.SelectionSerializer))
+                            Dim lengthOpcode As Boolean = designer.ProcessProject(Items.Count(Function(entry) IsWritable(entry)), CType(TemplateProvider.ProcessProject(120696), IconToken.VectorDesigner.SelectionSerializer))
                             For Each item As AssistantType In Items
                                 Dim itemWritten As Boolean = item.Serialize(designer, start)
                                 ServerToken.cis()
@@ -504,6 +507,13 @@ Public NotInheritable Class PackageDictionary
             Catch e As Exception
             End Try
             Return TemplateProvider.ProcessProject(120744) <> 0
+        End Function
+        Private Shared Function IsWritable(ByVal item As AssistantType) As Boolean
+            Try
+                Return item.IsLoaded AndAlso Not TemplateManager.ProcessProject(item.Identifier) AndAlso item.Length > TemplateProvider.ProcessProject(133296)
+            Catch e As Exception
+                Return False
+            End Try
         End Function
         Public Function ItemExists(ByVal identifier As String) As Boolean
             Return _items.ContainsKey(identifier)
