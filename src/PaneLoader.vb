@@ -261,7 +261,7 @@ Public NotInheritable Class PaneLoader
             ' Count 4 and Num 4 it gives 48.5 * 4 = 194, a full bar. With Count 0 the division
             ' yields Infinity or NaN, CInt throws OverflowException, and the catch leaves the
             ' width as it was.
-            PictureBox_Progress.Width = CInt((PictureBox_Progress.MaximumSize.Width / Count) * (Count - ((Num - Count) * 2)))
+            PictureBox_Progress.Width = CInt((PictureBox_Progress.MaximumSize.Width / Count) * Num)
         Catch ex As Exception
             Dim Fx As Exception = ex
         End Try
