@@ -123,7 +123,7 @@ Public NotInheritable Class PaneTable
         ' From here on, errors are not caught, so mNode must already exist and its Tag must be an
         ' Item, or the call throws.
         lastImage = My.Resources.ResourceManager.GetObject(CType(mNode.Tag, Item).image_id)
-        PictureBox_Owned.BackgroundImage = lastImage
+        If CType(mNode.Tag, Item).own_by_default Then PictureBox_Owned.BackgroundImage = lastImage Else PictureBox_Owned.BackgroundImage = My.Resources.buttons_new_not_owned
         pane = CType(mNode.Tag, Item).pane_index
         propStore = CType(mNode.Tag, Item).own_by_default
         PaneSerializer.MoveToId(Me, mNode)
