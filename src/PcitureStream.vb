@@ -22,11 +22,10 @@ Public NotInheritable Class PcitureStream
             ' leaves an empty list rather than stale rows.
             Me.BlocksListView.Items.Clear()
             If Me.SelectedSave IsNot Nothing Then
-                ' Fewer than four entries leaves the list empty. The loop stops at Count - 2, so
-                ' the last entry is never listed; with 5 entries only indexes 0 to 3 are shown.
-                If Me.SelectedSave.Count >= 4 Then
+                ' An empty array leaves the list empty. Every entry, including the last, is listed.
+                If Me.SelectedSave.Count >= 1 Then
                     Dim items As New List(Of System.Windows.Forms.ListViewItem)
-                    For index As Integer = 0 To Me.SelectedSave.Count - 2
+                    For index As Integer = 0 To Me.SelectedSave.Count - 1
                         Dim PcitureItem As New System.Windows.Forms.ListViewItem
                         ' The Tag holds the StoreHelper itself. The list view sorts rows ascending
                         ' by name, so handlers must go through the Tag, not the row position, to
@@ -65,9 +64,17 @@ Public NotInheritable Class PcitureStream
 
                     If saveDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                         Me.log.WriteLog("正在保存 " & RTB_Txt.Name & " ...", RegistryQueue.RegistryService.Info, IconProvider.AssistantInvoker.Normal)
-                        If ServerToken.WriteFile(saveDialog.FileName, RTB_Txt.Data, False) Then
+                        Dim written As Boolean = False
+                        Try
+                            written = ServerToken.WriteFile(saveDialog.FileName, RTB_Txt.Data, False)
+                        Catch ex As Exception
+                        End Try
+                        If written Then
                             Me.log.WriteLog(RTB_Txt.Name & " 已导出。", RegistryQueue.RegistryService.Info, IconProvider.AssistantInvoker.Normal)
                             Dim result As System.Windows.Forms.DialogResult = MessageBox.Show(RTB_Txt.Name & " 已导出。", "完成", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        Else
+                            Me.log.WriteLog("导出失败: " & RTB_Txt.Name, RegistryQueue.RegistryService.Error, IconProvider.AssistantInvoker.Normal)
+                            Dim result As System.Windows.Forms.DialogResult = MessageBox.Show("导出失败: " & RTB_Txt.Name, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     End If
                 End If
