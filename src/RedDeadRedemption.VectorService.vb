@@ -945,6 +945,7 @@ Partial Public NotInheritable Class VectorService
             DeviceSettings.ProcessProject(memStream, bud, TemplateProvider.ProcessProject(2000), CInt(DirectoryConverterSelectionSite.ProcessProject(bud)))
             ReferenceAttribute.ProcessProject(memStream, TemplateProvider.ProcessProject(2004))
             Dim currentReader As BinaryReader = ActionLoader.ProcessProject(memStream)
+            Dim finalBlockFailed As Boolean = False
             ' The loop ends when a read returns 0 bytes, which for a reader means the end of
             ' the stream. The last pass therefore writes a zero-length chunk. bytesWrote only
             ' accumulates the total and is not read afterwards.
@@ -963,16 +964,17 @@ Partial Public NotInheritable Class VectorService
             Try
                 PageEventArgs.ProcessProject(cryptostream)
             Catch ex As Exception
-
+                finalBlockFailed = True
             End Try
 
             Try
                 PaneDesigner.ProcessProject(cryptostream)
             Catch ex As Exception
-
+                finalBlockFailed = True
             End Try
 
             GroupService.ProcessProject(memStream)
+            If finalBlockFailed Then Return CBool(TemplateProvider.ProcessProject(2024))
 
             ' The output array is assigned only here. If any step above throws, the caller's
             ' variable keeps whatever it held before and the value after the Catch is
