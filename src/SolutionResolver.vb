@@ -97,6 +97,9 @@ Public NotInheritable Class SolutionResolver
     End Sub
 
     Public Sub Unload()
+        If Context IsNot Nothing AndAlso Context.Worker IsNot Nothing Then
+            RemoveHandler Context.Worker.Completed, AddressOf Worker_Completed
+        End If
         Context = Session.CompendiumContext
         AdvTree_Compendium.Nodes.Clear()
         For i As Integer = 0 To NodeList.Count - 1
