@@ -105,6 +105,7 @@ End Property
 
 Private _node As DevComponents.AdvTree.Node = Nothing
 Private _treeAttached As Boolean = False
+Private _tree As AdvTree = Nothing
 Private _increaseTicks As Integer = 0
 Private _decreaseTicks As Integer = 0
 
@@ -173,6 +174,12 @@ End Sub
 
 Public Sub SetToMaximum()
     Me._count = Me.Maximum
+    If Me._treeAttached AndAlso Me.Count > 0 Then
+        Try
+            Me._node.Checked = True
+        Catch ex As Exception
+        End Try
+    End If
     Me.UpdateDisplay()
 End Sub
 
@@ -212,25 +219,29 @@ Public Function GetNode(Optional showCheckBox As Boolean = False) As DevComponen
 End Function
 
 ''' <summary>
-''' Each call adds one more BeforeCheck handler. The handler only reacts to cells whose parent is
+''' Each call moves the BeforeCheck handler to the given tree. The handler only reacts to cells whose parent is
 ''' this tile's node.
 ''' </summary>
 Public Sub AttachTree(ByVal tree As AdvTree)
     If tree IsNot Nothing Then
+        If Me._tree IsNot Nothing Then
+            RemoveHandler Me._tree.BeforeCheck, New AdvTreeCellBeforeCheckEventHandler(AddressOf Tree_BeforeCheck)
+        End If
         AddHandler tree.BeforeCheck, New AdvTreeCellBeforeCheckEventHandler(AddressOf Tree_BeforeCheck)
+        Me._tree = tree
         Me._treeAttached = True
     End If
 End Sub
 
 ''' <summary>
 ''' Checking the box of an empty item gives it a count of 1000 so that checked never means zero. The
-''' value is not compared with Maximum.
+''' value is capped at Maximum.
 ''' </summary>
 Private Sub Tree_BeforeCheck(ByVal sender As Object, ByVal e As DevComponents.AdvTree.AdvTreeCellBeforeCheckEventArgs)
     If e.Cell.Parent Is Me._node Then
         If e.NewCheckState = CheckState.Checked Then
             If Me.Count = 0 Then
-                Me._count = 1000
+                Me._count = If(Me.Maximum < 1000UI, Me.Maximum, 1000UI)
                 Me.UpdateDisplay()
             End If
         End If
@@ -259,6 +270,10 @@ Public Sub ClearItem()
             Me._node.Remove()
         Catch ex As Exception
         End Try
+    End If
+    If Me._tree IsNot Nothing Then
+        RemoveHandler Me._tree.BeforeCheck, New AdvTreeCellBeforeCheckEventHandler(AddressOf Tree_BeforeCheck)
+        Me._tree = Nothing
     End If
     Me.Dispose()
 End Sub
@@ -317,6 +332,8 @@ End Sub
 Private Sub Increase_Timer_Tick(sender As Object, e As EventArgs) Handles Increase_Timer.Tick
     If Me.Count >= Me.Maximum Then
         Me.Increase_Timer.Stop()
+        Me.Increase_Timer.Interval = 50
+        Me._increaseTicks = 0
         Return
     End If
     Try
