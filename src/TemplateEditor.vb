@@ -104,8 +104,8 @@ Public Class TemplateEditor
     ''' </summary>
     Public Sub DisposeTemplates()
         If templates IsNot Nothing Then
-            If templates.Count > 1 Then
-                For i As Integer = 1 To templates.Count - 1
+            If templates.Count > 0 Then
+                For i As Integer = 0 To templates.Count - 1
                     Try
                         templates(i).Dispose()
                     Catch ex As Exception
