@@ -41,16 +41,19 @@ Public NotInheritable Class ToolboxStream
         Dim size_slider As Size
         GetSize(size_slider)
         Dim background = original_image.ResizeImageEx(size_slider, 3)
+        If Not Object.ReferenceEquals(background, original_image) Then original_image.Dispose()
 
         Dim original_image_frame = CType(resources.GetObject("BodyPart_Image_Location_Frame"), Image)
 
         GetSize(size_slider)
         Dim background_frame = original_image_frame.ResizeImageEx(size_slider, 3)
+        If Not Object.ReferenceEquals(background_frame, original_image_frame) Then original_image_frame.Dispose()
 
         Dim original_image_active = CType(resources.GetObject("BodyPart_Image_Location_Hard_A"), Image)
 
         GetSize(size_slider)
         Dim background_active = original_image_active.ResizeImageEx(size_slider, 3)
+        If Not Object.ReferenceEquals(background_active, original_image_active) Then original_image_active.Dispose()
 
         ' Frame N shows N percent of the active image over the background, so indexes run 0 to
         ' 100.
@@ -59,6 +62,9 @@ Public NotInheritable Class ToolboxStream
             ' Pumps pending messages while the frames are built.
             Application.DoEvents()
         Next
+
+        If Not pictures.Contains(background) Then background.Dispose()
+        If Not pictures.Contains(background_active) Then background_active.Dispose()
 
         Me.PictureBox_Slider.BackgroundImage = background_frame
 
