@@ -344,6 +344,11 @@ Partial Public NotInheritable Class VectorContext
         Catch ex As Exception
         End Try
 
+        Try
+            ComponentCollection.Dispose()
+        Catch ex As Exception
+        End Try
+
         For panel_frames As Integer = 0 To Editors.Count - 1
             Try
                 Editors(panel_frames).CloneTreeNode()
