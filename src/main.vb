@@ -255,7 +255,12 @@ Public NotInheritable Class VectorEventArgs
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
-        Dim other As WindowStack = ComponentQueueSelectionSite.ProcessProject(obj)
+        Dim other As WindowStack
+        If TypeOf obj Is VectorEventArgs Then
+            other = DirectCast(obj, VectorEventArgs).lastCaption
+        Else
+            other = ComponentQueueSelectionSite.ProcessProject(obj)
+        End If
         Return DialogTreeRegistryOptions.ProcessProject(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
     End Function
 End Class
@@ -280,7 +285,12 @@ Public NotInheritable Class ToolbarDictionary
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
-        Dim other As WindowStack = ComponentQueueSelectionSite.ProcessProject(obj)
+        Dim other As WindowStack
+        If TypeOf obj Is ToolbarDictionary Then
+            other = DirectCast(obj, ToolbarDictionary).lastCaption
+        Else
+            other = ComponentQueueSelectionSite.ProcessProject(obj)
+        End If
         Return DialogTreeRegistryOptions.ProcessProject(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
     End Function
 End Class
@@ -306,7 +316,12 @@ Public NotInheritable Class ControlProvider
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
-        Dim other As WindowStack = ComponentQueueSelectionSite.ProcessProject(obj)
+        Dim other As WindowStack
+        If TypeOf obj Is ControlProvider Then
+            other = DirectCast(obj, ControlProvider).lastCaption
+        Else
+            other = ComponentQueueSelectionSite.ProcessProject(obj)
+        End If
         Return DialogTreeRegistryOptions.ProcessProject(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
     End Function
 End Class
@@ -331,7 +346,12 @@ Public NotInheritable Class ProjectHelper
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
-        Dim other As WindowStack = ComponentQueueSelectionSite.ProcessProject(obj)
+        Dim other As WindowStack
+        If TypeOf obj Is ProjectHelper Then
+            other = DirectCast(obj, ProjectHelper).lastCaption
+        Else
+            other = ComponentQueueSelectionSite.ProcessProject(obj)
+        End If
         Return DialogTreeRegistryOptions.ProcessProject(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
     End Function
 End Class
