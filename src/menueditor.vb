@@ -63,6 +63,7 @@ Public NotInheritable Class MenuEditor
             If Me.PictureBox6.Tag = True Then
                 Me.PictureBox6.BackgroundImage = Me.App
             End If
+            Dim allSelected As Boolean = Me.CheckEnable()
             ' The first six options share this body text. The last option gets its own.
             bodyText = My.Resources.Words.Tags2
             tip = New SuperTooltipInfo()
@@ -313,6 +314,7 @@ Public NotInheritable Class MenuEditor
                         End If
                         If continueWithSave Then
                             Me.ProjectSource.Save.Editor.ApplyOption6()
+                            Me.PictureBox6.Tag = False
                             Return
                         Else
                             Dim result As System.Windows.Forms.DialogResult = DevComponents.DotNetBar.MessageBoxEx.Show(My.Resources.HexEditor & My.Resources.TextEditor & My.Resources.TextFile, My.Resources.KeyAttri, MessageBoxButtons.OK, MessageBoxIcon.Warning)
