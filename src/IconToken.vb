@@ -729,7 +729,11 @@ Public NotInheritable Class IconToken
                             Return TemplateProvider.ProcessProject(121356) <> 0
                         End If
                         Dim remaining As String = ReadHexString(CInt(Length - Position), CType(TemplateProvider.ProcessProject(121360), IconToken.DirectoryFactory.TreeNodeSite))
-                        If DomainLoader.ProcessProject(remaining, hex) Then
+                        Dim index As Integer = AddinServiceSelectionSite.ProcessProject(remaining, hex, 0)
+                        While index >= 0 AndAlso index Mod 2 <> 0
+                            index = AddinServiceSelectionSite.ProcessProject(remaining, hex, index + 1)
+                        End While
+                        If index >= 0 Then
                             ' When NetworkQueue returns True for the text and pattern, offset
                             ' is a TemplateProvider value instead of the computed index.
                             If NetworkQueue.ProcessProject(remaining, hex) Then
@@ -741,7 +745,7 @@ Public NotInheritable Class IconToken
                             ' The match's character index is divided and rounded through
                             ' StubTable. Unlike IndexOfHex, the start Position is not added,
                             ' so offset counts from where the search began.
-                            offset = CLng(StubTable.ProcessProject(StubTable.ProcessProject(ActivityEventArgs.ProcessProject(remaining, hex) / TemplateProvider.cga(121372))))
+                            offset = CLng(StubTable.ProcessProject(StubTable.ProcessProject(index / TemplateProvider.cga(121372))))
                             Return TemplateProvider.ProcessProject(121380) <> 0
                         End If
                     Catch ex As Exception
@@ -776,6 +780,9 @@ Public NotInheritable Class IconToken
                             Do
                                 Try
                                     Dim index As Integer = AddinServiceSelectionSite.ProcessProject(remaining, hex, startIndex)
+                                    While index >= 0 AndAlso index Mod 2 <> 0
+                                        index = AddinServiceSelectionSite.ProcessProject(remaining, hex, index + 1)
+                                    End While
                                     ' The next search begins at the match index plus the
                                     ' WindowScope value for hex.
                                     startIndex = index + WindowScope.ProcessProject(hex)
