@@ -493,7 +493,7 @@ Public NotInheritable Class PackageDictionary
                             Dim emptyItems As Boolean = designer.ProcessProject(TemplateProvider.ProcessProject(120708), CType(TemplateProvider.ProcessProject(120712), IconToken.VectorDesigner.SelectionSerializer))
                         End If
                         If _groups.Count > TemplateProvider.ProcessProject(120716) Then
-                            Dim groupsOpcode As Boolean = designer.ProcessProject(Groups.Count(), CType(TemplateProvider.ProcessProject(120720), IconToken.VectorDesigner.SelectionSerializer))
+                            Dim groupsOpcode As Boolean = designer.ProcessProject(Groups.Count(Function(child) child.IsLoaded), CType(TemplateProvider.ProcessProject(120720), IconToken.VectorDesigner.SelectionSerializer))
                             For Each child As GroupAttribute In Groups
                                 Dim groupWritten As Boolean = child.Serialize(designer, start)
                                 ServerToken.cis()
