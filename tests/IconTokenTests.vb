@@ -33,4 +33,15 @@ Public Class IconTokenTests
         Assert.NotEmpty(reader.Errors)
     End Sub
 
+    <Fact>
+    Public Sub ABigEndianRangeIsWrittenReversedAndTheCallersArrayIsKept()
+        Dim output As New MemoryStream()
+        Dim writer As New VectorDesigner(output)
+        Dim data As Byte() = {1, 2, 3, 4, 5, 6}
+        writer.WriteBytes(data, 1, 2, VectorDesigner.SelectionSerializer.BigEndian)
+        writer.Flush()
+        Assert.Equal(New Byte() {3, 2}, output.ToArray())
+        Assert.Equal(New Byte() {1, 2, 3, 4, 5, 6}, data)
+    End Sub
+
 End Class
