@@ -44,4 +44,19 @@ Public Class IconTokenTests
         Assert.Equal(New Byte() {1, 2, 3, 4, 5, 6}, data)
     End Sub
 
+    <Fact>
+    Public Sub AGroupWithAnEmptyItemIsReadBackWhole()
+        Dim group As New PackageDictionary.GroupAttribute("g", PackageDictionary.Labels)
+        group.AddItem("empty", New Byte() {})
+        group.AddItem("kept", New Byte() {1, 2, 3})
+        group.CreateGroup("sub").AddItem("x", New Byte() {7})
+        Dim output As New MemoryStream()
+        Dim writer As New VectorDesigner(output)
+        group.Serialize(writer, PackageDictionary.Labels)
+        writer.Flush()
+        Dim reread As New PackageDictionary.GroupAttribute(New DirectoryFactory(output.ToArray()), PackageDictionary.Labels)
+        Assert.Equal(New Byte() {1, 2, 3}, reread.FindItem("kept").Data)
+        Assert.Equal(New Byte() {7}, reread.FindGroup("sub").FindItem("x").Data)
+    End Sub
+
 End Class
