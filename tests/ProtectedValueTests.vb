@@ -19,4 +19,12 @@ Public Class ProtectedValueTests
         Assert.True(New VectorEventArgs(3).CompareTo(New WindowStack("00000007")) < 0)
     End Sub
 
+    <Fact>
+    Public Sub TwoNumberHoldersOfOneKindCompare()
+        Assert.True(New VectorEventArgs(3).CompareTo(New VectorEventArgs(7)) < 0)
+        Assert.Equal(0, New ToolbarDictionary(5UI).CompareTo(New ToolbarDictionary(5UI)))
+        Assert.True(New ControlProvider(9UL).CompareTo(New ControlProvider(2UL)) > 0)
+        Assert.True(New ProjectHelper(1L).CompareTo(New ProjectHelper(4L)) < 0)
+    End Sub
+
 End Class
