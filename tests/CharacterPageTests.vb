@@ -173,6 +173,18 @@ Public Class CharacterPageTests
     End Sub
 
     <Fact>
+    Public Sub AGameAttributeValueThatIsNotANumberShowsTheErrorStatusOnSave()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim model As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+            model.SaveGame.containersSize.lastCaption.Add(New Emulator.PartitionConverter.PcitureHelper.DeviceScope(New IconToken.DirectoryFactory(New Byte(255) {})))
+            Dim page As VectorContext = OpenPage(editor, EditorTests.WriteTemp(SaveModelTests.SaveBack(model)))
+            ShowTab(Of ClientDesigner)(page, page.TabItem_Bounties).AdvTree_Items.Nodes(0).Nodes(0).Text = "abc"
+            editor.GenerateConfig()
+            Assert.Equal(Drawing.Color.Firebrick, editor.StatusLabel.ForeColor)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheTickedGeneralOptionsGiveTheProfileSlotToTheFirstAccountOnSave()
         SetOptionAccounts()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
