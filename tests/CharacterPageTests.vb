@@ -232,8 +232,8 @@ Public Class CharacterPageTests
                 Assert.Null(options.PictureBox0.BackgroundImage)
                 Raise(options.PictureBox0, "OnClick", EventArgs.Empty)
                 Assert.Null(options.PictureBox0.BackgroundImage)
-                ' Unticking option 1 unticks the last option too.
-                Assert.NotNull(options.PictureBox6.BackgroundImage)
+                ' Option 0 cannot be applied, so the last option starts unticked.
+                Assert.Null(options.PictureBox6.BackgroundImage)
                 Raise(options.PictureBox1, "OnClick", EventArgs.Empty)
                 Assert.Null(options.PictureBox1.BackgroundImage)
                 Assert.Null(options.PictureBox6.BackgroundImage)
