@@ -347,6 +347,59 @@ Public Class BlockPageTests
         End Try
     End Sub
 
+    ' J50: a stored list of one location with no record separator after it is listed, and closing the window keeps it.
+    <Fact>
+    Public Sub ASingleStoredLocationIsListedAndKeptWhenTheWindowCloses()
+        Dim settings As String = SelectionContext.FilePath
+        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
+        Try
+            SelectionContext.ReduceImage(Hidden(17921), "Camp,10,20,30,40", True)
+            Dim scope As New MenuItemScope(0, 0, 0, 0)
+            Assert.Equal({"Camp"}, scope.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            Dim window As Form = scope.ProcessProject()
+            window.Show()
+            window.Close()
+            Assert.StartsWith("Camp,10,20,30,40", SelectionContext.CloneTreeNode(Hidden(17921)))
+        Finally
+            SelectionContext.FilePath = settings
+        End Try
+    End Sub
+
+    ' J50: a stored location whose X is not a number still lets the list open, with the location listed.
+    <Fact>
+    Public Sub AStoredLocationWithAnXThatIsNotANumberStillOpensTheList()
+        Dim settings As String = SelectionContext.FilePath
+        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
+        Try
+            SelectionContext.ReduceImage(Hidden(17921), "Camp,x,20|", True)
+            Using scope As New MenuItemScope(0, 0, 0, 0)
+                Assert.Equal({"Camp"}, scope.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            End Using
+        Finally
+            SelectionContext.FilePath = settings
+        End Try
+    End Sub
+
+    ' J50: the current location added to the list is stored when the window closes.
+    <Fact>
+    Public Sub TheAddedCurrentLocationIsStoredWhenTheWindowCloses()
+        Dim settings As String = SelectionContext.FilePath
+        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
+        Try
+            Dim scope As New MenuItemScope(1.5F, 2.5F, 3.5F, 4.5F)
+            Click(scope, "AddCurrentLocationButton_Click")
+            Dim window As Form = scope.ProcessProject()
+            window.Show()
+            window.Close()
+            Using reloaded As New MenuItemScope(0, 0, 0, 0)
+                Dim rows As DataGridViewRow() = reloaded.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToArray()
+                Assert.Equal({1.5, 2.5, 3.5, 4.5}, Enumerable.Range(1, 4).Select(Function(i) CDbl(rows.Single().Cells(i).Value)))
+            End Using
+        Finally
+            SelectionContext.FilePath = settings
+        End Try
+    End Sub
+
     ' J51: a profile entry tile switched on adds its entry to the save's profile entries, a value applied through it is the
     ' entry's value, the counter of its list counts the list's files the save holds, and switched off the entry is gone.
     <Fact>
