@@ -347,6 +347,19 @@ Public Class OnlineTests
         End Using
     End Sub
 
+    ' Signed in, an upload of a file that is not a save ends the click with the loading picture stopped.
+    <Fact>
+    Public Sub SignedInAnUploadOfAFileThatIsNotASaveEndsWithTheLoadingStopped()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".sav")
+        IO.File.WriteAllBytes(file, Global.System.Text.Encoding.UTF8.GetBytes("not a save"))
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), upload As New ActivityOptions(editor)
+            SignIn(editor, "u1")
+            upload.TextBox_SaveFilePath.Text = file
+            Invoke(upload, "Button_Upload_Click", Nothing, EventArgs.Empty)
+            Assert.False(upload.LoadingPanelTimer.Enabled)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The steps the upload takes on the save before it is sent (Button_Upload_Click after the
     ''' sign-in check), with the page's own helpers.
