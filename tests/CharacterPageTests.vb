@@ -337,4 +337,13 @@ Public Class CharacterPageTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AModelPartClearedAtTeardownTakesTheMouseWithoutCrashing()
+        Using part As New EmulatorLayout({New System.Drawing.Bitmap(4, 4)}, 0, False, "Outfit", True)
+            part.Clear()
+            Raise(part.PictureBox, "OnMouseLeave", EventArgs.Empty)
+            Assert.Null(part.PictureBox.Image)
+        End Using
+    End Sub
+
 End Class
