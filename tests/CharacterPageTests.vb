@@ -346,4 +346,11 @@ Public Class CharacterPageTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheModelEditorsLevelPickerAtLevelOneLightsOneStar()
+        Using picker As New AssistantTree(1, "", 10)
+            Assert.Equal(12, picker.PictureBox_Slider.Image.Width)
+        End Using
+    End Sub
+
 End Class
