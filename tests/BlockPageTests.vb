@@ -57,18 +57,18 @@ Public Class BlockPageTests
         Return ChrW(&HA4) & offset.ToString()
     End Function
 
-    ' J46: the photos page lists the pictures of the save as its code says: not the last one, and none at all under four.
+    ' J46: the photos page lists every picture of the save, the last one too, and also when there are fewer than four.
     <Fact>
-    Public Sub ThePhotosPageListsThePicturesOfTheSaveButTheLastAndNoneUnderFour()
+    Public Sub ThePhotosPageListsEveryPictureOfTheSave()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             editor.CloneTreeNode(EditorTests.WriteTemp(BuildPhotoSave(5)))
             Dim page As PcitureStream = EditorTests.FindPage(Of PcitureStream)(editor)
             Dim rows As ListViewItem() = page.BlocksListView.Items.Cast(Of ListViewItem)().ToArray()
-            Assert.Equal({"photos_00000100", "photos_00000101", "photos_00000102", "photos_00000103"}, rows.Select(Function(r) r.Text).OrderBy(Function(t) t))
+            Assert.Equal({"photos_00000100", "photos_00000101", "photos_00000102", "photos_00000103", "photos_00000104"}, rows.Select(Function(r) r.Text).OrderBy(Function(t) t))
             Assert.All(rows, Sub(r) Assert.Equal(Picture(Convert.ToInt32(r.Text.Substring(7), 16) - &H100), CType(r.Tag, StoreHelper).Data))
             Assert.All(rows, Sub(r) Assert.Equal("7", r.SubItems(1).Text))
             editor.CloneTreeNode(EditorTests.WriteTemp(BuildPhotoSave(3)))
-            Assert.Empty(EditorTests.FindPage(Of PcitureStream)(editor).BlocksListView.Items)
+            Assert.Equal(3, EditorTests.FindPage(Of PcitureStream)(editor).BlocksListView.Items.Count)
         End Using
     End Sub
 
