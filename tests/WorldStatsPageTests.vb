@@ -244,6 +244,17 @@ Public Class WorldStatsPageTests
     End Sub
 
     <Fact>
+    Public Sub TheShowStatTypesSwitchShowsAndHidesTheStatTypeColumn()
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2)
+            Dim page As Outline = EditorTests.FindPage(Of Outline)(editor)
+            page.SwitchButtonItem1.Value = True
+            Assert.True(page.DataGridView.Columns(1).Visible)
+            page.SwitchButtonItem1.Value = False
+            Assert.False(page.DataGridView.Columns(1).Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ACompendiumTileSelectedInTheListIsEditedByTheSwitchesAndTheEditIsSavedAndLoadsAgain()
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, RegistryQueue.EditorLayout.RDR2, BuildWithCompendium(2))
             Dim page As IconContext = EditorTests.FindPage(Of IconContext)(editor)
