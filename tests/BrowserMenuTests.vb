@@ -168,28 +168,31 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' The scan's rules: a file of the first kind needs its exact name length and no extension; the
-    ' second kind is listed only beside a save; with nothing listed the browser shows its message.
+    ' The scan's rules: a file of the first kind needs its exact name length and no extension; with
+    ' nothing listed the browser shows its message; a settings container is listed without a save too.
     <Fact>
-    Public Sub FilesTheScanRefusesLeaveTheNoSavesMessage()
+    Public Sub FilesTheScanRefusesLeaveTheNoSavesMessageAndAContainerAloneIsListed()
         Using profile As New Profile(), launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
             For Each name As String In {AspectResolver.ProcessProject(58665) & "000", AspectResolver.ProcessProject(58665) & ".bak"}
                 IO.File.WriteAllBytes(Path.Combine(profile.Folder, name), SaveModelTests.BuildSave())
             Next
-            profile.AddContainer()
-            Dim listed As Integer = -1
+            Dim listed As List(Of String) = Nothing
             Dim emptyShown As Boolean = False
             Using New Driver(Sub(f)
                                  Dim browser As DeviceProvider = TryCast(f, DeviceProvider)
                                  If browser Is Nothing Then Return
-                                 listed = browser.PCAdvTree.Nodes.Count
+                                 listed = Tiles(browser).Select(AddressOf PathOf).ToList()
                                  emptyShown = browser.NoSavesFoundLabel.Visible
                                  browser.DialogResult = DialogResult.OK
                              End Sub)
                 ClickEntry(editor, BrowserEntry)
+                Assert.Empty(listed)
+                Assert.True(emptyShown)
+                Dim container As String = profile.AddContainer()
+                ClickEntry(editor, BrowserEntry)
+                Assert.Equal(New String() {container}, listed)
+                Assert.False(emptyShown)
             End Using
-            Assert.Equal(0, listed)
-            Assert.True(emptyShown)
         End Using
     End Sub
 
