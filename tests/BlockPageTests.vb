@@ -57,7 +57,7 @@ Public Class BlockPageTests
         Return ChrW(&HA4) & offset.ToString()
     End Function
 
-    ' J46: the photos page lists every picture of the save, the last one too, and also when there are fewer than four.
+    ' The photos page lists every picture of the save, the last one too, and also when there are fewer than four.
     <Fact>
     Public Sub ThePhotosPageListsEveryPictureOfTheSave()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
@@ -72,7 +72,7 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J46: what the export and replace buttons do without their file dialogs: a selection names its pictures in the
+    ' What the export and replace buttons do without their file dialogs: a selection names its pictures in the
     ' buttons' tips, an export with nothing selected only sets the status back, and a replace with nothing selected asks
     ' for one photo.
     <Fact>
@@ -101,7 +101,7 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J46: a photo replaced through its file dialog is in the saved file, and so is an edit made on another page
+    ' A photo replaced through its file dialog is in the saved file, and so is an edit made on another page
     ' before the replace (the editor reloads the container after it).
     <Fact>
     Public Sub AReplacedPhotoIsInTheSavedFileWithTheOtherPagesEdits()
@@ -129,7 +129,7 @@ Public Class BlockPageTests
         Return CType(EditorTests.FindPage(Of FunctionStream)(editor).AdvTree_ActiveCampStates.Nodes(2).HostedControl, EditorOptions)
     End Function
 
-    ' J47: the blocks page lists the blocks and the entries of the chosen one (id and length), and a search keeps the
+    ' The blocks page lists the blocks and the entries of the chosen one (id and length), and a search keeps the
     ' entries whose text holds it.
     <Fact>
     Public Sub TheBlocksPageListsBlocksAndEntriesAndASearchNarrowsThem()
@@ -159,7 +159,7 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J47: an entry replaced through the replace's warning and file dialog is in the saved file; in the first block
+    ' An entry replaced through the replace's warning and file dialog is in the saved file; in the first block
     ' (the one the save model reads) too, with the edits made on the pages before it.
     <Fact>
     Public Sub AReplacedEntryOfTheFirstBlockIsInTheSavedFileWithThePagesEdits()
@@ -181,7 +181,7 @@ Public Class BlockPageTests
         Assert.Equal(42, SaveModelTests.Open(IO.File.ReadAllBytes(file)).ProcessProject().bsz.dataList)
     End Sub
 
-    ' J47: declining the replace warning leaves the entry as it was.
+    ' Declining the replace warning leaves the entry as it was.
     <Fact>
     Public Sub DecliningTheReplaceWarningChangesNothing()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR1)
@@ -195,7 +195,7 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J48: the bookmarks page lists the bookmark and checkpoint hash of its key first, then the records of the save's
+    ' The bookmarks page lists the bookmark and checkpoint hash of its key first, then the records of the save's
     ' partition groups in group order, each with its hash in eight hex digits; the header counts the rows.
     <Fact>
     Public Sub TheBookmarksPageListsTheKeyHashesAndThePartitionRecords()
@@ -214,7 +214,7 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J49: an id applied to a profile goes into the map, the map is saved in its data file (a big-endian count, then per
+    ' An id applied to a profile goes into the map, the map is saved in its data file (a big-endian count, then per
     ' entry the key, a 16-bit length and the ASCII text, its bytes reversed as the big-endian writer writes arrays), and a
     ' new page reads it back: the same key is then known.
     <Fact>
@@ -267,7 +267,7 @@ Public Class BlockPageTests
         Assert.Equal({&H11UI, &H22UI}, SaveModelTests.Open(IO.File.ReadAllBytes(file)).Contexts.ProcessProject.ProcessProject.Select(Function(entry) entry.firstOutput))
     End Sub
 
-    ' J49: without a data file the export opens no dialog; a confirmed reload reads the file again, so an id applied but not
+    ' Without a data file the export opens no dialog; a confirmed reload reads the file again, so an id applied but not
     ' saved is forgotten.
     <Fact>
     Public Sub WithoutADataFileTheExportDoesNothingAndAReloadForgetsAnIdNotSaved()
@@ -287,7 +287,7 @@ Public Class BlockPageTests
         Assert.False(IO.File.Exists(dataFile))
     End Sub
 
-    ' J50: a pasted location short of fields is added with zeros for the rest after a warning; one with a field that is not
+    ' A pasted location short of fields is added with zeros for the rest after a warning; one with a field that is not
     ' a number is not added.
     <Fact>
     Public Sub APastedLocationShortOfFieldsIsAddedAfterAWarningAndOneNotANumberIsNot()
@@ -308,7 +308,7 @@ Public Class BlockPageTests
         End Try
     End Sub
 
-    ' J50: pasted locations are listed, a confirmed delete removes the selected one, the current location is added with
+    ' Pasted locations are listed, a confirmed delete removes the selected one, the current location is added with
     ' the values the list was made with, and closing the list's window stores the locations: a new list shows them.
     <Fact>
     Public Sub SavedLocationsArePastedDeletedAddedAndStoredWhenTheWindowCloses()
@@ -347,7 +347,7 @@ Public Class BlockPageTests
         End Try
     End Sub
 
-    ' J50: a stored list of one location with no record separator after it is listed, and closing the window keeps it.
+    ' A stored list of one location with no record separator after it is listed, and closing the window keeps it.
     <Fact>
     Public Sub ASingleStoredLocationIsListedAndKeptWhenTheWindowCloses()
         Dim settings As String = SelectionContext.FilePath
@@ -365,7 +365,7 @@ Public Class BlockPageTests
         End Try
     End Sub
 
-    ' J50: a stored location whose X is not a number still lets the list open, with the location listed.
+    ' A stored location whose X is not a number still lets the list open, with the location listed.
     <Fact>
     Public Sub AStoredLocationWithAnXThatIsNotANumberStillOpensTheList()
         Dim settings As String = SelectionContext.FilePath
@@ -380,7 +380,7 @@ Public Class BlockPageTests
         End Try
     End Sub
 
-    ' J50: the current location added to the list is stored when the window closes.
+    ' The current location added to the list is stored when the window closes.
     <Fact>
     Public Sub TheAddedCurrentLocationIsStoredWhenTheWindowCloses()
         Dim settings As String = SelectionContext.FilePath
@@ -400,7 +400,7 @@ Public Class BlockPageTests
         End Try
     End Sub
 
-    ' J51: a profile entry tile switched on adds its entry to the save's profile entries, a value applied through it is the
+    ' A profile entry tile switched on adds its entry to the save's profile entries, a value applied through it is the
     ' entry's value, the counter of its list counts the list's files the save holds, and switched off the entry is gone.
     <Fact>
     Public Sub AProfileEntryTileTogglesItsEntryAndItsListCountsIt()
@@ -430,7 +430,7 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J53: the slot list offers twenty slots, the last the autosave, and Submit closes the dialog with OK.
+    ' The slot list offers twenty slots, the last the autosave, and Submit closes the dialog with OK.
     <Fact>
     Public Sub TheLastSaveSlotIsTheAutosaveAndSubmitAnswersOk()
         Using dialog As New TreeNodeManager()
@@ -443,7 +443,7 @@ Public Class BlockPageTests
         End Using
     End Sub
 
-    ' J54: the hash box takes hex digits of either case and backspace, and refuses any other key; Submit answers OK.
+    ' The hash box takes hex digits of either case and backspace, and refuses any other key; Submit answers OK.
     <Fact>
     Public Sub TheHashEntryRefusesKeysThatAreNotHexAndSubmitAnswersOk()
         Using dialog As New StreamStream()

@@ -143,7 +143,7 @@ Public Class BrowserMenuTests
         End Sub
     End Class
 
-    ' J13: the menu's browser lists the built saves newest first; Open on a tile opens that save
+    ' The menu's browser lists the built saves newest first; Open on a tile opens that save
     ' in the editor.
     <Fact>
     Public Sub TheBrowserListsTheSavesNewestFirstAndOpenOpensTheChosenSave()
@@ -206,7 +206,7 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' J13: a tile of the second kind (Browse) hands its file to the editor as a settings container.
+    ' A tile of the second kind (Browse) hands its file to the editor as a settings container.
     <Fact>
     Public Sub BrowseOnASettingsContainerOpensItInItsHeaderPage()
         Using profile As New Profile(), launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
@@ -225,7 +225,7 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' J14: Delete, answered Yes, removes the file and its tile; answered No, keeps both.
+    ' Delete, answered Yes, removes the file and its tile; answered No, keeps both.
     <Fact>
     Public Sub DeleteRemovesTheSaveAndItsTileOnlyWhenConfirmed()
         Using profile As New Profile(), launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
@@ -252,7 +252,7 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' J15: the profile dialog shows the stored name; a name typed there is stored when it closes
+    ' The profile dialog shows the stored name; a name typed there is stored when it closes
     ' and read back.
     <Fact>
     Public Sub ARenamedProfileIsReadBack()
@@ -278,7 +278,7 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' J16: "Open folder" on a save tile selects the tile and starts the file manager on the save's
+    ' "Open folder" on a save tile selects the tile and starts the file manager on the save's
     ' folder: the stand-in (stubs/Explorer, found on PATH) shows a window titled with that folder.
     <Fact>
     Public Sub OpenFolderSelectsTheTileAndShowsItsFolderInTheFileManager()
@@ -354,7 +354,7 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' J23: a folder of attribute files is read; with the key hidden none decrypts, so each is
+    ' A folder of attribute files is read; with the key hidden none decrypts, so each is
     ' skipped; export and delete with nothing selected say so.
     <Fact>
     Public Sub LineAttributesSkipFilesThatDoNotDecryptAndAskForASelection()
@@ -396,7 +396,7 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' J24: the about entry shows the about page in the editor's host; a second click takes it away.
+    ' The about entry shows the about page in the editor's host; a second click takes it away.
     <Fact>
     Public Sub TheAboutEntryShowsAndHidesTheAboutPage()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
@@ -408,7 +408,7 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' J26: the EmulatorStream entry shows its dialog over the editor with the editor's icon and
+    ' The EmulatorStream entry shows its dialog over the editor with the editor's icon and
     ' releases it when it closes.
     <Fact>
     Public Sub TheDialogEntryShowsEmulatorStreamAndReleasesIt()
@@ -429,7 +429,7 @@ Public Class BrowserMenuTests
         End Using
     End Sub
 
-    ' J9, J25: the notice entry is there only when the launcher's notice check passed; it and the
+    ' The notice entry is there only when the launcher's notice check passed; it and the
     ' web link swallow a start that cannot happen (no usable link; the hidden address).
     <Fact>
     Public Sub TheNoticeEntryNeedsThePassedCheckAndTheLinksFailQuietly()

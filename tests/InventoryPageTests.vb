@@ -136,7 +136,7 @@ Public Class InventoryPageTests
 
 #End Region
 
-#Region "J36 inventory"
+#Region "Inventory"
 
     <Fact>
     Public Sub InventoryACountRaisedOnItsTileIsSavedAndLoadsAgain()
@@ -248,7 +248,7 @@ Public Class InventoryPageTests
 
 #End Region
 
-#Region "J37 item list"
+#Region "Item list"
 
     ''' <summary>
     ''' Two items the inventory page does not list (a count of 0), &H5555 and &H6666, beside &H1111 x3.
@@ -353,7 +353,7 @@ Public Class InventoryPageTests
 #End Region
 
 
-#Region "J38 weapons"
+#Region "Weapons"
 
     ''' <summary>
     ''' One weapon record of section &HA (64 bytes, big-endian): its hash at byte 16, its default
@@ -412,7 +412,7 @@ Public Class InventoryPageTests
 
 #End Region
 
-#Region "J52 cards"
+#Region "Cards"
 
     ''' <summary>
     ''' One card set of section &HB (big-endian): its id, then bit n for the collected card n and bit
