@@ -14,12 +14,12 @@ Partial Public NotInheritable Class Emulator
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
                 ' The count goes out before any record and is followed by a 0. The value passed
                 ' here also bounds the loop below.
-                Dim countWritten As Boolean = lastCaption.ProcessProject(XmlFileInfoSelectionSite.ProcessProject(Me.lastCaption), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 ' Writes indices 0 to the count minus 1, one record each.
-                For index = 0 To XmlFileInfoSelectionSite.ProcessProject(Me.lastCaption) - 1
-                    IconFactorySelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index = 0 To Me.lastCaption.Count - 1
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
             End Sub
@@ -102,7 +102,7 @@ Partial Public NotInheritable Class Emulator
 
                 ' The count and its separator come first, then the records.
                 For index = 0 To ReadValue(lastCaption) - 1
-                    FunctionQueueSelectionSite.ProcessProject(Me.lastCaption, New DomainAttribute(lastCaption))
+                    Me.lastCaption.Add(New DomainAttribute(lastCaption))
                     ServerToken.cis()
                 Next
             End Sub
@@ -110,12 +110,12 @@ Partial Public NotInheritable Class Emulator
             Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
                 ' The count is written first, as the constructor reads the count before any record
                 ' to bound its loop.
-                Dim countWritten As Boolean = lastCaption.ProcessProject(TextFileDictionarySelectionSite.ProcessProject(Me.lastCaption), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 ' Writes indices 0 to the count minus 1, one record each.
-                For index = 0 To TextFileDictionarySelectionSite.ProcessProject(Me.lastCaption) - 1
-                    AspectCollectionSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index = 0 To Me.lastCaption.Count - 1
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
             End Sub
@@ -202,14 +202,14 @@ Partial Public NotInheritable Class Emulator
 
                 ' The count and its separator come first, then the StoreStream records.
                 For index = 0 To ReadValue(lastCaption) - 1
-                    ReferenceContextSelectionSite.ProcessProject(Me.lastCaption, New StoreStream(lastCaption))
+                    Me.lastCaption.Add(New StoreStream(lastCaption))
                     ServerToken.cis()
                 Next
 
                 ' The count and its separator come first, then the items.
                 For index = 0 To ReadValue(lastCaption) - 1
                     ' Each item is read and then followed by its separator.
-                    RegistryList.ProcessProject(bzx, lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
+                    bzx.Add(lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(4)
                     ServerToken.cis()
                 Next
@@ -217,7 +217,7 @@ Partial Public NotInheritable Class Emulator
                 ' Same layout as the first list.
                 For index = 0 To ReadValue(lastCaption) - 1
                     ' Same pattern as the first list, with 28 after every item.
-                    RegistryList.ProcessProject(Me.firstGenerator, lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.firstGenerator.Add(lastCaption.ProcessProject(CType(0, IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(4)
                     ServerToken.cis()
                 Next
@@ -241,35 +241,35 @@ Partial Public NotInheritable Class Emulator
             End Sub
 
             Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
-                Dim countWritten As Boolean = lastCaption.ProcessProject(DeviceServiceSelectionSite.ProcessProject(Me.lastCaption), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 ' Writes indices 0 to the count minus 1, one record each.
-                For index = 0 To DeviceServiceSelectionSite.ProcessProject(Me.lastCaption) - 1
-                    ContextConverterSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index = 0 To Me.lastCaption.Count - 1
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
 
                 ' Write order is the first integer list, then the second, then the six values.
                 ' This matches the order in which the constructor reads bzx, firstGenerator and
                 ' then bzy through lineDisposed.
-                Dim firstListCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(bzx), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim firstListCountWritten As Boolean = lastCaption.ProcessProject(bzx.Count, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim firstListPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 ' Writes indices 0 to the count minus 1, each value followed by a 0.
-                For index = 0 To OptionsDesigner.ProcessProject(bzx) - 1
-                    Dim firstListItemWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(bzx, index), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                For index = 0 To bzx.Count - 1
+                    Dim firstListItemWritten As Boolean = lastCaption.ProcessProject(bzx(index), CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     Dim firstListItemPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
-                Dim secondListCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.firstGenerator), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim secondListCountWritten As Boolean = lastCaption.ProcessProject(Me.firstGenerator.Count, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim secondListPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 ' This loop runs to value minus 1. For example, a value of 4 writes all four
                 ' items, indices 0 to 3.
-                For index = 0 To OptionsDesigner.ProcessProject(Me.firstGenerator) - 1
-                    Dim secondListItemWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(Me.firstGenerator, index), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                For index = 0 To Me.firstGenerator.Count - 1
+                    Dim secondListItemWritten As Boolean = lastCaption.ProcessProject(Me.firstGenerator(index), CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     Dim secondListItemPaddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -343,19 +343,19 @@ Partial Public NotInheritable Class Emulator
 
                 ' The count and its separator come first, then the ConnectionQueue records.
                 For index = 0 To ReadValue(lastCaption) - 1
-                    EditorInvokerSelectionSite.ProcessProject(Me.lastCaption, New ConnectionQueue(lastCaption))
+                    Me.lastCaption.Add(New ConnectionQueue(lastCaption))
                     ServerToken.cis()
                 Next
             End Sub
 
             Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
                 ' The count is written before any record, followed by a 0.
-                Dim countWritten As Boolean = lastCaption.ProcessProject(ComponentDesignerSelectionSite.ProcessProject(Me.lastCaption), CType(0, IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(0, IconToken.VectorDesigner.SelectionSerializer))
                 Dim paddingWritten As Boolean = lastCaption.ProcessProject(0, CType(0, IconToken.VectorDesigner.SelectionSerializer))
 
                 ' Writes indices 0 to the count minus 1, one record each.
-                For index = 0 To ComponentDesignerSelectionSite.ProcessProject(Me.lastCaption) - 1
-                    StubTreeSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index = 0 To Me.lastCaption.Count - 1
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
 
