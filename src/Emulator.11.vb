@@ -50,7 +50,7 @@ Partial Public NotInheritable Class Emulator
                 ' consumed strictly in sequence, because each MenuItemSet constructor advances
                 ' the reader past its own fields.
                 For index As Integer = TemplateProvider.ProcessProject(139208) To ReadInt32(lastCaption, 139200) - TemplateProvider.ProcessProject(139204) Step TemplateProvider.ProcessProject(139216)
-                    ResourceQueueSelectionSite.ProcessProject(Me.lastCaption, New MenuItemSet(lastCaption))
+                    Me.lastCaption.Add(New MenuItemSet(lastCaption))
                     ServerToken.cis()
                 Next
             End Sub
@@ -59,12 +59,12 @@ Partial Public NotInheritable Class Emulator
                 ' The count is taken from the list at write time, not from the value
                 ' originally read. Entries added or removed in the editor therefore change the
                 ' count in the output.
-                Dim result1 As Boolean = lastCaption.ProcessProject(AddinLayoutSelectionSite.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(139176), IconToken.VectorDesigner.SelectionSerializer))
+                Dim result1 As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(139176), IconToken.VectorDesigner.SelectionSerializer))
                 Dim result2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(139180), CType(TemplateProvider.ProcessProject(139184), IconToken.VectorDesigner.SelectionSerializer))
                 ' Entries are written in list order, which keeps the read order. Reordering
                 ' the list reorders them in the file.
-                For index As Integer = TemplateProvider.ProcessProject(139192) To AddinLayoutSelectionSite.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(139188) Step TemplateProvider.ProcessProject(139196)
-                    SolutionFactorySelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index As Integer = TemplateProvider.ProcessProject(139192) To Me.lastCaption.Count - TemplateProvider.ProcessProject(139188) Step TemplateProvider.ProcessProject(139196)
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
             End Sub
@@ -131,7 +131,7 @@ Partial Public NotInheritable Class Emulator
             Public Sub New(lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of WindowSet)()
                 For index As Integer = TemplateProvider.ProcessProject(139252) To ReadInt32(lastCaption, 139244) - TemplateProvider.ProcessProject(139248) Step TemplateProvider.ProcessProject(139260)
-                    ControlManagerSelectionSite.ProcessProject(Me.lastCaption, New WindowSet(lastCaption))
+                    Me.lastCaption.Add(New WindowSet(lastCaption))
                     ServerToken.cis()
                 Next
             End Sub
@@ -141,10 +141,10 @@ Partial Public NotInheritable Class Emulator
             ''' every entry in list order.
             ''' </summary>
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
-                Dim result1 As Boolean = lastCaption.ProcessProject(ClientFactoryRegistryOptions.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(139220), IconToken.VectorDesigner.SelectionSerializer))
+                Dim result1 As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(139220), IconToken.VectorDesigner.SelectionSerializer))
                 Dim result2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(139224), CType(TemplateProvider.ProcessProject(139228), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(139236) To ClientFactoryRegistryOptions.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(139232) Step TemplateProvider.ProcessProject(139240)
-                    SolutionResolverRegistryOptions.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index As Integer = TemplateProvider.ProcessProject(139236) To Me.lastCaption.Count - TemplateProvider.ProcessProject(139232) Step TemplateProvider.ProcessProject(139240)
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
             End Sub
@@ -227,7 +227,7 @@ Partial Public NotInheritable Class Emulator
             Public Sub New(lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of DialogInfo)()
                 For index As Integer = TemplateProvider.ProcessProject(139296) To ReadInt32(lastCaption, 139288) - TemplateProvider.ProcessProject(139292) Step TemplateProvider.ProcessProject(139304)
-                    AspectInvokerSelectionSite.ProcessProject(Me.lastCaption, New DialogInfo(lastCaption))
+                    Me.lastCaption.Add(New DialogInfo(lastCaption))
                     ServerToken.cis()
                 Next
             End Sub
@@ -237,10 +237,10 @@ Partial Public NotInheritable Class Emulator
             ''' written count.
             ''' </summary>
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
-                Dim result1 As Boolean = lastCaption.ProcessProject(MenuContextSelectionSite.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(139264), IconToken.VectorDesigner.SelectionSerializer))
+                Dim result1 As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(139264), IconToken.VectorDesigner.SelectionSerializer))
                 Dim result2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(139268), CType(TemplateProvider.ProcessProject(139272), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(139280) To MenuContextSelectionSite.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(139276) Step TemplateProvider.ProcessProject(139284)
-                    TemplateHelperSelectionSite.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index As Integer = TemplateProvider.ProcessProject(139280) To Me.lastCaption.Count - TemplateProvider.ProcessProject(139276) Step TemplateProvider.ProcessProject(139284)
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
             End Sub
@@ -295,7 +295,7 @@ Partial Public NotInheritable Class Emulator
                 ' Each DialogEditor receives the same version value, so a group never mixes
                 ' entries with and without the trailing flag.
                 For index As Integer = TemplateProvider.ProcessProject(139340) To ReadInt32(lastCaption, 139332) - TemplateProvider.ProcessProject(139336) Step TemplateProvider.ProcessProject(139348)
-                    SolutionEditorSelectionSite.ProcessProject(Me.lastCaption, New DialogEditor(lastCaption, firstGenerator))
+                    Me.lastCaption.Add(New DialogEditor(lastCaption, firstGenerator))
                     ServerToken.cis()
                 Next
             End Sub
@@ -305,10 +305,10 @@ Partial Public NotInheritable Class Emulator
             ''' in list order.
             ''' </summary>
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
-                Dim result1 As Boolean = lastCaption.ProcessProject(StreamProviderRegistryOptions.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(139308), IconToken.VectorDesigner.SelectionSerializer))
+                Dim result1 As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(139308), IconToken.VectorDesigner.SelectionSerializer))
                 Dim result2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(139312), CType(TemplateProvider.ProcessProject(139316), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(139324) To StreamProviderRegistryOptions.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(139320) Step TemplateProvider.ProcessProject(139328)
-                    QueueProviderRegistryOptions.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index As Integer = TemplateProvider.ProcessProject(139324) To Me.lastCaption.Count - TemplateProvider.ProcessProject(139320) Step TemplateProvider.ProcessProject(139328)
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
             End Sub
