@@ -22,7 +22,7 @@ Partial Public NotInheritable Class Emulator
                 For index As Integer = TemplateProvider.ProcessProject(140268) To ReadInt32(lastCaption, 140260) - TemplateProvider.ProcessProject(140264) Step TemplateProvider.ProcessProject(140284)
                     ' Me is needed here because the unqualified name refers to the reader
                     ' parameter, not the list.
-                    RegistryList.ProcessProject(Me.lastCaption, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140276), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.lastCaption.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140276), IconToken.DirectoryFactory.TreeNodeSite)))
                     ' Every value read is followed by this second call. The two calls must stay
                     ' paired, or each later read lands on the wrong position.
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140280))
@@ -31,14 +31,14 @@ Partial Public NotInheritable Class Emulator
                 ' The second list is read only after the first list's items are fully consumed, so
                 ' the two loops cannot be merged or reordered.
                 For index As Integer = TemplateProvider.ProcessProject(140296) To ReadInt32(lastCaption, 140288) - TemplateProvider.ProcessProject(140292) Step TemplateProvider.ProcessProject(140312)
-                    RegistryList.ProcessProject(firstGenerator, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140304), IconToken.DirectoryFactory.TreeNodeSite)))
+                    firstGenerator.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140304), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140308))
                     ServerToken.cis()
                 Next
                 ' Same pattern for the third list. Its count and separator are read once, before
                 ' its items.
                 For index As Integer = TemplateProvider.ProcessProject(140324) To ReadInt32(lastCaption, 140316) - TemplateProvider.ProcessProject(140320) Step TemplateProvider.ProcessProject(140340)
-                    RegistryList.ProcessProject(firstOutput, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140332), IconToken.DirectoryFactory.TreeNodeSite)))
+                    firstOutput.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140332), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140336))
                     ServerToken.cis()
                 Next
@@ -60,28 +60,28 @@ Partial Public NotInheritable Class Emulator
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
                 ' The count comes from the same list that bounds the loop below, so the written
                 ' count always matches the number of items written after it.
-                Dim captionCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(140100), IconToken.VectorDesigner.SelectionSerializer))
+                Dim captionCountWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(140100), IconToken.VectorDesigner.SelectionSerializer))
                 Dim captionCountEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140104), CType(TemplateProvider.ProcessProject(140108), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(140116) To OptionsDesigner.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(140112) Step TemplateProvider.ProcessProject(140132)
-                    Dim captionWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(Me.lastCaption, index), CType(TemplateProvider.ProcessProject(140120), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(140116) To Me.lastCaption.Count - TemplateProvider.ProcessProject(140112) Step TemplateProvider.ProcessProject(140132)
+                    Dim captionWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption(index), CType(TemplateProvider.ProcessProject(140120), IconToken.VectorDesigner.SelectionSerializer))
                     Dim captionEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140124), CType(TemplateProvider.ProcessProject(140128), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
-                Dim generatorCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(firstGenerator), CType(TemplateProvider.ProcessProject(140136), IconToken.VectorDesigner.SelectionSerializer))
+                Dim generatorCountWritten As Boolean = lastCaption.ProcessProject(firstGenerator.Count, CType(TemplateProvider.ProcessProject(140136), IconToken.VectorDesigner.SelectionSerializer))
                 Dim generatorCountEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140140), CType(TemplateProvider.ProcessProject(140144), IconToken.VectorDesigner.SelectionSerializer))
                 ' Same shape as the first list. The second count is written only after every item
                 ' of the first list.
-                For index As Integer = TemplateProvider.ProcessProject(140152) To OptionsDesigner.ProcessProject(firstGenerator) - TemplateProvider.ProcessProject(140148) Step TemplateProvider.ProcessProject(140168)
-                    Dim generatorWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(firstGenerator, index), CType(TemplateProvider.ProcessProject(140156), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(140152) To firstGenerator.Count - TemplateProvider.ProcessProject(140148) Step TemplateProvider.ProcessProject(140168)
+                    Dim generatorWritten As Boolean = lastCaption.ProcessProject(firstGenerator(index), CType(TemplateProvider.ProcessProject(140156), IconToken.VectorDesigner.SelectionSerializer))
                     Dim generatorEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140160), CType(TemplateProvider.ProcessProject(140164), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
-                Dim outputCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(firstOutput), CType(TemplateProvider.ProcessProject(140172), IconToken.VectorDesigner.SelectionSerializer))
+                Dim outputCountWritten As Boolean = lastCaption.ProcessProject(firstOutput.Count, CType(TemplateProvider.ProcessProject(140172), IconToken.VectorDesigner.SelectionSerializer))
                 Dim outputCountEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140176), CType(TemplateProvider.ProcessProject(140180), IconToken.VectorDesigner.SelectionSerializer))
                 ' Same shape for the third list. Its count and items must come after the second
                 ' list's items.
-                For index As Integer = TemplateProvider.ProcessProject(140188) To OptionsDesigner.ProcessProject(firstOutput) - TemplateProvider.ProcessProject(140184) Step TemplateProvider.ProcessProject(140204)
-                    Dim outputWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(firstOutput, index), CType(TemplateProvider.ProcessProject(140192), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(140188) To firstOutput.Count - TemplateProvider.ProcessProject(140184) Step TemplateProvider.ProcessProject(140204)
+                    Dim outputWritten As Boolean = lastCaption.ProcessProject(firstOutput(index), CType(TemplateProvider.ProcessProject(140192), IconToken.VectorDesigner.SelectionSerializer))
                     Dim outputEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140196), CType(TemplateProvider.ProcessProject(140200), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -175,13 +175,13 @@ Partial Public NotInheritable Class Emulator
                 ' The upper bound and its separator are taken from the stream once, before the
                 ' first item.
                 For index As Integer = TemplateProvider.ProcessProject(140604) To ReadInt32(lastCaption, 140596) - TemplateProvider.ProcessProject(140600) Step TemplateProvider.ProcessProject(140620)
-                    RegistryList.ProcessProject(cak, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140612), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cak.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140612), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140616))
                     ServerToken.cis()
                 Next
                 ' The second list's count is read only after the first list's items.
                 For index As Integer = TemplateProvider.ProcessProject(140632) To ReadInt32(lastCaption, 140624) - TemplateProvider.ProcessProject(140628) Step TemplateProvider.ProcessProject(140648)
-                    RegistryList.ProcessProject(firstGenerator, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140640), IconToken.DirectoryFactory.TreeNodeSite)))
+                    firstGenerator.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(140640), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(140644))
                     ServerToken.cis()
                 Next
@@ -201,17 +201,17 @@ Partial Public NotInheritable Class Emulator
                 Dim captionEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140488), CType(TemplateProvider.ProcessProject(140492), IconToken.VectorDesigner.SelectionSerializer))
                 ' Taking the count from the list that drives the loop keeps the written count
                 ' equal to the items that follow.
-                Dim countWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(cak), CType(TemplateProvider.ProcessProject(140496), IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(cak.Count, CType(TemplateProvider.ProcessProject(140496), IconToken.VectorDesigner.SelectionSerializer))
                 Dim countEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140500), CType(TemplateProvider.ProcessProject(140504), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(140512) To OptionsDesigner.ProcessProject(cak) - TemplateProvider.ProcessProject(140508) Step TemplateProvider.ProcessProject(140528)
-                    Dim itemWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(cak, index), CType(TemplateProvider.ProcessProject(140516), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(140512) To cak.Count - TemplateProvider.ProcessProject(140508) Step TemplateProvider.ProcessProject(140528)
+                    Dim itemWritten As Boolean = lastCaption.ProcessProject(cak(index), CType(TemplateProvider.ProcessProject(140516), IconToken.VectorDesigner.SelectionSerializer))
                     Dim itemEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140520), CType(TemplateProvider.ProcessProject(140524), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
-                Dim generatorCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(firstGenerator), CType(TemplateProvider.ProcessProject(140532), IconToken.VectorDesigner.SelectionSerializer))
+                Dim generatorCountWritten As Boolean = lastCaption.ProcessProject(firstGenerator.Count, CType(TemplateProvider.ProcessProject(140532), IconToken.VectorDesigner.SelectionSerializer))
                 Dim generatorCountEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140536), CType(TemplateProvider.ProcessProject(140540), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(140548) To OptionsDesigner.ProcessProject(firstGenerator) - TemplateProvider.ProcessProject(140544) Step TemplateProvider.ProcessProject(140564)
-                    Dim generatorWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(firstGenerator, index), CType(TemplateProvider.ProcessProject(140552), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(140548) To firstGenerator.Count - TemplateProvider.ProcessProject(140544) Step TemplateProvider.ProcessProject(140564)
+                    Dim generatorWritten As Boolean = lastCaption.ProcessProject(firstGenerator(index), CType(TemplateProvider.ProcessProject(140552), IconToken.VectorDesigner.SelectionSerializer))
                     Dim generatorEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140556), CType(TemplateProvider.ProcessProject(140560), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -261,7 +261,7 @@ Partial Public NotInheritable Class Emulator
                 ' The loop below runs over the whole array, so the array's length, not the seven
                 ' fields, decides how many flag pairs are written. That length has to match the
                 ' seven flags the constructor reads.
-                Dim flags As Boolean() = FunctionSetSelectionSite.ProcessProject(TemplateProvider.ProcessProject(140660))
+                Dim flags As Boolean() = New Boolean(TemplateProvider.ProcessProject(140660) - 1) {}
 
                 ' Each field is placed at its own fixed position. The positions must follow the
                 ' constructor's read order, because the loop writes the array in index order.
@@ -315,12 +315,12 @@ Partial Public NotInheritable Class Emulator
                 ' As in the other sections, the count and its separator are read once when the
                 ' loop starts.
                 For index As Integer = TemplateProvider.ProcessProject(141008) To ReadInt32(lastCaption, 141000) - TemplateProvider.ProcessProject(141004) Step TemplateProvider.ProcessProject(141024)
-                    RegistryList.ProcessProject(Me.lastCaption, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141016), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.lastCaption.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141016), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(141020))
                     ServerToken.cis()
                 Next
                 For index As Integer = TemplateProvider.ProcessProject(141036) To ReadInt32(lastCaption, 141028) - TemplateProvider.ProcessProject(141032) Step TemplateProvider.ProcessProject(141052)
-                    RegistryList.ProcessProject(firstGenerator, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141044), IconToken.DirectoryFactory.TreeNodeSite)))
+                    firstGenerator.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141044), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(141048))
                     ServerToken.cis()
                 Next
@@ -345,17 +345,17 @@ Partial Public NotInheritable Class Emulator
             ''' constructor reads them.
             ''' </summary>
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
-                Dim captionCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(140848), IconToken.VectorDesigner.SelectionSerializer))
+                Dim captionCountWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(140848), IconToken.VectorDesigner.SelectionSerializer))
                 Dim captionCountEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140852), CType(TemplateProvider.ProcessProject(140856), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(140864) To OptionsDesigner.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(140860) Step TemplateProvider.ProcessProject(140880)
-                    Dim captionWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(Me.lastCaption, index), CType(TemplateProvider.ProcessProject(140868), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(140864) To Me.lastCaption.Count - TemplateProvider.ProcessProject(140860) Step TemplateProvider.ProcessProject(140880)
+                    Dim captionWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption(index), CType(TemplateProvider.ProcessProject(140868), IconToken.VectorDesigner.SelectionSerializer))
                     Dim captionEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140872), CType(TemplateProvider.ProcessProject(140876), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
-                Dim generatorCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(firstGenerator), CType(TemplateProvider.ProcessProject(140884), IconToken.VectorDesigner.SelectionSerializer))
+                Dim generatorCountWritten As Boolean = lastCaption.ProcessProject(firstGenerator.Count, CType(TemplateProvider.ProcessProject(140884), IconToken.VectorDesigner.SelectionSerializer))
                 Dim generatorCountEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140888), CType(TemplateProvider.ProcessProject(140892), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(140900) To OptionsDesigner.ProcessProject(firstGenerator) - TemplateProvider.ProcessProject(140896) Step TemplateProvider.ProcessProject(140916)
-                    Dim generatorWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(firstGenerator, index), CType(TemplateProvider.ProcessProject(140904), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(140900) To firstGenerator.Count - TemplateProvider.ProcessProject(140896) Step TemplateProvider.ProcessProject(140916)
+                    Dim generatorWritten As Boolean = lastCaption.ProcessProject(firstGenerator(index), CType(TemplateProvider.ProcessProject(140904), IconToken.VectorDesigner.SelectionSerializer))
                     Dim generatorEndWritten As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(140908), CType(TemplateProvider.ProcessProject(140912), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -398,7 +398,7 @@ Partial Public NotInheritable Class Emulator
                 ' last value is present.
                 cap = firstGenerator
                 For index As Integer = TemplateProvider.ProcessProject(141196) To ReadInt32(lastCaption, 141188) - TemplateProvider.ProcessProject(141192) Step TemplateProvider.ProcessProject(141212)
-                    RegistryList.ProcessProject(Me.lastCaption, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141204), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.lastCaption.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(141204), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(141208))
                     ServerToken.cis()
                 Next
