@@ -16,14 +16,14 @@ Partial Public NotInheritable Class Emulator
                 ' The count is taken from the list at write time, so adding or removing elements
                 ' changes the written count too. The list must not change between this call and
                 ' the loop below.
-                Dim okCount = tree.ProcessProject(OptionsDesigner.ProcessProject(lastCaption), CType(TemplateProvider.ProcessProject(141096), IconToken.VectorDesigner.SelectionSerializer))
+                Dim okCount = tree.ProcessProject(lastCaption.Count, CType(TemplateProvider.ProcessProject(141096), IconToken.VectorDesigner.SelectionSerializer))
                 Dim okCountTag = tree.ProcessProject(TemplateProvider.ProcessProject(141100), CType(TemplateProvider.ProcessProject(141104), IconToken.VectorDesigner.SelectionSerializer))
                 ' In Visual Basic the To bound is evaluated once, before the first pass. Changing
                 ' the list inside the loop does not change how many elements are written.
-                For i = TemplateProvider.ProcessProject(141112) To OptionsDesigner.ProcessProject(lastCaption) - TemplateProvider.ProcessProject(141108) Step TemplateProvider.ProcessProject(141128)
+                For i = TemplateProvider.ProcessProject(141112) To lastCaption.Count - TemplateProvider.ProcessProject(141108) Step TemplateProvider.ProcessProject(141128)
                     ' Each element costs two writer calls. With three elements, the count pair
                     ' plus the element pairs make 2 + 3 × 2 = 8 calls before cao.
-                    Dim okItem = tree.ProcessProject(PathService.ProcessProject(lastCaption, i), CType(TemplateProvider.ProcessProject(141116), IconToken.VectorDesigner.SelectionSerializer))
+                    Dim okItem = tree.ProcessProject(lastCaption(i), CType(TemplateProvider.ProcessProject(141116), IconToken.VectorDesigner.SelectionSerializer))
                     Dim okItemTag = tree.ProcessProject(TemplateProvider.ProcessProject(141120), CType(TemplateProvider.ProcessProject(141124), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -76,7 +76,7 @@ Partial Public NotInheritable Class Emulator
                 For i = TemplateProvider.ProcessProject(141496) To ReadInt32(tree, 141488) - TemplateProvider.ProcessProject(141492) Step TemplateProvider.ProcessProject(141512)
                     ' Each element is one value read followed by one more tree call, so every
                     ' element consumes two steps of the reader.
-                    RegistryList.ProcessProject(lastCaption, tree.ProcessProject(CType(TemplateProvider.ProcessProject(141504), IconToken.DirectoryFactory.TreeNodeSite)))
+                    lastCaption.Add(tree.ProcessProject(CType(TemplateProvider.ProcessProject(141504), IconToken.DirectoryFactory.TreeNodeSite)))
                     tree.ProcessProject(TemplateProvider.ProcessProject(141508))
                     ServerToken.cis()
                 Next
@@ -117,10 +117,10 @@ Partial Public NotInheritable Class Emulator
             Public Sub ProcessProject(tree As IconToken.VectorDesigner)
                 ' The written count comes from the current list, so edits to lastCaption are
                 ' reflected in the count.
-                Dim okCount = tree.ProcessProject(OptionsDesigner.ProcessProject(lastCaption), CType(TemplateProvider.ProcessProject(141244), IconToken.VectorDesigner.SelectionSerializer))
+                Dim okCount = tree.ProcessProject(lastCaption.Count, CType(TemplateProvider.ProcessProject(141244), IconToken.VectorDesigner.SelectionSerializer))
                 Dim okCountTag = tree.ProcessProject(TemplateProvider.ProcessProject(141248), CType(TemplateProvider.ProcessProject(141252), IconToken.VectorDesigner.SelectionSerializer))
-                For i = TemplateProvider.ProcessProject(141260) To OptionsDesigner.ProcessProject(lastCaption) - TemplateProvider.ProcessProject(141256) Step TemplateProvider.ProcessProject(141276)
-                    Dim okItem = tree.ProcessProject(PathService.ProcessProject(lastCaption, i), CType(TemplateProvider.ProcessProject(141264), IconToken.VectorDesigner.SelectionSerializer))
+                For i = TemplateProvider.ProcessProject(141260) To lastCaption.Count - TemplateProvider.ProcessProject(141256) Step TemplateProvider.ProcessProject(141276)
+                    Dim okItem = tree.ProcessProject(lastCaption(i), CType(TemplateProvider.ProcessProject(141264), IconToken.VectorDesigner.SelectionSerializer))
                     Dim okItemTag = tree.ProcessProject(TemplateProvider.ProcessProject(141268), CType(TemplateProvider.ProcessProject(141272), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -169,7 +169,7 @@ Partial Public NotInheritable Class Emulator
                     ' Each ActionList constructor consumes its values from the same tree. The
                     ' reader's position therefore advances entry by entry, and the entries must be
                     ' read strictly in sequence.
-                    PathServiceSelectionSite.ProcessProject(lastCaption, New ActionList(tree))
+                    lastCaption.Add(New ActionList(tree))
                     ServerToken.cis()
                 Next
             End Sub
@@ -179,14 +179,14 @@ Partial Public NotInheritable Class Emulator
             ''' order the constructor reads them.
             ''' </summary>
             Public Sub ProcessProject(tree As IconToken.VectorDesigner)
-                Dim okCount = tree.ProcessProject(BitmapProviderSelectionSite.ProcessProject(lastCaption), CType(TemplateProvider.ProcessProject(141620), IconToken.VectorDesigner.SelectionSerializer))
+                Dim okCount = tree.ProcessProject(lastCaption.Count, CType(TemplateProvider.ProcessProject(141620), IconToken.VectorDesigner.SelectionSerializer))
                 Dim okCountTag = tree.ProcessProject(TemplateProvider.ProcessProject(141624), CType(TemplateProvider.ProcessProject(141628), IconToken.VectorDesigner.SelectionSerializer))
                 ' The bound is evaluated once. The list must not change while the entries are
                 ' being written.
-                For i = TemplateProvider.ProcessProject(141636) To BitmapProviderSelectionSite.ProcessProject(lastCaption) - TemplateProvider.ProcessProject(141632) Step TemplateProvider.ProcessProject(141640)
+                For i = TemplateProvider.ProcessProject(141636) To lastCaption.Count - TemplateProvider.ProcessProject(141632) Step TemplateProvider.ProcessProject(141640)
                     ' Each entry writes its four values with their follow-up calls, in the same
                     ' order as its constructor reads them.
-                    OptionsDesignerSelectionSite.ProcessProject(lastCaption, i).ProcessProject(tree)
+                    lastCaption(i).ProcessProject(tree)
                     ServerToken.cis()
                 Next
             End Sub
@@ -250,7 +250,7 @@ Partial Public NotInheritable Class Emulator
                 For i = TemplateProvider.ProcessProject(141720) To ReadInt32(tree, 141712) - TemplateProvider.ProcessProject(141716) Step TemplateProvider.ProcessProject(141728)
                     ' Each PaneAttribute constructor reads its own three values from the same
                     ' tree, which advances the reader.
-                    DeviceContextSelectionSite.ProcessProject(panes, New EditorConverter.PaneAttribute(tree))
+                    panes.Add(New EditorConverter.PaneAttribute(tree))
                     ServerToken.cis()
                 Next
             End Sub
@@ -260,10 +260,10 @@ Partial Public NotInheritable Class Emulator
                 Dim okCaptionTag = tree.ProcessProject(TemplateProvider.ProcessProject(141668), CType(TemplateProvider.ProcessProject(141672), IconToken.VectorDesigner.SelectionSerializer))
                 ' The count written is the current number of panes. The loop bound below is
                 ' evaluated once from the same list, so the list must not change during the write.
-                Dim okCount = tree.ProcessProject(ActionAttributeRegistryOptions.ProcessProject(panes), CType(TemplateProvider.ProcessProject(141676), IconToken.VectorDesigner.SelectionSerializer))
+                Dim okCount = tree.ProcessProject(panes.Count, CType(TemplateProvider.ProcessProject(141676), IconToken.VectorDesigner.SelectionSerializer))
                 Dim okCountTag = tree.ProcessProject(TemplateProvider.ProcessProject(141680), CType(TemplateProvider.ProcessProject(141684), IconToken.VectorDesigner.SelectionSerializer))
-                For i = TemplateProvider.ProcessProject(141692) To ActionAttributeRegistryOptions.ProcessProject(panes) - TemplateProvider.ProcessProject(141688) Step TemplateProvider.ProcessProject(141696)
-                    LineAttributeRegistryOptions.ProcessProject(panes, i).ProcessProject(tree)
+                For i = TemplateProvider.ProcessProject(141692) To panes.Count - TemplateProvider.ProcessProject(141688) Step TemplateProvider.ProcessProject(141696)
+                    panes(i).ProcessProject(tree)
                     ServerToken.cis()
                 Next
             End Sub
@@ -313,7 +313,7 @@ Partial Public NotInheritable Class Emulator
             ''' </summary>
             Sub New(tree As IconToken.DirectoryFactory)
                 For i = TemplateProvider.ProcessProject(141780) To ReadInt32(tree, 141772) - TemplateProvider.ProcessProject(141776) Step TemplateProvider.ProcessProject(141788)
-                    MemoryFactorySelectionSite.ProcessProject(lastCaption, New BookmarkOptions(tree))
+                    lastCaption.Add(New BookmarkOptions(tree))
                     ServerToken.cis()
                 Next
                 ' entryTotal is taken from the tree as stored. It is not computed from the number
@@ -327,10 +327,10 @@ Partial Public NotInheritable Class Emulator
             ''' read order.
             ''' </summary>
             Public Sub ProcessProject(tree As IconToken.VectorDesigner)
-                Dim okCount = tree.ProcessProject(QueueDictionarySelectionSite.ProcessProject(lastCaption), CType(TemplateProvider.ProcessProject(141732), IconToken.VectorDesigner.SelectionSerializer))
+                Dim okCount = tree.ProcessProject(lastCaption.Count, CType(TemplateProvider.ProcessProject(141732), IconToken.VectorDesigner.SelectionSerializer))
                 Dim okCountTag = tree.ProcessProject(TemplateProvider.ProcessProject(141736), CType(TemplateProvider.ProcessProject(141740), IconToken.VectorDesigner.SelectionSerializer))
-                For i = TemplateProvider.ProcessProject(141748) To QueueDictionarySelectionSite.ProcessProject(lastCaption) - TemplateProvider.ProcessProject(141744) Step TemplateProvider.ProcessProject(141752)
-                    WindowListSelectionSite.ProcessProject(lastCaption, i).ProcessProject(tree)
+                For i = TemplateProvider.ProcessProject(141748) To lastCaption.Count - TemplateProvider.ProcessProject(141744) Step TemplateProvider.ProcessProject(141752)
+                    lastCaption(i).ProcessProject(tree)
                     ServerToken.cis()
                 Next
                 ' entryTotal is written back unchanged. Adding or removing entries does not update
@@ -395,7 +395,7 @@ Partial Public NotInheritable Class Emulator
                 For i = TemplateProvider.ProcessProject(141832) To ReadInt32(tree, 141824) - TemplateProvider.ProcessProject(141828) Step TemplateProvider.ProcessProject(141840)
                     ' Each ProcessFactory is constructed from the same tree, so entries are
                     ' consumed in file order.
-                    EditorProviderSelectionSite.ProcessProject(lastCaption, New ProcessFactory(tree))
+                    lastCaption.Add(New ProcessFactory(tree))
                     ServerToken.cis()
                 Next
             End Sub
@@ -404,12 +404,12 @@ Partial Public NotInheritable Class Emulator
             ''' Writes the entry count and then each entry, mirroring the constructor's read order.
             ''' </summary>
             Public Sub ProcessProject(tree As IconToken.VectorDesigner)
-                Dim okCount = tree.ProcessProject(DriveResolverSelectionSite.ProcessProject(lastCaption), CType(TemplateProvider.ProcessProject(141800), IconToken.VectorDesigner.SelectionSerializer))
+                Dim okCount = tree.ProcessProject(lastCaption.Count, CType(TemplateProvider.ProcessProject(141800), IconToken.VectorDesigner.SelectionSerializer))
                 Dim okCountTag = tree.ProcessProject(TemplateProvider.ProcessProject(141804), CType(TemplateProvider.ProcessProject(141808), IconToken.VectorDesigner.SelectionSerializer))
                 ' The bound is evaluated once. The list must not change while the entries are
                 ' being written.
-                For i = TemplateProvider.ProcessProject(141816) To DriveResolverSelectionSite.ProcessProject(lastCaption) - TemplateProvider.ProcessProject(141812) Step TemplateProvider.ProcessProject(141820)
-                    BuilderDesignerSelectionSite.ProcessProject(lastCaption, i).ProcessProject(tree)
+                For i = TemplateProvider.ProcessProject(141816) To lastCaption.Count - TemplateProvider.ProcessProject(141812) Step TemplateProvider.ProcessProject(141820)
+                    lastCaption(i).ProcessProject(tree)
                     ServerToken.cis()
                 Next
             End Sub
