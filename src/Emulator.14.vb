@@ -79,10 +79,10 @@ Partial Public NotInheritable Class Emulator
                         Dim firstUnknownWritten = lastCaption.ProcessProject(TemplateProvider.ProcessProject(153244), CType(TemplateProvider.ProcessProject(153248), IconToken.VectorDesigner.SelectionSerializer))        'write rdr1 u1
                         Dim secondUnknownWritten = lastCaption.ProcessProject(TemplateProvider.ProcessProject(153252), CType(TemplateProvider.ProcessProject(153256), IconToken.VectorDesigner.SelectionSerializer))                    'write rdr1 u2
                     End If
-                    Dim deviceCountWritten = lastCaption.ProcessProject(BookmarkDictionarySelectionSite.ProcessProject(Me.cfc), CType(TemplateProvider.ProcessProject(153260), IconToken.VectorDesigner.SelectionSerializer))                   'write devices count
+                    Dim deviceCountWritten = lastCaption.ProcessProject(Me.cfc.Count, CType(TemplateProvider.ProcessProject(153260), IconToken.VectorDesigner.SelectionSerializer))                   'write devices count
                     Dim deviceSizeWritten = lastCaption.ProcessProject(TemplateProvider.ProcessProject(153264), CType(TemplateProvider.ProcessProject(153268), IconToken.VectorDesigner.SelectionSerializer))    'devices size
-                    For index As Integer = TemplateProvider.ProcessProject(153276) To BookmarkDictionarySelectionSite.ProcessProject(Me.cfc) - TemplateProvider.ProcessProject(153272) Step TemplateProvider.ProcessProject(153280)
-                        Call MemoryResolverSelectionSite.ProcessProject(cfc, index).ProcessProject(lastCaption)
+                    For index As Integer = TemplateProvider.ProcessProject(153276) To Me.cfc.Count - TemplateProvider.ProcessProject(153272) Step TemplateProvider.ProcessProject(153280)
+                        Call cfc(index).ProcessProject(lastCaption)
                         ServerToken.cis()
                     Next
                     Dim table13CountWritten = lastCaption.ProcessProject(parentOutput, CType(TemplateProvider.ProcessProject(153284), IconToken.VectorDesigner.SelectionSerializer))                            'write _unknownTable13 count
@@ -103,7 +103,7 @@ Partial Public NotInheritable Class Emulator
                     Dim table20SizeWritten = lastCaption.ProcessProject(TemplateProvider.ProcessProject(153372), CType(TemplateProvider.ProcessProject(153376), IconToken.VectorDesigner.SelectionSerializer))        '_unknownTable20 size
                     Dim table21CountWritten = lastCaption.ProcessProject(filterEnabled, CType(TemplateProvider.ProcessProject(153380), IconToken.VectorDesigner.SelectionSerializer))                              'write _unknownTable21 count
                     Dim table21SizeWritten = lastCaption.ProcessProject(TemplateProvider.ProcessProject(153384), CType(TemplateProvider.ProcessProject(153388), IconToken.VectorDesigner.SelectionSerializer))       '_unknownTable21 size
-                    Dim nameWritten = lastCaption.DeployPackage(PageOptions.ProcessProject(ActionSerializerRegistryOptions.ProcessProject(cfd, TemplateProvider.ProcessProject(153392), ChrW(TemplateProvider.ProcessProject(153396))), TemplateProvider.ProcessProject(153400), TemplateProvider.ProcessProject(153404)), CType(TemplateProvider.ProcessProject(153408), IconToken.VectorDesigner.SelectionSerializer))
+                    Dim nameWritten = lastCaption.DeployPackage(cfd.PadRight(TemplateProvider.ProcessProject(153392), ChrW(TemplateProvider.ProcessProject(153396))).Substring(TemplateProvider.ProcessProject(153400), TemplateProvider.ProcessProject(153404)), CType(TemplateProvider.ProcessProject(153408), IconToken.VectorDesigner.SelectionSerializer))
                     Dim colorWritten = lastCaption.ProcessProject(color, CType(TemplateProvider.ProcessProject(153412), IconToken.VectorDesigner.SelectionSerializer))
                     Dim trailerWritten = lastCaption.ProcessProject(TemplateProvider.ProcessProject(153416), CType(TemplateProvider.ProcessProject(153420), IconToken.VectorDesigner.SelectionSerializer))
                 End Sub
