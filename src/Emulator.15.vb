@@ -53,7 +53,7 @@ Partial Public NotInheritable Class Emulator
             Public cbf As List(Of AssemblySite) = New List(Of AssemblySite)()
             Public cbg As Boolean = TemplateProvider.ProcessProject(143424) <> 0
             Public idID As Integer = TemplateProvider.ProcessProject(143428)
-            Public cbh As Single() = MethodTreeSelectionSite.ProcessProject(TemplateProvider.ProcessProject(143432))
+            Public cbh As Single() = New Single(TemplateProvider.ProcessProject(143432) - 1) {}
             Public cbi As Single = TemplateProvider.cfz(143436)
             Public lastCategory As Integer = TemplateProvider.ProcessProject(143440)
             Public currentHandler As Integer = TemplateProvider.ProcessProject(143444)
@@ -80,7 +80,7 @@ Partial Public NotInheritable Class Emulator
                     If serializerIndex = 0 Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(143520))
                     End If
-                    AssistantServiceSelectionSite.ProcessProject(caw, New DiskSerializer(lastCaption))
+                    caw.Add(New DiskSerializer(lastCaption))
                     ServerToken.cis()
                 Next
                 parentQuery = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143528), IconToken.DirectoryFactory.TreeNodeSite))
@@ -138,7 +138,7 @@ Partial Public NotInheritable Class Emulator
                     If firstListIndex = 0 Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(143740))
                     End If
-                    RegistryList.ProcessProject(cax, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143744), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cax.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143744), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(143748))
                     ServerToken.cis()
                 Next
@@ -147,7 +147,7 @@ Partial Public NotInheritable Class Emulator
                     If secondListIndex = 0 Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(143768))
                     End If
-                    RegistryList.ProcessProject(cay, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143772), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cay.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143772), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(143776))
                     ServerToken.cis()
                 Next
@@ -156,7 +156,7 @@ Partial Public NotInheritable Class Emulator
                     If activatorIndex = 0 Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(143796))
                     End If
-                    TextFileSettingsSelectionSite.ProcessProject(caz, New Activator(lastCaption))
+                    caz.Add(New Activator(lastCaption))
                     ServerToken.cis()
                 Next
                 currentCaption = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143804), IconToken.DirectoryFactory.TreeNodeSite))
@@ -178,7 +178,7 @@ Partial Public NotInheritable Class Emulator
                     If thirdListIndex = 0 Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(143876))
                     End If
-                    RegistryList.ProcessProject(cbd, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143880), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cbd.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143880), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(143884))
                     ServerToken.cis()
                 Next
@@ -189,7 +189,7 @@ Partial Public NotInheritable Class Emulator
                     If fourthListIndex = 0 Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(143912))
                     End If
-                    RegistryList.ProcessProject(cbe, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143916), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cbe.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143916), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(143920))
                     ServerToken.cis()
                 Next
@@ -200,7 +200,7 @@ Partial Public NotInheritable Class Emulator
                     If siteIndex = 0 Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(143948))
                     End If
-                    ConditionSiteSelectionSite.ProcessProject(cbf, New AssemblySite(lastCaption))
+                    cbf.Add(New AssemblySite(lastCaption))
                     ServerToken.cis()
                 Next
                 cbg = (CLng(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(143956), IconToken.DirectoryFactory.TreeNodeSite))) And &HFFFFFFFFL) > (CLng(TemplateProvider.ProcessProject(143960)) And &HFFFFFFFFL)
@@ -231,7 +231,7 @@ Partial Public NotInheritable Class Emulator
                     If lastListIndex = 0 Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(144056))
                     End If
-                    RegistryList.ProcessProject(cbj, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(144060), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cbj.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(144060), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(144064))
                     ServerToken.cis()
                 Next
