@@ -34,45 +34,45 @@ Partial Public NotInheritable Class Emulator
 
                 ' The count is taken from the list at save time, so it follows any entries added
                 ' or removed since loading.
-                buffer.ProcessProject(BitmapStreamSelectionSite.ProcessProject(cbk), CType(TemplateProvider.ProcessProject(144224), IconToken.VectorDesigner.SelectionSerializer))
+                buffer.ProcessProject(cbk.Count, CType(TemplateProvider.ProcessProject(144224), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144228), CType(TemplateProvider.ProcessProject(144232), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(144240) To BitmapStreamSelectionSite.ProcessProject(cbk) - TemplateProvider.ProcessProject(144236) Step TemplateProvider.ProcessProject(144244)
+                For index As Integer = TemplateProvider.ProcessProject(144240) To cbk.Count - TemplateProvider.ProcessProject(144236) Step TemplateProvider.ProcessProject(144244)
                     ' Each cbk entry writes its own fields through its own ProcessProject. This
                     ' loop only chooses the order of the entries.
-                    VectorLayoutSelectionSite.ProcessProject(cbk, index).ProcessProject(buffer)
+                    cbk(index).ProcessProject(buffer)
                     ServerToken.cis()
                 Next
 
                 ' Count first, then a separator, then two writes per element: the value and a
                 ' separator. cbm, firstOutput and propStoreAvailable below use the same pattern.
-                buffer.ProcessProject(OptionsDesigner.ProcessProject(cbl), CType(TemplateProvider.ProcessProject(144248), IconToken.VectorDesigner.SelectionSerializer))
+                buffer.ProcessProject(cbl.Count, CType(TemplateProvider.ProcessProject(144248), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144252), CType(TemplateProvider.ProcessProject(144256), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(144264) To OptionsDesigner.ProcessProject(cbl) - TemplateProvider.ProcessProject(144260) Step TemplateProvider.ProcessProject(144280)
-                    buffer.ProcessProject(PathService.ProcessProject(cbl, index), CType(TemplateProvider.ProcessProject(144268), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(144264) To cbl.Count - TemplateProvider.ProcessProject(144260) Step TemplateProvider.ProcessProject(144280)
+                    buffer.ProcessProject(cbl(index), CType(TemplateProvider.ProcessProject(144268), IconToken.VectorDesigner.SelectionSerializer))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(144272), CType(TemplateProvider.ProcessProject(144276), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
-                buffer.ProcessProject(OptionsDesigner.ProcessProject(cbm), CType(TemplateProvider.ProcessProject(144284), IconToken.VectorDesigner.SelectionSerializer))
+                buffer.ProcessProject(cbm.Count, CType(TemplateProvider.ProcessProject(144284), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144288), CType(TemplateProvider.ProcessProject(144292), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(144300) To OptionsDesigner.ProcessProject(cbm) - TemplateProvider.ProcessProject(144296) Step TemplateProvider.ProcessProject(144316)
-                    buffer.ProcessProject(PathService.ProcessProject(cbm, index), CType(TemplateProvider.ProcessProject(144304), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(144300) To cbm.Count - TemplateProvider.ProcessProject(144296) Step TemplateProvider.ProcessProject(144316)
+                    buffer.ProcessProject(cbm(index), CType(TemplateProvider.ProcessProject(144304), IconToken.VectorDesigner.SelectionSerializer))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(144308), CType(TemplateProvider.ProcessProject(144312), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
-                buffer.ProcessProject(OptionsDesigner.ProcessProject(firstOutput), CType(TemplateProvider.ProcessProject(144320), IconToken.VectorDesigner.SelectionSerializer))
+                buffer.ProcessProject(firstOutput.Count, CType(TemplateProvider.ProcessProject(144320), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144324), CType(TemplateProvider.ProcessProject(144328), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(144336) To OptionsDesigner.ProcessProject(firstOutput) - TemplateProvider.ProcessProject(144332) Step TemplateProvider.ProcessProject(144352)
-                    buffer.ProcessProject(PathService.ProcessProject(firstOutput, index), CType(TemplateProvider.ProcessProject(144340), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(144336) To firstOutput.Count - TemplateProvider.ProcessProject(144332) Step TemplateProvider.ProcessProject(144352)
+                    buffer.ProcessProject(firstOutput(index), CType(TemplateProvider.ProcessProject(144340), IconToken.VectorDesigner.SelectionSerializer))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(144344), CType(TemplateProvider.ProcessProject(144348), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
-                buffer.ProcessProject(OptionsDesigner.ProcessProject(propStoreAvailable), CType(TemplateProvider.ProcessProject(144356), IconToken.VectorDesigner.SelectionSerializer))
+                buffer.ProcessProject(propStoreAvailable.Count, CType(TemplateProvider.ProcessProject(144356), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144360), CType(TemplateProvider.ProcessProject(144364), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Integer = TemplateProvider.ProcessProject(144372) To OptionsDesigner.ProcessProject(propStoreAvailable) - TemplateProvider.ProcessProject(144368) Step TemplateProvider.ProcessProject(144388)
-                    buffer.ProcessProject(PathService.ProcessProject(propStoreAvailable, index), CType(TemplateProvider.ProcessProject(144376), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Integer = TemplateProvider.ProcessProject(144372) To propStoreAvailable.Count - TemplateProvider.ProcessProject(144368) Step TemplateProvider.ProcessProject(144388)
+                    buffer.ProcessProject(propStoreAvailable(index), CType(TemplateProvider.ProcessProject(144376), IconToken.VectorDesigner.SelectionSerializer))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(144380), CType(TemplateProvider.ProcessProject(144384), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -143,10 +143,10 @@ Partial Public NotInheritable Class Emulator
             ''' Fixed-size arrays. The read and write loops index into them using constant bounds
             ''' rather than the array length, so those bounds must stay within the size given here.
             ''' </summary>
-            Public cbn() As Single = MethodTreeSelectionSite.ProcessProject(TemplateProvider.ProcessProject(144884))
+            Public cbn() As Single = New Single(TemplateProvider.ProcessProject(144884) - 1) {}
             Public cbo As Single = TemplateProvider.cfz(144888)
             Public firstOutput As Int32 = TemplateProvider.ProcessProject(144892)
-            Public cbp() As Single = MethodTreeSelectionSite.ProcessProject(TemplateProvider.ProcessProject(144896))
+            Public cbp() As Single = New Single(TemplateProvider.ProcessProject(144896) - 1) {}
             Public propStoreAvailable As Int32 = TemplateProvider.ProcessProject(144900)
             Public wrapperMap As Int32 = TemplateProvider.ProcessProject(144904)
             ''' <summary>
@@ -217,7 +217,7 @@ Partial Public NotInheritable Class Emulator
                 ' element, even though the read sits in the loop header.
                 For index As Int32 = TemplateProvider.ProcessProject(145064) To ReadInt32(buffer, 145056) - TemplateProvider.ProcessProject(145060) Step TemplateProvider.ProcessProject(145080)
                     ' Each element is read as an Int32 and followed by its own separator.
-                    RegistryList.ProcessProject(cbs, buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145072), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cbs.Add(buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145072), IconToken.DirectoryFactory.TreeNodeSite)))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(145076))
                     ServerToken.cis()
                 Next
@@ -228,13 +228,13 @@ Partial Public NotInheritable Class Emulator
                 ' The cbt count comes right after syncObjectEnabled and its separator. The same
                 ' count-then-elements pattern as cbs applies.
                 For index As Int32 = TemplateProvider.ProcessProject(145108) To ReadInt32(buffer, 145100) - TemplateProvider.ProcessProject(145104) Step TemplateProvider.ProcessProject(145124)
-                    RegistryList.ProcessProject(cbt, buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145116), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cbt.Add(buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145116), IconToken.DirectoryFactory.TreeNodeSite)))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(145120))
                     ServerToken.cis()
                 Next
                 ' cbu follows cbt directly, with no scalar field in between.
                 For index As Int32 = TemplateProvider.ProcessProject(145136) To ReadInt32(buffer, 145128) - TemplateProvider.ProcessProject(145132) Step TemplateProvider.ProcessProject(145152)
-                    RegistryList.ProcessProject(cbu, buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145144), IconToken.DirectoryFactory.TreeNodeSite)))
+                    cbu.Add(buffer.ProcessProject(CType(TemplateProvider.ProcessProject(145144), IconToken.DirectoryFactory.TreeNodeSite)))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(145148))
                     ServerToken.cis()
                 Next
@@ -288,10 +288,10 @@ Partial Public NotInheritable Class Emulator
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144736), CType(TemplateProvider.ProcessProject(144740), IconToken.VectorDesigner.SelectionSerializer))
                 ' The count and its separator are written even when the list is empty. The
                 ' elements then follow as value-separator pairs.
-                buffer.ProcessProject(OptionsDesigner.ProcessProject(cbs), CType(TemplateProvider.ProcessProject(144744), IconToken.VectorDesigner.SelectionSerializer))
+                buffer.ProcessProject(cbs.Count, CType(TemplateProvider.ProcessProject(144744), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144748), CType(TemplateProvider.ProcessProject(144752), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Int32 = TemplateProvider.ProcessProject(144760) To OptionsDesigner.ProcessProject(cbs) - TemplateProvider.ProcessProject(144756) Step TemplateProvider.ProcessProject(144776)
-                    buffer.ProcessProject(PathService.ProcessProject(cbs, index), CType(TemplateProvider.ProcessProject(144764), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Int32 = TemplateProvider.ProcessProject(144760) To cbs.Count - TemplateProvider.ProcessProject(144756) Step TemplateProvider.ProcessProject(144776)
+                    buffer.ProcessProject(cbs(index), CType(TemplateProvider.ProcessProject(144764), IconToken.VectorDesigner.SelectionSerializer))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(144768), CType(TemplateProvider.ProcessProject(144772), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -301,19 +301,19 @@ Partial Public NotInheritable Class Emulator
                 buffer.ProcessProject(syncObjectEnabled, CType(TemplateProvider.ProcessProject(144792), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144796), CType(TemplateProvider.ProcessProject(144800), IconToken.VectorDesigner.SelectionSerializer))
                 ' cbt is written after dataList and syncObjectEnabled, matching the read order.
-                buffer.ProcessProject(OptionsDesigner.ProcessProject(cbt), CType(TemplateProvider.ProcessProject(144804), IconToken.VectorDesigner.SelectionSerializer))
+                buffer.ProcessProject(cbt.Count, CType(TemplateProvider.ProcessProject(144804), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144808), CType(TemplateProvider.ProcessProject(144812), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Int32 = TemplateProvider.ProcessProject(144820) To OptionsDesigner.ProcessProject(cbt) - TemplateProvider.ProcessProject(144816) Step TemplateProvider.ProcessProject(144836)
-                    buffer.ProcessProject(PathService.ProcessProject(cbt, index), CType(TemplateProvider.ProcessProject(144824), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Int32 = TemplateProvider.ProcessProject(144820) To cbt.Count - TemplateProvider.ProcessProject(144816) Step TemplateProvider.ProcessProject(144836)
+                    buffer.ProcessProject(cbt(index), CType(TemplateProvider.ProcessProject(144824), IconToken.VectorDesigner.SelectionSerializer))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(144828), CType(TemplateProvider.ProcessProject(144832), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
                 ' cbu is written right after cbt's elements, the same as on the read side.
-                buffer.ProcessProject(OptionsDesigner.ProcessProject(cbu), CType(TemplateProvider.ProcessProject(144840), IconToken.VectorDesigner.SelectionSerializer))
+                buffer.ProcessProject(cbu.Count, CType(TemplateProvider.ProcessProject(144840), IconToken.VectorDesigner.SelectionSerializer))
                 buffer.ProcessProject(TemplateProvider.ProcessProject(144844), CType(TemplateProvider.ProcessProject(144848), IconToken.VectorDesigner.SelectionSerializer))
-                For index As Int32 = TemplateProvider.ProcessProject(144856) To OptionsDesigner.ProcessProject(cbu) - TemplateProvider.ProcessProject(144852) Step TemplateProvider.ProcessProject(144872)
-                    buffer.ProcessProject(PathService.ProcessProject(cbu, index), CType(TemplateProvider.ProcessProject(144860), IconToken.VectorDesigner.SelectionSerializer))
+                For index As Int32 = TemplateProvider.ProcessProject(144856) To cbu.Count - TemplateProvider.ProcessProject(144852) Step TemplateProvider.ProcessProject(144872)
+                    buffer.ProcessProject(cbu(index), CType(TemplateProvider.ProcessProject(144860), IconToken.VectorDesigner.SelectionSerializer))
                     buffer.ProcessProject(TemplateProvider.ProcessProject(144864), CType(TemplateProvider.ProcessProject(144868), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
