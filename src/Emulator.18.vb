@@ -35,7 +35,7 @@ Partial Public NotInheritable Class Emulator
             Public cck As Boolean = CBool(TemplateProvider.ProcessProject(146004))
             Public ccl As Boolean = CBool(TemplateProvider.ProcessProject(146008))
             Public ccm As Boolean = CBool(TemplateProvider.ProcessProject(146012))
-            Private ccn As String = ConfigAttributeSelectionSite.lastCaption
+            Private ccn As String = Nothing
             Private fontInstance As Int32 = TemplateProvider.ProcessProject(146016)
 
             Sub New(ByVal lastCaption As IconToken.DirectoryFactory, firstGenerator As Int32)
@@ -60,17 +60,17 @@ Partial Public NotInheritable Class Emulator
                 lastCaption.ProcessProject(TemplateProvider.ProcessProject(146088))
 
                 For index As Int32 = TemplateProvider.ProcessProject(146100) To ReadInt32(lastCaption, 146092) - TemplateProvider.ProcessProject(146096) Step TemplateProvider.ProcessProject(146108)
-                    NetworkTableSelectionSite.ProcessProject(Me.cby, New ToolboxHelper(lastCaption))
+                    Me.cby.Add(New ToolboxHelper(lastCaption))
                     ServerToken.cis()
                 Next
 
                 For index As Int32 = TemplateProvider.ProcessProject(146120) To ReadInt32(lastCaption, 146112) - TemplateProvider.ProcessProject(146116) Step TemplateProvider.ProcessProject(146128)
-                    GroupOptionsSelectionSite.ProcessProject(Me.cbz, New DriveType(lastCaption))
+                    Me.cbz.Add(New DriveType(lastCaption))
                     ServerToken.cis()
                 Next
 
                 For index As Int32 = TemplateProvider.ProcessProject(146140) To ReadInt32(lastCaption, 146132) - TemplateProvider.ProcessProject(146136) Step TemplateProvider.ProcessProject(146148)
-                    ToolbarInvokerSelectionSite.ProcessProject(Me.cca, New ImageSettings(lastCaption))
+                    Me.cca.Add(New ImageSettings(lastCaption))
                     ServerToken.cis()
                 Next
 
@@ -80,18 +80,18 @@ Partial Public NotInheritable Class Emulator
                 lastCaption.ProcessProject(TemplateProvider.ProcessProject(146164))
 
                 For index As Int32 = TemplateProvider.ProcessProject(146176) To ReadInt32(lastCaption, 146168) - TemplateProvider.ProcessProject(146172) Step TemplateProvider.ProcessProject(146192)
-                    DriveSelectionSite.ProcessProject(Me.ccb, lastCaption.clx(CType(TemplateProvider.ProcessProject(146184), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.ccb.Add(lastCaption.clx(CType(TemplateProvider.ProcessProject(146184), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(146188))
                     ServerToken.cis()
                 Next
 
                 For index As Int32 = TemplateProvider.ProcessProject(146204) To ReadInt32(lastCaption, 146196) - TemplateProvider.ProcessProject(146200) Step TemplateProvider.ProcessProject(146212)
-                    SolutionCollectionSelectionSite.ProcessProject(Me.ccc, New DialogToken(lastCaption))
+                    Me.ccc.Add(New DialogToken(lastCaption))
                     ServerToken.cis()
                 Next
 
                 For index As Int32 = TemplateProvider.ProcessProject(146224) To ReadInt32(lastCaption, 146216) - TemplateProvider.ProcessProject(146220) Step TemplateProvider.ProcessProject(146232)
-                    DatabaseTokenSelectionSite.ProcessProject(Me.ccd, New ToolbarTable(lastCaption))
+                    Me.ccd.Add(New ToolbarTable(lastCaption))
                     ServerToken.cis()
                 Next
 
@@ -111,7 +111,7 @@ Partial Public NotInheritable Class Emulator
                 lastCaption.ProcessProject(TemplateProvider.ProcessProject(146300))
 
                 For index As Int32 = TemplateProvider.ProcessProject(146304) To TemplateProvider.ProcessProject(146320) Step TemplateProvider.ProcessProject(146316)
-                    DriveSelectionSite.ProcessProject(Me.cce, lastCaption.clx(CType(TemplateProvider.ProcessProject(146308), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.cce.Add(lastCaption.clx(CType(TemplateProvider.ProcessProject(146308), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(146312))
                     ServerToken.cis()
                 Next
@@ -168,20 +168,20 @@ Partial Public NotInheritable Class Emulator
                 If ProcessProject() Then
                     Return AspectResolver.ProcessProject(123497)
                 Else
-                    Return ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(ImageStack.ProcessProject(FileResolver.ProcessProject(), cbv), AspectResolver.ProcessProject(25572), ""), ServerToken.DeployPackage(AspectResolver.ProcessProject(123108)), "")
+                    Return Global.System.Text.Encoding.UTF8.GetString(cbv).Replace(AspectResolver.ProcessProject(25572), "").Replace(ServerToken.DeployPackage(AspectResolver.ProcessProject(123108)), "")
                 End If
             End Function
 
             Protected Friend Sub ProcessProject(ByVal lastCaption As String)
-                If TemplateManager.ProcessProject(lastCaption) Then
+                If String.IsNullOrEmpty(lastCaption) Then
                     cbv = ServerToken.cih(AspectResolver.ProcessProject(123528))
                 Else
-                    Dim value As String = ServerToken.chx(Page.ProcessProject(FileResolver.ProcessProject(), lastCaption))
+                    Dim value As String = ServerToken.chx(Global.System.Text.Encoding.UTF8.GetBytes(lastCaption))
 
-                    If WindowScope.ProcessProject(value) > TemplateProvider.ProcessProject(145224) Then
-                        value = PageOptions.ProcessProject(value, TemplateProvider.ProcessProject(145228), TemplateProvider.ProcessProject(145232))
-                    ElseIf WindowScope.ProcessProject(value) < TemplateProvider.ProcessProject(145236) Then
-                        value = ActionSerializerRegistryOptions.ProcessProject(value, TemplateProvider.ProcessProject(145240), ChrW(TemplateProvider.ProcessProject(145244)))
+                    If value.Length > TemplateProvider.ProcessProject(145224) Then
+                        value = value.Substring(TemplateProvider.ProcessProject(145228), TemplateProvider.ProcessProject(145232))
+                    ElseIf value.Length < TemplateProvider.ProcessProject(145236) Then
+                        value = value.PadRight(TemplateProvider.ProcessProject(145240), ChrW(TemplateProvider.ProcessProject(145244)))
                     End If
 
                     cbv = ServerToken.cih(value)
