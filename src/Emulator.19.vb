@@ -41,24 +41,24 @@ Partial Public NotInheritable Class Emulator
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(parentQuery, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                [continue] = owner.ProcessProject(DialogQueueSelectionSite.ProcessProject(cby), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                [continue] = owner.ProcessProject(cby.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                For k As Integer = 0 To DialogQueueSelectionSite.ProcessProject(cby) - 1
-                    SolutionConverterSelectionSite.ProcessProject(cby, k).ProcessProject(owner)
+                For k As Integer = 0 To cby.Count - 1
+                    cby(k).ProcessProject(owner)
 
                 Next
 
-                [continue] = owner.ProcessProject(RegistryTokenSelectionSite.ProcessProject(cbz), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                [continue] = owner.ProcessProject(cbz.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                For k As Integer = 0 To RegistryTokenSelectionSite.ProcessProject(cbz) - 1
-                    ImageScopeSelectionSite.ProcessProject(cbz, k).ProcessProject(owner)
+                For k As Integer = 0 To cbz.Count - 1
+                    cbz(k).ProcessProject(owner)
 
                 Next
 
-                [continue] = owner.ProcessProject(NodeEventArgsSelectionSite.ProcessProject(cca), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                [continue] = owner.ProcessProject(cca.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                For k As Integer = 0 To NodeEventArgsSelectionSite.ProcessProject(cca) - 1
-                    ContextHelperSelectionSite.ProcessProject(cca, k).ProcessProject(owner)
+                For k As Integer = 0 To cca.Count - 1
+                    cca(k).ProcessProject(owner)
 
                 Next
 
@@ -66,25 +66,25 @@ Partial Public NotInheritable Class Emulator
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(cbx, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                [continue] = owner.ProcessProject(SelectionHelperSelectionSite.ProcessProject(ccb), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                [continue] = owner.ProcessProject(ccb.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                For k As Integer = 0 To SelectionHelperSelectionSite.ProcessProject(ccb) - 1
-                    [continue] = owner.ProcessProject(CommandStreamRegistryOptions.ProcessProject(ccb, k), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                For k As Integer = 0 To ccb.Count - 1
+                    [continue] = owner.ProcessProject(ccb(k), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
 
                 Next
 
-                [continue] = owner.ProcessProject(ControlSelectionSite.ProcessProject(ccc), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                [continue] = owner.ProcessProject(ccc.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                For k As Integer = 0 To ControlSelectionSite.ProcessProject(ccc) - 1
-                    PathEditorSelectionSite.ProcessProject(ccc, k).ProcessProject(owner)
+                For k As Integer = 0 To ccc.Count - 1
+                    ccc(k).ProcessProject(owner)
 
                 Next
 
-                [continue] = owner.ProcessProject(ClientServiceSelectionSite.ProcessProject(ccd), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                [continue] = owner.ProcessProject(ccd.Count, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
-                For k As Integer = 0 To ClientServiceSelectionSite.ProcessProject(ccd) - 1
-                    EmulatorManagerSelectionSite.ProcessProject(ccd, k).ProcessProject(owner)
+                For k As Integer = 0 To ccd.Count - 1
+                    ccd(k).ProcessProject(owner)
 
                 Next
 
@@ -118,7 +118,7 @@ Partial Public NotInheritable Class Emulator
                 [continue] = owner.ProcessProject(parentOutput, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                 For k As Integer = 0 To 2
-                    [continue] = owner.ProcessProject(CommandStreamRegistryOptions.ProcessProject(cce, k), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
+                    [continue] = owner.ProcessProject(cce(k), IconToken.VectorDesigner.SelectionSerializer.BigEndian)
                     [continue] = owner.ProcessProject(IconToken.VectorDesigner.SelectionSerializer.BigEndian, IconToken.VectorDesigner.SelectionSerializer.BigEndian)
 
                 Next
@@ -157,7 +157,7 @@ Partial Public NotInheritable Class Emulator
             Public Function ProcessProject(p As PartitionOptions, saveTypeFile As String) As PartitionOptions.StreamFactory
                 Dim gta = p.cmz()
                 For Each s As PartitionOptions.StreamFactory In gta
-                    If PageProvider.ProcessProject(s.ProcessProject(), saveTypeFile, False) = 0 Then
+                    If String.Compare(s.ProcessProject(), saveTypeFile, False) = 0 Then
                         Return s
                     End If
                 Next
