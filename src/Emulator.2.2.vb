@@ -53,7 +53,7 @@ Partial Public NotInheritable Class Emulator
                 ' First float list: a count read from the stream, then that many floats, each
                 ' followed by a reader call.
                 For i = TemplateProvider.ProcessProject(138004) To ReadInt32(lastCaption, 137996) - TemplateProvider.ProcessProject(138000) Step TemplateProvider.ProcessProject(138020)
-                    DriveSelectionSite.ProcessProject(Me.lastCaption, lastCaption.clx(CType(TemplateProvider.ProcessProject(138012), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.lastCaption.Add(lastCaption.clx(CType(TemplateProvider.ProcessProject(138012), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(138016))
                     ServerToken.cis()
                 Next
@@ -68,18 +68,18 @@ Partial Public NotInheritable Class Emulator
                     Dim pairs As List(Of Single()) = Me.bzg
                     ' The array size and the two slots come from the table. float1 and float2 go
                     ' into separate slots.
-                    Dim pair As Single() = MethodTreeSelectionSite.ProcessProject(TemplateProvider.ProcessProject(138056))
+                    Dim pair As Single() = New Single(TemplateProvider.ProcessProject(138056) - 1) {}
                     pair(TemplateProvider.ProcessProject(138060)) = float1
                     pair(TemplateProvider.ProcessProject(138064)) = float2
                     ' A pair is added only after both of its floats are read, so every entry in
                     ' bzg holds both values.
-                    ConfigSettingsSelectionSite.ProcessProject(pairs, pair)
+                    pairs.Add(pair)
                     ServerToken.cis()
                 Next
 
                 ' Second float list, read the same way as the first.
                 For i = TemplateProvider.ProcessProject(138080) To ReadInt32(lastCaption, 138072) - TemplateProvider.ProcessProject(138076) Step TemplateProvider.ProcessProject(138096)
-                    DriveSelectionSite.ProcessProject(Me.firstGenerator, lastCaption.clx(CType(TemplateProvider.ProcessProject(138088), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.firstGenerator.Add(lastCaption.clx(CType(TemplateProvider.ProcessProject(138088), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(138092))
                     ServerToken.cis()
                 Next
@@ -185,8 +185,8 @@ Partial Public NotInheritable Class Emulator
             ''' </summary>
             Public Function ProcessProject() As Boolean
                 ProcessProject = TemplateProvider.ProcessProject(136948) <> 0
-                If BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(136952))(TemplateProvider.ProcessProject(136956)) > TemplateProvider.cfz(136960) Then ProcessProject = TemplateProvider.ProcessProject(136964) <> 0
-                If BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(136968))(TemplateProvider.ProcessProject(136972)) > TemplateProvider.cfz(136976) Then ProcessProject = TemplateProvider.ProcessProject(136980) <> 0
+                If bzg(TemplateProvider.ProcessProject(136952))(TemplateProvider.ProcessProject(136956)) > TemplateProvider.cfz(136960) Then ProcessProject = TemplateProvider.ProcessProject(136964) <> 0
+                If bzg(TemplateProvider.ProcessProject(136968))(TemplateProvider.ProcessProject(136972)) > TemplateProvider.cfz(136976) Then ProcessProject = TemplateProvider.ProcessProject(136980) <> 0
             End Function
 
             ''' <summary>
@@ -195,15 +195,15 @@ Partial Public NotInheritable Class Emulator
             ''' </summary>
             Public Sub ProcessProject(lastCaption As Boolean)
                 If lastCaption Then
-                    NetworkHelperRegistryOptions.ProcessProject(firstGenerator, TemplateProvider.ProcessProject(136984), TemplateProvider.cfz(136988))
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(136992))(TemplateProvider.ProcessProject(136996)) = TemplateProvider.cfz(137000)
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137004))(TemplateProvider.ProcessProject(137008)) = TemplateProvider.cfz(137012)
+                    firstGenerator(TemplateProvider.ProcessProject(136984)) = TemplateProvider.cfz(136988)
+                    bzg(TemplateProvider.ProcessProject(136992))(TemplateProvider.ProcessProject(136996)) = TemplateProvider.cfz(137000)
+                    bzg(TemplateProvider.ProcessProject(137004))(TemplateProvider.ProcessProject(137008)) = TemplateProvider.cfz(137012)
                     ' dataList is written here, but the getter above never reads it.
                     dataList = TemplateProvider.ProcessProject(137016)
                 Else
-                    NetworkHelperRegistryOptions.ProcessProject(firstGenerator, TemplateProvider.ProcessProject(137020), TemplateProvider.cfz(137024))
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137028))(TemplateProvider.ProcessProject(137032)) = TemplateProvider.cfz(137036)
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137040))(TemplateProvider.ProcessProject(137044)) = TemplateProvider.cfz(137048)
+                    firstGenerator(TemplateProvider.ProcessProject(137020)) = TemplateProvider.cfz(137024)
+                    bzg(TemplateProvider.ProcessProject(137028))(TemplateProvider.ProcessProject(137032)) = TemplateProvider.cfz(137036)
+                    bzg(TemplateProvider.ProcessProject(137040))(TemplateProvider.ProcessProject(137044)) = TemplateProvider.cfz(137048)
                     dataList = TemplateProvider.ProcessProject(137052)
                 End If
             End Sub
@@ -214,8 +214,8 @@ Partial Public NotInheritable Class Emulator
             ''' </summary>
             Public Function DeployPackage() As Boolean
                 DeployPackage = TemplateProvider.ProcessProject(137056) <> 0
-                If BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137060))(TemplateProvider.ProcessProject(137064)) > TemplateProvider.cfz(137068) Then DeployPackage = TemplateProvider.ProcessProject(137072) <> 0
-                If BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137076))(TemplateProvider.ProcessProject(137080)) > TemplateProvider.cfz(137084) Then DeployPackage = TemplateProvider.ProcessProject(137088) <> 0
+                If bzg(TemplateProvider.ProcessProject(137060))(TemplateProvider.ProcessProject(137064)) > TemplateProvider.cfz(137068) Then DeployPackage = TemplateProvider.ProcessProject(137072) <> 0
+                If bzg(TemplateProvider.ProcessProject(137076))(TemplateProvider.ProcessProject(137080)) > TemplateProvider.cfz(137084) Then DeployPackage = TemplateProvider.ProcessProject(137088) <> 0
             End Function
 
             ''' <summary>
@@ -224,14 +224,14 @@ Partial Public NotInheritable Class Emulator
             ''' </summary>
             Public Sub DeployPackage(lastCaption As Boolean)
                 If lastCaption Then
-                    NetworkHelperRegistryOptions.ProcessProject(firstGenerator, TemplateProvider.ProcessProject(137092), TemplateProvider.cfz(137096))
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137100))(TemplateProvider.ProcessProject(137104)) = TemplateProvider.cfz(137108)
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137112))(TemplateProvider.ProcessProject(137116)) = TemplateProvider.cfz(137120)
+                    firstGenerator(TemplateProvider.ProcessProject(137092)) = TemplateProvider.cfz(137096)
+                    bzg(TemplateProvider.ProcessProject(137100))(TemplateProvider.ProcessProject(137104)) = TemplateProvider.cfz(137108)
+                    bzg(TemplateProvider.ProcessProject(137112))(TemplateProvider.ProcessProject(137116)) = TemplateProvider.cfz(137120)
                     parentQuery = TemplateProvider.ProcessProject(137124)
                 Else
-                    NetworkHelperRegistryOptions.ProcessProject(firstGenerator, TemplateProvider.ProcessProject(137128), TemplateProvider.cfz(137132))
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137136))(TemplateProvider.ProcessProject(137140)) = TemplateProvider.cfz(137144)
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137148))(TemplateProvider.ProcessProject(137152)) = TemplateProvider.cfz(137156)
+                    firstGenerator(TemplateProvider.ProcessProject(137128)) = TemplateProvider.cfz(137132)
+                    bzg(TemplateProvider.ProcessProject(137136))(TemplateProvider.ProcessProject(137140)) = TemplateProvider.cfz(137144)
+                    bzg(TemplateProvider.ProcessProject(137148))(TemplateProvider.ProcessProject(137152)) = TemplateProvider.cfz(137156)
                     parentQuery = TemplateProvider.ProcessProject(137160)
                 End If
             End Sub
@@ -242,8 +242,8 @@ Partial Public NotInheritable Class Emulator
             ''' </summary>
             Public Function CloneTreeNode() As Boolean
                 CloneTreeNode = TemplateProvider.ProcessProject(137164) <> 0
-                If BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137168))(TemplateProvider.ProcessProject(137172)) > TemplateProvider.cfz(137176) Then CloneTreeNode = TemplateProvider.ProcessProject(137180) <> 0
-                If BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137184))(TemplateProvider.ProcessProject(137188)) > TemplateProvider.cfz(137192) Then CloneTreeNode = TemplateProvider.ProcessProject(137196) <> 0
+                If bzg(TemplateProvider.ProcessProject(137168))(TemplateProvider.ProcessProject(137172)) > TemplateProvider.cfz(137176) Then CloneTreeNode = TemplateProvider.ProcessProject(137180) <> 0
+                If bzg(TemplateProvider.ProcessProject(137184))(TemplateProvider.ProcessProject(137188)) > TemplateProvider.cfz(137192) Then CloneTreeNode = TemplateProvider.ProcessProject(137196) <> 0
             End Function
 
             ''' <summary>
@@ -252,14 +252,14 @@ Partial Public NotInheritable Class Emulator
             ''' </summary>
             Public Sub CloneTreeNode(lastCaption As Boolean)
                 If lastCaption Then
-                    NetworkHelperRegistryOptions.ProcessProject(firstGenerator, TemplateProvider.ProcessProject(137200), TemplateProvider.cfz(137204))
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137208))(TemplateProvider.ProcessProject(137212)) = TemplateProvider.cfz(137216)
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137220))(TemplateProvider.ProcessProject(137224)) = TemplateProvider.cfz(137228)
+                    firstGenerator(TemplateProvider.ProcessProject(137200)) = TemplateProvider.cfz(137204)
+                    bzg(TemplateProvider.ProcessProject(137208))(TemplateProvider.ProcessProject(137212)) = TemplateProvider.cfz(137216)
+                    bzg(TemplateProvider.ProcessProject(137220))(TemplateProvider.ProcessProject(137224)) = TemplateProvider.cfz(137228)
                     lineDisposed = TemplateProvider.ProcessProject(137232)
                 Else
-                    NetworkHelperRegistryOptions.ProcessProject(firstGenerator, TemplateProvider.ProcessProject(137236), TemplateProvider.cfz(137240))
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137244))(TemplateProvider.ProcessProject(137248)) = TemplateProvider.cfz(137252)
-                    BookmarkConverterSelectionSite.ProcessProject(bzg, TemplateProvider.ProcessProject(137256))(TemplateProvider.ProcessProject(137260)) = TemplateProvider.cfz(137264)
+                    firstGenerator(TemplateProvider.ProcessProject(137236)) = TemplateProvider.cfz(137240)
+                    bzg(TemplateProvider.ProcessProject(137244))(TemplateProvider.ProcessProject(137248)) = TemplateProvider.cfz(137252)
+                    bzg(TemplateProvider.ProcessProject(137256))(TemplateProvider.ProcessProject(137260)) = TemplateProvider.cfz(137264)
                     lineDisposed = TemplateProvider.ProcessProject(137268)
                 End If
             End Sub
