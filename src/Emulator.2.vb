@@ -30,14 +30,14 @@ Partial Public NotInheritable Class Emulator
                 ' These four tables are passed to this helper before they are filled again below.
                 ' bwo is not among them: the loop below adds the entries it reads, and bwo supplies
                 ' the keys for the snapshot taken at the end.
-                ProjectEditorSelectionSite.ProcessProject(Me.firstGenerator)
-                ProjectEditorSelectionSite.ProcessProject(Me.bws)
-                ProjectEditorSelectionSite.ProcessProject(Me.bwt)
-                ProjectEditorSelectionSite.ProcessProject(Me.wrapperMap)
+                Me.firstGenerator.Clear()
+                Me.bws.Clear()
+                Me.bwt.Clear()
+                Me.wrapperMap.Clear()
                 Dim result As Boolean
                 Dim reader As IconToken.DirectoryFactory = Nothing
                 Try
-                    reader = ProcessProviderRegistryOptions.ProcessProject(source.ProcessProject(TemplateProvider.ProcessProject(134112)).ProcessProject().ProcessProject, TemplateProvider.ProcessProject(134116)).ProcessProject(TemplateProvider.ProcessProject(134120) <> 0)
+                    reader = source.ProcessProject(TemplateProvider.ProcessProject(134112)).ProcessProject().ProcessProject.Item(TemplateProvider.ProcessProject(134116)).ProcessProject(TemplateProvider.ProcessProject(134120) <> 0)
                     reader.DeployPackage = TemplateProvider.ProcessProject(134124)
                     Dim headerId As UInteger = reader.clu(TemplateProvider.ProcessProject(134128))
                     Dim headerFlags As UInteger = reader.clu(TemplateProvider.ProcessProject(134132))
@@ -45,7 +45,7 @@ Partial Public NotInheritable Class Emulator
                     Dim headerExtra As ULong = reader.clz(TemplateProvider.ProcessProject(134140))
                     reader.ProcessProject(TemplateProvider.ProcessProject(134144) <> 0)
                     Me.propStoreAvailable = headerValue
-                    Dim exportPath As String = ConfigAttributeSelectionSite.lastCaption
+                    Dim exportPath As String = Nothing
                     ' The counters are reset here from constants so that the loop can seed any
                     ' that are still zero from the entries it reads.
                     Me.bwp = TemplateProvider.ProcessProject(134148)
@@ -53,21 +53,21 @@ Partial Public NotInheritable Class Emulator
                     Me.bwr = TemplateProvider.ProcessProject(134156)
                     Me.firstOutput = TemplateProvider.ProcessProject(134160)
                     Me.propStoreAvailable = TemplateProvider.ProcessProject(134164)
-                    reader = ProcessProviderRegistryOptions.ProcessProject(source.ProcessProject(TemplateProvider.ProcessProject(134168)).ProcessProject().ProcessProject, TemplateProvider.ProcessProject(134172)).ProcessProject(TemplateProvider.ProcessProject(134176) <> 0)
+                    reader = source.ProcessProject(TemplateProvider.ProcessProject(134168)).ProcessProject().ProcessProject.Item(TemplateProvider.ProcessProject(134172)).ProcessProject(TemplateProvider.ProcessProject(134176) <> 0)
                     reader.DeployPackage = TemplateProvider.ProcessProject(134180)
-                    Dim unmatched As List(Of ConditionQueue) = AspectSetSelectionSite.ProcessProject()
+                    Dim unmatched As List(Of ConditionQueue) = New List(Of Emulator.ContextCollection.AssistantConverter.ConditionQueue)()
                     Dim firstKey, lastKey As String
                     ' Every ConditionQueue constructed here consumes its fields from reader in a
                     ' fixed order. The loop count therefore has to agree with the size of one
                     ' record as read by that constructor.
-                    For index As Integer = TemplateProvider.ProcessProject(134192) To CInt(StubTable.ProcessProject(reader.ProcessProject / TemplateProvider.cga(134184))) Step TemplateProvider.ProcessProject(134284)
+                    For index As Integer = TemplateProvider.ProcessProject(134192) To CInt(Math.Round(reader.ProcessProject / TemplateProvider.cga(134184))) Step TemplateProvider.ProcessProject(134284)
                         Dim entry As New ConditionQueue(reader, TemplateProvider.ProcessProject(134196) <> 0)
                         ' The flags read from the file are replaced straight away, so the entries
                         ' stored in the tables never keep the flag values that were on disk.
                         entry.cdw = TemplateProvider.ProcessProject(134200) <> 0
                         entry.cdv = TemplateProvider.ProcessProject(134204) <> 0
                         ' An entry read under a key bwo does not track yet is tracked from here on.
-                        If Not PluginLoaderSelectionSite.ProcessProject(Me.bwo, entry.firstOutput) Then MenuItemDictionarySelectionSite.ProcessProject(Me.bwo, entry.firstOutput, entry)
+                        If Not Me.bwo.ContainsKey(entry.firstOutput) Then Me.bwo.Add(entry.firstOutput, entry)
                         ' bwp keeps the lastCaption of the first entry unless a nonzero value was
                         ' already in place.
                         If Me.bwp = 0 Then
@@ -76,48 +76,48 @@ Partial Public NotInheritable Class Emulator
                         ' Entries whose formatted propStoreAvailable matches the fixed string go
                         ' into wrapperMap. All others are collected in unmatched and sorted
                         ' further after the loop.
-                        If PageProvider.ProcessProject(WindowType.ProcessProject(entry.propStoreAvailable, AspectResolver.ProcessProject(11142)), AspectResolver.ProcessProject(121453), TemplateProvider.ProcessProject(134208) <> 0) = 0 Then
-                            MenuItemDictionarySelectionSite.ProcessProject(Me.wrapperMap, entry.firstOutput, entry)
+                        If String.Compare(entry.propStoreAvailable.ToString(AspectResolver.ProcessProject(11142)), AspectResolver.ProcessProject(121453), TemplateProvider.ProcessProject(134208) <> 0) = 0 Then
+                            Me.wrapperMap.Add(entry.firstOutput, entry)
                             ' An entry that is already being tracked in bwo under the same key has
                             ' its cdw and cdv flags reset whenever its record is read again.
-                            If PluginLoaderSelectionSite.ProcessProject(Me.bwo, entry.firstOutput) Then
-                                PluginEventArgsSelectionSite.ProcessProject(Me.bwo, entry.firstOutput).cdw = TemplateProvider.ProcessProject(134212) <> 0
-                                PluginEventArgsSelectionSite.ProcessProject(Me.bwo, entry.firstOutput).cdv = TemplateProvider.ProcessProject(134216) <> 0
+                            If Me.bwo.ContainsKey(entry.firstOutput) Then
+                                Me.bwo(entry.firstOutput).cdw = TemplateProvider.ProcessProject(134212) <> 0
+                                Me.bwo(entry.firstOutput).cdv = TemplateProvider.ProcessProject(134216) <> 0
                             End If
                             ' The first entry that passes the test sets firstOutput and
                             ' propStoreAvailable, but only while each of them still compares equal
                             ' to zero.
-                            If DiskInfoSelectionSite.ProcessProject(New Decimal(Me.firstOutput), Decimal.Zero) = 0 Then
+                            If Decimal.Compare(New Decimal(Me.firstOutput), Decimal.Zero) = 0 Then
                                 Me.firstOutput = entry.cds
                             End If
-                            If DiskInfoSelectionSite.ProcessProject(New Decimal(Me.propStoreAvailable), Decimal.Zero) = 0 Then
+                            If Decimal.Compare(New Decimal(Me.propStoreAvailable), Decimal.Zero) = 0 Then
                                 Me.propStoreAvailable = entry.cdt
                             End If
                         Else
-                            MemorySetSelectionSite.ProcessProject(unmatched, entry)
+                            unmatched.Add(entry)
                             ' bwq and bwr are seeded in the same way, from the first unmatched
                             ' entry.
-                            If DiskInfoSelectionSite.ProcessProject(New Decimal(Me.bwq), Decimal.Zero) = 0 Then
+                            If Decimal.Compare(New Decimal(Me.bwq), Decimal.Zero) = 0 Then
                                 Me.bwq = entry.cds
                             End If
-                            If DiskInfoSelectionSite.ProcessProject(New Decimal(Me.bwr), Decimal.Zero) = 0 Then
+                            If Decimal.Compare(New Decimal(Me.bwr), Decimal.Zero) = 0 Then
                                 Me.bwr = entry.cdt
                             End If
                         End If
                         ' The export runs only when exportPath passes this check. Otherwise the
                         ' loop only fills the tables.
-                        If Not TemplateManager.ProcessProject(exportPath) Then
+                        If Not String.IsNullOrEmpty(exportPath) Then
                             ' The file name is built from the loop index, the entry's formatted
                             ' propStoreAvailable and its formatted cdt. The same separator string
                             ' goes between each pair.
-                            Dim parts As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(134220))
-                            parts(TemplateProvider.ProcessProject(134224)) = BuilderDesigner.ProcessProject(SymbolResolver.ProcessProject(index), TemplateProvider.ProcessProject(134228), ChrW(TemplateProvider.ProcessProject(134232)))
+                            Dim parts As String() = New String(TemplateProvider.ProcessProject(134220) - 1) {}
+                            parts(TemplateProvider.ProcessProject(134224)) = CStr(index).PadLeft(TemplateProvider.ProcessProject(134228), ChrW(TemplateProvider.ProcessProject(134232)))
                             parts(TemplateProvider.ProcessProject(134236)) = AspectResolver.ProcessProject(3868)
-                            parts(TemplateProvider.ProcessProject(134240)) = BuilderDesigner.ProcessProject(WindowType.ProcessProject(entry.propStoreAvailable, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(134244), ChrW(TemplateProvider.ProcessProject(134248)))
+                            parts(TemplateProvider.ProcessProject(134240)) = entry.propStoreAvailable.ToString(AspectResolver.ProcessProject(11142)).PadLeft(TemplateProvider.ProcessProject(134244), ChrW(TemplateProvider.ProcessProject(134248)))
                             parts(TemplateProvider.ProcessProject(134252)) = AspectResolver.ProcessProject(3868)
-                            parts(TemplateProvider.ProcessProject(134256)) = BuilderDesigner.ProcessProject(ToolbarTokenRegistryOptions.ProcessProject(entry.cdt, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(134260), ChrW(TemplateProvider.ProcessProject(134264)))
-                            Dim fileName As String = PathType.ProcessProject(parts)
-                            Dim writer As New IconToken.VectorDesigner(AddinInfo.ProcessProject(exportPath, fileName))
+                            parts(TemplateProvider.ProcessProject(134256)) = entry.cdt.ToString(AspectResolver.ProcessProject(11142), Nothing).PadLeft(TemplateProvider.ProcessProject(134260), ChrW(TemplateProvider.ProcessProject(134264)))
+                            Dim fileName As String = String.Concat(parts)
+                            Dim writer As New IconToken.VectorDesigner(String.Concat(exportPath, fileName))
                             writer.DeployPackage = TemplateProvider.ProcessProject(134268)
                             ' The export writes the entry through the same serializer that
                             ' DeployPackage uses. Each exported file therefore holds one record in
@@ -131,49 +131,49 @@ Partial Public NotInheritable Class Emulator
                     ' firstKey and lastKey are taken from an element near the start of unmatched
                     ' and from one counted back from its end. If unmatched is empty and the
                     ' element lookup throws, control passes to the catch block and the load fails.
-                    firstKey = PageOptions.ProcessProject(BuilderDesigner.ProcessProject(ToolbarTokenRegistryOptions.ProcessProject(ProjectManagerSelectionSite.ProcessProject(unmatched, TemplateProvider.ProcessProject(134288)).cds, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(134292), ChrW(TemplateProvider.ProcessProject(134296))), TemplateProvider.ProcessProject(134300), TemplateProvider.ProcessProject(134304))
-                    lastKey = PageOptions.ProcessProject(BuilderDesigner.ProcessProject(ToolbarTokenRegistryOptions.ProcessProject(ProjectManagerSelectionSite.ProcessProject(unmatched, ContextSerializerSelectionSite.ProcessProject(unmatched) - TemplateProvider.ProcessProject(134308)).cds, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(134312), ChrW(TemplateProvider.ProcessProject(134316))), TemplateProvider.ProcessProject(134320), TemplateProvider.ProcessProject(134324))
+                    firstKey = unmatched(TemplateProvider.ProcessProject(134288)).cds.ToString(AspectResolver.ProcessProject(11142), Nothing).PadLeft(TemplateProvider.ProcessProject(134292), ChrW(TemplateProvider.ProcessProject(134296))).Substring(TemplateProvider.ProcessProject(134300), TemplateProvider.ProcessProject(134304))
+                    lastKey = unmatched(unmatched.Count - TemplateProvider.ProcessProject(134308)).cds.ToString(AspectResolver.ProcessProject(11142), Nothing).PadLeft(TemplateProvider.ProcessProject(134312), ChrW(TemplateProvider.ProcessProject(134316))).Substring(TemplateProvider.ProcessProject(134320), TemplateProvider.ProcessProject(134324))
                     ' When both keys agree, every unmatched entry belongs to one group and goes
                     ' into bws.
-                    If PageProvider.ProcessProject(firstKey, lastKey, TemplateProvider.ProcessProject(134328) <> 0) = 0 Then
-                        Me.bwr = ProjectManagerSelectionSite.ProcessProject(unmatched, TemplateProvider.ProcessProject(134332)).cdt
+                    If String.Compare(firstKey, lastKey, TemplateProvider.ProcessProject(134328) <> 0) = 0 Then
+                        Me.bwr = unmatched(TemplateProvider.ProcessProject(134332)).cdt
                         Dim sameEnumerator As List(Of ConditionQueue).Enumerator
                         Try
-                            sameEnumerator = ConnectionScopeSelectionSite.ProcessProject(unmatched)
-                            While ConditionTypeSelectionSite.ProcessProject(sameEnumerator)
-                                Dim item As ConditionQueue = AddinDesignerSelectionSite.ProcessProject(sameEnumerator)
-                                MenuItemDictionarySelectionSite.ProcessProject(Me.bws, item.firstOutput, item)
-                                If PluginLoaderSelectionSite.ProcessProject(Me.bwo, item.firstOutput) Then
-                                    PluginEventArgsSelectionSite.ProcessProject(Me.bwo, item.firstOutput).cdw = TemplateProvider.ProcessProject(134336) <> 0
-                                    PluginEventArgsSelectionSite.ProcessProject(Me.bwo, item.firstOutput).cdv = TemplateProvider.ProcessProject(134340) <> 0
+                            sameEnumerator = unmatched.GetEnumerator()
+                            While sameEnumerator.MoveNext()
+                                Dim item As ConditionQueue = sameEnumerator.Current
+                                Me.bws.Add(item.firstOutput, item)
+                                If Me.bwo.ContainsKey(item.firstOutput) Then
+                                    Me.bwo(item.firstOutput).cdw = TemplateProvider.ProcessProject(134336) <> 0
+                                    Me.bwo(item.firstOutput).cdv = TemplateProvider.ProcessProject(134340) <> 0
                                 End If
                                 ' After this loop, bwq is one more than the cds of the last entry
                                 ' that was enumerated.
-                                Me.bwq = ClientInvokerSelectionSite.ProcessProject(MenuServiceSelectionSite.ProcessProject(New Decimal(item.cds), Decimal.One))
+                                Me.bwq = Convert.ToUInt64(Decimal.Add(New Decimal(item.cds), Decimal.One))
                                 ServerToken.cis()
                             End While
                         Finally
                             sameEnumerator.Dispose()
                         End Try
                     Else
-                        Me.bwr = ProjectManagerSelectionSite.ProcessProject(unmatched, TemplateProvider.ProcessProject(134344)).cdt
+                        Me.bwr = unmatched(TemplateProvider.ProcessProject(134344)).cdt
                         Dim splitEnumerator As List(Of ConditionQueue).Enumerator
                         Try
-                            splitEnumerator = ConnectionScopeSelectionSite.ProcessProject(unmatched)
-                            While ConditionTypeSelectionSite.ProcessProject(splitEnumerator)
-                                Dim item As ConditionQueue = AddinDesignerSelectionSite.ProcessProject(splitEnumerator)
-                                If NetworkQueue.ProcessProject(BuilderDesigner.ProcessProject(ToolbarTokenRegistryOptions.ProcessProject(item.cds, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(134348), ChrW(TemplateProvider.ProcessProject(134352))), firstKey) Then
-                                    MenuItemDictionarySelectionSite.ProcessProject(Me.bws, item.firstOutput, item)
+                            splitEnumerator = unmatched.GetEnumerator()
+                            While splitEnumerator.MoveNext()
+                                Dim item As ConditionQueue = splitEnumerator.Current
+                                If item.cds.ToString(AspectResolver.ProcessProject(11142), Nothing).PadLeft(TemplateProvider.ProcessProject(134348), ChrW(TemplateProvider.ProcessProject(134352))).StartsWith(firstKey) Then
+                                    Me.bws.Add(item.firstOutput, item)
                                     ' bwq is one more than the cds of the last entry that matched
                                     ' firstKey. For example, a cds of 41 leaves bwq at 42. The
                                     ' addition goes through Decimal and back to ULong.
-                                    Me.bwq = ClientInvokerSelectionSite.ProcessProject(MenuServiceSelectionSite.ProcessProject(New Decimal(item.cds), Decimal.One))
-                                ElseIf NetworkQueue.ProcessProject(BuilderDesigner.ProcessProject(ToolbarTokenRegistryOptions.ProcessProject(item.cds, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(134356), ChrW(TemplateProvider.ProcessProject(134360))), lastKey) Then
-                                    MenuItemDictionarySelectionSite.ProcessProject(Me.bwt, item.firstOutput, item)
+                                    Me.bwq = Convert.ToUInt64(Decimal.Add(New Decimal(item.cds), Decimal.One))
+                                ElseIf item.cds.ToString(AspectResolver.ProcessProject(11142), Nothing).PadLeft(TemplateProvider.ProcessProject(134356), ChrW(TemplateProvider.ProcessProject(134360))).StartsWith(lastKey) Then
+                                    Me.bwt.Add(item.firstOutput, item)
                                 End If
-                                If PluginLoaderSelectionSite.ProcessProject(Me.bwo, item.firstOutput) Then
-                                    PluginEventArgsSelectionSite.ProcessProject(Me.bwo, item.firstOutput).cdw = TemplateProvider.ProcessProject(134364) <> 0
-                                    PluginEventArgsSelectionSite.ProcessProject(Me.bwo, item.firstOutput).cdv = TemplateProvider.ProcessProject(134368) <> 0
+                                If Me.bwo.ContainsKey(item.firstOutput) Then
+                                    Me.bwo(item.firstOutput).cdw = TemplateProvider.ProcessProject(134364) <> 0
+                                    Me.bwo(item.firstOutput).cdv = TemplateProvider.ProcessProject(134368) <> 0
                                 End If
                                 ServerToken.cis()
                             End While
@@ -183,14 +183,14 @@ Partial Public NotInheritable Class Emulator
                     End If
                     Dim pairEnumerator As Dictionary(Of UInteger, ConditionQueue).Enumerator
                     Try
-                        pairEnumerator = ActionHelperSelectionSite.ProcessProject(Me.bwo)
-                        While ReferenceLayoutSelectionSite.ProcessProject(pairEnumerator)
-                            Dim pair As KeyValuePair(Of UInteger, ConditionQueue) = DriveSettingsSelectionSite.ProcessProject(pairEnumerator)
+                        pairEnumerator = Me.bwo.GetEnumerator()
+                        While pairEnumerator.MoveNext()
+                            Dim pair As KeyValuePair(Of UInteger, ConditionQueue) = pairEnumerator.Current
                             ' Each snapshot is a new object made by
                             ' ConditionQueue.ProcessProject(). Later edits to the entries in bwo
                             ' therefore do not reach firstGenerator, which lets DeployPackage
                             ' detect changes.
-                            MenuItemDictionarySelectionSite.ProcessProject(Me.firstGenerator, IconListSelectionSite.ProcessProject(pair), DeploymentTableSelectionSite.ProcessProject(pair).ProcessProject())
+                            Me.firstGenerator.Add(pair.Key, pair.Value.ProcessProject())
                             ServerToken.cis()
                         End While
                     Finally
@@ -225,16 +225,16 @@ Partial Public NotInheritable Class Emulator
                     Dim proceed As Boolean = (TemplateProvider.ProcessProject(134388) And &HFF) <> 0
                     Dim checkEnumerator As Dictionary(Of UInteger, ConditionQueue).Enumerator
                     Try
-                        checkEnumerator = ActionHelperSelectionSite.ProcessProject(Me.firstGenerator)
-                        While ReferenceLayoutSelectionSite.ProcessProject(checkEnumerator)
-                            Dim pair As KeyValuePair(Of UInteger, ConditionQueue) = DriveSettingsSelectionSite.ProcessProject(checkEnumerator)
+                        checkEnumerator = Me.firstGenerator.GetEnumerator()
+                        While checkEnumerator.MoveNext()
+                            Dim pair As KeyValuePair(Of UInteger, ConditionQueue) = checkEnumerator.Current
                             ' A key that is in the snapshot but no longer in bwo is skipped. An
                             ' entry added to bwo after the load has no snapshot, so it is never
                             ' compared here.
-                            If PluginLoaderSelectionSite.ProcessProject(Me.bwo, IconListSelectionSite.ProcessProject(pair)) Then
+                            If Me.bwo.ContainsKey(pair.Key) Then
                                 ' The comparison checks fields one by one and stops at the first
                                 ' one that differs. One changed entry is enough to end the scan.
-                                If Not PluginEventArgsSelectionSite.ProcessProject(Me.bwo, IconListSelectionSite.ProcessProject(pair)).ProcessProject(DeploymentTableSelectionSite.ProcessProject(pair)) Then
+                                If Not Me.bwo(pair.Key).ProcessProject(pair.Value) Then
                                     proceed = (TemplateProvider.ProcessProject(134392) And &HFF) <> 0
                                     Exit While
                                 End If
@@ -253,39 +253,39 @@ Partial Public NotInheritable Class Emulator
                         Dim nextOutput As ULong = Me.firstOutput
                         Dim writeEnumerator As Dictionary(Of UInteger, ConditionQueue).Enumerator
                         Try
-                            writeEnumerator = ActionHelperSelectionSite.ProcessProject(Me.bwo)
-                            While ReferenceLayoutSelectionSite.ProcessProject(writeEnumerator)
-                                Dim pair As KeyValuePair(Of UInteger, ConditionQueue) = DriveSettingsSelectionSite.ProcessProject(writeEnumerator)
+                            writeEnumerator = Me.bwo.GetEnumerator()
+                            While writeEnumerator.MoveNext()
+                                Dim pair As KeyValuePair(Of UInteger, ConditionQueue) = writeEnumerator.Current
                                 ' Entries whose cpb() result matches this string are written in
                                 ' one of two ways. An entry already in wrapperMap is written as it
                                 ' was loaded. Otherwise it receives the next firstOutput number
                                 ' and propStoreAvailable as its cdt.
-                                If PageProvider.ProcessProject(DeploymentTableSelectionSite.ProcessProject(pair).cpb(), AspectResolver.ProcessProject(121470), TemplateProvider.ProcessProject(134400) <> 0) = 0 Then
-                                    If PluginLoaderSelectionSite.ProcessProject(Me.wrapperMap, IconListSelectionSite.ProcessProject(pair)) Then
+                                If String.Compare(pair.Value.cpb(), AspectResolver.ProcessProject(121470), TemplateProvider.ProcessProject(134400) <> 0) = 0 Then
+                                    If Me.wrapperMap.ContainsKey(pair.Key) Then
                                         ' This writes the stored wrapperMap entry, not the edited
                                         ' entry from bwo. Only the cdv flag is taken from the
                                         ' entry in bwo.
-                                        PluginEventArgsSelectionSite.ProcessProject(Me.wrapperMap, IconListSelectionSite.ProcessProject(pair)).ProcessProject(writer, DeploymentTableSelectionSite.ProcessProject(pair).cdv, TemplateProvider.ProcessProject(134404) <> 0)
+                                        Me.wrapperMap(pair.Key).ProcessProject(writer, pair.Value.cdv, TemplateProvider.ProcessProject(134404) <> 0)
                                     Else
                                         ' Example: if firstOutput is 100 and two such entries are
                                         ' new, they get 100 and 101, in the order bwo enumerates
                                         ' them.
-                                        DeploymentTableSelectionSite.ProcessProject(pair).cds = nextOutput
-                                        nextOutput = ClientInvokerSelectionSite.ProcessProject(MenuServiceSelectionSite.ProcessProject(New Decimal(nextOutput), Decimal.One))
-                                        DeploymentTableSelectionSite.ProcessProject(pair).cdt = Me.propStoreAvailable
-                                        DeploymentTableSelectionSite.ProcessProject(pair).ProcessProject(writer, DeploymentTableSelectionSite.ProcessProject(pair).cdv, TemplateProvider.ProcessProject(134408) <> 0)
+                                        pair.Value.cds = nextOutput
+                                        nextOutput = Convert.ToUInt64(Decimal.Add(New Decimal(nextOutput), Decimal.One))
+                                        pair.Value.cdt = Me.propStoreAvailable
+                                        pair.Value.ProcessProject(writer, pair.Value.cdv, TemplateProvider.ProcessProject(134408) <> 0)
                                     End If
-                                ElseIf PluginLoaderSelectionSite.ProcessProject(Me.bws, IconListSelectionSite.ProcessProject(pair)) Then
-                                    PluginEventArgsSelectionSite.ProcessProject(Me.bws, IconListSelectionSite.ProcessProject(pair)).ProcessProject(writer, DeploymentTableSelectionSite.ProcessProject(pair).cdv, TemplateProvider.ProcessProject(134412) <> 0)
-                                ElseIf PluginLoaderSelectionSite.ProcessProject(Me.bwt, IconListSelectionSite.ProcessProject(pair)) Then
-                                    PluginEventArgsSelectionSite.ProcessProject(Me.bwt, IconListSelectionSite.ProcessProject(pair)).ProcessProject(writer, DeploymentTableSelectionSite.ProcessProject(pair).cdv, TemplateProvider.ProcessProject(134416) <> 0)
+                                ElseIf Me.bws.ContainsKey(pair.Key) Then
+                                    Me.bws(pair.Key).ProcessProject(writer, pair.Value.cdv, TemplateProvider.ProcessProject(134412) <> 0)
+                                ElseIf Me.bwt.ContainsKey(pair.Key) Then
+                                    Me.bwt(pair.Key).ProcessProject(writer, pair.Value.cdv, TemplateProvider.ProcessProject(134416) <> 0)
                                 Else
                                     ' Any other entry gets the next bwq number and takes bwr as
                                     ' its cdt.
-                                    DeploymentTableSelectionSite.ProcessProject(pair).cds = nextKey
-                                    nextKey = ClientInvokerSelectionSite.ProcessProject(MenuServiceSelectionSite.ProcessProject(New Decimal(nextKey), Decimal.One))
-                                    DeploymentTableSelectionSite.ProcessProject(pair).cdt = Me.bwr
-                                    DeploymentTableSelectionSite.ProcessProject(pair).ProcessProject(writer, DeploymentTableSelectionSite.ProcessProject(pair).cdv, TemplateProvider.ProcessProject(134420) <> 0)
+                                    pair.Value.cds = nextKey
+                                    nextKey = Convert.ToUInt64(Decimal.Add(New Decimal(nextKey), Decimal.One))
+                                    pair.Value.cdt = Me.bwr
+                                    pair.Value.ProcessProject(writer, pair.Value.cdv, TemplateProvider.ProcessProject(134420) <> 0)
                                 End If
                                 ServerToken.cis()
                             End While
@@ -295,7 +295,7 @@ Partial Public NotInheritable Class Emulator
                         writer.Flush()
                         ' The finished buffer replaces the contents of the block in lastCaption.
                         ' The writer is closed only after its bytes have been taken.
-                        ProcessProviderRegistryOptions.ProcessProject(Me.lastCaption.ProcessProject(TemplateProvider.ProcessProject(134424)).ProcessProject().ProcessProject, TemplateProvider.ProcessProject(134428)).bwf = writer.cmb()
+                        Me.lastCaption.ProcessProject(TemplateProvider.ProcessProject(134424)).ProcessProject().ProcessProject.Item(TemplateProvider.ProcessProject(134428)).bwf = writer.cmb()
                         writer.ProcessProject(TemplateProvider.ProcessProject(134432) <> 0)
                     End If
                 End If
@@ -306,10 +306,10 @@ Partial Public NotInheritable Class Emulator
             ''' helper first, before it is refilled.
             ''' </summary>
             Public Sub com(ByVal source As Emulator)
-                VectorFactorySelectionSite.ProcessProject(Me.bwu)
+                Me.bwu.Clear()
                 Dim reader As IconToken.DirectoryFactory = Nothing
                 Try
-                    reader = ProcessProviderRegistryOptions.ProcessProject(source.ProcessProject(TemplateProvider.ProcessProject(134436)).ProcessProject().ProcessProject, TemplateProvider.ProcessProject(134440)).ProcessProject(TemplateProvider.ProcessProject(134444) <> 0)
+                    reader = source.ProcessProject(TemplateProvider.ProcessProject(134436)).ProcessProject().ProcessProject.Item(TemplateProvider.ProcessProject(134440)).ProcessProject(TemplateProvider.ProcessProject(134444) <> 0)
                     reader.DeployPackage = TemplateProvider.ProcessProject(134448)
                     ' The number of records is derived from a reader property and two constants.
                     ' It has to match the nine fields read per record below.
@@ -324,7 +324,7 @@ Partial Public NotInheritable Class Emulator
                         settings.ceb = reader.ProcessProject(TemplateProvider.ProcessProject(134488), TemplateProvider.ProcessProject(134492))
                         settings.wrapperMap = reader.clu(TemplateProvider.ProcessProject(134496))
                         settings.cec = reader.ProcessProject(TemplateProvider.ProcessProject(134500), TemplateProvider.ProcessProject(134504))
-                        ConditionContextSelectionSite.ProcessProject(Me.bwu, settings)
+                        Me.bwu.Add(settings)
                         ServerToken.cis()
                     Next
                 Catch ex As Exception
@@ -345,19 +345,19 @@ Partial Public NotInheritable Class Emulator
             Public Sub CloneTreeNode()
                 Dim writer As New IconToken.VectorDesigner()
                 writer.DeployPackage = TemplateProvider.ProcessProject(134516)
-                For index As Integer = TemplateProvider.ProcessProject(134524) To PageConverterSelectionSite.ProcessProject(Me.bwu) - TemplateProvider.ProcessProject(134520) Step TemplateProvider.ProcessProject(134564)
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).lastCaption, TemplateProvider.ProcessProject(134528))
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).firstGenerator, TemplateProvider.ProcessProject(134532))
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).cdz, TemplateProvider.ProcessProject(134536))
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).cea, TemplateProvider.ProcessProject(134540))
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).firstOutput, TemplateProvider.ProcessProject(134544))
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).propStoreAvailable, TemplateProvider.ProcessProject(134548))
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).ceb, TemplateProvider.ProcessProject(134552))
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).wrapperMap, TemplateProvider.ProcessProject(134556))
-                    writer.ProcessProject(DeploymentLayoutSelectionSite.ProcessProject(Me.bwu, index).cec, TemplateProvider.ProcessProject(134560))
+                For index As Integer = TemplateProvider.ProcessProject(134524) To Me.bwu.Count - TemplateProvider.ProcessProject(134520) Step TemplateProvider.ProcessProject(134564)
+                    writer.ProcessProject(Me.bwu(index).lastCaption, TemplateProvider.ProcessProject(134528))
+                    writer.ProcessProject(Me.bwu(index).firstGenerator, TemplateProvider.ProcessProject(134532))
+                    writer.ProcessProject(Me.bwu(index).cdz, TemplateProvider.ProcessProject(134536))
+                    writer.ProcessProject(Me.bwu(index).cea, TemplateProvider.ProcessProject(134540))
+                    writer.ProcessProject(Me.bwu(index).firstOutput, TemplateProvider.ProcessProject(134544))
+                    writer.ProcessProject(Me.bwu(index).propStoreAvailable, TemplateProvider.ProcessProject(134548))
+                    writer.ProcessProject(Me.bwu(index).ceb, TemplateProvider.ProcessProject(134552))
+                    writer.ProcessProject(Me.bwu(index).wrapperMap, TemplateProvider.ProcessProject(134556))
+                    writer.ProcessProject(Me.bwu(index).cec, TemplateProvider.ProcessProject(134560))
                 Next
                 writer.Flush()
-                ProcessProviderRegistryOptions.ProcessProject(Me.lastCaption.ProcessProject(TemplateProvider.ProcessProject(134568)).ProcessProject().ProcessProject, TemplateProvider.ProcessProject(134572)).bwf = writer.cmb()
+                Me.lastCaption.ProcessProject(TemplateProvider.ProcessProject(134568)).ProcessProject().ProcessProject.Item(TemplateProvider.ProcessProject(134572)).bwf = writer.cmb()
                 writer.ProcessProject(TemplateProvider.ProcessProject(134576) <> 0)
             End Sub
 
@@ -391,9 +391,9 @@ Partial Public NotInheritable Class Emulator
                     ' blueprint comes from splitting a resource string. One separator character is
                     ' replaced by a constant before the split.
                     Dim layout As String = ServerToken.DeployPackage(AspectResolver.ProcessProject(124064))
-                    Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(149420))
+                    Dim separators As Char() = New Char(TemplateProvider.ProcessProject(149420) - 1) {}
                     separators(TemplateProvider.ProcessProject(149424)) = ChrW(TemplateProvider.ProcessProject(149428))
-                    Me.blueprint = AssemblyCollection.DeployPackage(layout, separators)
+                    Me.blueprint = layout.Split(separators)
                 End Sub
 
                 ''' <summary>
@@ -405,9 +405,9 @@ Partial Public NotInheritable Class Emulator
                     Me.cdw = TemplateProvider.ProcessProject(149436) <> 0
                     Me.cdx = TemplateProvider.ProcessProject(149440) <> 0
                     Dim layout As String = ServerToken.DeployPackage(AspectResolver.ProcessProject(124064))
-                    Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(149444))
+                    Dim separators As Char() = New Char(TemplateProvider.ProcessProject(149444) - 1) {}
                     separators(TemplateProvider.ProcessProject(149448)) = ChrW(TemplateProvider.ProcessProject(149452))
-                    Me.blueprint = AssemblyCollection.DeployPackage(layout, separators)
+                    Me.blueprint = layout.Split(separators)
                     Me.lastCaption = reader.clu(TemplateProvider.ProcessProject(149456))
                     Me.firstGenerator = reader.clu(TemplateProvider.ProcessProject(149460))
                     Me.cds = reader.clz(TemplateProvider.ProcessProject(149464))
@@ -504,14 +504,14 @@ Partial Public NotInheritable Class Emulator
                 ''' transformation with fixed arguments. An empty blueprint gives an empty result.
                 ''' </summary>
                 Public Function cpa() As String()
-                    Dim items As List(Of String) = PackageRegistryOptions.ProcessProject()
+                    Dim items As List(Of String) = New List(Of String)()
                     Dim parts As String() = Me.blueprint
-                    For index As Integer = TemplateProvider.ProcessProject(149296) To CInt(DockingPaneStackSelectionSite.ProcessProject(parts)) - 1 Step TemplateProvider.ProcessProject(149308)
+                    For index As Integer = TemplateProvider.ProcessProject(149296) To CInt(parts.Length) - 1 Step TemplateProvider.ProcessProject(149308)
                         Dim part As String = parts(index)
-                        QueueManager.ProcessProject(items, DockingPaneType.ProcessProject(part, TemplateProvider.ProcessProject(149300), TemplateProvider.ProcessProject(149304)))
+                        items.Add(part.Substring(TemplateProvider.ProcessProject(149300), TemplateProvider.ProcessProject(149304)))
                         ServerToken.cis()
                     Next
-                    Return MenuItemSite.ProcessProject(items)
+                    Return items.ToArray()
                 End Function
             End Class
 
