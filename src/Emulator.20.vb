@@ -65,7 +65,7 @@ Partial Public NotInheritable Class Emulator
                         ' Each NetworkSite is built from the reader at its current position, so
                         ' sub-records are consumed strictly in data order and each one advances
                         ' the reader past its own fields.
-                        PcitureTypeSelectionSite.ProcessProject(Me.cfo, New NetworkSite(lastCaption))
+                        Me.cfo.Add(New NetworkSite(lastCaption))
                         ServerToken.cis()
                     Next
                     Me.parentOutput = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(155188), IconToken.DirectoryFactory.TreeNodeSite))
@@ -114,12 +114,12 @@ Partial Public NotInheritable Class Emulator
                     ' This value is the same one that bounds the loop just below, and it sits
                     ' where the reader takes its loop bound. Whatever cfo holds when writing
                     ' decides how many sub-records follow.
-                    lastCaption.ProcessProject(SymbolAttributeSelectionSite.ProcessProject(Me.cfo), CType(TemplateProvider.ProcessProject(154936), IconToken.VectorDesigner.SelectionSerializer))
+                    lastCaption.ProcessProject(Me.cfo.Count, CType(TemplateProvider.ProcessProject(154936), IconToken.VectorDesigner.SelectionSerializer))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(154940), CType(TemplateProvider.ProcessProject(154944), IconToken.VectorDesigner.SelectionSerializer))
                     ' Sub-records are written by index in list order. Reordering cfo between read
                     ' and write reorders them in the output.
-                    For index As Integer = TemplateProvider.ProcessProject(154952) To SymbolAttributeSelectionSite.ProcessProject(Me.cfo) - TemplateProvider.ProcessProject(154948) Step TemplateProvider.ProcessProject(154956)
-                        PcitureQueueSelectionSite.ProcessProject(Me.cfo, index).ProcessProject(lastCaption)
+                    For index As Integer = TemplateProvider.ProcessProject(154952) To Me.cfo.Count - TemplateProvider.ProcessProject(154948) Step TemplateProvider.ProcessProject(154956)
+                        Me.cfo(index).ProcessProject(lastCaption)
                         ServerToken.cis()
                     Next
                     lastCaption.ProcessProject(Me.parentOutput, CType(TemplateProvider.ProcessProject(154960), IconToken.VectorDesigner.SelectionSerializer))
@@ -222,13 +222,13 @@ Partial Public NotInheritable Class Emulator
                     ' variable. The bound comes from the data at this point and is evaluated once.
                     For driveIndex = TemplateProvider.ProcessProject(146540) To ReadInt32(lastCaption, 146532) - TemplateProvider.ProcessProject(146536) Step TemplateProvider.ProcessProject(146548)
                         ' The count and its separator are read once, before the first element.
-                        GroupOptionsSelectionSite.ProcessProject(Me.cco, New DriveType(lastCaption))
+                        Me.cco.Add(New DriveType(lastCaption))
                         ServerToken.cis()
                     Next driveIndex
                     ' The second list follows the first directly. Its bound is read only after
                     ' every DriveType has been consumed, so the two loops cannot be swapped.
                     For settingsIndex As Integer = TemplateProvider.ProcessProject(146560) To ReadInt32(lastCaption, 146552) - TemplateProvider.ProcessProject(146556) Step TemplateProvider.ProcessProject(146568)
-                        ToolbarInvokerSelectionSite.ProcessProject(Me.ccp, New ImageSettings(lastCaption))
+                        Me.ccp.Add(New ImageSettings(lastCaption))
                         ServerToken.cis()
                     Next
                     ' Do...Loop Until runs the body at least once, and the number of passes
@@ -239,7 +239,7 @@ Partial Public NotInheritable Class Emulator
                         ' Each float is read through clx and not through ProcessProject, and it is
                         ' followed by the same kind of extra reader call used after integer
                         ' fields.
-                        DriveSelectionSite.ProcessProject(Me.ccq, lastCaption.clx(CType(TemplateProvider.ProcessProject(146576), IconToken.DirectoryFactory.TreeNodeSite)))
+                        Me.ccq.Add(lastCaption.clx(CType(TemplateProvider.ProcessProject(146576), IconToken.DirectoryFactory.TreeNodeSite)))
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(146580))
                         ServerToken.cis()
                         valueIndex += TemplateProvider.ProcessProject(146584)
@@ -254,26 +254,26 @@ Partial Public NotInheritable Class Emulator
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(146416), CType(TemplateProvider.ProcessProject(146420), IconToken.VectorDesigner.SelectionSerializer))
                     ' The value written before each list is the same one that bounds the loop
                     ' after it, matching where the reader takes each loop bound.
-                    lastCaption.ProcessProject(RegistryTokenSelectionSite.ProcessProject(Me.cco), CType(TemplateProvider.ProcessProject(146424), IconToken.VectorDesigner.SelectionSerializer))
+                    lastCaption.ProcessProject(Me.cco.Count, CType(TemplateProvider.ProcessProject(146424), IconToken.VectorDesigner.SelectionSerializer))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(146428), CType(TemplateProvider.ProcessProject(146432), IconToken.VectorDesigner.SelectionSerializer))
                     Dim driveIndex As Integer
-                    For driveIndex = TemplateProvider.ProcessProject(146440) To RegistryTokenSelectionSite.ProcessProject(Me.cco) - TemplateProvider.ProcessProject(146436) Step TemplateProvider.ProcessProject(146444)
-                        ImageScopeSelectionSite.ProcessProject(Me.cco, driveIndex).ProcessProject(lastCaption)
+                    For driveIndex = TemplateProvider.ProcessProject(146440) To Me.cco.Count - TemplateProvider.ProcessProject(146436) Step TemplateProvider.ProcessProject(146444)
+                        Me.cco(driveIndex).ProcessProject(lastCaption)
                         ServerToken.cis()
                     Next driveIndex
-                    lastCaption.ProcessProject(NodeEventArgsSelectionSite.ProcessProject(Me.ccp), CType(TemplateProvider.ProcessProject(146448), IconToken.VectorDesigner.SelectionSerializer))
+                    lastCaption.ProcessProject(Me.ccp.Count, CType(TemplateProvider.ProcessProject(146448), IconToken.VectorDesigner.SelectionSerializer))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(146452), CType(TemplateProvider.ProcessProject(146456), IconToken.VectorDesigner.SelectionSerializer))
-                    For settingsIndex As Integer = TemplateProvider.ProcessProject(146464) To NodeEventArgsSelectionSite.ProcessProject(Me.ccp) - TemplateProvider.ProcessProject(146460) Step TemplateProvider.ProcessProject(146468)
-                        ContextHelperSelectionSite.ProcessProject(Me.ccp, settingsIndex).ProcessProject(lastCaption)
+                    For settingsIndex As Integer = TemplateProvider.ProcessProject(146464) To Me.ccp.Count - TemplateProvider.ProcessProject(146460) Step TemplateProvider.ProcessProject(146468)
+                        Me.ccp(settingsIndex).ProcessProject(lastCaption)
                         ServerToken.cis()
                     Next
                     ' The floats are written as many times as ccq has entries, with no leading
                     ' count. Because the reader always takes a fixed number, ccq must keep the
                     ' length it had after reading or the data will no longer line up.
-                    For valueIndex As Integer = TemplateProvider.ProcessProject(146476) To SelectionHelperSelectionSite.ProcessProject(Me.ccq) - TemplateProvider.ProcessProject(146472) Step TemplateProvider.ProcessProject(146492)
+                    For valueIndex As Integer = TemplateProvider.ProcessProject(146476) To Me.ccq.Count - TemplateProvider.ProcessProject(146472) Step TemplateProvider.ProcessProject(146492)
                         ' Each float is followed by a trailing constant, mirroring the extra
                         ' reader call after each clx read.
-                        lastCaption.ProcessProject(CommandStreamRegistryOptions.ProcessProject(Me.ccq, valueIndex), CType(TemplateProvider.ProcessProject(146480), IconToken.VectorDesigner.SelectionSerializer))
+                        lastCaption.ProcessProject(Me.ccq(valueIndex), CType(TemplateProvider.ProcessProject(146480), IconToken.VectorDesigner.SelectionSerializer))
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(146484), CType(TemplateProvider.ProcessProject(146488), IconToken.VectorDesigner.SelectionSerializer))
                         ServerToken.cis()
                     Next
