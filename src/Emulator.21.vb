@@ -34,12 +34,12 @@ Partial Public NotInheritable Class Emulator
 			Dim writer As New IconToken.VectorDesigner()
 			writer.DeployPackage = TemplateProvider.ProcessProject(131524)
 			Me.bvi.ProcessProject(writer)
-			Dim baseValue As Boolean = writer.ProcessProject(DeploymentStackSelectionSite.ProcessProject(Me.bvj), CType(TemplateProvider.ProcessProject(131528), IconToken.VectorDesigner.SelectionSerializer))
+			Dim baseValue As Boolean = writer.ProcessProject(Me.bvj.Count, CType(TemplateProvider.ProcessProject(131528), IconToken.VectorDesigner.SelectionSerializer))
 			Dim member As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(131532), CType(TemplateProvider.ProcessProject(131536), IconToken.VectorDesigner.SelectionSerializer))
-			Dim localCount As Integer = DeploymentStackSelectionSite.ProcessProject(Me.bvj) - TemplateProvider.ProcessProject(131540)
+			Dim localCount As Integer = Me.bvj.Count - TemplateProvider.ProcessProject(131540)
 			Dim localInitial As Integer = TemplateProvider.ProcessProject(131544)
 			Do While (localInitial <= localCount)
-				EmulatorAttribute.ProcessProject(Me.bvj, localInitial).ProcessProject(writer)
+				Me.bvj(localInitial).ProcessProject(writer)
 				ServerToken.cis()
 				localInitial = (localInitial + TemplateProvider.ProcessProject(131548))
 			Loop
@@ -58,7 +58,7 @@ Partial Public NotInheritable Class Emulator
 			writer.Flush()
 			' The writer is finished with DeployPackage before cmb is read. That result then
 			' replaces bwf of the entry found through lastCaption.
-			ProcessProviderRegistryOptions.ProcessProject(Me.bvh.ProcessProject(TemplateProvider.ProcessProject(131600)).ProcessProject().ProcessProject, Me.lastCaption).bwf = writer.cmb()
+			Me.bvh.ProcessProject(TemplateProvider.ProcessProject(131600)).ProcessProject().ProcessProject.Item(Me.lastCaption).bwf = writer.cmb()
 			Dim expression As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(131604) <> 0)
 		End Sub
 
@@ -88,7 +88,7 @@ Partial Public NotInheritable Class Emulator
 				caption.ProcessProject(TemplateProvider.ProcessProject(148512))
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(148508)
 				Do While (localInitial <= localCount)
-					RegistryList.ProcessProject(Me.lastCaption, caption.ProcessProject(CType(TemplateProvider.ProcessProject(148516), IconToken.DirectoryFactory.TreeNodeSite)))
+					Me.lastCaption.Add(caption.ProcessProject(CType(TemplateProvider.ProcessProject(148516), IconToken.DirectoryFactory.TreeNodeSite)))
 					' Each value read is followed by this call with a fixed argument. It matches
 					' the fixed write that follows each value in ProcessProject(VectorDesigner).
 					caption.ProcessProject(TemplateProvider.ProcessProject(148520))
@@ -122,14 +122,14 @@ Partial Public NotInheritable Class Emulator
 			Public Sub ProcessProject(caption As IconToken.VectorDesigner)
 				' The count is taken from lastCaption at write time, so adding or removing items
 				' keeps the stored count and the entries in step.
-				Dim baseValue As Boolean = caption.ProcessProject(OptionsDesigner.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(148352), IconToken.VectorDesigner.SelectionSerializer))
+				Dim baseValue As Boolean = caption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(148352), IconToken.VectorDesigner.SelectionSerializer))
 				Dim member As Boolean = caption.ProcessProject(TemplateProvider.ProcessProject(148356), CType(TemplateProvider.ProcessProject(148360), IconToken.VectorDesigner.SelectionSerializer))
-				Dim localCount As Integer = OptionsDesigner.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(148364)
+				Dim localCount As Integer = Me.lastCaption.Count - TemplateProvider.ProcessProject(148364)
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(148368)
 				Do While (localInitial <= localCount)
 					' Each item is followed by a fixed write, like every other field here. The
 					' read loop's call after each item relies on that pairing.
-					Dim scope As Boolean = caption.ProcessProject(PathService.ProcessProject(Me.lastCaption, localInitial), CType(TemplateProvider.ProcessProject(148372), IconToken.VectorDesigner.SelectionSerializer))
+					Dim scope As Boolean = caption.ProcessProject(Me.lastCaption(localInitial), CType(TemplateProvider.ProcessProject(148372), IconToken.VectorDesigner.SelectionSerializer))
 					Dim expression As Boolean = caption.ProcessProject(TemplateProvider.ProcessProject(148376), CType(TemplateProvider.ProcessProject(148380), IconToken.VectorDesigner.SelectionSerializer))
 					ServerToken.cis()
 					localInitial = (localInitial + TemplateProvider.ProcessProject(148384))
@@ -170,15 +170,15 @@ Partial Public NotInheritable Class Emulator
 				' cdm and cdn are ReadOnly, so they can only be set here. They are built by
 				' splitting strings and are never read from or written to the save.
 				Dim firstText As String = ServerToken.DeployPackage(AspectResolver.ProcessProject(123604))
-				Dim firstSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(148676))
+				Dim firstSeparators As Char() = New Char(TemplateProvider.ProcessProject(148676) - 1) {}
 				' One slot of the separator array is replaced before the split, so the split uses
 				' this character in place of whatever ResourceStackSelectionSite put there.
 				firstSeparators(TemplateProvider.ProcessProject(148680)) = ChrW(TemplateProvider.ProcessProject(148684))
-				Me.cdm = AssemblyCollection.DeployPackage(firstText, firstSeparators)
+				Me.cdm = firstText.Split(firstSeparators)
 				Dim secondText As String = ServerToken.DeployPackage(AspectResolver.ProcessProject(123870))
-				Dim secondSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(148688))
+				Dim secondSeparators As Char() = New Char(TemplateProvider.ProcessProject(148688) - 1) {}
 				secondSeparators(TemplateProvider.ProcessProject(148692)) = ChrW(TemplateProvider.ProcessProject(148696))
-				Me.cdn = AssemblyCollection.DeployPackage(secondText, secondSeparators)
+				Me.cdn = secondText.Split(secondSeparators)
 				' This is called last, after cdl has been created, because the read loop adds to
 				' cdl.
 				ProcessProject(caption)
@@ -199,7 +199,7 @@ Partial Public NotInheritable Class Emulator
 				Do While (localInitial <= localCount)
 					' Each entry receives its loop index, and the ProcessProject property later
 					' uses that index to choose its name.
-					ProjectInfoSelectionSite.ProcessProject(Me.cdl, New ResourceTable(caption, localInitial))
+					Me.cdl.Add(New ResourceTable(caption, localInitial))
 					ServerToken.cis()
 					localInitial = (localInitial + TemplateProvider.ProcessProject(148616))
 				Loop
@@ -212,12 +212,12 @@ Partial Public NotInheritable Class Emulator
 				Dim localAs2 As Boolean = caption.ProcessProject(TemplateProvider.ProcessProject(148636), CType(TemplateProvider.ProcessProject(148640), IconToken.VectorDesigner.SelectionSerializer))
 				' The count written is the current size of cdl. Each entry then writes its own
 				' three fields.
-				Dim [string] As Boolean = caption.ProcessProject(FormSerializerSelectionSite.ProcessProject(Me.cdl), CType(TemplateProvider.ProcessProject(148644), IconToken.VectorDesigner.SelectionSerializer))
+				Dim [string] As Boolean = caption.ProcessProject(Me.cdl.Count, CType(TemplateProvider.ProcessProject(148644), IconToken.VectorDesigner.SelectionSerializer))
 				Dim catchBlock As Boolean = caption.ProcessProject(TemplateProvider.ProcessProject(148648), CType(TemplateProvider.ProcessProject(148652), IconToken.VectorDesigner.SelectionSerializer))
-				Dim localCount As Integer = FormSerializerSelectionSite.ProcessProject(Me.cdl) - TemplateProvider.ProcessProject(148656)
+				Dim localCount As Integer = Me.cdl.Count - TemplateProvider.ProcessProject(148656)
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(148660)
 				Do While (localInitial <= localCount)
-					ViewSerializer.ProcessProject(Me.cdl, localInitial).ProcessProject(caption)
+					Me.cdl(localInitial).ProcessProject(caption)
 					ServerToken.cis()
 					localInitial = (localInitial + TemplateProvider.ProcessProject(148664))
 				Loop
@@ -313,7 +313,7 @@ Partial Public NotInheritable Class Emulator
 						If (Me.lastCaption = TemplateProvider.ProcessProject(155452)) Then
 							Return AspectResolver.ProcessProject(125730)
 						End If
-						Return AddinInfo.ProcessProject(AspectResolver.ProcessProject(125741), SymbolResolver.ProcessProject(Me.lastCaption))
+						Return String.Concat(AspectResolver.ProcessProject(125741), CStr(Me.lastCaption))
 				End Function
 
 				Public cfs As UInteger
@@ -341,8 +341,8 @@ Partial Public NotInheritable Class Emulator
 			Me.bvn = New List(Of AddinInvoker)()
 			' The block is parsed only when this test on lastCaption passes. Otherwise bvn stays
 			' empty and bvm keeps the value taken from AssistantSetSelectionSite.lastCaption.
-			If (MemoryStreamRegistryOptions.ProcessProject(emulator.ProcessProject(TemplateProvider.ProcessProject(131748)).ProcessProject().ProcessProject, Me.lastCaption)) Then
-				Dim reader As IconToken.DirectoryFactory = ProcessProviderRegistryOptions.ProcessProject(emulator.ProcessProject(TemplateProvider.ProcessProject(131752)).ProcessProject().ProcessProject, Me.lastCaption).ProcessProject(TemplateProvider.ProcessProject(131756) <> 0)
+			If (emulator.ProcessProject(TemplateProvider.ProcessProject(131748)).ProcessProject().ProcessProject.ContainsKey(Me.lastCaption)) Then
+				Dim reader As IconToken.DirectoryFactory = emulator.ProcessProject(TemplateProvider.ProcessProject(131752)).ProcessProject().ProcessProject.Item(Me.lastCaption).ProcessProject(TemplateProvider.ProcessProject(131756) <> 0)
 				reader.DeployPackage = TemplateProvider.ProcessProject(131760)
 				Dim localCount As Integer = reader.ProcessProject(CType(TemplateProvider.ProcessProject(131764), IconToken.DirectoryFactory.TreeNodeSite)) - TemplateProvider.ProcessProject(131768)
 				reader.ProcessProject(TemplateProvider.ProcessProject(131776))
@@ -350,7 +350,7 @@ Partial Public NotInheritable Class Emulator
 				Do While (localInitial <= localCount)
 					' Each AddinInvoker takes its fields from the shared reader in turn, so the
 					' entry layout and the list order must match the data.
-					ContextTypeSelectionSite.ProcessProject(Me.bvn, New AddinInvoker(reader))
+					Me.bvn.Add(New AddinInvoker(reader))
 					ServerToken.cis()
 					localInitial = (localInitial + TemplateProvider.ProcessProject(131780))
 				Loop
@@ -388,19 +388,19 @@ Partial Public NotInheritable Class Emulator
 			End If
 			Dim writer As New IconToken.VectorDesigner()
 			writer.DeployPackage = TemplateProvider.ProcessProject(131708)
-			Dim value As Boolean = writer.ProcessProject(DirectoryResolverRegistryOptions.ProcessProject(Me.bvn), CType(TemplateProvider.ProcessProject(131712), IconToken.VectorDesigner.SelectionSerializer))
+			Dim value As Boolean = writer.ProcessProject(Me.bvn.Count, CType(TemplateProvider.ProcessProject(131712), IconToken.VectorDesigner.SelectionSerializer))
 			Dim firstGenerator As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(131716), CType(TemplateProvider.ProcessProject(131720), IconToken.VectorDesigner.SelectionSerializer))
-			Dim localCount As Integer = DirectoryResolverRegistryOptions.ProcessProject(Me.bvn) - TemplateProvider.ProcessProject(131724)
+			Dim localCount As Integer = Me.bvn.Count - TemplateProvider.ProcessProject(131724)
 			Dim localInitial As Integer = TemplateProvider.ProcessProject(131728)
 			Do While (localInitial <= localCount)
-				BookmarkInvokerRegistryOptions.ProcessProject(Me.bvn, localInitial).ProcessProject(writer)
+				Me.bvn(localInitial).ProcessProject(writer)
 				ServerToken.cis()
 				localInitial = (localInitial + TemplateProvider.ProcessProject(131732))
 			Loop
 			writer.Flush()
 			' The result goes to the entry found through the same lastCaption used when reading,
 			' so the section is written back into the block it came from.
-			ProcessProviderRegistryOptions.ProcessProject(Me.bvm.ProcessProject(TemplateProvider.ProcessProject(131736)).ProcessProject().ProcessProject, Me.lastCaption).bwf = writer.cmb()
+			Me.bvm.ProcessProject(TemplateProvider.ProcessProject(131736)).ProcessProject().ProcessProject.Item(Me.lastCaption).bwf = writer.cmb()
 			Dim expression As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(131740) <> 0)
 		End Sub
 
@@ -430,7 +430,7 @@ Partial Public NotInheritable Class Emulator
 				caption.ProcessProject(TemplateProvider.ProcessProject(148844))
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(148840)
 				Do While (localInitial <= localCount)
-					RegistryList.ProcessProject(Me.cdo, caption.ProcessProject(CType(TemplateProvider.ProcessProject(148848), IconToken.DirectoryFactory.TreeNodeSite)))
+					Me.cdo.Add(caption.ProcessProject(CType(TemplateProvider.ProcessProject(148848), IconToken.DirectoryFactory.TreeNodeSite)))
 					caption.ProcessProject(TemplateProvider.ProcessProject(148852))
 					ServerToken.cis()
 					localInitial = (localInitial + TemplateProvider.ProcessProject(148856))
@@ -452,12 +452,12 @@ Partial Public NotInheritable Class Emulator
 				Dim value As Boolean = caption.ProcessProject(TemplateProvider.ProcessProject(148740), CType(TemplateProvider.ProcessProject(148744), IconToken.VectorDesigner.SelectionSerializer))
 				' The list count is written after the four fields and is taken from cdo at save
 				' time.
-				Dim firstGenerator As Boolean = caption.ProcessProject(OptionsDesigner.ProcessProject(Me.cdo), CType(TemplateProvider.ProcessProject(148748), IconToken.VectorDesigner.SelectionSerializer))
+				Dim firstGenerator As Boolean = caption.ProcessProject(Me.cdo.Count, CType(TemplateProvider.ProcessProject(148748), IconToken.VectorDesigner.SelectionSerializer))
 				Dim entry As Boolean = caption.ProcessProject(TemplateProvider.ProcessProject(148752), CType(TemplateProvider.ProcessProject(148756), IconToken.VectorDesigner.SelectionSerializer))
-				Dim localCount As Integer = OptionsDesigner.ProcessProject(Me.cdo) - TemplateProvider.ProcessProject(148760)
+				Dim localCount As Integer = Me.cdo.Count - TemplateProvider.ProcessProject(148760)
 				Dim localInitial As Integer = TemplateProvider.ProcessProject(148764)
 				Do While (localInitial <= localCount)
-					Dim firstOutput As Boolean = caption.ProcessProject(PathService.ProcessProject(Me.cdo, localInitial), CType(TemplateProvider.ProcessProject(148768), IconToken.VectorDesigner.SelectionSerializer))
+					Dim firstOutput As Boolean = caption.ProcessProject(Me.cdo(localInitial), CType(TemplateProvider.ProcessProject(148768), IconToken.VectorDesigner.SelectionSerializer))
 					Dim propStoreAvailable As Boolean = caption.ProcessProject(TemplateProvider.ProcessProject(148772), CType(TemplateProvider.ProcessProject(148776), IconToken.VectorDesigner.SelectionSerializer))
 					ServerToken.cis()
 					localInitial = (localInitial + TemplateProvider.ProcessProject(148780))
