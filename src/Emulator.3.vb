@@ -15,22 +15,22 @@ Partial Public NotInheritable Class Emulator
 
         Public Shared Sub Checksum()
             Try
-                Dim gameKey As String = ConfigAttributeSelectionSite.lastCaption
+                Dim gameKey As String = Nothing
                 Try
                     Dim LoadGame = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(112386)))
                     If LoadGame IsNot Nothing Then
                         If LoadGame.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(112427))) Then
-                            gameKey = ImageStack.ProcessProject(FileResolver.ProcessProject(), LoadGame.clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(112427))).ProcessProject(TemplateProvider.ProcessProject(122860) <> 0))
+                            gameKey = Global.System.Text.Encoding.UTF8.GetString(LoadGame.clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(112427))).ProcessProject(TemplateProvider.ProcessProject(122860) <> 0))
                         End If
                     End If
                 Catch ex As Exception
-                    gameKey = ConfigAttributeSelectionSite.lastCaption
+                    gameKey = Nothing
                 End Try
 
                 Dim num As Integer = TemplateProvider.ProcessProject(122864)
-                For Each player As Players In DomainCollectionRegistryOptions.ProcessProject(GetType(Players))
+                For Each player As Players In [Enum].GetValues(GetType(Players))
                     Try
-                        Dim LoadInventory = ServerToken.cip(AddinInfo.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(112452)), LineQueue.ProcessProject(cme(player))))
+                        Dim LoadInventory = ServerToken.cip(String.Concat(ServerToken.DeployPackage(AspectResolver.ProcessProject(112452)), cme(player).Trim()))
                         If LoadInventory IsNot Nothing Then
                             num += LoadInventory.ProcessProject.Count
                         End If
@@ -40,26 +40,26 @@ Partial Public NotInheritable Class Emulator
                 Next
                 Dim num3 As Integer = TemplateProvider.ProcessProject(122868)
 
-                For Each player As Players In DomainCollectionRegistryOptions.ProcessProject(GetType(Players))
-                    If Not DeviceListSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(player)) Then
-                        SelectionDesignerSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(player), ActionInvokerSelectionSite.ProcessProject())
+                For Each player As Players In [Enum].GetValues(GetType(Players))
+                    If Not CObj(My.Computer).ProcessProject.x.ContainsKey(CInt(player)) Then
+                        CObj(My.Computer).ProcessProject.x.Add(CInt(player), New Dictionary(Of UInteger, Dictionary(Of UInteger, Integer))())
                         Try
-                            Dim LoadInventory = ServerToken.cip(AddinInfo.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(112452)), LineQueue.ProcessProject(cme(player))))
+                            Dim LoadInventory = ServerToken.cip(String.Concat(ServerToken.DeployPackage(AspectResolver.ProcessProject(112452)), cme(player).Trim()))
                             If LoadInventory IsNot Nothing Then
                                 For Each InventoryItem In LoadInventory.ProcessProject
                                     Dim ItemsOK As Boolean = TemplateProvider.ProcessProject(122876) <> 0
-                                    If TemplateManager.ProcessProject(gameKey) Then
+                                    If String.IsNullOrEmpty(gameKey) Then
                                         ItemsOK = TemplateProvider.ProcessProject(122880) <> 0
-                                    ElseIf DomainLoader.ProcessProject(InventoryItem.Name, AspectResolver.ProcessProject(3868)) Then
-                                        Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(122884))
+                                    ElseIf InventoryItem.Name.Contains(AspectResolver.ProcessProject(3868)) Then
+                                        Dim separators As Char() = New Char(TemplateProvider.ProcessProject(122884) - 1) {}
                                         separators(TemplateProvider.ProcessProject(122888)) = ChrW(TemplateProvider.ProcessProject(122892))
-                                        If DomainLoader.ProcessProject(gameKey, AssemblyCollection.DeployPackage(InventoryItem.Name, separators)(TemplateProvider.ProcessProject(122896))) Then ItemsOK = TemplateProvider.ProcessProject(122900) <> 0
+                                        If gameKey.Contains(InventoryItem.Name.Split(separators)(TemplateProvider.ProcessProject(122896))) Then ItemsOK = TemplateProvider.ProcessProject(122900) <> 0
                                     End If
                                     If ItemsOK Then
                                         Dim reader As IconToken.DirectoryFactory = Nothing
                                         Try
                                             Dim CRC As UInteger
-                                            CRC = ServerToken.cik(PageOptions.ProcessProject(InventoryItem.Name, TemplateProvider.ProcessProject(122904), TemplateProvider.ProcessProject(122908)))
+                                            CRC = ServerToken.cik(InventoryItem.Name.Substring(TemplateProvider.ProcessProject(122904), TemplateProvider.ProcessProject(122908)))
                                             reader = New IconToken.DirectoryFactory(InventoryItem.ProcessProject(TemplateProvider.ProcessProject(122912) <> 0))
                                             reader.DeployPackage = TemplateProvider.ProcessProject(122916)
                                             Dim progNum As UShort = reader.clw(TemplateProvider.ProcessProject(122920))
@@ -68,9 +68,9 @@ Partial Public NotInheritable Class Emulator
                                             Dim expNum As UInteger = reader.clu(TemplateProvider.ProcessProject(122932))
                                             reader.DeployPackage = TemplateProvider.ProcessProject(122936)
                                             Dim newNum As UInteger = reader.clu(TemplateProvider.ProcessProject(122940))
-                                            If Not BitmapAttributeSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(player)), utilsNum) Then DiskQueueSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(player)), utilsNum, EmulatorResolverSelectionSite.ProcessProject())
-                                            If BitmapAttributeSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(player)), utilsNum) Then
-                                                If Not FileLoaderSelectionSite.ProcessProject(IconTableSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(player)), utilsNum), expNum) Then ConfigTreeSelectionSite.ProcessProject(IconTableSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(player)), utilsNum), expNum, newNum)
+                                            If Not CObj(My.Computer).ProcessProject.x(CInt(player)).ContainsKey(utilsNum) Then CObj(My.Computer).ProcessProject.x(CInt(player)).Add(utilsNum, New Dictionary(Of UInteger, Integer)())
+                                            If CObj(My.Computer).ProcessProject.x(CInt(player)).ContainsKey(utilsNum) Then
+                                                If Not DirectCast(CObj(My.Computer).ProcessProject.x(CInt(player))(utilsNum), Global.System.Collections.IDictionary).Contains(expNum) Then CObj(My.Computer).ProcessProject.x(CInt(player))(utilsNum).Add(expNum, newNum)
                                             End If
                                         Catch ex As Exception
                                         End Try
@@ -81,7 +81,7 @@ Partial Public NotInheritable Class Emulator
                                     End If
                                     Try
                                         num3 += TemplateProvider.ProcessProject(122948)
-                                        BookmarkSite.ProcessProject.ProcessProject.ProcessProject(AddinInfo.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(112493)), ServerToken.GenerateConfig(num3, num)), TemplateProvider.ProcessProject(122952), TemplateProvider.ProcessProject(122956), TemplateProvider.ProcessProject(122960) <> 0)
+                                        CObj(My.Computer).ProcessProject.ProcessProject(String.Concat(ServerToken.DeployPackage(AspectResolver.ProcessProject(112493)), ServerToken.GenerateConfig(num3, num)), TemplateProvider.ProcessProject(122952), TemplateProvider.ProcessProject(122956), TemplateProvider.ProcessProject(122960) <> 0)
                                     Catch ex As Exception
                                     End Try
                                     ServerToken.cis()
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class Emulator
                 Return
             End Try
             Try
-                BookmarkSite.ProcessProject.ProcessProject.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(112574)), TemplateProvider.ProcessProject(122968), TemplateProvider.ProcessProject(122972), TemplateProvider.ProcessProject(122976) <> 0)
+                CObj(My.Computer).ProcessProject.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(112574)), TemplateProvider.ProcessProject(122968), TemplateProvider.ProcessProject(122972), TemplateProvider.ProcessProject(122976) <> 0)
             Catch ex As Exception
             End Try
 
@@ -107,9 +107,9 @@ Partial Public NotInheritable Class Emulator
 
 #Region "Pack"
         Public Sub Pack(Optional ByVal reset As Boolean = False)
-            If BitmapCollectionSelectionSite.ProcessProject(bpm) > TemplateProvider.ProcessProject(122980) Then
+            If bpm.Count > TemplateProvider.ProcessProject(122980) Then
                 Dim num As UShort = bpl.Editor.lastCaption
-                Dim header = ProcessProviderRegistryOptions.ProcessProject(bpk.ProcessProject, bpk.ProcessProject(AspectResolver.ProcessProject(82831))).ProcessProject
+                Dim header = bpk.ProcessProject.Item(bpk.ProcessProject(AspectResolver.ProcessProject(82831))).ProcessProject
                 header.DeployPackage = TemplateProvider.ProcessProject(122984)
                 If reset Then
                     Dim test As Boolean = header.ProcessProject(TemplateProvider.ProcessProject(122988) <> 0)
@@ -172,48 +172,48 @@ Partial Public NotInheritable Class Emulator
                 End If
                 Dim data As Byte() = header.cmb()
                 Dim tes As Boolean = header.ProcessProject(TemplateProvider.ProcessProject(123076) <> 0)
-                ProcessProviderRegistryOptions.ProcessProject(bpk.ProcessProject, bpk.ProcessProject(AspectResolver.ProcessProject(82831))).bwf = data
+                bpk.ProcessProject.Item(bpk.ProcessProject(AspectResolver.ProcessProject(82831))).bwf = data
             End If
         End Sub
 #End Region
 
 #Region "Checkpoint Locations"
         Public Function GetLocations() As UInteger()
-            Return ContextResolverSelectionSite.ProcessProject(bpn).ToArray()
+            Return bpn.Keys.ToArray()
         End Function
         Public Function GetCheckpointName(ByVal Location As UInteger) As String
-            If FileInvoker.ProcessProject(bpn, Location) Then
-                Return FileConverter.ProcessProject(bpn, Location)
+            If bpn.ContainsKey(Location) Then
+                Return bpn(Location)
             End If
-            Return ConfigAttributeSelectionSite.lastCaption
+            Return Nothing
         End Function
         Public Function GetCheckpointImage(ByVal Location As UInteger) As Image
             Dim CheckpointName As String = GetCheckpointName(Location)
-            If TemplateManager.ProcessProject(AddinSerializerRegistryOptions.ProcessProject(Location)) = False Then
+            If String.IsNullOrEmpty(CStr(Location)) = False Then
                 Dim fakeOffset As UInteger = ServerToken.cif(CheckpointName)
-                Dim pngLoc As String = AddinInfo.ProcessProject(BuilderDesigner.ProcessProject(WindowType.ProcessProject(fakeOffset, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(123080), ChrW(TemplateProvider.ProcessProject(123084))), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613)))
+                Dim pngLoc As String = String.Concat(fakeOffset.ToString(AspectResolver.ProcessProject(11142)).PadLeft(TemplateProvider.ProcessProject(123080), ChrW(TemplateProvider.ProcessProject(123084))), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613)))
                 Dim BigFile = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(112671)))
                 If BigFile IsNot Nothing Then
                     If BigFile.ProcessProject(pngLoc) Then
                         Dim temp As BuilderSettings.SymbolConverter = BigFile.clo(pngLoc)
                         Dim newSize As Size
-                        ConfigListSelectionSite.ProcessProject(newSize)
+                        newSize = New Size()
                         Return temp.ProcessProject(newSize, TemplateProvider.ProcessProject(123088))
                     End If
                 End If
             End If
-            Return PcitureServiceSelectionSite.lastCaption
+            Return Nothing
         End Function
         Public Function GetItems(ByVal Location As UInteger) As Emulator.StoreLayout.SolutionScope()
-            If AssemblyStreamSelectionSite.ProcessProject(bpm, Location) Then
-                Return TreeNodeDesignerSelectionSite.ProcessProject(ServerInvokerSelectionSite.ProcessProject(bpm, Location)).ToArray()
+            If bpm.ContainsKey(Location) Then
+                Return bpm(Location).Values.ToArray()
             End If
             Return BookmarkLayoutSelectionSite.lastCaption
         End Function
         Public Function GetItemTotal(ByVal Location As UInteger) As Integer
-            If AssemblyStreamSelectionSite.ProcessProject(bpm, Location) Then
+            If bpm.ContainsKey(Location) Then
                 Dim num As Integer = TemplateProvider.ProcessProject(123092)
-                For Each crcList In ServerInvokerSelectionSite.ProcessProject(bpm, Location)
+                For Each crcList In bpm(Location)
                     num += crcList.Value.bxc
                     ServerToken.cis()
                 Next
@@ -223,16 +223,16 @@ Partial Public NotInheritable Class Emulator
         End Function
         Public Function GetLocationValue(ByVal Location As UInteger, Optional ByVal useStats As Boolean = False) As UInteger
             Dim num As UInteger = TemplateProvider.ProcessProject(123100)
-            If BitmapAttributeSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(lastCaption)), Location) Then
+            If CObj(My.Computer).ProcessProject.x(CInt(lastCaption)).ContainsKey(Location) Then
                 If useStats Then
-                    Select Case OutlineManagerSelectionSite.ProcessProject(IconTableSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(lastCaption)), Location))
+                    Select Case CInt(CObj(My.Computer).ProcessProject.x(CInt(lastCaption))(Location))
                         Case TemplateProvider.ProcessProject(123104)
-                            For Each segment In IconTableSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(lastCaption)), Location)
+                            For Each segment In CObj(My.Computer).ProcessProject.x(CInt(lastCaption))(Location)
                                 num += segment.Value
                                 ServerToken.cis()
                             Next
                         Case TemplateProvider.ProcessProject(123108)
-                            For Each segment In IconTableSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(lastCaption)), Location)
+                            For Each segment In CObj(My.Computer).ProcessProject.x(CInt(lastCaption))(Location)
                                 If num = 0 Then
                                     num = segment.Value
                                 ElseIf num > segment.Value Then
@@ -241,9 +241,9 @@ Partial Public NotInheritable Class Emulator
                                 ServerToken.cis()
                             Next
                         Case TemplateProvider.ProcessProject(123112)
-                            Dim results() As UInteger = ActivityStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(123116))
+                            Dim results() As UInteger = New UInteger(TemplateProvider.ProcessProject(123116) - 1) {}
                             Dim resultsNum As Integer = TemplateProvider.ProcessProject(123120)
-                            For Each segment In IconTableSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(lastCaption)), Location)
+                            For Each segment In CObj(My.Computer).ProcessProject.x(CInt(lastCaption))(Location)
                                 results(resultsNum) = segment.Value
                                 resultsNum += TemplateProvider.ProcessProject(123124)
                                 ServerToken.cis()
@@ -253,9 +253,9 @@ Partial Public NotInheritable Class Emulator
                             If num = 0 Then num = results(TemplateProvider.ProcessProject(123132))
                             If num = 0 Then num = results(TemplateProvider.ProcessProject(123136))
                     End Select
-                ElseIf AssemblyStreamSelectionSite.ProcessProject(bpm, Location) Then
-                    For Each crcList In ServerInvokerSelectionSite.ProcessProject(bpm, Location)
-                        If FileLoaderSelectionSite.ProcessProject(IconTableSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(lastCaption)), Location), crcList.Value.bwz) Then num += NetworkTreeSelectionSite.ProcessProject(IconTableSelectionSite.ProcessProject(MenuItemEventArgsSelectionSite.ProcessProject(BookmarkSite.ProcessProject.ProcessProject.x, CInt(lastCaption)), Location), crcList.Value.bwz)
+                ElseIf bpm.ContainsKey(Location) Then
+                    For Each crcList In bpm(Location)
+                        If DirectCast(CObj(My.Computer).ProcessProject.x(CInt(lastCaption))(Location), Global.System.Collections.IDictionary).Contains(crcList.Value.bwz) Then num += CObj(My.Computer).ProcessProject.x(CInt(lastCaption))(Location)(crcList.Value.bwz)
                         ServerToken.cis()
                     Next
                 End If
