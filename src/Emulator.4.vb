@@ -34,9 +34,9 @@ Partial Public NotInheritable Class Emulator
 
                 Public sessionCache As UInteger = TemplateProvider.ProcessProject(149868)
 
-                Private cei As String = ConfigAttributeSelectionSite.lastCaption
+                Private cei As String = Nothing
 
-                Private cej As String = ConfigAttributeSelectionSite.lastCaption
+                Private cej As String = Nothing
 
                 Public Sub New(ByVal reader As IconToken.DirectoryFactory)
                     Me.lastCaption = New ToolbarDictionary(reader.clu(TemplateProvider.ProcessProject(149872)))
@@ -62,17 +62,17 @@ Partial Public NotInheritable Class Emulator
 
                 Public Function ProcessProject() As Integer
                     Dim total As Integer = TemplateProvider.ProcessProject(149632)
-                    If DomainLoader.ProcessProject(Me.cei, AspectResolver.ProcessProject(78774)) Then
+                    If Me.cei.Contains(AspectResolver.ProcessProject(78774)) Then
                         If Me.SecondaryValue > TemplateProvider.ProcessProject(149636) Then
                             total = total + TemplateProvider.ProcessProject(149640)
                         End If
                     End If
-                    If DomainLoader.ProcessProject(Me.cei, AspectResolver.ProcessProject(78777)) Then
+                    If Me.cei.Contains(AspectResolver.ProcessProject(78777)) Then
                         If Me.StoredCount > TemplateProvider.ProcessProject(149644) Then
                             total = total + TemplateProvider.ProcessProject(149648)
                         End If
                     End If
-                    If DomainLoader.ProcessProject(Me.cei, AspectResolver.ProcessProject(78771)) Then
+                    If Me.cei.Contains(AspectResolver.ProcessProject(78771)) Then
                         If Me.PrimaryValue > TemplateProvider.ProcessProject(149652) Then
                             total = total + TemplateProvider.ProcessProject(149656)
                         End If
@@ -85,7 +85,7 @@ Partial Public NotInheritable Class Emulator
 
                 Public Function DeployPackage() As Integer
                     Try
-                        Return ActivatorLayout.ProcessProject(Me.cei, AspectResolver.ProcessProject(35960), "").Count()
+                        Return Me.cei.Replace(AspectResolver.ProcessProject(35960), "").Count()
                     Catch ex As Exception
                     End Try
                     Return TemplateProvider.ProcessProject(149664)
@@ -93,27 +93,27 @@ Partial Public NotInheritable Class Emulator
 
                 Public Function ProcessProject(ByVal index As Integer) As String
                     Try
-                        If PageProvider.ProcessProject(ConfigFactory.ProcessProject(DeploymentContextSelectionSite.ProcessProject(ActivatorLayout.ProcessProject(Me.cei, AspectResolver.ProcessProject(35960), ""), index)), AspectResolver.ProcessProject(78774), TemplateProvider.ProcessProject(149668) <> 0) = 0 Then
+                        If String.Compare(Me.cei.Replace(AspectResolver.ProcessProject(35960), "").Chars(index).ToString(), AspectResolver.ProcessProject(78774), TemplateProvider.ProcessProject(149668) <> 0) = 0 Then
                             Return AspectResolver.ProcessProject(125428)
                         End If
-                        If PageProvider.ProcessProject(ConfigFactory.ProcessProject(DeploymentContextSelectionSite.ProcessProject(ActivatorLayout.ProcessProject(Me.cei, AspectResolver.ProcessProject(35960), ""), index)), AspectResolver.ProcessProject(78777), TemplateProvider.ProcessProject(149672) <> 0) = 0 Then
+                        If String.Compare(Me.cei.Replace(AspectResolver.ProcessProject(35960), "").Chars(index).ToString(), AspectResolver.ProcessProject(78777), TemplateProvider.ProcessProject(149672) <> 0) = 0 Then
                             Return AspectResolver.ProcessProject(125471)
                         End If
-                        If PageProvider.ProcessProject(ConfigFactory.ProcessProject(DeploymentContextSelectionSite.ProcessProject(ActivatorLayout.ProcessProject(Me.cei, AspectResolver.ProcessProject(35960), ""), index)), AspectResolver.ProcessProject(78771), TemplateProvider.ProcessProject(149676) <> 0) = 0 Then
+                        If String.Compare(Me.cei.Replace(AspectResolver.ProcessProject(35960), "").Chars(index).ToString(), AspectResolver.ProcessProject(78771), TemplateProvider.ProcessProject(149676) <> 0) = 0 Then
                             Return AspectResolver.ProcessProject(125520)
                         End If
-                        If PageProvider.ProcessProject(ConfigFactory.ProcessProject(DeploymentContextSelectionSite.ProcessProject(ActivatorLayout.ProcessProject(Me.cei, AspectResolver.ProcessProject(35960), ""), index)), AspectResolver.ProcessProject(78984), TemplateProvider.ProcessProject(149680) <> 0) = 0 Then
+                        If String.Compare(Me.cei.Replace(AspectResolver.ProcessProject(35960), "").Chars(index).ToString(), AspectResolver.ProcessProject(78984), TemplateProvider.ProcessProject(149680) <> 0) = 0 Then
                             Return AspectResolver.ProcessProject(125559)
                         End If
                     Catch ex As Exception
                     End Try
-                    Return ConfigAttributeSelectionSite.lastCaption
+                    Return Nothing
                 End Function
 
                 Public Function cpe(ByVal index As Integer) As Integer
                     Try
-                        Dim ch As Char = DeploymentContextSelectionSite.ProcessProject(ActivatorLayout.ProcessProject(Me.cej, AspectResolver.ProcessProject(18290), ""), index)
-                        Return ImageDesigner.ProcessProject(CommandProviderSelectionSite.ProcessProject(ch))
+                        Dim ch As Char = Me.cej.Replace(AspectResolver.ProcessProject(18290), "").Chars(index)
+                        Return CInt(CStr(ch))
                     Catch ex As Exception
                     End Try
                     Return TemplateProvider.ProcessProject(149684)
@@ -222,39 +222,39 @@ Partial Public NotInheritable Class Emulator
 
             Public Sub New(ByVal owner As Emulator)
                 Me.parent = owner
-                Dim reader As IconToken.DirectoryFactory = ProcessProviderRegistryOptions.ProcessProject(Me.parent.ProcessProject(TemplateProvider.ProcessProject(135852)).ProcessProject().ProcessProject, Me.slotIndex).ProcessProject(TemplateProvider.ProcessProject(135856) <> 0)
+                Dim reader As IconToken.DirectoryFactory = Me.parent.ProcessProject(TemplateProvider.ProcessProject(135852)).ProcessProject().ProcessProject.Item(Me.slotIndex).ProcessProject(TemplateProvider.ProcessProject(135856) <> 0)
                 reader.DeployPackage = TemplateProvider.ProcessProject(135860)
                 Dim lastIndex As Integer = CInt(reader.ProcessProject / TemplateProvider.cga(135864) - TemplateProvider.cga(135872))
                 For i As Integer = TemplateProvider.ProcessProject(135880) To lastIndex Step TemplateProvider.ProcessProject(135896)
-                    MenuItemTableSelectionSite.ProcessProject(Me.flags, reader.clu(TemplateProvider.ProcessProject(135884)), reader.ProcessProject(TemplateProvider.ProcessProject(135888), TemplateProvider.ProcessProject(135892)))
+                    Me.flags.Add(reader.clu(TemplateProvider.ProcessProject(135884)), reader.ProcessProject(TemplateProvider.ProcessProject(135888), TemplateProvider.ProcessProject(135892)))
                     ServerToken.cis()
                 Next
                 reader.ProcessProject(TemplateProvider.ProcessProject(135900) <> 0)
                 Dim lines As Byte()() = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(18786))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(25536))).ProcessProject()
                 Dim j As Integer = TemplateProvider.ProcessProject(135904)
-                While j < ActivatorTreeSelectionSite.ProcessProject(lines)
+                While j < lines.Length
                     Dim line As String = ServerToken.GenerateConfig(lines(j))
-                    If Not TemplateManager.ProcessProject(line) Then
-                        If Not DomainLoader.ProcessProject(line, AspectResolver.ProcessProject(25569)) Then
-                            line = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(line, AspectResolver.ProcessProject(25572), ""), AspectResolver.ProcessProject(25575), "")
-                            If Not TemplateManager.ProcessProject(line) Then
-                                If DomainLoader.ProcessProject(line, AspectResolver.ProcessProject(25578)) Then
-                                    Dim hashSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(135908))
+                    If Not String.IsNullOrEmpty(line) Then
+                        If Not line.Contains(AspectResolver.ProcessProject(25569)) Then
+                            line = line.Replace(AspectResolver.ProcessProject(25572), "").Replace(AspectResolver.ProcessProject(25575), "")
+                            If Not String.IsNullOrEmpty(line) Then
+                                If line.Contains(AspectResolver.ProcessProject(25578)) Then
+                                    Dim hashSeparators As Char() = New Char(TemplateProvider.ProcessProject(135908) - 1) {}
                                     hashSeparators(TemplateProvider.ProcessProject(135912)) = ChrW(TemplateProvider.ProcessProject(135916))
-                                    Dim hash As UInteger = ServerToken.cik(AssemblyCollection.DeployPackage(line, hashSeparators)(TemplateProvider.ProcessProject(135920)))
-                                    Dim nameSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(135924))
+                                    Dim hash As UInteger = ServerToken.cik(line.Split(hashSeparators)(TemplateProvider.ProcessProject(135920)))
+                                    Dim nameSeparators As Char() = New Char(TemplateProvider.ProcessProject(135924) - 1) {}
                                     nameSeparators(TemplateProvider.ProcessProject(135928)) = ChrW(TemplateProvider.ProcessProject(135932))
-                                    Dim name As String = AssemblyCollection.DeployPackage(line, nameSeparators)(TemplateProvider.ProcessProject(135936))
+                                    Dim name As String = line.Split(nameSeparators)(TemplateProvider.ProcessProject(135936))
                                     If Not ServerToken.ProcessProject(name, Me.names) Then
-                                        DeviceTreeSelectionSite.ProcessProject(Me.names, New WindowStack(name), New ToolbarDictionary(hash))
+                                        Me.names.Add(New WindowStack(name), New ToolbarDictionary(hash))
                                     End If
                                     hash = TemplateProvider.ProcessProject(135940)
-                                    name = ConfigAttributeSelectionSite.lastCaption
+                                    name = Nothing
                                 End If
                             End If
                         End If
                     End If
-                    line = ConfigAttributeSelectionSite.lastCaption
+                    line = Nothing
                     ServerToken.cis()
                     j += TemplateProvider.ProcessProject(135944)
                 End While
@@ -271,7 +271,7 @@ Partial Public NotInheritable Class Emulator
                         ServerToken.cis()
                     Next
                     writer.Flush()
-                    ProcessProviderRegistryOptions.ProcessProject(Me.parent.ProcessProject(TemplateProvider.ProcessProject(135800)).ProcessProject().ProcessProject, Me.slotIndex).bwf = writer.cmb()
+                    Me.parent.ProcessProject(TemplateProvider.ProcessProject(135800)).ProcessProject().ProcessProject.Item(Me.slotIndex).bwf = writer.cmb()
                     writer.ProcessProject(TemplateProvider.ProcessProject(135804) <> 0)
                 End If
             End Sub
@@ -285,23 +285,23 @@ Partial Public NotInheritable Class Emulator
             End Function
 
             Public Function ProcessProject(ByVal key As UInteger) As Boolean
-                Return BookmarkDesignerSelectionSite.ProcessProject(Me.flags, key)
+                Return Me.flags.ContainsKey(key)
             End Function
 
             Public Function DeployPackage(ByVal key As UInteger) As Boolean
-                If BookmarkDesignerSelectionSite.ProcessProject(Me.flags, key) Then
-                    Return MenuItemSerializerSelectionSite.ProcessProject(Me.flags, key)(TemplateProvider.ProcessProject(135812)) = TemplateProvider.ProcessProject(135816)
+                If Me.flags.ContainsKey(key) Then
+                    Return Me.flags(key)(TemplateProvider.ProcessProject(135812)) = TemplateProvider.ProcessProject(135816)
                 Else
                     Return TemplateProvider.ProcessProject(135820) <> 0
                 End If
             End Function
 
             Public Function ProcessProject(ByVal key As UInteger, ByVal enabled As Boolean) As Boolean
-                If BookmarkDesignerSelectionSite.ProcessProject(Me.flags, key) Then
+                If Me.flags.ContainsKey(key) Then
                     If enabled Then
-                        MenuItemSerializerSelectionSite.ProcessProject(Me.flags, key)(TemplateProvider.ProcessProject(135824)) = TemplateProvider.ProcessProject(135828)
+                        Me.flags(key)(TemplateProvider.ProcessProject(135824)) = TemplateProvider.ProcessProject(135828)
                     Else
-                        MenuItemSerializerSelectionSite.ProcessProject(Me.flags, key)(TemplateProvider.ProcessProject(135832)) = TemplateProvider.ProcessProject(135836)
+                        Me.flags(key)(TemplateProvider.ProcessProject(135832)) = TemplateProvider.ProcessProject(135836)
                     End If
                     Return TemplateProvider.ProcessProject(135840) <> 0
                 Else
@@ -333,27 +333,27 @@ Partial Public NotInheritable Class Emulator
                 If archive.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(101658))) Then
                     Dim lines As Byte()() = archive.clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(101658))).ProcessProject()
                     Dim i As Integer = TemplateProvider.ProcessProject(124344)
-                    While i < ActivatorTreeSelectionSite.ProcessProject(lines)
+                    While i < lines.Length
                         Dim line As String = ServerToken.GenerateConfig(lines(i))
-                        If Not TemplateManager.ProcessProject(line) Then
-                            line = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(line, AspectResolver.ProcessProject(25572), ""), AspectResolver.ProcessProject(25575), "")
-                            If Not TemplateManager.ProcessProject(line) Then
-                                If Not DomainLoader.ProcessProject(line, AspectResolver.ProcessProject(25569)) Then
-                                    If WindowScope.ProcessProject(line) > TemplateProvider.ProcessProject(124348) Then
-                                        If ServerToken.cig(PageOptions.ProcessProject(line, TemplateProvider.ProcessProject(124352), TemplateProvider.ProcessProject(124356))) Then
-                                            Dim hash As UInteger = ServerToken.cik(PageOptions.ProcessProject(line, TemplateProvider.ProcessProject(124360), TemplateProvider.ProcessProject(124364)))
-                                            Dim name As String = DockingPaneType.ProcessProject(line, TemplateProvider.ProcessProject(124368), TemplateProvider.ProcessProject(124372))
+                        If Not String.IsNullOrEmpty(line) Then
+                            line = line.Replace(AspectResolver.ProcessProject(25572), "").Replace(AspectResolver.ProcessProject(25575), "")
+                            If Not String.IsNullOrEmpty(line) Then
+                                If Not line.Contains(AspectResolver.ProcessProject(25569)) Then
+                                    If line.Length > TemplateProvider.ProcessProject(124348) Then
+                                        If ServerToken.cig(line.Substring(TemplateProvider.ProcessProject(124352), TemplateProvider.ProcessProject(124356))) Then
+                                            Dim hash As UInteger = ServerToken.cik(line.Substring(TemplateProvider.ProcessProject(124360), TemplateProvider.ProcessProject(124364)))
+                                            Dim name As String = line.Substring(TemplateProvider.ProcessProject(124368), TemplateProvider.ProcessProject(124372))
                                             If Not ServerToken.ProcessProject(hash, Me.bqe) Then
-                                                FormStackRegistryOptions.ProcessProject(Me.bqe, New ToolbarDictionary(hash), New WindowStack(name))
+                                                Me.bqe.Add(New ToolbarDictionary(hash), New WindowStack(name))
                                             End If
                                             hash = TemplateProvider.ProcessProject(124376)
-                                            name = ConfigAttributeSelectionSite.lastCaption
+                                            name = Nothing
                                         End If
                                     End If
                                 End If
                             End If
                         End If
-                        line = ConfigAttributeSelectionSite.lastCaption
+                        line = Nothing
                         ServerToken.cis()
                         i += TemplateProvider.ProcessProject(124380)
                     End While
@@ -361,40 +361,40 @@ Partial Public NotInheritable Class Emulator
                 If archive.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(101683))) Then
                     Dim lines2 As Byte()() = archive.clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(101683))).ProcessProject()
                     Dim i2 As Integer = TemplateProvider.ProcessProject(124384)
-                    While i2 < ActivatorTreeSelectionSite.ProcessProject(lines2)
+                    While i2 < lines2.Length
                         Dim line2 As String = ServerToken.GenerateConfig(lines2(i2))
-                        If Not TemplateManager.ProcessProject(line2) Then
-                            line2 = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(line2, AspectResolver.ProcessProject(25572), ""), AspectResolver.ProcessProject(25575), "")
-                            If Not TemplateManager.ProcessProject(line2) Then
-                                If Not DomainLoader.ProcessProject(line2, AspectResolver.ProcessProject(25569)) Then
-                                    If WindowScope.ProcessProject(line2) > TemplateProvider.ProcessProject(124388) Then
-                                        If ServerToken.cig(PageOptions.ProcessProject(line2, TemplateProvider.ProcessProject(124392), TemplateProvider.ProcessProject(124396))) Then
-                                            Dim hash2 As UInteger = ServerToken.cik(PageOptions.ProcessProject(line2, TemplateProvider.ProcessProject(124400), TemplateProvider.ProcessProject(124404)))
-                                            Dim name2 As String = DockingPaneType.ProcessProject(line2, TemplateProvider.ProcessProject(124408), TemplateProvider.ProcessProject(124412))
+                        If Not String.IsNullOrEmpty(line2) Then
+                            line2 = line2.Replace(AspectResolver.ProcessProject(25572), "").Replace(AspectResolver.ProcessProject(25575), "")
+                            If Not String.IsNullOrEmpty(line2) Then
+                                If Not line2.Contains(AspectResolver.ProcessProject(25569)) Then
+                                    If line2.Length > TemplateProvider.ProcessProject(124388) Then
+                                        If ServerToken.cig(line2.Substring(TemplateProvider.ProcessProject(124392), TemplateProvider.ProcessProject(124396))) Then
+                                            Dim hash2 As UInteger = ServerToken.cik(line2.Substring(TemplateProvider.ProcessProject(124400), TemplateProvider.ProcessProject(124404)))
+                                            Dim name2 As String = line2.Substring(TemplateProvider.ProcessProject(124408), TemplateProvider.ProcessProject(124412))
                                             If Not ServerToken.ProcessProject(hash2, Me.firstGenerator) Then
-                                                FormStackRegistryOptions.ProcessProject(Me.firstGenerator, New ToolbarDictionary(hash2), New WindowStack(name2))
+                                                Me.firstGenerator.Add(New ToolbarDictionary(hash2), New WindowStack(name2))
                                             End If
                                             hash2 = TemplateProvider.ProcessProject(124416)
-                                            name2 = ConfigAttributeSelectionSite.lastCaption
+                                            name2 = Nothing
                                         End If
                                     End If
                                 End If
                             End If
                         End If
-                        line2 = ConfigAttributeSelectionSite.lastCaption
+                        line2 = Nothing
                         ServerToken.cis()
                         i2 += TemplateProvider.ProcessProject(124420)
                     End While
                 End If
             End If
             ServerToken.CloneTreeNode()
-            If MemoryStreamRegistryOptions.ProcessProject(owner.ProcessProject(TemplateProvider.ProcessProject(124424)).ProcessProject().ProcessProject, Me.lastCaption) Then
+            If owner.ProcessProject(TemplateProvider.ProcessProject(124424)).ProcessProject().ProcessProject.ContainsKey(Me.lastCaption) Then
                 Me.bqc = owner
-                Dim reader As IconToken.DirectoryFactory = ProcessProviderRegistryOptions.ProcessProject(owner.ProcessProject(TemplateProvider.ProcessProject(124428)).ProcessProject().ProcessProject, Me.lastCaption).ProcessProject(TemplateProvider.ProcessProject(124432) <> 0)
+                Dim reader As IconToken.DirectoryFactory = owner.ProcessProject(TemplateProvider.ProcessProject(124428)).ProcessProject().ProcessProject.Item(Me.lastCaption).ProcessProject(TemplateProvider.ProcessProject(124432) <> 0)
                 reader.DeployPackage = TemplateProvider.ProcessProject(124436)
                 Dim lastIndex As Integer = CInt(reader.ProcessProject / TemplateProvider.cga(124440) - TemplateProvider.cga(124448))
                 For index As Integer = TemplateProvider.ProcessProject(124456) To lastIndex Step TemplateProvider.ProcessProject(124460)
-                    StubHelperSelectionSite.ProcessProject(Me.bqd, index, New StreamFactory(reader, owner, index))
+                    Me.bqd.Add(index, New StreamFactory(reader, owner, index))
                     ServerToken.cis()
                 Next
                 reader.ProcessProject(TemplateProvider.ProcessProject(124464) <> 0)
@@ -407,15 +407,15 @@ Partial Public NotInheritable Class Emulator
             Try
                 Dim archive As BuilderSettings.DockingPaneEditor = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(113503)))
                 If archive IsNot Nothing Then
-                    If archive.ProcessProject(AddinInfo.ProcessProject(ActivatorLayout.ProcessProject(StoreCollection.ProcessProject(name), AspectResolver.ProcessProject(1586), AspectResolver.ProcessProject(3868)), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613)))) Then
-                        Dim entry As BuilderSettings.SymbolConverter = archive.clo(AddinInfo.ProcessProject(ActivatorLayout.ProcessProject(StoreCollection.ProcessProject(name), AspectResolver.ProcessProject(1586), AspectResolver.ProcessProject(3868)), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613))))
-                        ConfigListSelectionSite.ProcessProject(size)
+                    If archive.ProcessProject(String.Concat(name.ToLower().Replace(AspectResolver.ProcessProject(1586), AspectResolver.ProcessProject(3868)), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613)))) Then
+                        Dim entry As BuilderSettings.SymbolConverter = archive.clo(String.Concat(name.ToLower().Replace(AspectResolver.ProcessProject(1586), AspectResolver.ProcessProject(3868)), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613))))
+                        size = New Size()
                         Return entry.ProcessProject(size, TemplateProvider.ProcessProject(124132))
                     End If
                 End If
             Catch ex As Exception
             End Try
-            Return PcitureServiceSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         Public Sub ProcessProject()
@@ -429,21 +429,21 @@ Partial Public NotInheritable Class Emulator
                     ServerToken.cis()
                 Next
                 writer.Flush()
-                ProcessProviderRegistryOptions.ProcessProject(Me.bqc.ProcessProject(TemplateProvider.ProcessProject(124140)).ProcessProject().ProcessProject, Me.lastCaption).bwf = writer.cmb()
+                Me.bqc.ProcessProject(TemplateProvider.ProcessProject(124140)).ProcessProject().ProcessProject.Item(Me.lastCaption).bwf = writer.cmb()
                 writer.ProcessProject(TemplateProvider.ProcessProject(124144) <> 0)
             End If
         End Sub
 
         Public Function ProcessProject(ByVal target As StreamFactory, ByVal text As String) As Boolean
             If target IsNot Nothing Then
-                If TemplateManager.ProcessProject(text) Then
+                If String.IsNullOrEmpty(text) Then
                     text = AspectResolver.ProcessProject(113552)
                 End If
-                Dim value As String = ServerToken.chx(Page.ProcessProject(FileResolver.ProcessProject(), text))
-                If WindowScope.ProcessProject(value) > TemplateProvider.ProcessProject(124148) Then
-                    value = PageOptions.ProcessProject(value, TemplateProvider.ProcessProject(124152), TemplateProvider.ProcessProject(124156))
-                ElseIf WindowScope.ProcessProject(value) < TemplateProvider.ProcessProject(124160) Then
-                    value = ActionSerializerRegistryOptions.ProcessProject(value, TemplateProvider.ProcessProject(124164), ChrW(TemplateProvider.ProcessProject(124168)))
+                Dim value As String = ServerToken.chx(Global.System.Text.Encoding.UTF8.GetBytes(text))
+                If value.Length > TemplateProvider.ProcessProject(124148) Then
+                    value = value.Substring(TemplateProvider.ProcessProject(124152), TemplateProvider.ProcessProject(124156))
+                ElseIf value.Length < TemplateProvider.ProcessProject(124160) Then
+                    value = value.PadRight(TemplateProvider.ProcessProject(124164), ChrW(TemplateProvider.ProcessProject(124168)))
                 End If
                 target.ProcessProject(ServerToken.cih(value))
                 Return TemplateProvider.ProcessProject(124172) <> 0
@@ -453,7 +453,7 @@ Partial Public NotInheritable Class Emulator
         End Function
 
         Public Function cmz() As StreamFactory()
-            Return StreamStackSelectionSite.ProcessProject(Me.bqd).ToArray()
+            Return Me.bqd.Values.ToArray()
         End Function
 
     End Class
