@@ -60,7 +60,7 @@ Partial Public NotInheritable Class Emulator
                     End If
                     ' A 0 result from PageProvider.ProcessProject counts as a name match. The
                     ' first match returns at once, even though the minimum is not finished yet.
-                    If PageProvider.ProcessProject(DockingPaneType.ProcessProject(ServerToken.GetString(partition.NameData), TemplateProvider.ProcessProject(124208), TemplateProvider.ProcessProject(124212)), firstGenerator, TemplateProvider.ProcessProject(124216) <> 0) = 0 Then
+                    If String.Compare(ServerToken.GetString(partition.NameData).Substring(TemplateProvider.ProcessProject(124208), TemplateProvider.ProcessProject(124212)), firstGenerator, TemplateProvider.ProcessProject(124216) <> 0) = 0 Then
                         Return partition
                     End If
                 Next
@@ -262,7 +262,7 @@ Partial Public NotInheritable Class Emulator
 
             For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
-                    If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124260) <> 0) = 0 Then
+                    If String.Compare(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124260) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113906)) Then
                             ' The flag byte is written to firstGenerator only on a match. On no
                             ' match the caller's value is left as passed in.
@@ -287,7 +287,7 @@ Partial Public NotInheritable Class Emulator
 
             For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
-                    If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124272) <> 0) = 0 Then
+                    If String.Compare(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124272) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113923)) Then
                             firstGenerator = partition.Value.Prealloc(TemplateProvider.ProcessProject(124276))
                             Return partition.Value.SizeOfPartition
@@ -308,7 +308,7 @@ Partial Public NotInheritable Class Emulator
 
             For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
-                    If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124284) <> 0) = 0 Then
+                    If String.Compare(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124284) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113804)) Then
                             Return partition.Value.SizeOfPartition
                         End If
@@ -329,7 +329,7 @@ Partial Public NotInheritable Class Emulator
 
             For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
-                    If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124292) <> 0) = 0 Then
+                    If String.Compare(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124292) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113906)) Then
                             partition.Value.SizeOfPartition = firstGenerator
                             partition.Value.Prealloc(TemplateProvider.ProcessProject(124296)) = firstOutput
@@ -350,7 +350,7 @@ Partial Public NotInheritable Class Emulator
 
             For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
-                    If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124308) <> 0) = 0 Then
+                    If String.Compare(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124308) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113923)) Then
                             partition.Value.SizeOfPartition = firstGenerator
                             partition.Value.Prealloc(TemplateProvider.ProcessProject(124312)) = firstOutput
@@ -371,7 +371,7 @@ Partial Public NotInheritable Class Emulator
 
             For Each rsrCurrent In bqc.Editor.SpNmDctnry
                 For Each partition In rsrCurrent.Value
-                    If PageProvider.ProcessProject(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124324) <> 0) = 0 Then
+                    If String.Compare(ServerToken.GetString(partition.Value.HashGroupId), lastCaption, TemplateProvider.ProcessProject(124324) <> 0) = 0 Then
                         If partition.Value.GroupId = ServerToken.GetHash(AspectResolver.ProcessProject(113804)) Then
                             partition.Value.SizeOfPartition = firstGenerator
                             Return TemplateProvider.ProcessProject(124328) <> 0
@@ -396,7 +396,7 @@ Partial Public NotInheritable Class Emulator
             Private firstOutput As UInteger = CUInt(TemplateProvider.ProcessProject(136016))
             Private titleBytes As Byte() = ClientManagerSelectionSite.lastCaption
             Private propStoreAvailable As Byte() = ClientManagerSelectionSite.lastCaption
-            Private hashValues As UInteger() = ActivityStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(136020))
+            Private hashValues As UInteger() = New UInteger(TemplateProvider.ProcessProject(136020) - 1) {}
             Private slotIndex As Integer = TemplateProvider.ProcessProject(136024)
             Private description As String = ""
             Private title As String = ""
@@ -440,7 +440,7 @@ Partial Public NotInheritable Class Emulator
                 ' appended after every entry, including the last, so hashText ends with a
                 ' separator.
                 For index As Integer = TemplateProvider.ProcessProject(136100) To hashValues.Count - TemplateProvider.ProcessProject(136096) Step TemplateProvider.ProcessProject(136112)
-                    hashText &= BuilderDesigner.ProcessProject(hashValues(index).ToString(AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(136104), ChrW(TemplateProvider.ProcessProject(136108))) & AspectResolver.ProcessProject(1586)
+                    hashText &= hashValues(index).ToString(AspectResolver.ProcessProject(11142)).PadLeft(TemplateProvider.ProcessProject(136104), ChrW(TemplateProvider.ProcessProject(136108))) & AspectResolver.ProcessProject(1586)
                 Next
                 ' The header write (Emulator.6.vb) writes these fields under their other names.
                 byj = headerVersion : byk = headerValue : byl = headerBlock : bym = extraBlock : byn = dataValue : byo = titleBytes : byp = hashValues
