@@ -36,7 +36,7 @@ Partial Public NotInheritable Class Emulator
                 Next
             End Sub
             Public Function ProcessProject() As String
-                Return ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(ImageStack.ProcessProject(FileResolver.ProcessProject(), propStoreAvailable), AspectResolver.ProcessProject(25572), ""), ServerToken.DeployPackage(AspectResolver.ProcessProject(123108)), "")
+                Return Global.System.Text.Encoding.UTF8.GetString(propStoreAvailable).Replace(AspectResolver.ProcessProject(25572), "").Replace(ServerToken.DeployPackage(AspectResolver.ProcessProject(123108)), "")
             End Function
             ''' <summary>
             ''' The array is stored by reference. Later changes the caller makes to it show up in
@@ -85,33 +85,33 @@ Partial Public NotInheritable Class Emulator
             ' Dictionaries load '
             Dim lines As Byte()() = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(18786))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(25536))).ProcessProject()
             Dim lineIndex As Integer = TemplateProvider.ProcessProject(124540)
-            While lineIndex < CInt(ActivatorTreeSelectionSite.ProcessProject(lines))
+            While lineIndex < CInt(lines.Length)
                 Dim line As String = ServerToken.GenerateConfig(lines(lineIndex))
-                If Not TemplateManager.ProcessProject(line) Then
-                    If Not DomainLoader.ProcessProject(line, AspectResolver.ProcessProject(3868)) Then
-                        line = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(line, AspectResolver.ProcessProject(25572), ""), AspectResolver.ProcessProject(25575), "")
-                        If Not TemplateManager.ProcessProject(line) Then
-                            If DomainLoader.ProcessProject(line, AspectResolver.ProcessProject(25578)) Then
+                If Not String.IsNullOrEmpty(line) Then
+                    If Not line.Contains(AspectResolver.ProcessProject(3868)) Then
+                        line = line.Replace(AspectResolver.ProcessProject(25572), "").Replace(AspectResolver.ProcessProject(25575), "")
+                        If Not String.IsNullOrEmpty(line) Then
+                            If line.Contains(AspectResolver.ProcessProject(25578)) Then
                                 Dim idText As String = line
-                                Dim idSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(124544))
+                                Dim idSeparators As Char() = New Char(TemplateProvider.ProcessProject(124544) - 1) {}
                                 idSeparators(TemplateProvider.ProcessProject(124548)) = ChrW(TemplateProvider.ProcessProject(124552))
-                                Dim id As UInteger = ServerToken.cik(AssemblyCollection.DeployPackage(idText, idSeparators)(TemplateProvider.ProcessProject(124556)))
+                                Dim id As UInteger = ServerToken.cik(idText.Split(idSeparators)(TemplateProvider.ProcessProject(124556)))
                                 Dim titleText As String = line
-                                Dim titleSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(124560))
+                                Dim titleSeparators As Char() = New Char(TemplateProvider.ProcessProject(124560) - 1) {}
                                 titleSeparators(TemplateProvider.ProcessProject(124564)) = ChrW(TemplateProvider.ProcessProject(124568))
-                                Dim title As String = ActivatorLayout.ProcessProject(AssemblyCollection.DeployPackage(titleText, titleSeparators)(TemplateProvider.ProcessProject(124572)), AspectResolver.ProcessProject(25569), "")
+                                Dim title As String = titleText.Split(titleSeparators)(TemplateProvider.ProcessProject(124572)).Replace(AspectResolver.ProcessProject(25569), "")
                                 ' When an id appears twice, the first title is kept and later
                                 ' lines with that id are ignored.
                                 If Not ServerToken.ProcessProject(id, titles) Then
-                                    FormStackRegistryOptions.ProcessProject(titles, New ToolbarDictionary(id), New WindowStack(title))
+                                    titles.Add(New ToolbarDictionary(id), New WindowStack(title))
                                 End If
                                 id = CUInt(TemplateProvider.ProcessProject(124576))
-                                title = ConfigAttributeSelectionSite.lastCaption
+                                title = Nothing
                             End If
                         End If
                     End If
                 End If
-                line = ConfigAttributeSelectionSite.lastCaption
+                line = Nothing
                 ServerToken.cis()
                 lineIndex += TemplateProvider.ProcessProject(124580)
             End While
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class Emulator
             Try
                 ' cnh opens the same entry through the same fileIndex, so loading and saving
                 ' always address one entry.
-                reader = ProcessProviderRegistryOptions.ProcessProject(SolutionSettingsRegistryOptions.ProcessProject(owner.axn, TemplateProvider.ProcessProject(124584)).ProcessProject().ProcessProject, fileIndex).ProcessProject(TemplateProvider.ProcessProject(124588) <> 0)
+                reader = owner.axn(TemplateProvider.ProcessProject(124584)).ProcessProject().ProcessProject.Item(fileIndex).ProcessProject(TemplateProvider.ProcessProject(124588) <> 0)
                 reader.DeployPackage = TemplateProvider.ProcessProject(124592)
                 ' The record count comes from integer division, so any remainder left after the
                 ' last whole record is not read.
@@ -152,7 +152,7 @@ Partial Public NotInheritable Class Emulator
                     Next
                     ' A category is only added after all its fields are read. A record that throws
                     ' part way is dropped, and the ones before it are kept.
-                    EditorListSelectionSite.ProcessProject(categories, item)
+                    categories.Add(item)
                     ServerToken.cis()
                 Next
                 ' This is reached only when the whole loop finishes. A load that throws keeps the
@@ -171,16 +171,16 @@ Partial Public NotInheritable Class Emulator
         End Sub
         Public ReadOnly Property TitleIds As ToolbarDictionary()
             Get
-                Return ClientSerializerRegistryOptions.ProcessProject(titles).ToArray()
+                Return titles.Keys.ToArray()
             End Get
         End Property
         Public ReadOnly Property TitleNames As WindowStack()
             Get
-                Return MenuInvokerRegistryOptions.ProcessProject(titles).ToArray()
+                Return titles.Values.ToArray()
             End Get
         End Property
         Public Function ProcessProject() As Emulator.MenuLoader.ProcessTree()
-            Return VectorTypeSelectionSite.ProcessProject(categories)
+            Return categories.ToArray()
         End Function
         ''' <summary>
         ''' Writes back only byx, bzb and bzc for each category, at the places recorded when they
@@ -190,24 +190,24 @@ Partial Public NotInheritable Class Emulator
         Public Sub cnh()
             If parent_Emu IsNot Nothing Then
                 ' Saves Categories '
-                Dim writer As IconToken.VectorDesigner = ProcessProviderRegistryOptions.ProcessProject(SolutionSettingsRegistryOptions.ProcessProject(parent_Emu.axn, TemplateProvider.ProcessProject(124468)).ProcessProject().ProcessProject, fileIndex).ProcessProject()
+                Dim writer As IconToken.VectorDesigner = parent_Emu.axn(TemplateProvider.ProcessProject(124468)).ProcessProject().ProcessProject.Item(fileIndex).ProcessProject()
                 writer.DeployPackage = TemplateProvider.ProcessProject(124472)
                 Dim saveError As System.Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
                 Try
-                    For i As Integer = TemplateProvider.ProcessProject(124480) To FileSerializerSelectionSite.ProcessProject(categories) - TemplateProvider.ProcessProject(124476) Step TemplateProvider.ProcessProject(124508)
+                    For i As Integer = TemplateProvider.ProcessProject(124480) To categories.Count - TemplateProvider.ProcessProject(124476) Step TemplateProvider.ProcessProject(124508)
                         ' Each category moves the writer back to its own recorded place. Writing
                         ' the categories in a different order still lands each field at its
                         ' original place.
-                        writer.DeployPackage = LineCollectionSelectionSite.ProcessProject(categories, i).byw
-                        Dim idWritten As Boolean = writer.ProcessProject(LineCollectionSelectionSite.ProcessProject(categories, i).byx.ProcessProject(), CType(TemplateProvider.ProcessProject(124484), IconToken.VectorDesigner.SelectionSerializer))
-                        writer.DeployPackage = LineCollectionSelectionSite.ProcessProject(categories, i).bza
+                        writer.DeployPackage = categories(i).byw
+                        Dim idWritten As Boolean = writer.ProcessProject(categories(i).byx.ProcessProject(), CType(TemplateProvider.ProcessProject(124484), IconToken.VectorDesigner.SelectionSerializer))
+                        writer.DeployPackage = categories(i).bza
                         ' Written as held in the category, even if the number of entries in bzc
                         ' differs from it.
-                        Dim countWritten As Boolean = writer.ProcessProject(LineCollectionSelectionSite.ProcessProject(categories, i).bzb, CType(TemplateProvider.ProcessProject(124488), IconToken.VectorDesigner.SelectionSerializer))
+                        Dim countWritten As Boolean = writer.ProcessProject(categories(i).bzb, CType(TemplateProvider.ProcessProject(124488), IconToken.VectorDesigner.SelectionSerializer))
                         ' Always writes bzc.Count() values, matching the fixed number read during
                         ' loading.
-                        For ii As Integer = TemplateProvider.ProcessProject(124496) To LineCollectionSelectionSite.ProcessProject(categories, i).bzc.Count() - TemplateProvider.ProcessProject(124492) Step TemplateProvider.ProcessProject(124504)
-                            Dim fileWritten As Boolean = writer.ProcessProject(LineCollectionSelectionSite.ProcessProject(categories, i).bzc(ii), CType(TemplateProvider.ProcessProject(124500), IconToken.VectorDesigner.SelectionSerializer))
+                        For ii As Integer = TemplateProvider.ProcessProject(124496) To categories(i).bzc.Count() - TemplateProvider.ProcessProject(124492) Step TemplateProvider.ProcessProject(124504)
+                            Dim fileWritten As Boolean = writer.ProcessProject(categories(i).bzc(ii), CType(TemplateProvider.ProcessProject(124500), IconToken.VectorDesigner.SelectionSerializer))
                             ServerToken.cis()
                         Next
                         ServerToken.cis()
@@ -216,7 +216,7 @@ Partial Public NotInheritable Class Emulator
                     ' assigned to the entry.
                     writer.Flush()
                     ' Save Categories '
-                    ProcessProviderRegistryOptions.ProcessProject(SolutionSettingsRegistryOptions.ProcessProject(parent_Emu.axn, TemplateProvider.ProcessProject(124512)).ProcessProject().ProcessProject, fileIndex).bwf = writer.cmb()
+                    parent_Emu.axn(TemplateProvider.ProcessProject(124512)).ProcessProject().ProcessProject.Item(fileIndex).bwf = writer.cmb()
                 Catch ex As Exception
                     saveError = System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
                 End Try
@@ -237,7 +237,7 @@ Partial Public NotInheritable Class Emulator
             If ServerToken.ProcessProject(id, titles) Then
                 title = ServerToken.cja(id, titles).ProcessProject()
             Else
-                title = ConfigAttributeSelectionSite.lastCaption
+                title = Nothing
             End If
             Return title
         End Function
@@ -247,7 +247,7 @@ Partial Public NotInheritable Class Emulator
         ''' </summary>
         Public Function cni(ByVal id As UInteger) As Image
             Dim library As BuilderSettings.DockingPaneEditor = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(25487)))
-            Dim value As Image = PcitureServiceSelectionSite.lastCaption
+            Dim value As Image = Nothing
             Dim path As String
             Dim iconSize As Size = Nothing
             ' Attemp to retreive the image '
@@ -257,17 +257,17 @@ Partial Public NotInheritable Class Emulator
                     path = ServerToken.cja(id, titles).ProcessProject()
                     ' For ids whose formatted text passes this comparison, part of the title is
                     ' removed before the asset name is built from it.
-                    If PageProvider.ProcessProject(BuilderDesigner.ProcessProject(WindowType.ProcessProject(id, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(124520), ChrW(TemplateProvider.ProcessProject(124524))), AspectResolver.ProcessProject(25581), TemplateProvider.ProcessProject(124528) <> 0) = 0 Then
-                        path = ActivatorLayout.ProcessProject(path, AspectResolver.ProcessProject(25598), "")
+                    If String.Compare(id.ToString(AspectResolver.ProcessProject(11142)).PadLeft(TemplateProvider.ProcessProject(124520), ChrW(TemplateProvider.ProcessProject(124524))), AspectResolver.ProcessProject(25581), TemplateProvider.ProcessProject(124528) <> 0) = 0 Then
+                        path = path.Replace(AspectResolver.ProcessProject(25598), "")
                     End If
                     ' The name built here must stay identical to the one on the next line.
                     ' Otherwise the existence check and the fetch would look up different assets.
-                    If library.ProcessProject(AddinInfo.ProcessProject(ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(StoreCollection.ProcessProject(path), AspectResolver.ProcessProject(19403), ""), AspectResolver.ProcessProject(19406), ""), AspectResolver.ProcessProject(1586), AspectResolver.ProcessProject(3868)), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613)))) Then
-                        Dim symbol As BuilderSettings.SymbolConverter = library.clo(AddinInfo.ProcessProject(ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(StoreCollection.ProcessProject(path), AspectResolver.ProcessProject(19403), ""), AspectResolver.ProcessProject(19406), ""), AspectResolver.ProcessProject(1586), AspectResolver.ProcessProject(3868)), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613))))
-                        ConfigListSelectionSite.ProcessProject(iconSize)
+                    If library.ProcessProject(String.Concat(path.ToLower().Replace(AspectResolver.ProcessProject(19403), "").Replace(AspectResolver.ProcessProject(19406), "").Replace(AspectResolver.ProcessProject(1586), AspectResolver.ProcessProject(3868)), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613)))) Then
+                        Dim symbol As BuilderSettings.SymbolConverter = library.clo(String.Concat(path.ToLower().Replace(AspectResolver.ProcessProject(19403), "").Replace(AspectResolver.ProcessProject(19406), "").Replace(AspectResolver.ProcessProject(1586), AspectResolver.ProcessProject(3868)), ServerToken.DeployPackage(AspectResolver.ProcessProject(25613))))
+                        iconSize = New Size()
                         value = symbol.ProcessProject(iconSize, TemplateProvider.ProcessProject(124532))
                     End If
-                    path = ConfigAttributeSelectionSite.lastCaption
+                    path = Nothing
                 End If
             End If
             Return value
@@ -295,7 +295,7 @@ Partial Public NotInheritable Class Emulator
             ''' that size as the file count.
             ''' </summary>
             Public Sub New()
-                bzc = ActivityStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(136116))
+                bzc = New UInteger(TemplateProvider.ProcessProject(136116) - 1) {}
             End Sub
         End Class
     End Class
