@@ -73,32 +73,32 @@ Partial Public NotInheritable Class Emulator
                 ' up to the original bound. That includes changes made by anything that runs
                 ' during the DoEvents call. With a positive step and an upper bound below the
                 ' start, the body never runs and only the size and its separator pair are written.
-                Dim ok13 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(requestSites), TemplateProvider.ProcessProject(124844))
+                Dim ok13 As Boolean = writer.ProcessProject(requestSites.Count, TemplateProvider.ProcessProject(124844))
                 Dim ok14 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124848), TemplateProvider.ProcessProject(124852))
                 ' The last index is the written size less a fixed amount, so this range follows
                 ' the list's own size, unlike the two fixed-range loops above.
-                For index As Integer = TemplateProvider.ProcessProject(124860) To OptionsDesigner.ProcessProject(requestSites) - TemplateProvider.ProcessProject(124856) Step TemplateProvider.ProcessProject(124876)
+                For index As Integer = TemplateProvider.ProcessProject(124860) To requestSites.Count - TemplateProvider.ProcessProject(124856) Step TemplateProvider.ProcessProject(124876)
                     ' Each element is fetched through PathService by index and followed by its own
                     ' separator pair, so every element costs two calls.
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(requestSites, index), TemplateProvider.ProcessProject(124864))
+                    Dim itemWritten As Boolean = writer.ProcessProject(requestSites(index), TemplateProvider.ProcessProject(124864))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124868), TemplateProvider.ProcessProject(124872))
                     ServerToken.DoEvents()
                 Next
 
-                Dim ok15 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(referralSites), TemplateProvider.ProcessProject(124880))
+                Dim ok15 As Boolean = writer.ProcessProject(referralSites.Count, TemplateProvider.ProcessProject(124880))
                 Dim ok16 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124884), TemplateProvider.ProcessProject(124888))
-                For index As Integer = TemplateProvider.ProcessProject(124896) To OptionsDesigner.ProcessProject(referralSites) - TemplateProvider.ProcessProject(124892) Step TemplateProvider.ProcessProject(124912)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(referralSites, index), TemplateProvider.ProcessProject(124900))
+                For index As Integer = TemplateProvider.ProcessProject(124896) To referralSites.Count - TemplateProvider.ProcessProject(124892) Step TemplateProvider.ProcessProject(124912)
+                    Dim itemWritten As Boolean = writer.ProcessProject(referralSites(index), TemplateProvider.ProcessProject(124900))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124904), TemplateProvider.ProcessProject(124908))
                     ServerToken.DoEvents()
                 Next
 
                 bti.ProcessProject(writer)
 
-                Dim ok17 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(firstOutput), TemplateProvider.ProcessProject(124916))
+                Dim ok17 As Boolean = writer.ProcessProject(firstOutput.Count, TemplateProvider.ProcessProject(124916))
                 Dim ok18 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124920), TemplateProvider.ProcessProject(124924))
-                For index As Integer = TemplateProvider.ProcessProject(124932) To OptionsDesigner.ProcessProject(firstOutput) - TemplateProvider.ProcessProject(124928) Step TemplateProvider.ProcessProject(124948)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(firstOutput, index), TemplateProvider.ProcessProject(124936))
+                For index As Integer = TemplateProvider.ProcessProject(124932) To firstOutput.Count - TemplateProvider.ProcessProject(124928) Step TemplateProvider.ProcessProject(124948)
+                    Dim itemWritten As Boolean = writer.ProcessProject(firstOutput(index), TemplateProvider.ProcessProject(124936))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124940), TemplateProvider.ProcessProject(124944))
                     ServerToken.DoEvents()
                 Next
@@ -106,34 +106,34 @@ Partial Public NotInheritable Class Emulator
                 Dim ok19 As Boolean = writer.ProcessProject(currentProperty, TemplateProvider.ProcessProject(124952))
                 Dim ok20 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124956), TemplateProvider.ProcessProject(124960))
 
-                Dim ok21 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(propStoreAvailable), TemplateProvider.ProcessProject(124964))
+                Dim ok21 As Boolean = writer.ProcessProject(propStoreAvailable.Count, TemplateProvider.ProcessProject(124964))
                 Dim ok22 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124968), TemplateProvider.ProcessProject(124972))
-                For index As Integer = TemplateProvider.ProcessProject(124980) To OptionsDesigner.ProcessProject(propStoreAvailable) - TemplateProvider.ProcessProject(124976) Step TemplateProvider.ProcessProject(124996)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(propStoreAvailable, index), TemplateProvider.ProcessProject(124984))
+                For index As Integer = TemplateProvider.ProcessProject(124980) To propStoreAvailable.Count - TemplateProvider.ProcessProject(124976) Step TemplateProvider.ProcessProject(124996)
+                    Dim itemWritten As Boolean = writer.ProcessProject(propStoreAvailable(index), TemplateProvider.ProcessProject(124984))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(124988), TemplateProvider.ProcessProject(124992))
                     ServerToken.DoEvents()
                 Next
 
-                Dim ok23 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(wrapperMap), TemplateProvider.ProcessProject(125000))
+                Dim ok23 As Boolean = writer.ProcessProject(wrapperMap.Count, TemplateProvider.ProcessProject(125000))
                 Dim ok24 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125004), TemplateProvider.ProcessProject(125008))
-                For index As Integer = TemplateProvider.ProcessProject(125016) To OptionsDesigner.ProcessProject(wrapperMap) - TemplateProvider.ProcessProject(125012) Step TemplateProvider.ProcessProject(125032)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(wrapperMap, index), TemplateProvider.ProcessProject(125020))
+                For index As Integer = TemplateProvider.ProcessProject(125016) To wrapperMap.Count - TemplateProvider.ProcessProject(125012) Step TemplateProvider.ProcessProject(125032)
+                    Dim itemWritten As Boolean = writer.ProcessProject(wrapperMap(index), TemplateProvider.ProcessProject(125020))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125024), TemplateProvider.ProcessProject(125028))
                     ServerToken.DoEvents()
                 Next
 
-                Dim ok25 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(lineDisposed), TemplateProvider.ProcessProject(125036))
+                Dim ok25 As Boolean = writer.ProcessProject(lineDisposed.Count, TemplateProvider.ProcessProject(125036))
                 Dim ok26 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125040), TemplateProvider.ProcessProject(125044))
-                For index As Integer = TemplateProvider.ProcessProject(125052) To OptionsDesigner.ProcessProject(lineDisposed) - TemplateProvider.ProcessProject(125048) Step TemplateProvider.ProcessProject(125068)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(lineDisposed, index), TemplateProvider.ProcessProject(125056))
+                For index As Integer = TemplateProvider.ProcessProject(125052) To lineDisposed.Count - TemplateProvider.ProcessProject(125048) Step TemplateProvider.ProcessProject(125068)
+                    Dim itemWritten As Boolean = writer.ProcessProject(lineDisposed(index), TemplateProvider.ProcessProject(125056))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125060), TemplateProvider.ProcessProject(125064))
                     ServerToken.DoEvents()
                 Next
 
-                Dim ok27 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(parentQuery), TemplateProvider.ProcessProject(125072))
+                Dim ok27 As Boolean = writer.ProcessProject(parentQuery.Count, TemplateProvider.ProcessProject(125072))
                 Dim ok28 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125076), TemplateProvider.ProcessProject(125080))
-                For index As Integer = TemplateProvider.ProcessProject(125088) To OptionsDesigner.ProcessProject(parentQuery) - TemplateProvider.ProcessProject(125084) Step TemplateProvider.ProcessProject(125104)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(parentQuery, index), TemplateProvider.ProcessProject(125092))
+                For index As Integer = TemplateProvider.ProcessProject(125088) To parentQuery.Count - TemplateProvider.ProcessProject(125084) Step TemplateProvider.ProcessProject(125104)
+                    Dim itemWritten As Boolean = writer.ProcessProject(parentQuery(index), TemplateProvider.ProcessProject(125092))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125096), TemplateProvider.ProcessProject(125100))
                     ServerToken.DoEvents()
                 Next
@@ -148,12 +148,12 @@ Partial Public NotInheritable Class Emulator
                 ' This list is sized through GroupDictionarySelectionSite rather than
                 ' OptionsDesigner. Its elements write themselves: the loop adds no separator of
                 ' its own, so each element decides how many entries it produces.
-                Dim ok35 As Boolean = writer.ProcessProject(GroupDictionarySelectionSite.ProcessProject(bte), TemplateProvider.ProcessProject(125144))
+                Dim ok35 As Boolean = writer.ProcessProject(bte.Count, TemplateProvider.ProcessProject(125144))
                 Dim ok36 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125148), TemplateProvider.ProcessProject(125152))
-                For index As Integer = TemplateProvider.ProcessProject(125160) To GroupDictionarySelectionSite.ProcessProject(bte) - TemplateProvider.ProcessProject(125156) Step TemplateProvider.ProcessProject(125164)
+                For index As Integer = TemplateProvider.ProcessProject(125160) To bte.Count - TemplateProvider.ProcessProject(125156) Step TemplateProvider.ProcessProject(125164)
                     ' One element is fetched per index and told to write itself; a shorter list
                     ' than the size read above makes this lookup fail part-way.
-                    ProjectDictionarySelectionSite.ProcessProject(bte, index).ProcessProject(writer)
+                    bte(index).ProcessProject(writer)
                     ServerToken.DoEvents()
                 Next
 
@@ -171,19 +171,19 @@ Partial Public NotInheritable Class Emulator
                 ' Same self-writing pattern as menuColumns. redirectSites is sized through
                 ' EditorLayoutRegistryOptions and its elements are fetched through
                 ' GroupStreamRegistryOptions.
-                Dim ok37 As Boolean = writer.ProcessProject(EditorLayoutRegistryOptions.ProcessProject(bsw), TemplateProvider.ProcessProject(125168))
+                Dim ok37 As Boolean = writer.ProcessProject(bsw.Count, TemplateProvider.ProcessProject(125168))
                 Dim ok38 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125172), TemplateProvider.ProcessProject(125176))
-                For index As Integer = TemplateProvider.ProcessProject(125184) To EditorLayoutRegistryOptions.ProcessProject(bsw) - TemplateProvider.ProcessProject(125180) Step TemplateProvider.ProcessProject(125188)
-                    GroupStreamRegistryOptions.ProcessProject(bsw, index).ProcessProject(writer)
+                For index As Integer = TemplateProvider.ProcessProject(125184) To bsw.Count - TemplateProvider.ProcessProject(125180) Step TemplateProvider.ProcessProject(125188)
+                    bsw(index).ProcessProject(writer)
                     ServerToken.DoEvents()
                 Next
 
                 ' Same self-writing pattern. metadataSites is sized through MenuItemDesigner and
                 ' its elements are fetched through MenuContext.
-                Dim ok39 As Boolean = writer.ProcessProject(MenuItemDesigner.ProcessProject(bsv), TemplateProvider.ProcessProject(125192))
+                Dim ok39 As Boolean = writer.ProcessProject(bsv.Count, TemplateProvider.ProcessProject(125192))
                 Dim ok40 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125196), TemplateProvider.ProcessProject(125200))
-                For index As Integer = TemplateProvider.ProcessProject(125208) To MenuItemDesigner.ProcessProject(bsv) - TemplateProvider.ProcessProject(125204) Step TemplateProvider.ProcessProject(125212)
-                    MenuContext.ProcessProject(bsv, index).ProcessProject(writer)
+                For index As Integer = TemplateProvider.ProcessProject(125208) To bsv.Count - TemplateProvider.ProcessProject(125204) Step TemplateProvider.ProcessProject(125212)
+                    bsv(index).ProcessProject(writer)
                     ServerToken.DoEvents()
                 Next
 
@@ -223,10 +223,10 @@ Partial Public NotInheritable Class Emulator
 
                 ' Same size-then-elements layout as requestSites. The written size bounds the
                 ' loop, so definitionsStack must not change until the loop ends.
-                Dim ok61 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(definitionsStack), TemplateProvider.ProcessProject(125344))
+                Dim ok61 As Boolean = writer.ProcessProject(definitionsStack.Count, TemplateProvider.ProcessProject(125344))
                 Dim ok62 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125348), TemplateProvider.ProcessProject(125352))
-                For index As Integer = TemplateProvider.ProcessProject(125360) To OptionsDesigner.ProcessProject(definitionsStack) - TemplateProvider.ProcessProject(125356) Step TemplateProvider.ProcessProject(125376)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(definitionsStack, index), TemplateProvider.ProcessProject(125364))
+                For index As Integer = TemplateProvider.ProcessProject(125360) To definitionsStack.Count - TemplateProvider.ProcessProject(125356) Step TemplateProvider.ProcessProject(125376)
+                    Dim itemWritten As Boolean = writer.ProcessProject(definitionsStack(index), TemplateProvider.ProcessProject(125364))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125368), TemplateProvider.ProcessProject(125372))
                     ServerToken.DoEvents()
                 Next
@@ -238,10 +238,10 @@ Partial Public NotInheritable Class Emulator
                 Dim ok67 As Boolean = writer.ProcessProject(activeName, TemplateProvider.ProcessProject(125404))
                 Dim ok68 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125408), TemplateProvider.ProcessProject(125412))
 
-                Dim ok69 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(columnWidths), TemplateProvider.ProcessProject(125416))
+                Dim ok69 As Boolean = writer.ProcessProject(columnWidths.Count, TemplateProvider.ProcessProject(125416))
                 Dim ok70 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125420), TemplateProvider.ProcessProject(125424))
-                For index As Integer = TemplateProvider.ProcessProject(125432) To OptionsDesigner.ProcessProject(columnWidths) - TemplateProvider.ProcessProject(125428) Step TemplateProvider.ProcessProject(125448)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(columnWidths, index), TemplateProvider.ProcessProject(125436))
+                For index As Integer = TemplateProvider.ProcessProject(125432) To columnWidths.Count - TemplateProvider.ProcessProject(125428) Step TemplateProvider.ProcessProject(125448)
+                    Dim itemWritten As Boolean = writer.ProcessProject(columnWidths(index), TemplateProvider.ProcessProject(125436))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125440), TemplateProvider.ProcessProject(125444))
                     ServerToken.DoEvents()
                 Next
@@ -274,10 +274,10 @@ Partial Public NotInheritable Class Emulator
 
                 Dim ok79 As Boolean = writer.ProcessProject(idID, TemplateProvider.ProcessProject(125508))
                 Dim ok80 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125512), TemplateProvider.ProcessProject(125516))
-                Dim ok81 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(titleNames), TemplateProvider.ProcessProject(125520))
+                Dim ok81 As Boolean = writer.ProcessProject(titleNames.Count, TemplateProvider.ProcessProject(125520))
                 Dim ok82 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125524), TemplateProvider.ProcessProject(125528))
-                For index As Integer = TemplateProvider.ProcessProject(125536) To OptionsDesigner.ProcessProject(titleNames) - TemplateProvider.ProcessProject(125532) Step TemplateProvider.ProcessProject(125552)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(titleNames, index), TemplateProvider.ProcessProject(125540))
+                For index As Integer = TemplateProvider.ProcessProject(125536) To titleNames.Count - TemplateProvider.ProcessProject(125532) Step TemplateProvider.ProcessProject(125552)
+                    Dim itemWritten As Boolean = writer.ProcessProject(titleNames(index), TemplateProvider.ProcessProject(125540))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125544), TemplateProvider.ProcessProject(125548))
                     ServerToken.DoEvents()
                 Next
@@ -300,10 +300,10 @@ Partial Public NotInheritable Class Emulator
 
                 brz.ProcessProject(writer)
                 ifStack.ProcessProject(writer)
-                Dim ok91 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(stacksSites), TemplateProvider.ProcessProject(125612))
+                Dim ok91 As Boolean = writer.ProcessProject(stacksSites.Count, TemplateProvider.ProcessProject(125612))
                 Dim ok92 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125616), TemplateProvider.ProcessProject(125620))
-                For index As Integer = TemplateProvider.ProcessProject(125628) To OptionsDesigner.ProcessProject(stacksSites) - TemplateProvider.ProcessProject(125624) Step TemplateProvider.ProcessProject(125644)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(stacksSites, index), TemplateProvider.ProcessProject(125632))
+                For index As Integer = TemplateProvider.ProcessProject(125628) To stacksSites.Count - TemplateProvider.ProcessProject(125624) Step TemplateProvider.ProcessProject(125644)
+                    Dim itemWritten As Boolean = writer.ProcessProject(stacksSites(index), TemplateProvider.ProcessProject(125632))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125636), TemplateProvider.ProcessProject(125640))
                     ServerToken.DoEvents()
                 Next
@@ -315,10 +315,10 @@ Partial Public NotInheritable Class Emulator
                 rowStack.ProcessProject(writer)
                 brr.ProcessProject(writer)
                 hasStack.ProcessProject(writer)
-                Dim ok93 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(groupsStacks), TemplateProvider.ProcessProject(125648))
+                Dim ok93 As Boolean = writer.ProcessProject(groupsStacks.Count, TemplateProvider.ProcessProject(125648))
                 Dim ok94 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125652), TemplateProvider.ProcessProject(125656))
-                For index As Integer = TemplateProvider.ProcessProject(125664) To OptionsDesigner.ProcessProject(groupsStacks) - TemplateProvider.ProcessProject(125660) Step TemplateProvider.ProcessProject(125680)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(groupsStacks, index), TemplateProvider.ProcessProject(125668))
+                For index As Integer = TemplateProvider.ProcessProject(125664) To groupsStacks.Count - TemplateProvider.ProcessProject(125660) Step TemplateProvider.ProcessProject(125680)
+                    Dim itemWritten As Boolean = writer.ProcessProject(groupsStacks(index), TemplateProvider.ProcessProject(125668))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125672), TemplateProvider.ProcessProject(125676))
                     ServerToken.DoEvents()
                 Next
@@ -335,25 +335,25 @@ Partial Public NotInheritable Class Emulator
                 configSites.ProcessProject(writer)
                 settingsSites.ProcessProject(writer)
 
-                Dim ok99 As Boolean = writer.ProcessProject(DeviceDesignerSelectionSite.ProcessProject(getSites), TemplateProvider.ProcessProject(125716))
+                Dim ok99 As Boolean = writer.ProcessProject(getSites.Count, TemplateProvider.ProcessProject(125716))
                 Dim ok100 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125720), TemplateProvider.ProcessProject(125724))
                 ' Each element of getSites contributes two entries, read at two fixed positions
                 ' inside the element, each with its own separator pair. One element therefore
                 ' takes four calls, and every element must hold values at both positions.
-                For index As Integer = TemplateProvider.ProcessProject(125732) To DeviceDesignerSelectionSite.ProcessProject(getSites) - TemplateProvider.ProcessProject(125728) Step TemplateProvider.ProcessProject(125768)
-                    Dim itemWritten As Boolean = writer.ProcessProject(DomainOptionsSelectionSite.ProcessProject(getSites, index)(TemplateProvider.ProcessProject(125736)), TemplateProvider.ProcessProject(125740))
+                For index As Integer = TemplateProvider.ProcessProject(125732) To getSites.Count - TemplateProvider.ProcessProject(125728) Step TemplateProvider.ProcessProject(125768)
+                    Dim itemWritten As Boolean = writer.ProcessProject(getSites(index)(TemplateProvider.ProcessProject(125736)), TemplateProvider.ProcessProject(125740))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125744), TemplateProvider.ProcessProject(125748))
-                    Dim secondWritten As Boolean = writer.ProcessProject(DomainOptionsSelectionSite.ProcessProject(getSites, index)(TemplateProvider.ProcessProject(125752)), TemplateProvider.ProcessProject(125756))
+                    Dim secondWritten As Boolean = writer.ProcessProject(getSites(index)(TemplateProvider.ProcessProject(125752)), TemplateProvider.ProcessProject(125756))
                     Dim secondEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125760), TemplateProvider.ProcessProject(125764))
                     ServerToken.DoEvents()
                 Next
 
                 brj.ProcessProject(writer)
 
-                Dim ok101 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(packagesStacks), TemplateProvider.ProcessProject(125772))
+                Dim ok101 As Boolean = writer.ProcessProject(packagesStacks.Count, TemplateProvider.ProcessProject(125772))
                 Dim ok102 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125776), TemplateProvider.ProcessProject(125780))
-                For index As Integer = TemplateProvider.ProcessProject(125788) To OptionsDesigner.ProcessProject(packagesStacks) - TemplateProvider.ProcessProject(125784) Step TemplateProvider.ProcessProject(125804)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(packagesStacks, index), TemplateProvider.ProcessProject(125792))
+                For index As Integer = TemplateProvider.ProcessProject(125788) To packagesStacks.Count - TemplateProvider.ProcessProject(125784) Step TemplateProvider.ProcessProject(125804)
+                    Dim itemWritten As Boolean = writer.ProcessProject(packagesStacks(index), TemplateProvider.ProcessProject(125792))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125796), TemplateProvider.ProcessProject(125800))
                     ServerToken.DoEvents()
                 Next
@@ -363,10 +363,10 @@ Partial Public NotInheritable Class Emulator
                 Dim ok105 As Boolean = writer.ProcessProject(timerCache, TemplateProvider.ProcessProject(125820))
                 Dim ok106 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125824), TemplateProvider.ProcessProject(125828))
 
-                Dim ok107 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(keySites), TemplateProvider.ProcessProject(125832))
+                Dim ok107 As Boolean = writer.ProcessProject(keySites.Count, TemplateProvider.ProcessProject(125832))
                 Dim ok108 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125836), TemplateProvider.ProcessProject(125840))
-                For index As Integer = TemplateProvider.ProcessProject(125848) To OptionsDesigner.ProcessProject(keySites) - TemplateProvider.ProcessProject(125844) Step TemplateProvider.ProcessProject(125864)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(keySites, index), TemplateProvider.ProcessProject(125852))
+                For index As Integer = TemplateProvider.ProcessProject(125848) To keySites.Count - TemplateProvider.ProcessProject(125844) Step TemplateProvider.ProcessProject(125864)
+                    Dim itemWritten As Boolean = writer.ProcessProject(keySites(index), TemplateProvider.ProcessProject(125852))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125856), TemplateProvider.ProcessProject(125860))
                     ServerToken.DoEvents()
                 Next
@@ -391,28 +391,28 @@ Partial Public NotInheritable Class Emulator
                 Dim ok121 As Boolean = writer.ProcessProject(generatorHandle, TemplateProvider.ProcessProject(125948))
                 Dim ok122 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125952), TemplateProvider.ProcessProject(125956))
 
-                Dim ok123 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(lockSites), TemplateProvider.ProcessProject(125960))
+                Dim ok123 As Boolean = writer.ProcessProject(lockSites.Count, TemplateProvider.ProcessProject(125960))
                 Dim ok124 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125964), TemplateProvider.ProcessProject(125968))
-                For index As Integer = TemplateProvider.ProcessProject(125976) To OptionsDesigner.ProcessProject(lockSites) - TemplateProvider.ProcessProject(125972) Step TemplateProvider.ProcessProject(125992)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(lockSites, index), TemplateProvider.ProcessProject(125980))
+                For index As Integer = TemplateProvider.ProcessProject(125976) To lockSites.Count - TemplateProvider.ProcessProject(125972) Step TemplateProvider.ProcessProject(125992)
+                    Dim itemWritten As Boolean = writer.ProcessProject(lockSites(index), TemplateProvider.ProcessProject(125980))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(125984), TemplateProvider.ProcessProject(125988))
                     ServerToken.DoEvents()
                 Next
 
-                Dim ok125 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(validSites), TemplateProvider.ProcessProject(125996))
+                Dim ok125 As Boolean = writer.ProcessProject(validSites.Count, TemplateProvider.ProcessProject(125996))
                 Dim ok126 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126000), TemplateProvider.ProcessProject(126004))
-                For index As Integer = TemplateProvider.ProcessProject(126012) To OptionsDesigner.ProcessProject(validSites) - TemplateProvider.ProcessProject(126008) Step TemplateProvider.ProcessProject(126028)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(validSites, index), TemplateProvider.ProcessProject(126016))
+                For index As Integer = TemplateProvider.ProcessProject(126012) To validSites.Count - TemplateProvider.ProcessProject(126008) Step TemplateProvider.ProcessProject(126028)
+                    Dim itemWritten As Boolean = writer.ProcessProject(validSites(index), TemplateProvider.ProcessProject(126016))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126020), TemplateProvider.ProcessProject(126024))
                     ServerToken.DoEvents()
                 Next
 
                 Dim ok127 As Boolean = writer.ProcessProject(lock, TemplateProvider.ProcessProject(126032))
                 Dim ok128 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126036), TemplateProvider.ProcessProject(126040))
-                Dim ok129 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(pendingRequests), TemplateProvider.ProcessProject(126044))
+                Dim ok129 As Boolean = writer.ProcessProject(pendingRequests.Count, TemplateProvider.ProcessProject(126044))
                 Dim ok130 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126048), TemplateProvider.ProcessProject(126052))
-                For index As Integer = TemplateProvider.ProcessProject(126060) To OptionsDesigner.ProcessProject(pendingRequests) - TemplateProvider.ProcessProject(126056) Step TemplateProvider.ProcessProject(126076)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(pendingRequests, index), TemplateProvider.ProcessProject(126064))
+                For index As Integer = TemplateProvider.ProcessProject(126060) To pendingRequests.Count - TemplateProvider.ProcessProject(126056) Step TemplateProvider.ProcessProject(126076)
+                    Dim itemWritten As Boolean = writer.ProcessProject(pendingRequests(index), TemplateProvider.ProcessProject(126064))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126068), TemplateProvider.ProcessProject(126072))
                     ServerToken.DoEvents()
                 Next
@@ -451,10 +451,10 @@ Partial Public NotInheritable Class Emulator
                     Dim ok148 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126188), TemplateProvider.ProcessProject(126192))
                 End If
 
-                Dim ok149 As Boolean = writer.ProcessProject(OptionsDesigner.ProcessProject(prefixes), TemplateProvider.ProcessProject(126196))
+                Dim ok149 As Boolean = writer.ProcessProject(prefixes.Count, TemplateProvider.ProcessProject(126196))
                 Dim ok150 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126200), TemplateProvider.ProcessProject(126204))
-                For index As Integer = TemplateProvider.ProcessProject(126212) To OptionsDesigner.ProcessProject(prefixes) - TemplateProvider.ProcessProject(126208) Step TemplateProvider.ProcessProject(126228)
-                    Dim itemWritten As Boolean = writer.ProcessProject(PathService.ProcessProject(prefixes, index), TemplateProvider.ProcessProject(126216))
+                For index As Integer = TemplateProvider.ProcessProject(126212) To prefixes.Count - TemplateProvider.ProcessProject(126208) Step TemplateProvider.ProcessProject(126228)
+                    Dim itemWritten As Boolean = writer.ProcessProject(prefixes(index), TemplateProvider.ProcessProject(126216))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126220), TemplateProvider.ProcessProject(126224))
                     ServerToken.DoEvents()
                 Next
@@ -466,12 +466,12 @@ Partial Public NotInheritable Class Emulator
 
                 ' Same two-entries-per-element layout as getSites, with the size taken through
                 ' DeviceDesignerSelectionSite.
-                Dim ok155 As Boolean = writer.ProcessProject(DeviceDesignerSelectionSite.ProcessProject(columnsOptions), TemplateProvider.ProcessProject(126256))
+                Dim ok155 As Boolean = writer.ProcessProject(columnsOptions.Count, TemplateProvider.ProcessProject(126256))
                 Dim ok156 As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126260), TemplateProvider.ProcessProject(126264))
-                For index As Integer = TemplateProvider.ProcessProject(126272) To DeviceDesignerSelectionSite.ProcessProject(columnsOptions) - TemplateProvider.ProcessProject(126268) Step TemplateProvider.ProcessProject(126308)
-                    Dim itemWritten As Boolean = writer.ProcessProject(DomainOptionsSelectionSite.ProcessProject(columnsOptions, index)(TemplateProvider.ProcessProject(126276)), TemplateProvider.ProcessProject(126280))
+                For index As Integer = TemplateProvider.ProcessProject(126272) To columnsOptions.Count - TemplateProvider.ProcessProject(126268) Step TemplateProvider.ProcessProject(126308)
+                    Dim itemWritten As Boolean = writer.ProcessProject(columnsOptions(index)(TemplateProvider.ProcessProject(126276)), TemplateProvider.ProcessProject(126280))
                     Dim itemEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126284), TemplateProvider.ProcessProject(126288))
-                    Dim secondWritten As Boolean = writer.ProcessProject(DomainOptionsSelectionSite.ProcessProject(columnsOptions, index)(TemplateProvider.ProcessProject(126292)), TemplateProvider.ProcessProject(126296))
+                    Dim secondWritten As Boolean = writer.ProcessProject(columnsOptions(index)(TemplateProvider.ProcessProject(126292)), TemplateProvider.ProcessProject(126296))
                     Dim secondEnded As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126300), TemplateProvider.ProcessProject(126304))
                     ServerToken.DoEvents()
                 Next
@@ -494,7 +494,7 @@ Partial Public NotInheritable Class Emulator
                 ' Content is assigned the complete text, not appended to. Only rootContainer was
                 ' tested for Nothing on entry; the values returned along the rest of this chain
                 ' are used without a check.
-                ProcessProviderRegistryOptions.ProcessProject(rootContainer.ProcessProject(TemplateProvider.ProcessProject(126372)).ProcessProject().ProcessProject, lastCaption).bwf = writer.cmb()
+                rootContainer.ProcessProject(TemplateProvider.ProcessProject(126372)).ProcessProject().ProcessProject.Item(lastCaption).bwf = writer.cmb()
                 ' Made only after the text has been read and assigned, and only on the path where
                 ' rootContainer was set.
                 Dim closed As Boolean = writer.ProcessProject(TemplateProvider.ProcessProject(126376) <> 0)
