@@ -9,16 +9,16 @@ Partial Public NotInheritable Class Emulator
             Try
                 Dim saveFiles = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(18786))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(113940))).ProcessProject()
                 Dim index = 0
-                While index < ActivatorTreeSelectionSite.ProcessProject(saveFiles)
+                While index < saveFiles.Length
                     Dim fileName As String = ServerToken.GenerateConfig(saveFiles(index))
                     Try
-                    If Not TemplateManager.ProcessProject(fileName) Then
-                        If DomainLoader.ProcessProject(fileName, AspectResolver.ProcessProject(41003)) Then
-                            fileName = AssemblyCollection.DeployPackage(fileName, New Char() {"\"c})(TemplateProvider.ProcessProject(126396))
-                            If DomainLoader.ProcessProject(fileName, AspectResolver.ProcessProject(3473)) Then
-                                Dim folderName As String = AssemblyCollection.DeployPackage(fileName, New Char() {"\"c})(TemplateProvider.ProcessProject(126412))
-                                Dim savePath As String = AssemblyCollection.DeployPackage(fileName, New Char() {"\"c})(TemplateProvider.ProcessProject(126428))
-                                savePath = ActivatorLayout.ProcessProject(savePath, AspectResolver.ProcessProject(92575), folderName)
+                    If Not String.IsNullOrEmpty(fileName) Then
+                        If fileName.Contains(AspectResolver.ProcessProject(41003)) Then
+                            fileName = fileName.Split(New Char() {"\"c})(TemplateProvider.ProcessProject(126396))
+                            If fileName.Contains(AspectResolver.ProcessProject(3473)) Then
+                                Dim folderName As String = fileName.Split(New Char() {"\"c})(TemplateProvider.ProcessProject(126412))
+                                Dim savePath As String = fileName.Split(New Char() {"\"c})(TemplateProvider.ProcessProject(126428))
+                                savePath = savePath.Replace(AspectResolver.ProcessProject(92575), folderName)
                                 saveList.Add(New String() {folderName, savePath})
                             Else
                                 saveList.Add(New String() {Nothing, fileName})
@@ -27,7 +27,7 @@ Partial Public NotInheritable Class Emulator
                     End If
                     Catch entryEx As Exception
                     End Try
-                    fileName = ConfigAttributeSelectionSite.lastCaption
+                    fileName = Nothing
                     ServerToken.cis()
                     index += 1
                 End While
@@ -202,7 +202,7 @@ Partial Public NotInheritable Class Emulator
             Sub New(ByVal lastCaption As IconToken.DirectoryFactory)
                 Me.lastCaption = New List(Of XmlFileStack)
                 Dim count As Integer = ReadInt32(lastCaption, 136660)
-                If count >= &H1C Then Throw New Exception(NodeTable.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(123149)), "Log.{0} - Player type count exceeded bounds!", ServerToken.DeployPackage(AspectResolver.ProcessProject(123222))))
+                If count >= &H1C Then Throw New Exception(String.Concat(ServerToken.DeployPackage(AspectResolver.ProcessProject(123149)), "Log.{0} - Player type count exceeded bounds!", ServerToken.DeployPackage(AspectResolver.ProcessProject(123222))))
                 For i = 0 To count - 1 Step +&H1
                     Me.lastCaption.Add(New XmlFileStack(lastCaption))
                     ServerToken.cis()
