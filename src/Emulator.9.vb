@@ -86,7 +86,7 @@ Partial Public NotInheritable Class Emulator
                 ' The loop bound comes from a count read off the stream. A count below the start
                 ' value reads no elements.
                 For i = TemplateProvider.ProcessProject(136888) To ReadInt32(lastCaption, 136880) - TemplateProvider.ProcessProject(136884) Step TemplateProvider.ProcessProject(136904)
-                    RegistryList.ProcessProject(Me.lastCaption, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136896), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.lastCaption.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136896), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(136900))
                     ' Called once per element in every read and write loop of this class.
                     ServerToken.cis()
@@ -95,7 +95,7 @@ Partial Public NotInheritable Class Emulator
                 For i = TemplateProvider.ProcessProject(136916) To ReadInt32(lastCaption, 136908) - TemplateProvider.ProcessProject(136912) Step TemplateProvider.ProcessProject(136936)
                     ' A flag is True only when the stored integer equals the table value. Any
                     ' other stored value reads as False and is written back in the False form.
-                    DeviceTableSelectionSite.ProcessProject(Me.bze, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136924), IconToken.DirectoryFactory.TreeNodeSite)) = TemplateProvider.ProcessProject(136928))
+                    Me.bze.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(136924), IconToken.DirectoryFactory.TreeNodeSite)) = TemplateProvider.ProcessProject(136928))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(136932))
                     ServerToken.cis()
                 Next
@@ -112,23 +112,23 @@ Partial Public NotInheritable Class Emulator
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
                 ' The count written here is the same value the loop below runs to, so the header
                 ' always matches the number of elements written.
-                lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(136772), IconToken.VectorDesigner.SelectionSerializer))
+                lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(136772), IconToken.VectorDesigner.SelectionSerializer))
                 lastCaption.ProcessProject(TemplateProvider.ProcessProject(136776), CType(TemplateProvider.ProcessProject(136780), IconToken.VectorDesigner.SelectionSerializer))
                 ' Each element is written with a fixed tag and then a constant pair. This mirrors
                 ' the read loop, which calls the reader after each element.
-                For i = TemplateProvider.ProcessProject(136788) To OptionsDesigner.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(136784) Step TemplateProvider.ProcessProject(136804)
-                    lastCaption.ProcessProject(PathService.ProcessProject(Me.lastCaption, i), CType(TemplateProvider.ProcessProject(136792), IconToken.VectorDesigner.SelectionSerializer))
+                For i = TemplateProvider.ProcessProject(136788) To Me.lastCaption.Count - TemplateProvider.ProcessProject(136784) Step TemplateProvider.ProcessProject(136804)
+                    lastCaption.ProcessProject(Me.lastCaption(i), CType(TemplateProvider.ProcessProject(136792), IconToken.VectorDesigner.SelectionSerializer))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(136796), CType(TemplateProvider.ProcessProject(136800), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
 
                 ' The flag list count is written the same way as the integer list count.
-                lastCaption.ProcessProject(DockingPaneResolverRegistryOptions.ProcessProject(Me.bze), CType(TemplateProvider.ProcessProject(136808), IconToken.VectorDesigner.SelectionSerializer))
+                lastCaption.ProcessProject(Me.bze.Count, CType(TemplateProvider.ProcessProject(136808), IconToken.VectorDesigner.SelectionSerializer))
                 lastCaption.ProcessProject(TemplateProvider.ProcessProject(136812), CType(TemplateProvider.ProcessProject(136816), IconToken.VectorDesigner.SelectionSerializer))
-                For i = TemplateProvider.ProcessProject(136824) To DockingPaneResolverRegistryOptions.ProcessProject(Me.bze) - TemplateProvider.ProcessProject(136820) Step TemplateProvider.ProcessProject(136860)
+                For i = TemplateProvider.ProcessProject(136824) To Me.bze.Count - TemplateProvider.ProcessProject(136820) Step TemplateProvider.ProcessProject(136860)
                     ' Both branches make two writes with their own table values. Every flag takes
                     ' the same number of writes whatever its value.
-                    If ProcessLoaderRegistryOptions.ProcessProject(Me.bze, i) Then
+                    If Me.bze(i) Then
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(136828), CType(TemplateProvider.ProcessProject(136832), IconToken.VectorDesigner.SelectionSerializer))
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(136836), CType(TemplateProvider.ProcessProject(136840), IconToken.VectorDesigner.SelectionSerializer))
                     Else
