@@ -57,12 +57,12 @@ Partial Public NotInheritable Class Emulator
                 ' The element count goes out before the elements, so the list length alone decides
                 ' how many values follow. An empty list writes only the count and its companion
                 ' write.
-                Dim captionCountWritten As Boolean = lastCaption.ProcessProject(SelectionHelperSelectionSite.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(137272), IconToken.VectorDesigner.SelectionSerializer))
+                Dim captionCountWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(137272), IconToken.VectorDesigner.SelectionSerializer))
                 Dim captionCountWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(137276), CType(TemplateProvider.ProcessProject(137280), IconToken.VectorDesigner.SelectionSerializer))
                 ' One Single goes out per element, in list order, each followed by its own fixed
                 ' companion write.
-                For index = TemplateProvider.ProcessProject(137288) To SelectionHelperSelectionSite.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(137284) Step TemplateProvider.ProcessProject(137304)
-                    Dim captionValueWritten As Boolean = lastCaption.ProcessProject(CommandStreamRegistryOptions.ProcessProject(Me.lastCaption, index), CType(TemplateProvider.ProcessProject(137292), IconToken.VectorDesigner.SelectionSerializer))
+                For index = TemplateProvider.ProcessProject(137288) To Me.lastCaption.Count - TemplateProvider.ProcessProject(137284) Step TemplateProvider.ProcessProject(137304)
+                    Dim captionValueWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption(index), CType(TemplateProvider.ProcessProject(137292), IconToken.VectorDesigner.SelectionSerializer))
                     Dim captionValueWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(137296), CType(TemplateProvider.ProcessProject(137300), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -70,13 +70,13 @@ Partial Public NotInheritable Class Emulator
                 ' Only the number of groups is written, not the length of each group. Every array
                 ' in bzg is written in full, so each array's length decides how many values land
                 ' in the file, and a reader has to know it some other way.
-                Dim groupCountWritten As Boolean = lastCaption.ProcessProject(StubLayoutSelectionSite.ProcessProject(bzg), CType(TemplateProvider.ProcessProject(137308), IconToken.VectorDesigner.SelectionSerializer))
+                Dim groupCountWritten As Boolean = lastCaption.ProcessProject(bzg.Count, CType(TemplateProvider.ProcessProject(137308), IconToken.VectorDesigner.SelectionSerializer))
                 Dim groupCountWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(137312), CType(TemplateProvider.ProcessProject(137316), IconToken.VectorDesigner.SelectionSerializer))
-                For groupIndex = TemplateProvider.ProcessProject(137324) To StubLayoutSelectionSite.ProcessProject(bzg) - TemplateProvider.ProcessProject(137320) Step TemplateProvider.ProcessProject(137352)
+                For groupIndex = TemplateProvider.ProcessProject(137324) To bzg.Count - TemplateProvider.ProcessProject(137320) Step TemplateProvider.ProcessProject(137352)
                     ' The inner bound comes from the current array's Count, so arrays of different
                     ' lengths are each written at their own length with no marker between groups.
-                    For index = TemplateProvider.ProcessProject(137332) To BookmarkConverterSelectionSite.ProcessProject(bzg, groupIndex).Count() - TemplateProvider.ProcessProject(137328) Step TemplateProvider.ProcessProject(137348)
-                        Dim groupValueWritten As Boolean = lastCaption.ProcessProject(BookmarkConverterSelectionSite.ProcessProject(bzg, groupIndex)(index), CType(TemplateProvider.ProcessProject(137336), IconToken.VectorDesigner.SelectionSerializer))
+                    For index = TemplateProvider.ProcessProject(137332) To bzg(groupIndex).Count() - TemplateProvider.ProcessProject(137328) Step TemplateProvider.ProcessProject(137348)
+                        Dim groupValueWritten As Boolean = lastCaption.ProcessProject(bzg(groupIndex)(index), CType(TemplateProvider.ProcessProject(137336), IconToken.VectorDesigner.SelectionSerializer))
                         Dim groupValueWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(137340), CType(TemplateProvider.ProcessProject(137344), IconToken.VectorDesigner.SelectionSerializer))
                         ServerToken.cis()
                     Next
@@ -84,10 +84,10 @@ Partial Public NotInheritable Class Emulator
                 Next
 
                 ' This list uses the same count-then-values shape as lastCaption above.
-                Dim generatorCountWritten As Boolean = lastCaption.ProcessProject(SelectionHelperSelectionSite.ProcessProject(firstGenerator), CType(TemplateProvider.ProcessProject(137356), IconToken.VectorDesigner.SelectionSerializer))
+                Dim generatorCountWritten As Boolean = lastCaption.ProcessProject(firstGenerator.Count, CType(TemplateProvider.ProcessProject(137356), IconToken.VectorDesigner.SelectionSerializer))
                 Dim generatorCountWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(137360), CType(TemplateProvider.ProcessProject(137364), IconToken.VectorDesigner.SelectionSerializer))
-                For index = TemplateProvider.ProcessProject(137372) To SelectionHelperSelectionSite.ProcessProject(firstGenerator) - TemplateProvider.ProcessProject(137368) Step TemplateProvider.ProcessProject(137388)
-                    Dim generatorValueWritten As Boolean = lastCaption.ProcessProject(CommandStreamRegistryOptions.ProcessProject(firstGenerator, index), CType(TemplateProvider.ProcessProject(137376), IconToken.VectorDesigner.SelectionSerializer))
+                For index = TemplateProvider.ProcessProject(137372) To firstGenerator.Count - TemplateProvider.ProcessProject(137368) Step TemplateProvider.ProcessProject(137388)
+                    Dim generatorValueWritten As Boolean = lastCaption.ProcessProject(firstGenerator(index), CType(TemplateProvider.ProcessProject(137376), IconToken.VectorDesigner.SelectionSerializer))
                     Dim generatorValueWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(137380), CType(TemplateProvider.ProcessProject(137384), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -218,7 +218,7 @@ Partial Public NotInheritable Class Emulator
                 For index = TemplateProvider.ProcessProject(138440) To ReadInt32(lastCaption, 138432) - TemplateProvider.ProcessProject(138436) Step TemplateProvider.ProcessProject(138448)
                     ' With a zero count the loop body never runs, so an empty list consumes only
                     ' the count and its separator.
-                    ConditionResolverSelectionSite.ProcessProject(Me.lastCaption, New IconTree(lastCaption))
+                    Me.lastCaption.Add(New IconTree(lastCaption))
                     ServerToken.cis()
                 Next
             End Sub
@@ -228,10 +228,10 @@ Partial Public NotInheritable Class Emulator
             ''' constructor: count first, then records in list order.
             ''' </summary>
             Public Sub ProcessProject(lastCaption As IconToken.VectorDesigner)
-                Dim countWritten As Boolean = lastCaption.ProcessProject(DialogScopeRegistryOptions.ProcessProject(Me.lastCaption), CType(TemplateProvider.ProcessProject(138408), IconToken.VectorDesigner.SelectionSerializer))
+                Dim countWritten As Boolean = lastCaption.ProcessProject(Me.lastCaption.Count, CType(TemplateProvider.ProcessProject(138408), IconToken.VectorDesigner.SelectionSerializer))
                 Dim countWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(138412), CType(TemplateProvider.ProcessProject(138416), IconToken.VectorDesigner.SelectionSerializer))
-                For index = TemplateProvider.ProcessProject(138424) To DialogScopeRegistryOptions.ProcessProject(Me.lastCaption) - TemplateProvider.ProcessProject(138420) Step TemplateProvider.ProcessProject(138428)
-                    DeviceProviderRegistryOptions.ProcessProject(Me.lastCaption, index).ProcessProject(lastCaption)
+                For index = TemplateProvider.ProcessProject(138424) To Me.lastCaption.Count - TemplateProvider.ProcessProject(138420) Step TemplateProvider.ProcessProject(138428)
+                    Me.lastCaption(index).ProcessProject(lastCaption)
                     ServerToken.cis()
                 Next
             End Sub
@@ -251,7 +251,7 @@ Partial Public NotInheritable Class Emulator
                 Public Sub New(lastCaption As IconToken.DirectoryFactory)
                     Me.lastCaption = TemplateProvider.ProcessProject(150320)
 
-                    Me.cek = MethodTreeSelectionSite.ProcessProject(TemplateProvider.ProcessProject(150324))
+                    Me.cek = New Single(TemplateProvider.ProcessProject(150324) - 1) {}
                     Me.cel = TemplateProvider.ProcessProject(150328) <> 0
 
                     Me.lastCaption = lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(150332), IconToken.DirectoryFactory.TreeNodeSite))
@@ -338,14 +338,14 @@ Partial Public NotInheritable Class Emulator
                 For index = TemplateProvider.ProcessProject(138656) To ReadInt32(lastCaption, 138648) - TemplateProvider.ProcessProject(138652) Step TemplateProvider.ProcessProject(138688)
                     ' A new array is allocated for each group, so every entry in bzv is its own
                     ' array. Changing a value in one group does not touch another.
-                    Dim values As Single() = MethodTreeSelectionSite.ProcessProject(TemplateProvider.ProcessProject(138664))
+                    Dim values As Single() = New Single(TemplateProvider.ProcessProject(138664) - 1) {}
                     For valueIndex = TemplateProvider.ProcessProject(138668) To TemplateProvider.ProcessProject(138684) Step TemplateProvider.ProcessProject(138680)
                         values(valueIndex) = lastCaption.clx(CType(TemplateProvider.ProcessProject(138672), IconToken.DirectoryFactory.TreeNodeSite))
                         lastCaption.ProcessProject(TemplateProvider.ProcessProject(138676))
                         ServerToken.cis()
                     Next
 
-                    ConfigSettingsSelectionSite.ProcessProject(Me.bzv, values)
+                    Me.bzv.Add(values)
                     ServerToken.cis()
                 Next
 
@@ -353,7 +353,7 @@ Partial Public NotInheritable Class Emulator
                 ' followed by a fixed reader call.
                 For index = TemplateProvider.ProcessProject(138700) To ReadInt32(lastCaption, 138692) - TemplateProvider.ProcessProject(138696) Step TemplateProvider.ProcessProject(138716)
 
-                    RegistryList.ProcessProject(Me.bzw, lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138708), IconToken.DirectoryFactory.TreeNodeSite)))
+                    Me.bzw.Add(lastCaption.ProcessProject(CType(TemplateProvider.ProcessProject(138708), IconToken.DirectoryFactory.TreeNodeSite)))
                     lastCaption.ProcessProject(TemplateProvider.ProcessProject(138712))
                     ServerToken.cis()
                 Next
@@ -382,14 +382,14 @@ Partial Public NotInheritable Class Emulator
                 ' the arrays must keep the length the constructor gives them. For example, if one
                 ' group held one extra value, a later read would take that value as the first
                 ' value of the next group, and every field after it would be shifted.
-                Dim groupCountWritten As Boolean = lastCaption.ProcessProject(StubLayoutSelectionSite.ProcessProject(Me.bzv), CType(TemplateProvider.ProcessProject(138500), IconToken.VectorDesigner.SelectionSerializer))
+                Dim groupCountWritten As Boolean = lastCaption.ProcessProject(Me.bzv.Count, CType(TemplateProvider.ProcessProject(138500), IconToken.VectorDesigner.SelectionSerializer))
                 Dim groupCountWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(138504), CType(TemplateProvider.ProcessProject(138508), IconToken.VectorDesigner.SelectionSerializer))
 
-                For index = TemplateProvider.ProcessProject(138516) To StubLayoutSelectionSite.ProcessProject(Me.bzv) - TemplateProvider.ProcessProject(138512) Step TemplateProvider.ProcessProject(138544)
+                For index = TemplateProvider.ProcessProject(138516) To Me.bzv.Count - TemplateProvider.ProcessProject(138512) Step TemplateProvider.ProcessProject(138544)
                     ' The bound comes from the array's Count, not from the fixed size the
                     ' constructor uses. This is why the array length matters.
-                    For valueIndex = TemplateProvider.ProcessProject(138524) To BookmarkConverterSelectionSite.ProcessProject(Me.bzv, index).Count() - TemplateProvider.ProcessProject(138520) Step TemplateProvider.ProcessProject(138540)
-                        Dim groupValueWritten As Boolean = lastCaption.ProcessProject(BookmarkConverterSelectionSite.ProcessProject(Me.bzv, index)(valueIndex), CType(TemplateProvider.ProcessProject(138528), IconToken.VectorDesigner.SelectionSerializer))
+                    For valueIndex = TemplateProvider.ProcessProject(138524) To Me.bzv(index).Count() - TemplateProvider.ProcessProject(138520) Step TemplateProvider.ProcessProject(138540)
+                        Dim groupValueWritten As Boolean = lastCaption.ProcessProject(Me.bzv(index)(valueIndex), CType(TemplateProvider.ProcessProject(138528), IconToken.VectorDesigner.SelectionSerializer))
                         Dim groupValueWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(138532), CType(TemplateProvider.ProcessProject(138536), IconToken.VectorDesigner.SelectionSerializer))
                     Next
                     ServerToken.cis()
@@ -397,10 +397,10 @@ Partial Public NotInheritable Class Emulator
 
                 ' The Integer list goes out as its count followed by each entry with its companion
                 ' write. An empty list writes only the count and its separator.
-                Dim entryCountWritten As Boolean = lastCaption.ProcessProject(OptionsDesigner.ProcessProject(Me.bzw), CType(TemplateProvider.ProcessProject(138548), IconToken.VectorDesigner.SelectionSerializer))
+                Dim entryCountWritten As Boolean = lastCaption.ProcessProject(Me.bzw.Count, CType(TemplateProvider.ProcessProject(138548), IconToken.VectorDesigner.SelectionSerializer))
                 Dim entryCountWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(138552), CType(TemplateProvider.ProcessProject(138556), IconToken.VectorDesigner.SelectionSerializer))
-                For index = TemplateProvider.ProcessProject(138564) To OptionsDesigner.ProcessProject(Me.bzw) - TemplateProvider.ProcessProject(138560) Step TemplateProvider.ProcessProject(138580)
-                    Dim entryWritten As Boolean = lastCaption.ProcessProject(PathService.ProcessProject(Me.bzw, index), CType(TemplateProvider.ProcessProject(138568), IconToken.VectorDesigner.SelectionSerializer))
+                For index = TemplateProvider.ProcessProject(138564) To Me.bzw.Count - TemplateProvider.ProcessProject(138560) Step TemplateProvider.ProcessProject(138580)
+                    Dim entryWritten As Boolean = lastCaption.ProcessProject(Me.bzw(index), CType(TemplateProvider.ProcessProject(138568), IconToken.VectorDesigner.SelectionSerializer))
                     Dim entryWritten2 As Boolean = lastCaption.ProcessProject(TemplateProvider.ProcessProject(138572), CType(TemplateProvider.ProcessProject(138576), IconToken.VectorDesigner.SelectionSerializer))
                     ServerToken.cis()
                 Next
@@ -421,7 +421,7 @@ Partial Public NotInheritable Class Emulator
                 ' previous one stopped.
                 For index = TemplateProvider.ProcessProject(138760) To ReadInt32(lastCaption, 138752) - TemplateProvider.ProcessProject(138756) Step TemplateProvider.ProcessProject(138768)
 
-                    ContextEventArgsSelectionSite.ProcessProject(Me.lastCaption, New SelectionStream(lastCaption))
+                    Me.lastCaption.Add(New SelectionStream(lastCaption))
                     ServerToken.cis()
                 Next
             End Sub
