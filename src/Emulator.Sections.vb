@@ -953,7 +953,7 @@ Partial Public NotInheritable Class Emulator
             lastCaption = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(83031))))
             bvh = emulator
             bvj = New List(Of MethodProvider)()
-            Dim reader As IconToken.DirectoryFactory = ProcessProviderRegistryOptions.ProcessProject(emulator.ProcessProject(TemplateProvider.ProcessProject(131600)).ProcessProject().ProcessProject, lastCaption).ProcessProject(True)
+            Dim reader As IconToken.DirectoryFactory = emulator.ProcessProject(TemplateProvider.ProcessProject(131600)).ProcessProject().ProcessProject.Item(lastCaption).ProcessProject(True)
             reader.DeployPackage = TemplateProvider.ProcessProject(131524)
             bvi = New TreeNodeFactory(reader)
             Dim count As Integer = reader.ProcessProject(CType(TemplateProvider.ProcessProject(131528), IconToken.DirectoryFactory.TreeNodeSite)) : reader.ProcessProject(4)
@@ -1031,7 +1031,7 @@ Partial Public NotInheritable Class Emulator
         Public Sub New(ByVal emulator As Emulator)
             rootContainer = emulator
             lastCaption = CInt(ServerToken.cif(ServerToken.DeployPackage(AspectResolver.ProcessProject(82748))))
-            Dim reader As IconToken.DirectoryFactory = ProcessProviderRegistryOptions.ProcessProject(emulator.ProcessProject(TemplateProvider.ProcessProject(126372)).ProcessProject().ProcessProject, lastCaption).ProcessProject(True)
+            Dim reader As IconToken.DirectoryFactory = emulator.ProcessProject(TemplateProvider.ProcessProject(126372)).ProcessProject().ProcessProject.Item(lastCaption).ProcessProject(True)
             reader.DeployPackage = TemplateProvider.ProcessProject(124704)
             isTitleUpdate = ReadInt32(reader, 124712) = TemplateProvider.ProcessProject(124708)
             firstGenerator = ReadInt32(reader, 124744) = TemplateProvider.ProcessProject(124740)
