@@ -39,16 +39,16 @@ Partial Public NotInheritable Class Emulator
         ''' in bpm. It only rewrites bxc on existing slots and never adds or removes one.
         ''' </summary>
         Public Function DeployPackage(ByVal steamId As UInteger, ByVal slotValue As UInteger) As Boolean
-            If BookmarkSite.ProcessProject.ProcessProject.x(CInt(Me.lastCaption)).ContainsKey(steamId) AndAlso bpm.ContainsKey(steamId) Then
+            If CObj(My.Computer).ProcessProject.x(CInt(Me.lastCaption)).ContainsKey(steamId) AndAlso bpm.ContainsKey(steamId) Then
 
                 ' Keyed by the value that table holds for each slot's bwz, so slots are visited in
                 ' ascending order of it; on a repeated value the first slot enumerated wins.
                 Dim sortedSlots As SortedDictionary(Of UInteger, UShort) = New SortedDictionary(Of UInteger, UShort)()
 
                 For Each slot As KeyValuePair(Of UShort, SolutionScope) In bpm(steamId)
-                    If BookmarkSite.ProcessProject.ProcessProject.x(CInt(Me.lastCaption))(steamId).ContainsKey(slot.Value.bwz) Then
-                        If Not sortedSlots.ContainsKey(BookmarkSite.ProcessProject.ProcessProject.x(CInt(Me.lastCaption))(steamId)(slot.Value.bwz)) Then
-                            sortedSlots.Add(BookmarkSite.ProcessProject.ProcessProject.x(CInt(Me.lastCaption))(steamId)(slot.Value.bwz), slot.Value.propStoreAvailable)
+                    If CObj(My.Computer).ProcessProject.x(CInt(Me.lastCaption))(steamId).ContainsKey(slot.Value.bwz) Then
+                        If Not sortedSlots.ContainsKey(CObj(My.Computer).ProcessProject.x(CInt(Me.lastCaption))(steamId)(slot.Value.bwz)) Then
+                            sortedSlots.Add(CObj(My.Computer).ProcessProject.x(CInt(Me.lastCaption))(steamId)(slot.Value.bwz), slot.Value.propStoreAvailable)
                         End If
                     End If
                     ServerToken.cis()
