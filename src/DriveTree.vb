@@ -4,15 +4,15 @@ Public NotInheritable Class DriveTree
         MyBase.New()
         InitializeComponent()
         ' InitializeComponent must run before these calls, which work on the controls it creates.
-        PartitionAttribute.ProcessProject(Me, icon)
-        DiskManager.ProcessProject(Me, text)
-        If Not TemplateManager.ProcessProject(filter) Then ResourceSite.ProcessProject(SolutionEventArgsRegistryOptions.ProcessProject(Me), filter)
+        Me.Icon = icon
+        Me.Text = text
+        If Not String.IsNullOrEmpty(filter) Then Me.Button_Submit.Text = filter
         ' A Nothing image leaves the button's designer image in place.
-        If textImage IsNot Nothing Then DialogSite.ProcessProject(SolutionEventArgsRegistryOptions.ProcessProject(Me), textImage)
+        If textImage IsNot Nothing Then Me.Button_Submit.Image = textImage
     End Sub
 
     Private Sub Button_Submit_Click(sender As Object, e As EventArgs) Handles Button_Submit.Click
-        XmlFileSerializer.ProcessProject(Me, CType(TemplateProvider.ProcessProject(97276), System.Windows.Forms.DialogResult))
+        Me.DialogResult = CType(TemplateProvider.ProcessProject(97276), System.Windows.Forms.DialogResult)
     End Sub
 
 End Class
