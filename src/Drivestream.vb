@@ -4,10 +4,10 @@
 ''' </summary>
 Public NotInheritable Class DriveStream
     Private Tabs As New List(Of ResourceTree)()
-    Private RibbonCtrl As TemplateEditor = LineResolverSelectionSite.lastCaption
-    Private _app As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
-    Private _mainFile As Stub = StoreSelectionSite.lastCaption
-    Private _pageMan As PageService = RegistryDictionarySelectionSite.lastCaption
+    Private RibbonCtrl As TemplateEditor = Nothing
+    Private _app As RegistryQueue = Nothing
+    Private _mainFile As Stub = Nothing
+    Private _pageMan As PageService = Nothing
     ''' <summary>
     ''' InitializeComponent runs first so the designer-built controls exist before the ribbon and
     ''' page manager are added into them.
@@ -17,43 +17,43 @@ Public NotInheritable Class DriveStream
         _app = app
         _mainFile = mainFile
         _pageMan = New PageService(_mainFile)
-        BuilderLoaderRegistryOptions.ProcessProject(Tabs)
-        Dim titles As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(37736))
+        Tabs.Clear()
+        Dim titles As String() = New String(TemplateProvider.ProcessProject(37736) - 1) {}
         titles(TemplateProvider.ProcessProject(37740)) = AspectResolver.ProcessProject(39429)
         titles(TemplateProvider.ProcessProject(37744)) = AspectResolver.ProcessProject(39450)
         titles(TemplateProvider.ProcessProject(37748)) = AspectResolver.ProcessProject(39469)
         titles(TemplateProvider.ProcessProject(37752)) = AspectResolver.ProcessProject(39494)
-        Dim Images As Image() = AssistantContextSelectionSite.ProcessProject(TemplateProvider.ProcessProject(37756))
+        Dim Images As Image() = New Image(TemplateProvider.ProcessProject(37756) - 1) {}
         ' Each title gets one tab, and Images is read at the same index, so Images must have at
         ' least as many entries as titles or Images(i) throws.
         For i As Integer = TemplateProvider.ProcessProject(37764) To titles.Count - TemplateProvider.ProcessProject(37760) Step TemplateProvider.ProcessProject(37796)
-            DriveLayoutRegistryOptions.ProcessProject(Tabs, New ResourceTree(titles(i), Images(i), titles(i), TemplateProvider.ProcessProject(37768) <> 0, TemplateProvider.ProcessProject(37772) <> 0, TemplateProvider.cfz(37776)))
+            Tabs.Add(New ResourceTree(titles(i), Images(i), titles(i), TemplateProvider.ProcessProject(37768) <> 0, TemplateProvider.ProcessProject(37772) <> 0, TemplateProvider.cfz(37776)))
             ' Only index 0 is a fixed case; the others are compared with computed values, and a
             ' tab whose index matches no case gets no click handler.
             Select Case i
                 Case 0
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(Tabs, i)), New EventHandler(AddressOf SaveDiskGeneratorEventHandler))
+                    AddHandler Tabs(i).NameLabel.Click, New EventHandler(AddressOf SaveDiskGeneratorEventHandler)
                 Case TemplateProvider.ProcessProject(37780)
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(Tabs, i)), New EventHandler(AddressOf SaveAsDiskGeneratorEventHandler))
+                    AddHandler Tabs(i).NameLabel.Click, New EventHandler(AddressOf SaveAsDiskGeneratorEventHandler)
                 Case TemplateProvider.ProcessProject(37784)
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(Tabs, i)), New EventHandler(AddressOf CompareDiskGeneratorEventHandler))
+                    AddHandler Tabs(i).NameLabel.Click, New EventHandler(AddressOf CompareDiskGeneratorEventHandler)
                 Case TemplateProvider.ProcessProject(37788)
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(Tabs, i)), New EventHandler(AddressOf RefreshDiskGeneratorEventHandler))
+                    AddHandler Tabs(i).NameLabel.Click, New EventHandler(AddressOf RefreshDiskGeneratorEventHandler)
                 Case TemplateProvider.ProcessProject(37792)
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(Tabs, i)), New EventHandler(AddressOf SearchDiskGeneratorEventHandler))
+                    AddHandler Tabs(i).NameLabel.Click, New EventHandler(AddressOf SearchDiskGeneratorEventHandler)
             End Select
             ServerToken.cis()
         Next
         ' The ribbon is built only after the loop, so it receives the complete tab list.
-        RibbonCtrl = New TemplateEditor(FunctionScopeRegistryOptions.ProcessProject(Tabs), TemplateProvider.ProcessProject(37800) <> 0, TemplateProvider.ProcessProject(37804) <> 0, PcitureServiceSelectionSite.lastCaption)
-        QueueList.ProcessProject(TreeNodeSettings.DeployPackage(ClientScopeRegistryOptions.ProcessProject(Me)), RibbonCtrl)
+        RibbonCtrl = New TemplateEditor(Tabs.ToArray(), TemplateProvider.ProcessProject(37800) <> 0, TemplateProvider.ProcessProject(37804) <> 0, Nothing)
+        Me.MainPanel.Controls.Add(RibbonCtrl)
         RibbonControl.DeployPackage()
-        OptionsTree.ProcessProject(_pageMan, CType(TemplateProvider.ProcessProject(37808), DockStyle))
-        QueueList.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(RibbonControl)), _pageMan)
-        ServerInfo.ProcessProject(_pageMan)
+        _pageMan.Dock = CType(TemplateProvider.ProcessProject(37808), DockStyle)
+        RibbonControl.Panel_Host.Controls.Add(_pageMan)
+        _pageMan.BringToFront()
         RibbonControl.ProcessProject(TemplateProvider.ProcessProject(37812) <> 0, TemplateProvider.ProcessProject(37816) <> 0)
         RibbonControl.ProcessProject(AspectResolver.ProcessProject(1571), CType(TemplateProvider.ProcessProject(37820), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(37824), IconProvider.AssistantInvoker))
-        Dim aFileIsOpen As Boolean = ProcessManager.ProcessProject(DockingPaneTokenRegistryOptions.ProcessProject(_pageMan))
+        Dim aFileIsOpen As Boolean = _pageMan.Controls.IsReadOnly
     End Sub
     ''' <summary>
     ''' This returns the application object from the constructor, not the TemplateEditor held in
@@ -70,9 +70,9 @@ Public NotInheritable Class DriveStream
     ''' </summary>
     Public Sub EditToolStripButtonClick()
         Try
-            For i As Integer = TemplateProvider.ProcessProject(37688) To ViewLoaderRegistryOptions.ProcessProject(Tabs) - TemplateProvider.ProcessProject(37684) Step TemplateProvider.ProcessProject(37696)
+            For i As Integer = TemplateProvider.ProcessProject(37688) To Tabs.Count - TemplateProvider.ProcessProject(37684) Step TemplateProvider.ProcessProject(37696)
                 Try
-                    ResourceCollection.ProcessProject(MenuEditorRegistryOptions.ProcessProject(Tabs, i), TemplateProvider.ProcessProject(37692) <> 0)
+                    Tabs(i).Enabled = TemplateProvider.ProcessProject(37692) <> 0
                 Catch ex As Exception
                 End Try
                 ServerToken.cis()
@@ -85,9 +85,9 @@ Public NotInheritable Class DriveStream
     ''' </summary>
     Public Sub RefreshDiskGeneratorDownloadCompleted()
         Try
-            For i As Integer = TemplateProvider.ProcessProject(37704) To ViewLoaderRegistryOptions.ProcessProject(Tabs) - TemplateProvider.ProcessProject(37700) Step TemplateProvider.ProcessProject(37712)
+            For i As Integer = TemplateProvider.ProcessProject(37704) To Tabs.Count - TemplateProvider.ProcessProject(37700) Step TemplateProvider.ProcessProject(37712)
                 Try
-                    ResourceCollection.ProcessProject(MenuEditorRegistryOptions.ProcessProject(Tabs, i), TemplateProvider.ProcessProject(37708) <> 0)
+                    Tabs(i).Enabled = TemplateProvider.ProcessProject(37708) <> 0
                 Catch ex As Exception
                 End Try
                 ServerToken.cis()
@@ -101,7 +101,7 @@ Public NotInheritable Class DriveStream
     ''' </summary>
     Public Sub DynamicUpdate(Optional tab As ResourceTree = Nothing)
         Dim editor As TemplateEditor = RibbonCtrl
-        Dim tabsToUpdate As ResourceTree() = PaneServiceSelectionSite.ProcessProject(TemplateProvider.ProcessProject(37716))
+        Dim tabsToUpdate As ResourceTree() = New ResourceTree(TemplateProvider.ProcessProject(37716) - 1) {}
         tabsToUpdate(TemplateProvider.ProcessProject(37720)) = tab
         editor.ProcessProject(tabsToUpdate)
     End Sub
@@ -154,22 +154,22 @@ Public NotInheritable Class DriveStream
     ''' </summary>
     Public Sub SearchDisk()
         If _pageMan IsNot Nothing Then
-            PaneSettings.ProcessProject(_pageMan)
+            _pageMan.Dispose()
         End If
 
         If RibbonCtrl IsNot Nothing Then
             RibbonCtrl.ReduceImage()
         End If
         ' The field is replaced after release so this control no longer holds the released editor.
-        RibbonCtrl = LineResolverSelectionSite.lastCaption
-        For i As Integer = TemplateProvider.ProcessProject(37728) To ViewLoaderRegistryOptions.ProcessProject(Tabs) - TemplateProvider.ProcessProject(37724) Step TemplateProvider.ProcessProject(37732)
+        RibbonCtrl = Nothing
+        For i As Integer = TemplateProvider.ProcessProject(37728) To Tabs.Count - TemplateProvider.ProcessProject(37724) Step TemplateProvider.ProcessProject(37732)
             ' A tab that fails to release does not stop the remaining tabs from being released.
             Try
-                MenuEditorRegistryOptions.ProcessProject(Tabs, i).ReduceImage()
+                Tabs(i).ReduceImage()
             Catch ex As Exception
             End Try
         Next
-        BuilderLoaderRegistryOptions.ProcessProject(Tabs)
-        PaneSettings.DeployPackage(Me)
+        Tabs.Clear()
+        Me.Dispose()
     End Sub
 End Class
