@@ -6,11 +6,11 @@ Public NotInheritable Class GroupStream
     Inherits UserControl
 
     Private currentTreeNodes As New List(Of ResourceTree)
-    Private currentEditor As TemplateEditor = LineResolverSelectionSite.lastCaption
-    Public ReadOnly Property ProcessProject As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
+    Private currentEditor As TemplateEditor = Nothing
+    Public ReadOnly Property ProcessProject As RegistryQueue = Nothing
 
-    Private aspectView As AspectEventArgs = TreeNodeDictionarySelectionSite.lastCaption
-    Private _reciver As LineAttribute = LineServiceSelectionSite.lastCaption
+    Private aspectView As AspectEventArgs = Nothing
+    Private _reciver As LineAttribute = Nothing
 
     Public Sub New(registry As RegistryQueue)
 
@@ -21,8 +21,8 @@ Public NotInheritable Class GroupStream
 
         Me.ProcessProject = registry
         ' SearchPage() makes the same call on this list after tearing its entries down.
-        BuilderLoaderRegistryOptions.ProcessProject(currentTreeNodes)
-        Dim agr As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(75248))
+        currentTreeNodes.Clear()
+        Dim agr As String() = New String(TemplateProvider.ProcessProject(75248) - 1) {}
         agr(TemplateProvider.ProcessProject(75252)) = AspectResolver.ProcessProject(67830)
         agr(TemplateProvider.ProcessProject(75256)) = AspectResolver.ProcessProject(67849)
         agr(TemplateProvider.ProcessProject(75260)) = AspectResolver.ProcessProject(67870)
@@ -33,32 +33,32 @@ Public NotInheritable Class GroupStream
         agr(TemplateProvider.ProcessProject(75280)) = AspectResolver.ProcessProject(67955)
         agr(TemplateProvider.ProcessProject(75284)) = AspectResolver.ProcessProject(67974)
         Dim arrFileText As String() = agr
-        Dim arrFiles As Image() = AssistantContextSelectionSite.ProcessProject(TemplateProvider.ProcessProject(75288))
+        Dim arrFiles As Image() = New Image(TemplateProvider.ProcessProject(75288) - 1) {}
         ' arrFileText and actuaalImages are read with the same index i in the loop below,
         ' whose bound comes from arrFileText, so this image array must hold at least as many
         ' slots as there are entry texts.
         Dim actualImages As Image() = arrFiles
         Dim iconSize As Size
 
-        ConfigListSelectionSite.ProcessProject(iconSize)
+        iconSize = New Size()
         actualImages(TemplateProvider.ProcessProject(75292)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68005))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75296))
-        ConfigListSelectionSite.ProcessProject(iconSize)
+        iconSize = New Size()
         actualImages(TemplateProvider.ProcessProject(75300)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68022))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75304))
-        ConfigListSelectionSite.ProcessProject(iconSize)
+        iconSize = New Size()
         actualImages(TemplateProvider.ProcessProject(75308)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(58781))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75312))
-        ConfigListSelectionSite.ProcessProject(iconSize)
+        iconSize = New Size()
         actualImages(TemplateProvider.ProcessProject(75316)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68047))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75320))
-        ConfigListSelectionSite.ProcessProject(iconSize)
+        iconSize = New Size()
         actualImages(TemplateProvider.ProcessProject(75324)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68072))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75328))
-        ConfigListSelectionSite.ProcessProject(iconSize)
+        iconSize = New Size()
         actualImages(TemplateProvider.ProcessProject(75332)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(32319))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75336))
-        ConfigListSelectionSite.ProcessProject(iconSize)
+        iconSize = New Size()
         actualImages(TemplateProvider.ProcessProject(75340)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68097))).ProcessProject(iconSize, TemplateProvider.ProcessProject(75344))
 
         ' This slot uses an explicit Size, and ConfigListSelectionSite is not called before it
         ' as it is for the slots above.
         actualImages(TemplateProvider.ProcessProject(75348)) = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(68122))).ProcessProject(New Size(TemplateProvider.ProcessProject(75352), TemplateProvider.ProcessProject(75356)), TemplateProvider.ProcessProject(75360))
-        actualImages(TemplateProvider.ProcessProject(75364)) = BookmarkResolver.ProcessProject()
+        actualImages(TemplateProvider.ProcessProject(75364)) = Nothing
         Dim actuaalImages As Image() = actualImages
         '######################################################
 
@@ -74,31 +74,31 @@ Public NotInheritable Class GroupStream
 
                     ' Unlike the other entries, the third argument here is the text combined
                     ' with an extra string rather than the text itself.
-                    DriveLayoutRegistryOptions.ProcessProject(currentTreeNodes, New ResourceTree(arrFileText(i), actuaalImages(i), AddinInfo.ProcessProject(arrFileText(i), AspectResolver.ProcessProject(68147)), False, (i > TemplateProvider.ProcessProject(75384)), TemplateProvider.cfz(75388)))
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf SplitMenuItem))
+                    currentTreeNodes.Add(New ResourceTree(arrFileText(i), actuaalImages(i), String.Concat(arrFileText(i), AspectResolver.ProcessProject(68147)), False, (i > TemplateProvider.ProcessProject(75384)), TemplateProvider.cfz(75388)))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf SplitMenuItem)
                 End If
             Else
-                DriveLayoutRegistryOptions.ProcessProject(currentTreeNodes, New ResourceTree(arrFileText(i), actuaalImages(i), arrFileText(i), False, (i > TemplateProvider.ProcessProject(75396)), TemplateProvider.cfz(75400)))
+                currentTreeNodes.Add(New ResourceTree(arrFileText(i), actuaalImages(i), arrFileText(i), False, (i > TemplateProvider.ProcessProject(75396)), TemplateProvider.cfz(75400)))
                 If i = 0 Then
                     ' EventHandler needs a (sender, e) signature, so AddressOf binds the
                     ' private two-argument overloads here. The public parameterless
                     ' DeployPackage, ReduceImage, CloneTreeNode and SearchPage are different
                     ' methods.
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf DeployPackage))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf DeployPackage)
                 ElseIf i = TemplateProvider.ProcessProject(75404) Then
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf ReduceImage))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf ReduceImage)
                 ElseIf i = TemplateProvider.ProcessProject(75408) Then
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf CloneTreeNode))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf CloneTreeNode)
                 ElseIf i = TemplateProvider.ProcessProject(75412) Then
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf SearchPage))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf SearchPage)
                 ElseIf i = TemplateProvider.ProcessProject(75416) Then
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf Items))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf Items)
                 ElseIf i = TemplateProvider.ProcessProject(75420) Then
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf GenerateConfig))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf GenerateConfig)
                 ElseIf i = TemplateProvider.ProcessProject(75424) Then
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf ShowNode))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf ShowNode)
                 ElseIf i = TemplateProvider.ProcessProject(75428) Then
-                    DriveProvider.ProcessProject(TreeNodeQueue.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i)), New EventHandler(AddressOf PrintForm))
+                    AddHandler currentTreeNodes(i).NameLabel.Click, New EventHandler(AddressOf PrintForm)
                 End If
             End If
 
@@ -106,8 +106,8 @@ Public NotInheritable Class GroupStream
 
         Next i
         ' The editor is constructed only after the loop has finished adding entries.
-        currentEditor = New TemplateEditor(FunctionScopeRegistryOptions.ProcessProject(currentTreeNodes), False, False, PcitureServiceSelectionSite.lastCaption)
-        QueueList.ProcessProject(TreeNodeSettings.DeployPackage(ContextFactoryRegistryOptions.ProcessProject(Me)), currentEditor)
+        currentEditor = New TemplateEditor(currentTreeNodes.ToArray(), False, False, Nothing)
+        Me.MainPanel.Controls.Add(currentEditor)
     End Sub
 
     Public Sub Items(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -115,25 +115,25 @@ Public NotInheritable Class GroupStream
             ' Each call on the previous _reciver sits in its own Try. A failure, including the
             ' one on the first call while _reciver still holds its initial value, is
             ' swallowed, and a new LineAttribute is always created.
-            BitmapSet.DeployPackage(_reciver)
+            _reciver.Close()
         Catch ex As Exception
         End Try
         Try
-            PaneSettings.ProcessProject(_reciver)
+            _reciver.Dispose()
         Catch ex As Exception
         End Try
 
         _reciver = New LineAttribute(Me.ProcessProject)
-        Dim r As DialogResult = AssistantCollection.ProcessProject(_reciver, Me)
+        Dim r As DialogResult = _reciver.ShowDialog(Me)
     End Sub
 
     Public Sub DeployPackage()
         Try
             ' Each entry is handled in its own Try, so one failing entry does not stop the
             ' rest. The outer Try also covers a failure while reading the count.
-            For i As Integer = 0 To ViewLoaderRegistryOptions.ProcessProject(currentTreeNodes) - 1
+            For i As Integer = 0 To currentTreeNodes.Count - 1
                 Try
-                    ResourceCollection.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i), True)
+                    currentTreeNodes(i).Enabled = True
                 Catch ex As Exception
                 End Try
                 ServerToken.cis()
@@ -144,11 +144,11 @@ Public NotInheritable Class GroupStream
 
     Public Sub CloneTreeNode()
         Try
-            For i As Integer = 0 To ViewLoaderRegistryOptions.ProcessProject(currentTreeNodes) - 1
+            For i As Integer = 0 To currentTreeNodes.Count - 1
                 Try
                     ' This is the same loop as DeployPackage(), but it passes False instead of
                     ' True.
-                    ResourceCollection.ProcessProject(MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i), False)
+                    currentTreeNodes(i).Enabled = False
                 Catch ex As Exception
                 End Try
                 ServerToken.cis()
@@ -176,7 +176,7 @@ Public NotInheritable Class GroupStream
     ''' </summary>
     Private Sub DeployPackage(ByVal sender As System.Object, ByVal e As System.EventArgs)
         currentEditor.DeployPackage()
-        ProcessProject.CloneTreeNode(ConfigAttributeSelectionSite.lastCaption)
+        ProcessProject.CloneTreeNode(Nothing)
         currentEditor.CloneTreeNode()
     End Sub
 
@@ -191,16 +191,16 @@ Public NotInheritable Class GroupStream
         Dim iform As DeviceProvider = Nothing
         Try
             iform = New DeviceProvider(ProcessProject)
-            Dim r As DialogResult = AssistantCollection.ProcessProject(iform, ProcessProject)
+            Dim r As DialogResult = iform.ShowDialog(ProcessProject)
 
             ' Only Retry and Cancel reach the registry. Any other dialog result leaves it
             ' untouched, and ajh is reset only after it has been handed over.
             If r = System.Windows.Forms.DialogResult.Retry Then
                 ProcessProject.CloneTreeNode(iform.ajh)
-                iform.ajh = ConfigAttributeSelectionSite.lastCaption
+                iform.ajh = Nothing
             ElseIf r = System.Windows.Forms.DialogResult.Cancel Then
                 ProcessProject.DeployPackage(iform.ajh)
-                iform.ajh = ConfigAttributeSelectionSite.lastCaption
+                iform.ajh = Nothing
             End If
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message, String.Empty, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
@@ -217,7 +217,7 @@ Public NotInheritable Class GroupStream
 
     Private Sub ReduceImage(ByVal sender As System.Object, ByVal e As System.EventArgs)
         currentEditor.DeployPackage()
-        ProcessProject.DeployPackage(ConfigAttributeSelectionSite.lastCaption)
+        ProcessProject.DeployPackage(CType(Nothing, String))
         currentEditor.CloneTreeNode()
     End Sub
 
@@ -232,17 +232,17 @@ Public NotInheritable Class GroupStream
             Dim tview As New PathEditor(Me.ProcessProject)
             ' When this event on tview fires, RemoveXmlFile refreshes the tree through
             ' ReduceImage().
-            DriveProvider.ProcessProject(ResourceResolverRegistryOptions.ProcessProject(tview), New EventHandler(AddressOf RemoveXmlFile))
-            DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)))
-            QueueList.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)), tview)
-            OptionsTree.ProcessProject(tview, CType(TemplateProvider.ProcessProject(75212), System.Windows.Forms.DockStyle))
-            ServerInfo.ProcessProject(tview)
+            AddHandler tview.ClosePictureBox.Click, New EventHandler(AddressOf RemoveXmlFile)
+            ProcessProject.Panel_Host.Controls.Clear()
+            ProcessProject.Panel_Host.Controls.Add(tview)
+            tview.Dock = CType(TemplateProvider.ProcessProject(75212), System.Windows.Forms.DockStyle)
+            tview.BringToFront()
             ' When the count is below the threshold, the view is finalized and the tree
             ' refreshed before the warning is shown.
-            If DeviceTypeRegistryOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(tview)) < TemplateProvider.ProcessProject(75216) Then
+            If tview.DataGridView.RowCount < TemplateProvider.ProcessProject(75216) Then
                 tview.GenerateConfig()
                 ReduceImage()
-                Dim result As DialogResult = GroupProvider.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(67474)), ServerToken.DeployPackage(AspectResolver.ProcessProject(67571)), System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Warning)
+                Dim result As DialogResult = MessageBox.Show(ServerToken.DeployPackage(AspectResolver.ProcessProject(67474)), ServerToken.DeployPackage(AspectResolver.ProcessProject(67571)), System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Warning)
             End If
 
         End If
@@ -256,18 +256,18 @@ Public NotInheritable Class GroupStream
     ''' </summary>
     Private Sub GenerateConfig(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not aspectView Is Nothing Then
-            Dim result As Boolean = StoreQueueRegistryOptions.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)), aspectView)
+            Dim result As Boolean = ProcessProject.Panel_Host.Controls.Contains(aspectView)
             If result = True Then
-                DatabaseEventArgsRegistryOptions.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)), aspectView)
+                ProcessProject.Panel_Host.Controls.Remove(aspectView)
                 Exit Sub
             End If
         Else
             aspectView = New AspectEventArgs
         End If
-        DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)))
-        QueueList.ProcessProject(TreeNodeSettings.DeployPackage(SymbolEventArgsRegistryOptions.ProcessProject(ProcessProject)), aspectView)
-        OptionsTree.ProcessProject(aspectView, CType(TemplateProvider.ProcessProject(75228), System.Windows.Forms.DockStyle))
-        ServerInfo.ProcessProject(aspectView)
+        ProcessProject.Panel_Host.Controls.Clear()
+        ProcessProject.Panel_Host.Controls.Add(aspectView)
+        aspectView.Dock = CType(TemplateProvider.ProcessProject(75228), System.Windows.Forms.DockStyle)
+        aspectView.BringToFront()
     End Sub
 
     Private Sub ShowNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -283,13 +283,13 @@ Public NotInheritable Class GroupStream
     Private Sub PrintForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim iform As New EmulatorStream
 
-        PartitionAttribute.DeployPackage(iform, SolutionSerializer.DeployPackage(ProcessProject))
+        iform.Icon = ProcessProject.Icon
 
-        Dim r As DialogResult = AssistantCollection.ProcessProject(iform, ProcessProject)
+        Dim r As DialogResult = iform.ShowDialog(ProcessProject)
 
         ' This runs once the dialog returns, whatever its result. The same call is applied to
         ' the previous _reciver in Items and to aspectView in SearchPage().
-        PaneSettings.ProcessProject(iform)
+        iform.Dispose()
     End Sub
 
     Public Sub SplitMenuItem(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -303,8 +303,8 @@ Public NotInheritable Class GroupStream
                 ' The target is opened only when the first call returns False and the second
                 ' returns True. Any exception from either call or from Process.Start is
                 ' swallowed.
-                If Not TemplateManager.ProcessProject(ProcessProject.Launcher.customUserPath) Then
-                    If NetworkQueue.ProcessProject(ProcessProject.Launcher.customUserPath, AspectResolver.ProcessProject(4763)) Then
+                If Not String.IsNullOrEmpty(ProcessProject.Launcher.customUserPath) Then
+                    If ProcessProject.Launcher.customUserPath.StartsWith(AspectResolver.ProcessProject(4763)) Then
                         System.Diagnostics.Process.Start(ProcessProject.Launcher.customUserPath)
                     End If
                 End If
@@ -323,22 +323,22 @@ Public NotInheritable Class GroupStream
     ''' </summary>
     Public Sub SearchPage()
         If Not aspectView Is Nothing Then
-            PaneSettings.ProcessProject(aspectView)
+            aspectView.Dispose()
         End If
         If Not currentEditor Is Nothing Then
             currentEditor.ReduceImage()
         End If
         ' currentEditor goes back to the value its field starts with. The list then gets the
         ' same call the constructor makes before filling it.
-        currentEditor = LineResolverSelectionSite.lastCaption
-        For i As Integer = 0 To ViewLoaderRegistryOptions.ProcessProject(currentTreeNodes) - 1
+        currentEditor = Nothing
+        For i As Integer = 0 To currentTreeNodes.Count - 1
             Try
-                MenuEditorRegistryOptions.ProcessProject(currentTreeNodes, i).ReduceImage()
+                currentTreeNodes(i).ReduceImage()
             Catch ex As Exception
             End Try
         Next
-        BuilderLoaderRegistryOptions.ProcessProject(currentTreeNodes)
-        PaneSettings.DeployPackage(Me)
+        currentTreeNodes.Clear()
+        Me.Dispose()
     End Sub
 
     Private Sub RemoveXmlFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
