@@ -10,17 +10,17 @@ Imports DevComponents.AdvTree
 Public NotInheritable Class DeviceProvider
     Dim PCSavesSorted As New SortedDictionary(Of Date, Node)
     Dim PCSavesSorted2 As New SortedDictionary(Of Date, Node)
-    Public ajh As String = ConfigAttributeSelectionSite.lastCaption
+    Public ajh As String = Nothing
     Private allSavedGames As New List(Of MemoryType)
-    Private reg As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
+    Private reg As RegistryQueue = Nothing
 
     Public Sub New(ByVal packageOptions As RegistryQueue)
         InitializeComponent()
 
         Dim iconSource As BuilderSettings.SymbolConverter = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(58781)))
         Dim iconSize As Size
-        ConfigListSelectionSite.ProcessProject(iconSize)
-        PartitionAttribute.ProcessProject(Me, ServerToken.ProcessProject(AssistantDictionarySelectionSite.ProcessProject(iconSource.ProcessProject(iconSize, TemplateProvider.ProcessProject(65428)))))
+        iconSize = New Size()
+        Me.Icon = ServerToken.ProcessProject(New Global.System.Drawing.Bitmap(iconSource.ProcessProject(iconSize, TemplateProvider.ProcessProject(65428))))
 
         ' reg must be assigned before DeployPackage, which calls reg.ProcessProject at its start
         ' and end.
@@ -34,12 +34,12 @@ Public NotInheritable Class DeviceProvider
         ' it walks PCSavesSorted and PCSavesSorted2 to release their nodes; once they are replaced
         ' it would only see the new, empty ones.
         Me.ClearSaves()
-        PCSavesSorted = DatabaseTokenRegistryOptions.ProcessProject()
-        PCSavesSorted2 = DatabaseTokenRegistryOptions.ProcessProject()
+        PCSavesSorted = New SortedDictionary(Of Date, DevComponents.AdvTree.Node)()
+        PCSavesSorted2 = New SortedDictionary(Of Date, DevComponents.AdvTree.Node)()
         allSavedGames.Clear()
-        DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)))
-        BitmapStreamRegistryOptions.ProcessProject(PCSavesSorted)
-        BitmapStreamRegistryOptions.ProcessProject(PCSavesSorted2)
+        Me.PCAdvTree.Nodes.Clear()
+        PCSavesSorted.Clear()
+        PCSavesSorted2.Clear()
 
         reg.ProcessProject(AspectResolver.ProcessProject(58467), CType(TemplateProvider.ProcessProject(65196), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(65200), IconProvider.AssistantInvoker))
 
@@ -49,31 +49,31 @@ Public NotInheritable Class DeviceProvider
         Try
             ' Both folders feed the same two dictionaries, so their saves are merged and ordered
             ' together by date.
-            AddAppInitialization(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65204), Environment.SpecialFolder)), AspectResolver.ProcessProject(58518))
-            AddAppInitialization(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65208), Environment.SpecialFolder)), AspectResolver.ProcessProject(58518))
+            AddAppInitialization(Environment.GetFolderPath(CType(TemplateProvider.ProcessProject(65204), Environment.SpecialFolder)), AspectResolver.ProcessProject(58518))
+            AddAppInitialization(Environment.GetFolderPath(CType(TemplateProvider.ProcessProject(65208), Environment.SpecialFolder)), AspectResolver.ProcessProject(58518))
             ' This branch runs when either dictionary holds saves. The second dictionary is listed
             ' inside it, after the first.
-            If OutlineStreamRegistryOptions.ProcessProject(PCSavesSorted) > TemplateProvider.ProcessProject(65212) OrElse OutlineStreamRegistryOptions.ProcessProject(PCSavesSorted2) > TemplateProvider.ProcessProject(65216) Then
-                Dim savedGames3 As List(Of Node) = TreeNodeHelper.ProcessProject()
-                ComponentProvider.ProcessProject(savedGames3, DatabaseHelperRegistryOptions.ProcessProject(PCSavesSorted).ToArray())
-                RegistryEditorRegistryOptions.ProcessProject(savedGames3)
+            If PCSavesSorted.Count > TemplateProvider.ProcessProject(65212) OrElse PCSavesSorted2.Count > TemplateProvider.ProcessProject(65216) Then
+                Dim savedGames3 As List(Of Node) = New List(Of DevComponents.AdvTree.Node)()
+                savedGames3.AddRange(PCSavesSorted.Values.ToArray())
+                savedGames3.Reverse()
 
-                DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)))
+                Me.PCAdvTree.Nodes.Clear()
 
-                LineCollection.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)), FileSerializer.ProcessProject(savedGames3))
+                Me.PCAdvTree.Nodes.AddRange(savedGames3.ToArray())
 
-                If OutlineStreamRegistryOptions.ProcessProject(PCSavesSorted2) > TemplateProvider.ProcessProject(65216) Then
+                If PCSavesSorted2.Count > TemplateProvider.ProcessProject(65216) Then
                     ' savedGames3 is reused for the second batch, so it is emptied before
                     ' PCSavesSorted2 is copied in.
-                    DiskSettings.ProcessProject(savedGames3)
+                    savedGames3.Clear()
 
-                    ComponentProvider.ProcessProject(savedGames3, DatabaseHelperRegistryOptions.ProcessProject(PCSavesSorted2).ToArray())
-                    RegistryEditorRegistryOptions.ProcessProject(savedGames3)
-                    LineCollection.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)), FileSerializer.ProcessProject(savedGames3))
+                    savedGames3.AddRange(PCSavesSorted2.Values.ToArray())
+                    savedGames3.Reverse()
+                    Me.PCAdvTree.Nodes.AddRange(savedGames3.ToArray())
                 End If
 
-                DiskSettings.ProcessProject(savedGames3)
-                savedGames3 = ServerHelperSelectionSite.lastCaption
+                savedGames3.Clear()
+                savedGames3 = Nothing
             End If
 
         Catch ex As Exception
@@ -81,10 +81,10 @@ Public NotInheritable Class DeviceProvider
 
         ' The label and MainPanel both fill the form, so this chooses which one is seen. It runs
         ' after the Try, so a failed scan still updates it.
-        If DirectoryDesigner.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me))) > TemplateProvider.ProcessProject(65220) Then
-            AssemblyManager.ProcessProject(SelectionRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(65224) <> 0)
+        If Me.PCAdvTree.Nodes.Count > TemplateProvider.ProcessProject(65220) Then
+            Me.NoSavesFoundLabel.Visible = TemplateProvider.ProcessProject(65224) <> 0
         Else
-            AssemblyManager.ProcessProject(SelectionRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(65228) <> 0)
+            Me.NoSavesFoundLabel.Visible = TemplateProvider.ProcessProject(65228) <> 0
         End If
 
         reg.ProcessProject(AspectResolver.ProcessProject(1571), CType(TemplateProvider.ProcessProject(65232), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(65236), IconProvider.AssistantInvoker))
@@ -96,69 +96,69 @@ Public NotInheritable Class DeviceProvider
     ''' </summary>
     Private Sub AddAppInitialization(ByVal folder As String, ByVal clientKey As String)
         Try
-            If Not TemplateManager.ProcessProject(folder) Then
+            If Not String.IsNullOrEmpty(folder) Then
                 Dim amountOfPFSaves As Integer = TemplateProvider.ProcessProject(65240)
-                For Each person As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.DeployPackage(MemoryHelperRegistryOptions.ProcessProject(folder))
-                    If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(person), AspectResolver.ProcessProject(58561), TemplateProvider.ProcessProject(65248) <> 0) = 0 Then
-                        For Each player As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(person)
-                            If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(player), clientKey, TemplateProvider.ProcessProject(65256) <> 0) = 0 Then
-                                For Each gameDir As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(player)
-                                    If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(gameDir), AspectResolver.ProcessProject(58590), TemplateProvider.ProcessProject(65264) <> 0) = TemplateProvider.ProcessProject(65268) Or PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(gameDir), AspectResolver.ProcessProject(58607), TemplateProvider.ProcessProject(65272) <> 0) = TemplateProvider.ProcessProject(65276) Then
+                For Each person As System.IO.DirectoryInfo In (New Global.System.IO.DirectoryInfo(folder)).GetDirectories()
+                    If String.Compare(person.Name, AspectResolver.ProcessProject(58561), TemplateProvider.ProcessProject(65248) <> 0) = 0 Then
+                        For Each player As System.IO.DirectoryInfo In person.GetDirectories()
+                            If String.Compare(player.Name, clientKey, TemplateProvider.ProcessProject(65256) <> 0) = 0 Then
+                                For Each gameDir As System.IO.DirectoryInfo In player.GetDirectories()
+                                    If String.Compare(gameDir.Name, AspectResolver.ProcessProject(58590), TemplateProvider.ProcessProject(65264) <> 0) = TemplateProvider.ProcessProject(65268) Or String.Compare(gameDir.Name, AspectResolver.ProcessProject(58607), TemplateProvider.ProcessProject(65272) <> 0) = TemplateProvider.ProcessProject(65276) Then
 
                                         reg.ProcessProject(AspectResolver.ProcessProject(58626), CType(TemplateProvider.ProcessProject(65280), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(65284), IconProvider.AssistantInvoker))
 
-                                        For Each saveFolder As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(gameDir)
-                                            For Each gamerSave As System.IO.FileInfo In ToolboxTreeRegistryOptions.ProcessProject(saveFolder)
+                                        For Each saveFolder As System.IO.DirectoryInfo In gameDir.GetDirectories()
+                                            For Each gamerSave As System.IO.FileInfo In saveFolder.GetFiles()
                                                 ' The two file kinds go to separate dictionaries.
                                                 ' Only the first kind must also pass the equality
                                                 ' check against amountOfPFSaves; the second is
                                                 ' accepted without it.
-                                                If NetworkQueue.ProcessProject(LineQueue.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave)), AspectResolver.ProcessProject(58665)) Then
-                                                    If WindowScope.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave)) = amountOfPFSaves Then
-                                                        If TemplateManager.ProcessProject(DialogTableRegistryOptions.ProcessProject(gamerSave)) Then
-                                                            Dim pattern As New NetworkInfo(DialogQueueRegistryOptions.ProcessProject(gamerSave), ActivatorLayout.ProcessProject(LineQueue.ProcessProject(ControlRegistryOptions.ProcessProject(saveFolder)), AspectResolver.ProcessProject(58676), ""), TemplateProvider.ProcessProject(65296) <> 0)
+                                                If gamerSave.Name.Trim().StartsWith(AspectResolver.ProcessProject(58665)) Then
+                                                    If gamerSave.Name.Length = amountOfPFSaves Then
+                                                        If String.IsNullOrEmpty(gamerSave.Extension) Then
+                                                            Dim pattern As New NetworkInfo(gamerSave.FullName, saveFolder.Name.Trim().Replace(AspectResolver.ProcessProject(58676), ""), TemplateProvider.ProcessProject(65296) <> 0)
                                                             If pattern.IsValid Then
                                                                 Dim savedGame As New MemoryType(pattern, Me)
                                                                 ' The save is added to allSavedGames before its date
                                                                 ' key is placed, so ClearSaves can reach every valid
                                                                 ' save even when no free key was found.
-                                                                NetworkTableRegistryOptions.ProcessProject(allSavedGames, savedGame)
+                                                                allSavedGames.Add(savedGame)
                                                                 ' A SortedDictionary allows only one entry per key,
                                                                 ' so when this save's date is already taken, the
                                                                 ' date shifted by Times is tried over the loop's
                                                                 ' range and the first free key is used. If every
                                                                 ' shifted key is taken, the save stays in
                                                                 ' allSavedGames but gets no entry in the tree.
-                                                                If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted, savedGame.GetDate()) Then
+                                                                If PCSavesSorted.ContainsKey(savedGame.GetDate()) Then
                                                                     For Times As Integer = TemplateProvider.ProcessProject(65300) To TemplateProvider.ProcessProject(65308)
-                                                                        If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.GetDate(), Times)) = False Then
-                                                                            SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.GetDate(), Times), savedGame.OpenNode())
+                                                                        If PCSavesSorted.ContainsKey(savedGame.GetDate().AddSeconds(Times)) = False Then
+                                                                            PCSavesSorted.Add(savedGame.GetDate().AddSeconds(Times), savedGame.OpenNode())
                                                                             Exit For
                                                                         End If
                                                                         ServerToken.cis()
                                                                     Next
                                                                 Else
-                                                                    SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted, savedGame.GetDate(), savedGame.OpenNode())
+                                                                    PCSavesSorted.Add(savedGame.GetDate(), savedGame.OpenNode())
                                                                 End If
                                                             End If
                                                         End If
                                                     End If
-                                                ElseIf NetworkQueue.ProcessProject(LineQueue.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave)), AspectResolver.ProcessProject(57985)) Then
-                                                    If TemplateManager.ProcessProject(DialogTableRegistryOptions.ProcessProject(gamerSave)) Then
-                                                        Dim pattern As New NetworkInfo(DialogQueueRegistryOptions.ProcessProject(gamerSave), ActivatorLayout.ProcessProject(LineQueue.ProcessProject(ControlRegistryOptions.ProcessProject(saveFolder)), AspectResolver.ProcessProject(58676), ""), TemplateProvider.ProcessProject(65312) <> 0)
+                                                ElseIf gamerSave.Name.Trim().StartsWith(AspectResolver.ProcessProject(57985)) Then
+                                                    If String.IsNullOrEmpty(gamerSave.Extension) Then
+                                                        Dim pattern As New NetworkInfo(gamerSave.FullName, saveFolder.Name.Trim().Replace(AspectResolver.ProcessProject(58676), ""), TemplateProvider.ProcessProject(65312) <> 0)
                                                         If pattern.IsValid Then
                                                             Dim savedGame As New MemoryType(pattern, Me)
-                                                            NetworkTableRegistryOptions.ProcessProject(allSavedGames, savedGame)
-                                                            If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted2, savedGame.GetDate()) Then
+                                                            allSavedGames.Add(savedGame)
+                                                            If PCSavesSorted2.ContainsKey(savedGame.GetDate()) Then
                                                                 For Times As Integer = TemplateProvider.ProcessProject(65316) To TemplateProvider.ProcessProject(65324)
-                                                                    If GroupOptionsRegistryOptions.ProcessProject(PCSavesSorted2, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.GetDate(), Times)) = False Then
-                                                                        SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted2, ToolbarInvokerRegistryOptions.ProcessProject(savedGame.GetDate(), Times), savedGame.OpenNode())
+                                                                    If PCSavesSorted2.ContainsKey(savedGame.GetDate().AddSeconds(Times)) = False Then
+                                                                        PCSavesSorted2.Add(savedGame.GetDate().AddSeconds(Times), savedGame.OpenNode())
                                                                         Exit For
                                                                     End If
                                                                     ServerToken.cis()
                                                                 Next
                                                             Else
-                                                                SolutionCollectionRegistryOptions.ProcessProject(PCSavesSorted2, savedGame.GetDate(), savedGame.OpenNode())
+                                                                PCSavesSorted2.Add(savedGame.GetDate(), savedGame.OpenNode())
                                                             End If
                                                         End If
                                                     End If
@@ -196,34 +196,34 @@ Public NotInheritable Class DeviceProvider
 
     Private Function FoundProfileFolder() As String
         Try
-            Dim profiles As List(Of String) = PackageRegistryOptions.ProcessProject()
+            Dim profiles As List(Of String) = New List(Of String)()
 
-            For Each person As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.DeployPackage(MemoryHelperRegistryOptions.ProcessProject(VectorLayoutRegistryOptions.ProcessProject(CType(TemplateProvider.ProcessProject(65348), Environment.SpecialFolder))))
-                If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(person), AspectResolver.ProcessProject(58561), TemplateProvider.ProcessProject(65356) <> 0) = 0 Then
-                    For Each profileDir As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(person)
+            For Each person As System.IO.DirectoryInfo In (New Global.System.IO.DirectoryInfo(Environment.GetFolderPath(CType(TemplateProvider.ProcessProject(65348), Environment.SpecialFolder)))).GetDirectories()
+                If String.Compare(person.Name, AspectResolver.ProcessProject(58561), TemplateProvider.ProcessProject(65356) <> 0) = 0 Then
+                    For Each profileDir As System.IO.DirectoryInfo In person.GetDirectories()
 
-                        If PageProvider.ProcessProject(ControlRegistryOptions.ProcessProject(profileDir), AspectResolver.ProcessProject(58687), TemplateProvider.ProcessProject(65364) <> 0) = 0 Then
-                            For Each gamerSave As System.IO.FileInfo In ToolboxTreeRegistryOptions.ProcessProject(profileDir)
+                        If String.Compare(profileDir.Name, AspectResolver.ProcessProject(58687), TemplateProvider.ProcessProject(65364) <> 0) = 0 Then
+                            For Each gamerSave As System.IO.FileInfo In profileDir.GetFiles()
 
-                                If NetworkQueue.ProcessProject(ActivatorSettingsRegistryOptions.ProcessProject(gamerSave), AspectResolver.ProcessProject(58710)) Then
+                                If gamerSave.Name.StartsWith(AspectResolver.ProcessProject(58710)) Then
                                     ' A file that fails to read is skipped without ending the scan
                                     ' of the other files and folders.
                                     Try
-                                        For Each line As String In FormSerializerRegistryOptions.ProcessProject(DialogQueueRegistryOptions.ProcessProject(gamerSave), ConnectionSetRegistryOptions.ProcessProject())
-                                            If DomainLoader.ProcessProject(StoreCollection.ProcessProject(line), AspectResolver.ProcessProject(58731)) Then
-                                                Dim data As String = DockingPaneType.ProcessProject(line, TemplateProvider.ProcessProject(65376), ProjectInfoRegistryOptions.ProcessProject(line, AspectResolver.ProcessProject(58731)) + TemplateProvider.ProcessProject(65380))
+                                        For Each line As String In File.ReadAllLines(gamerSave.FullName, System.Text.Encoding.Unicode)
+                                            If line.ToLower().Contains(AspectResolver.ProcessProject(58731)) Then
+                                                Dim data As String = line.Substring(TemplateProvider.ProcessProject(65376), line.IndexOf(AspectResolver.ProcessProject(58731)) + TemplateProvider.ProcessProject(65380))
 
-                                                If TemplateManager.ProcessProject(data) = False Then
-                                                    If PcitureSerializer.ProcessProject(profiles, data) = False Then
-                                                        QueueManager.ProcessProject(profiles, data)
+                                                If String.IsNullOrEmpty(data) = False Then
+                                                    If profiles.Contains(data) = False Then
+                                                        profiles.Add(data)
                                                     End If
                                                 End If
-                                            ElseIf DomainLoader.ProcessProject(StoreCollection.ProcessProject(line), AspectResolver.ProcessProject(58756)) Then
-                                                Dim data As String = DockingPaneType.ProcessProject(line, TemplateProvider.ProcessProject(65384), ProjectInfoRegistryOptions.ProcessProject(line, AspectResolver.ProcessProject(58756)) + TemplateProvider.ProcessProject(65388))
+                                            ElseIf line.ToLower().Contains(AspectResolver.ProcessProject(58756)) Then
+                                                Dim data As String = line.Substring(TemplateProvider.ProcessProject(65384), line.IndexOf(AspectResolver.ProcessProject(58756)) + TemplateProvider.ProcessProject(65388))
 
-                                                If TemplateManager.ProcessProject(data) = False Then
-                                                    If PcitureSerializer.ProcessProject(profiles, data) = False Then
-                                                        QueueManager.ProcessProject(profiles, data)
+                                                If String.IsNullOrEmpty(data) = False Then
+                                                    If profiles.Contains(data) = False Then
+                                                        profiles.Add(data)
                                                     End If
                                                 End If
                                             End If
@@ -245,13 +245,13 @@ Public NotInheritable Class DeviceProvider
                 ServerToken.cis()
             Next
 
-            If ConnectionManagerRegistryOptions.ProcessProject(profiles) > TemplateProvider.ProcessProject(65408) Then
-                Return ActivatorListRegistryOptions.ProcessProject(profiles, TemplateProvider.ProcessProject(65412))
+            If profiles.Count > TemplateProvider.ProcessProject(65408) Then
+                Return profiles(TemplateProvider.ProcessProject(65412))
             End If
         Catch ex As Exception
         End Try
 
-        Return ConfigAttributeSelectionSite.lastCaption
+        Return Nothing
     End Function
 
     ''' <summary>
@@ -259,29 +259,29 @@ Public NotInheritable Class DeviceProvider
     ''' released.
     ''' </summary>
     Private Sub ClearSaves()
-        DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(ActivatorResolverRegistryOptions.ProcessProject(Me)))
-        For i As Integer = TemplateProvider.ProcessProject(65420) To SymbolAttributeRegistryOptions.ProcessProject(allSavedGames) - TemplateProvider.ProcessProject(65416)
+        Me.PCAdvTree.Nodes.Clear()
+        For i As Integer = TemplateProvider.ProcessProject(65420) To allSavedGames.Count - TemplateProvider.ProcessProject(65416)
             Try
-                PcitureQueueRegistryOptions.ProcessProject(allSavedGames, i).CloneTreeNode()
+                allSavedGames(i).CloneTreeNode()
             Catch ex As Exception
             End Try
         Next
         For Each gameSeconds As KeyValuePair(Of Date, Node) In PCSavesSorted
             Try
-                PaneSettings.ProcessProject(BookmarkDictionaryRegistryOptions.ProcessProject(gameSeconds))
+                gameSeconds.Value.Dispose()
             Catch ex As Exception
             End Try
         Next
         For Each gameSeconds As KeyValuePair(Of Date, Node) In PCSavesSorted2
             Try
-                PaneSettings.ProcessProject(BookmarkDictionaryRegistryOptions.ProcessProject(gameSeconds))
+                gameSeconds.Value.Dispose()
             Catch ex As Exception
             End Try
         Next
     End Sub
     Public Sub SearchPage()
         Me.ClearSaves()
-        PaneSettings.DeployPackage(Me)
+        Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -310,7 +310,7 @@ Public NotInheritable Class DeviceProvider
 
 #Region "Constructors"
         Public Sub New(ByVal savePath As String, ByVal folderName As String, ByVal noPreview As Boolean)
-            Dim initialValues As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(120532))
+            Dim initialValues As String() = New String(TemplateProvider.ProcessProject(120532) - 1) {}
             initialValues(TemplateProvider.ProcessProject(120536)) = ""
             initialValues(TemplateProvider.ProcessProject(120540)) = ""
             initialValues(TemplateProvider.ProcessProject(120544)) = ""
@@ -318,8 +318,8 @@ Public NotInheritable Class DeviceProvider
             Me.values = initialValues
             valid = TemplateProvider.ProcessProject(120552) <> 0
             Me.skipPreviewFlag = TemplateProvider.ProcessProject(120556) <> 0
-            previewImage = PcitureServiceSelectionSite.lastCaption
-            previewBytes = ClientManagerSelectionSite.lastCaption
+            previewImage = Nothing
+            previewBytes = Nothing
 
             Me.values(TemplateProvider.ProcessProject(120560)) = savePath
             valid = TemplateProvider.ProcessProject(120564) <> 0
@@ -328,32 +328,32 @@ Public NotInheritable Class DeviceProvider
 
                 ' When savePath fails this check, only the path field is set and the other fields
                 ' keep their empty strings.
-                If Not TemplateManager.ProcessProject(savePath) Then
+                If Not String.IsNullOrEmpty(savePath) Then
                     Me.values(TemplateProvider.ProcessProject(120568)) = SelectionContext.ShowNode(savePath)
-                    If DomainLoader.ProcessProject(Me.values(TemplateProvider.ProcessProject(120572)), AspectResolver.ProcessProject(19403)) Then
+                    If Me.values(TemplateProvider.ProcessProject(120572)).Contains(AspectResolver.ProcessProject(19403)) Then
 
                         Dim fileNameOnly As String = Me.values(TemplateProvider.ProcessProject(120576))
-                        Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(120580))
+                        Dim separators As Char() = New Char(TemplateProvider.ProcessProject(120580) - 1) {}
                         separators(TemplateProvider.ProcessProject(120584)) = ChrW(TemplateProvider.ProcessProject(120588))
-                        Dim ea As String() = AssemblyCollection.DeployPackage(fileNameOnly, separators)
+                        Dim ea As String() = fileNameOnly.Split(separators)
 
                         ' The piece is counted back from the end of the split, so extra separators
                         ' earlier in the name do not move it.
-                        Me.values(TemplateProvider.ProcessProject(120592)) = DockingPaneType.ProcessProject(ea(System.Linq.Enumerable.Count(Of String)(ea) - TemplateProvider.ProcessProject(120596)), TemplateProvider.ProcessProject(120600), TemplateProvider.ProcessProject(120604))
+                        Me.values(TemplateProvider.ProcessProject(120592)) = ea(System.Linq.Enumerable.Count(Of String)(ea) - TemplateProvider.ProcessProject(120596)).Substring(TemplateProvider.ProcessProject(120600), TemplateProvider.ProcessProject(120604))
 
-                        Me.values(TemplateProvider.ProcessProject(120608)) = ActivatorLayout.ProcessProject(Me.values(TemplateProvider.ProcessProject(120612)), AddinInfo.ProcessProject(AspectResolver.ProcessProject(9956), Me.values(TemplateProvider.ProcessProject(120616))), "") ' save slot
+                        Me.values(TemplateProvider.ProcessProject(120608)) = Me.values(TemplateProvider.ProcessProject(120612)).Replace(String.Concat(AspectResolver.ProcessProject(9956), Me.values(TemplateProvider.ProcessProject(120616))), "") ' save slot
 
                     Else
-                        Me.values(TemplateProvider.ProcessProject(120620)) = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(XmlFileManager.ProcessProject(FormTreeSelectionSite.ProcessProject(New System.IO.FileInfo(savePath))), AspectResolver.ProcessProject(110810), ""), AspectResolver.ProcessProject(110817), "") ' save slot
+                        Me.values(TemplateProvider.ProcessProject(120620)) = (New System.IO.FileInfo(savePath)).LastWriteTime.ToString().Replace(AspectResolver.ProcessProject(110810), "").Replace(AspectResolver.ProcessProject(110817), "") ' save slot
                     End If
 
-                    Me.values(TemplateProvider.ProcessProject(120624)) = LineQueue.ProcessProject(folderName)
+                    Me.values(TemplateProvider.ProcessProject(120624)) = folderName.Trim()
                     valid = TemplateProvider.ProcessProject(120628) <> 0
 
                     ' This loop only ever assigns one value to valid, so once a field fails the
                     ' check, a later field cannot restore it.
                     For i As Integer = TemplateProvider.ProcessProject(120636) To Me.values.Count() - TemplateProvider.ProcessProject(120632)
-                        If TemplateManager.ProcessProject(Me.values(i)) Then
+                        If String.IsNullOrEmpty(Me.values(i)) Then
                             valid = TemplateProvider.ProcessProject(120640) <> 0
                         End If
                         ServerToken.cis()
@@ -372,11 +372,11 @@ Public NotInheritable Class DeviceProvider
         ''' </summary>
         Public Function GetSaveDate() As Date
             Try
-                Return AssemblyLayoutSelectionSite.ProcessProject(Me.values(TemplateProvider.ProcessProject(120488)))
+                Return CDate(Me.values(TemplateProvider.ProcessProject(120488)))
             Catch ex As Exception
             End Try
 
-            Return DiskInfo.ProcessProject()
+            Return Date.Now
         End Function
 
 #Region "Properties"
@@ -439,8 +439,8 @@ Public NotInheritable Class DeviceProvider
 
                         previewBytes = reader.ProcessProject(reader.ProcessProject(CType(TemplateProvider.ProcessProject(120516), IconToken.DirectoryFactory.TreeNodeSite)), CType(TemplateProvider.ProcessProject(120520), IconToken.DirectoryFactory.TreeNodeSite))
 
-                        Dim loadError As Exception = ProjectSettingsSelectionSite.lastCaption
-                        Dim loadStream As MemoryStream = DatabaseTypeSelectionSite.lastCaption
+                        Dim loadError As Exception = Nothing
+                        Dim loadStream As MemoryStream = Nothing
                         Me.previewImage = ServerToken.ProcessProject(previewBytes, loadError, loadStream)
                         ' The reader is closed here on the success path. The call after the outer
                         ' Try repeats it for the paths that fall through.
@@ -458,7 +458,7 @@ Public NotInheritable Class DeviceProvider
             Catch ex As Exception
             End Try
 
-            Return PcitureServiceSelectionSite.lastCaption
+            Return Nothing
         End Function
 #End Region
 
