@@ -14,12 +14,12 @@ Partial Public NotInheritable Class VectorService
     ''' Both tiles share this editor field. It is Nothing until a tile is first clicked, which
     ''' the closing handler allows for.
     ''' </summary>
-    Dim DotNetCLRStatus As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
+    Dim DotNetCLRStatus As RegistryQueue = Nothing
     ''' <summary>
     ''' SetStatus replaces this each time the status kind or icon changes, after passing the old
     ''' one to PaneSettings.ProcessProject.
     ''' </summary>
-    Dim ConfigManager As IconProvider = ViewServiceSelectionSite.lastCaption
+    Dim ConfigManager As IconProvider = Nothing
     ''' <summary>
     ''' statusSave and save_ hold the values of the last rebuild in SetStatus. save_ also picks
     ''' the animation strip in the timer.
@@ -46,7 +46,7 @@ Partial Public NotInheritable Class VectorService
     ''' The notice flag and link are set in the constructor and read only by LabelItem3_Click.
     ''' </summary>
     Public setInsCustom As Boolean = CBool(TemplateProvider.ProcessProject(2196))
-    Public customUserPath As String = ConfigAttributeSelectionSite.lastCaption
+    Public customUserPath As String = Nothing
 
     ''' <summary>
     ''' The explicit values matter because GetUpdateInfo writes CInt(buildState) plus an offset
@@ -66,23 +66,23 @@ Partial Public NotInheritable Class VectorService
         InitializeComponent()
         checkedFonts = CBool(TemplateProvider.ProcessProject(2200))
         ServerToken.cia()
-        DeviceOptions.ProcessProject(MemoryDesigner.ProcessProject(Me), TemplateDictionary.ProcessProject())
-        PartitionAttribute.ProcessProject(Me, ServerToken.cio(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clm(ServerToken.DeployPackage(AspectResolver.ProcessProject(4772))).cny())
-        DriveScope.ProcessProject(MemoryDesigner.ProcessProject(Me), ServerToken.DeployPackage(TemplateProvider.cfz(2204)))
-        PartitionDesigner.ProcessProject(gamerPictureViewDirs)
+        Me.Label_ProgressTop.Text = Application.ProductVersion
+        Me.Icon = ServerToken.cio(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))).clm(ServerToken.DeployPackage(AspectResolver.ProcessProject(4772))).cny()
+        Me.Label_ProgressTop.Font = ServerToken.DeployPackage(TemplateProvider.cfz(2204))
+        gamerPictureViewDirs.Clear()
         Dim tileImage As Image = IconProvider.ProcessProject(CType(TemplateProvider.ProcessProject(2208), IconProvider.AssistantInvoker))
         ' The frame count comes from CInt on a floating division, so it rounds to even rather
         ' than truncating. CInt(2.5) is 2 and CInt(3.5) is 4. Each frame is cut at index times
         ' a fixed step, so the last frame must still lie inside the strip.
-        For index As Integer = TemplateProvider.ProcessProject(2228) To CInt(PathStack.ProcessProject(tileImage) / TemplateProvider.cga(2212) - TemplateProvider.cga(2220)) Step TemplateProvider.ProcessProject(2248)
-            ConditionFactory.ProcessProject(gamerPictureViewDirs, ServerToken.PrintForm(tileImage, index * TemplateProvider.ProcessProject(2232), TemplateProvider.ProcessProject(2236), TemplateProvider.ProcessProject(2240), TemplateProvider.ProcessProject(2244)))
+        For index As Integer = TemplateProvider.ProcessProject(2228) To CInt(tileImage.Width / TemplateProvider.cga(2212) - TemplateProvider.cga(2220)) Step TemplateProvider.ProcessProject(2248)
+            gamerPictureViewDirs.Add(ServerToken.PrintForm(tileImage, index * TemplateProvider.ProcessProject(2232), TemplateProvider.ProcessProject(2236), TemplateProvider.ProcessProject(2240), TemplateProvider.ProcessProject(2244)))
             ServerToken.cis()
         Next
         tileImage = IconProvider.ProcessProject(CType(TemplateProvider.ProcessProject(2252), IconProvider.AssistantInvoker))
         ' This is the same slicing as above for the second strip, with its own constants. The
         ' timer uses this list when save_ is 0.
-        For index As Integer = TemplateProvider.ProcessProject(2272) To CInt(PathStack.ProcessProject(tileImage) / TemplateProvider.cga(2256) - TemplateProvider.cga(2264)) Step TemplateProvider.ProcessProject(2292)
-            ConditionFactory.ProcessProject(gamerPictureViewDirs2, ServerToken.PrintForm(tileImage, index * TemplateProvider.ProcessProject(2276), TemplateProvider.ProcessProject(2280), TemplateProvider.ProcessProject(2284), TemplateProvider.ProcessProject(2288)))
+        For index As Integer = TemplateProvider.ProcessProject(2272) To CInt(tileImage.Width / TemplateProvider.cga(2256) - TemplateProvider.cga(2264)) Step TemplateProvider.ProcessProject(2292)
+            gamerPictureViewDirs2.Add(ServerToken.PrintForm(tileImage, index * TemplateProvider.ProcessProject(2276), TemplateProvider.ProcessProject(2280), TemplateProvider.ProcessProject(2284), TemplateProvider.ProcessProject(2288)))
             ServerToken.cis()
         Next
         Me.SetStatus(AspectResolver.ProcessProject(4797), CType(TemplateProvider.ProcessProject(2296), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(2300), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(2304)))
@@ -93,17 +93,17 @@ Partial Public NotInheritable Class VectorService
         Dim lastUpdate As String = SelectionContext.CloneTreeNode(ServerToken.DeployPackage(AspectResolver.ProcessProject(1812)))
         Dim lastTicks As Long
         Dim lastDate As Date
-        If Not TemplateManager.ProcessProject(lastUpdate) Then
+        If Not String.IsNullOrEmpty(lastUpdate) Then
             lastTicks = TemplateProvider.ProcessProject(2312)
-            If PartitionContext.ProcessProject(lastUpdate, lastTicks) Then
-                lastDate = DriveTable.ProcessProject(lastTicks)
-                If OptionsSettings.ProcessProject(DiskInfo.ProcessProject(), lastDate) > TemplateProvider.ProcessProject(2316) Then
-                    Dim savedTicks As Boolean = SelectionContext.ReduceImage(ServerToken.DeployPackage(AspectResolver.ProcessProject(1812)), MenuDictionary.ProcessProject(TemplateSite.ProcessProject(DiskInfo.ProcessProject())), CBool(TemplateProvider.ProcessProject(2320)))
+            If Long.TryParse(lastUpdate, lastTicks) Then
+                lastDate = New DateTime(lastTicks)
+                If DateTime.Compare(Date.Now, lastDate) > TemplateProvider.ProcessProject(2316) Then
+                    Dim savedTicks As Boolean = SelectionContext.ReduceImage(ServerToken.DeployPackage(AspectResolver.ProcessProject(1812)), CStr(Date.Now.Ticks), CBool(TemplateProvider.ProcessProject(2320)))
                 End If
             End If
             lastTicks = TemplateProvider.ProcessProject(2324)
         End If
-        lastUpdate = ConfigAttributeSelectionSite.lastCaption
+        lastUpdate = Nothing
         ' The result of FetchNotice decides the branch below. Because msgR is ByRef,
         ' customUserPath may already hold a fetched link even when this returns the default.
         setInsCustom = FetchNotice(customUserPath)
@@ -111,17 +111,17 @@ Partial Public NotInheritable Class VectorService
             If setInsCustom Then
                 ' A fetched link that passes the 4763 check is stored with a date. One that
                 ' fails has both stored values removed and the flag cleared.
-                If NetworkQueue.ProcessProject(StoreCollection.ProcessProject(customUserPath), AspectResolver.ProcessProject(4763)) Then
-                    Dim savedDate As Boolean = SelectionContext.ReduceImage(AspectResolver.ProcessProject(4842), MenuDictionary.ProcessProject(TemplateSite.ProcessProject(ImageInvoker.ProcessProject(DiskInfo.ProcessProject(), TemplateProvider.cga(2328)))), CBool(TemplateProvider.ProcessProject(2336)))
+                If customUserPath.ToLower().StartsWith(AspectResolver.ProcessProject(4763)) Then
+                    Dim savedDate As Boolean = SelectionContext.ReduceImage(AspectResolver.ProcessProject(4842), CStr(Date.Now.AddDays(TemplateProvider.cga(2328)).Ticks), CBool(TemplateProvider.ProcessProject(2336)))
                     Dim savedPath As Boolean = SelectionContext.ReduceImage(AspectResolver.ProcessProject(4859), customUserPath, CBool(TemplateProvider.ProcessProject(2340)))
                 Else
                     Dim removedDate As Boolean = SelectionContext.DeployPackage(AspectResolver.ProcessProject(4842), CBool(TemplateProvider.ProcessProject(2344)))
                     Dim removedPath As Boolean = SelectionContext.DeployPackage(AspectResolver.ProcessProject(4859), CBool(TemplateProvider.ProcessProject(2348)))
                     setInsCustom = CBool(TemplateProvider.ProcessProject(2352))
                 End If
-            ElseIf OptionsSettings.ProcessProject(DiskInfo.ProcessProject(), DriveTable.ProcessProject(EditorAttribute.ProcessProject(SelectionContext.CloneTreeNode(AspectResolver.ProcessProject(4842))))) <= TemplateProvider.ProcessProject(2356) Then
+            ElseIf DateTime.Compare(Date.Now, New DateTime(CLng(SelectionContext.CloneTreeNode(AspectResolver.ProcessProject(4842))))) <= TemplateProvider.ProcessProject(2356) Then
                 customUserPath = SelectionContext.CloneTreeNode(AspectResolver.ProcessProject(4859))
-                If NetworkQueue.ProcessProject(StoreCollection.ProcessProject(customUserPath), AspectResolver.ProcessProject(4763)) Then
+                If customUserPath.ToLower().StartsWith(AspectResolver.ProcessProject(4763)) Then
                     setInsCustom = CBool(TemplateProvider.ProcessProject(2360))
                 Else
                     Dim removedDate As Boolean = SelectionContext.DeployPackage(AspectResolver.ProcessProject(4842), CBool(TemplateProvider.ProcessProject(2364)))
@@ -140,14 +140,14 @@ Partial Public NotInheritable Class VectorService
         ' Handles. Clicking the item does nothing unless this last check passed during
         ' construction.
         If setInsCustom Then
-            If NetworkQueue.ProcessProject(StoreCollection.ProcessProject(customUserPath), AspectResolver.ProcessProject(4763)) Then
+            If customUserPath.ToLower().StartsWith(AspectResolver.ProcessProject(4763)) Then
                 AddHandler LabelItem3.Click, AddressOf LabelItem3_Click
                 Return
             End If
             setInsCustom = CBool(TemplateProvider.ProcessProject(2388))
-            MenuItemStream.ProcessProject(ViewAttribute.ProcessProject(DialogList.ProcessProject(Me), ConditionInfo.ProcessProject(Me)), PageDictionary.ProcessProject())
-            ToolboxConverter.ProcessProject(ViewAttribute.ProcessProject(DialogList.ProcessProject(Me), ConditionInfo.ProcessProject(Me)), PcitureServiceSelectionSite.lastCaption)
-            FileStream.ProcessProject(ViewAttribute.ProcessProject(DialogList.ProcessProject(Me), ConditionInfo.ProcessProject(Me)), ConfigAttributeSelectionSite.lastCaption)
+            Me.SuperTooltip.GetSuperTooltip(Me.LabelItem3).CustomSize = Size.Empty
+            Me.SuperTooltip.GetSuperTooltip(Me.LabelItem3).BodyImage = Nothing
+            Me.SuperTooltip.GetSuperTooltip(Me.LabelItem3).FooterText = Nothing
         End If
     End Sub
 
@@ -160,8 +160,8 @@ Partial Public NotInheritable Class VectorService
     End Sub
 
     Private Sub RDR1MetroTileItem_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RDR1MetroTileItem.CheckedChanged
-        If OutlineSite.ProcessProject(FormSite.ProcessProject(Me)) Then
-            CommandOptions.ProcessProject(FormSite.ProcessProject(Me), CBool(TemplateProvider.ProcessProject(616)))
+        If Me.RDR1MetroTileItem.Checked Then
+            Me.RDR1MetroTileItem.Checked = CBool(TemplateProvider.ProcessProject(616))
         End If
     End Sub
 
@@ -175,18 +175,18 @@ Partial Public NotInheritable Class VectorService
         Else
             DotNetCLRStatus.DeployPackage(CType(TemplateProvider.ProcessProject(624), RegistryQueue.EditorLayout))
         End If
-        AssistantManager.DeployPackage(Me, CBool(TemplateProvider.ProcessProject(628)))
-        MethodSettings.ProcessProject(Me)
+        Me.Enabled = CBool(TemplateProvider.ProcessProject(628))
+        Me.Hide()
         ' rapid must be copied before the call at 459. Only this tile copies it, so a change
         ' from the update check reaches the editor on its next open from here.
         DotNetCLRStatus.UpdateAvailable = rapid
-        AssistantManager.ProcessProject(DotNetCLRStatus, CBool(TemplateProvider.ProcessProject(632)))
-        ConditionDictionary.ProcessProject(DotNetCLRStatus)
+        DotNetCLRStatus.Enabled = CBool(TemplateProvider.ProcessProject(632))
+        DotNetCLRStatus.Show()
     End Sub
 
     Private Sub RDR2MetroTileItem_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RDR2MetroTileItem.CheckedChanged
-        If OutlineSite.ProcessProject(FileSet.ProcessProject(Me)) Then
-            CommandOptions.ProcessProject(FileSet.ProcessProject(Me), CBool(TemplateProvider.ProcessProject(636)))
+        If Me.RDR2MetroTileItem.Checked Then
+            Me.RDR2MetroTileItem.Checked = CBool(TemplateProvider.ProcessProject(636))
         End If
     End Sub
 
@@ -199,10 +199,10 @@ Partial Public NotInheritable Class VectorService
         Else
             DotNetCLRStatus.DeployPackage(CType(TemplateProvider.ProcessProject(644), RegistryQueue.EditorLayout))
         End If
-        AssistantManager.DeployPackage(Me, CBool(TemplateProvider.ProcessProject(648)))
-        MethodSettings.ProcessProject(Me)
-        AssistantManager.ProcessProject(DotNetCLRStatus, CBool(TemplateProvider.ProcessProject(652)))
-        ConditionDictionary.ProcessProject(DotNetCLRStatus)
+        Me.Enabled = CBool(TemplateProvider.ProcessProject(648))
+        Me.Hide()
+        DotNetCLRStatus.Enabled = CBool(TemplateProvider.ProcessProject(652))
+        DotNetCLRStatus.Show()
     End Sub
 
     ''' <summary>
@@ -210,7 +210,7 @@ Partial Public NotInheritable Class VectorService
     ''' \ truncates, so the bar width never rounds up.
     ''' </summary>
     Private Function ProgressWidth(ByVal percent As Byte) As Integer
-        Return (ToolboxInfo.ProcessProject(EmulatorEventArgs.ProcessProject(Me)) * percent) \ TemplateProvider.ProcessProject(656)
+        Return (Me.Label_ProgressBack.Width * percent) \ TemplateProvider.ProcessProject(656)
     End Function
 
     ''' <summary>
@@ -240,13 +240,13 @@ Partial Public NotInheritable Class VectorService
             ' status replaces it, which is one reason every branch wraps the same call in Try.
             If Status_ = 0 Then
                 Try
-                    PaneSettings.ProcessProject(ConfigManager)
+                    ConfigManager.Dispose()
                 Catch ex As Exception
 
                 End Try
             ElseIf Status_ = TemplateProvider.ProcessProject(676) Then
                 Try
-                    PaneSettings.ProcessProject(ConfigManager)
+                    ConfigManager.Dispose()
                 Catch ex As Exception
 
                 End Try
@@ -262,22 +262,22 @@ Partial Public NotInheritable Class VectorService
                 Else
                     ConfigManager = New IconProvider(always_main_, CType(TemplateProvider.ProcessProject(688), IconProvider.ServerAttribute))
                 End If
-                OptionsTree.ProcessProject(ConfigManager, CType(TemplateProvider.ProcessProject(692), DockStyle))
-                QueueList.ProcessProject(TreeNodeSettings.DeployPackage(DockingPaneList.ProcessProject(Me)), ConfigManager)
-                ServerInfo.ProcessProject(ConfigManager)
+                ConfigManager.Dock = CType(TemplateProvider.ProcessProject(692), DockStyle)
+                Me.LoadingPanel.Controls.Add(ConfigManager)
+                ConfigManager.BringToFront()
             ElseIf Status_ = TemplateProvider.ProcessProject(696) Then
                 Try
-                    PaneSettings.ProcessProject(ConfigManager)
+                    ConfigManager.Dispose()
                 Catch ex As Exception
 
                 End Try
                 ConfigManager = New IconProvider(always_main_, CType(TemplateProvider.ProcessProject(700), IconProvider.ServerAttribute))
-                OptionsTree.ProcessProject(ConfigManager, CType(TemplateProvider.ProcessProject(704), DockStyle))
-                QueueList.ProcessProject(TreeNodeSettings.DeployPackage(DockingPaneList.ProcessProject(Me)), ConfigManager)
-                ServerInfo.ProcessProject(ConfigManager)
+                ConfigManager.Dock = CType(TemplateProvider.ProcessProject(704), DockStyle)
+                Me.LoadingPanel.Controls.Add(ConfigManager)
+                ConfigManager.BringToFront()
             ElseIf Status_ = TemplateProvider.ProcessProject(708) Then
                 Try
-                    PaneSettings.ProcessProject(ConfigManager)
+                    ConfigManager.Dispose()
                 Catch ex As Exception
 
                 End Try
@@ -285,70 +285,70 @@ Partial Public NotInheritable Class VectorService
                 ' and ignore always_main_. save_ still records the passed value, so the next
                 ' change check compares against what was passed, not against what is shown.
                 ConfigManager = New IconProvider(CType(TemplateProvider.ProcessProject(712), IconProvider.AssistantInvoker), CType(TemplateProvider.ProcessProject(716), IconProvider.ServerAttribute))
-                OptionsTree.ProcessProject(ConfigManager, CType(TemplateProvider.ProcessProject(720), DockStyle))
-                QueueList.ProcessProject(TreeNodeSettings.DeployPackage(DockingPaneList.ProcessProject(Me)), ConfigManager)
-                ServerInfo.ProcessProject(ConfigManager)
+                ConfigManager.Dock = CType(TemplateProvider.ProcessProject(720), DockStyle)
+                Me.LoadingPanel.Controls.Add(ConfigManager)
+                ConfigManager.BringToFront()
             ElseIf Status_ = TemplateProvider.ProcessProject(724) Then
                 Try
-                    PaneSettings.ProcessProject(ConfigManager)
+                    ConfigManager.Dispose()
                 Catch ex As Exception
 
                 End Try
                 ConfigManager = New IconProvider(CType(TemplateProvider.ProcessProject(728), IconProvider.AssistantInvoker), CType(TemplateProvider.ProcessProject(732), IconProvider.ServerAttribute))
-                OptionsTree.ProcessProject(ConfigManager, CType(TemplateProvider.ProcessProject(736), DockStyle))
-                QueueList.ProcessProject(TreeNodeSettings.DeployPackage(DockingPaneList.ProcessProject(Me)), ConfigManager)
-                ServerInfo.ProcessProject(ConfigManager)
+                ConfigManager.Dock = CType(TemplateProvider.ProcessProject(736), DockStyle)
+                Me.LoadingPanel.Controls.Add(ConfigManager)
+                ConfigManager.BringToFront()
             ElseIf Status_ = TemplateProvider.ProcessProject(740) Then
                 Try
-                    PaneSettings.ProcessProject(ConfigManager)
+                    ConfigManager.Dispose()
                 Catch ex As Exception
 
                 End Try
                 ConfigManager = New IconProvider(CType(TemplateProvider.ProcessProject(744), IconProvider.AssistantInvoker), CType(TemplateProvider.ProcessProject(748), IconProvider.ServerAttribute))
-                OptionsTree.ProcessProject(ConfigManager, CType(TemplateProvider.ProcessProject(752), DockStyle))
-                QueueList.ProcessProject(TreeNodeSettings.DeployPackage(DockingPaneList.ProcessProject(Me)), ConfigManager)
-                ServerInfo.ProcessProject(ConfigManager)
+                ConfigManager.Dock = CType(TemplateProvider.ProcessProject(752), DockStyle)
+                Me.LoadingPanel.Controls.Add(ConfigManager)
+                ConfigManager.BringToFront()
             ElseIf Status_ = TemplateProvider.ProcessProject(756) Then
                 Try
-                    PaneSettings.ProcessProject(ConfigManager)
+                    ConfigManager.Dispose()
                 Catch ex As Exception
 
                 End Try
                 ConfigManager = New IconProvider(CType(TemplateProvider.ProcessProject(760), IconProvider.AssistantInvoker), CType(TemplateProvider.ProcessProject(764), IconProvider.ServerAttribute))
-                OptionsTree.ProcessProject(ConfigManager, CType(TemplateProvider.ProcessProject(768), DockStyle))
-                QueueList.ProcessProject(TreeNodeSettings.DeployPackage(DockingPaneList.ProcessProject(Me)), ConfigManager)
-                ServerInfo.ProcessProject(ConfigManager)
+                ConfigManager.Dock = CType(TemplateProvider.ProcessProject(768), DockStyle)
+                Me.LoadingPanel.Controls.Add(ConfigManager)
+                ConfigManager.BringToFront()
             End If
         End If
 
-        DeviceOptions.ProcessProject(AddinStack.ProcessProject(Me), AddinInfo.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(1502)), increaseTime))
-        ServerInfo.ProcessProject(MemoryDesigner.ProcessProject(Me))
-        ServerInfo.ProcessProject(AddinStack.ProcessProject(Me))
+        Me.StatusLabel.Text = String.Concat(ServerToken.DeployPackage(AspectResolver.ProcessProject(1502)), increaseTime)
+        Me.Label_ProgressTop.BringToFront()
+        Me.StatusLabel.BringToFront()
 
         ' An empty text gets one fixed width. Text with all three markers has its percent read
         ' from between the markers. Any other text gets one of the fixed widths below,
         ' depending on how far the marker checks got.
-        If TemplateManager.ProcessProject(increaseTime) Then
-            EditorQueue.ProcessProject(Template.ProcessProject(Me), TemplateProvider.ProcessProject(772))
-        ElseIf DomainLoader.ProcessProject(increaseTime, AspectResolver.ProcessProject(1527)) Then
-            If DomainLoader.ProcessProject(increaseTime, AspectResolver.ProcessProject(1530)) Then
-                If DomainLoader.ProcessProject(increaseTime, AspectResolver.ProcessProject(1533)) Then
-                    Dim progressText As String = DockingPaneType.ProcessProject(increaseTime, TemplateProvider.ProcessProject(776), ActivityEventArgs.ProcessProject(increaseTime, AspectResolver.ProcessProject(1530)) + TemplateProvider.ProcessProject(780))
-                    progressText = ActivatorLayout.ProcessProject(PageOptions.ProcessProject(progressText, TemplateProvider.ProcessProject(784), ActivityEventArgs.ProcessProject(progressText, AspectResolver.ProcessProject(1533))), AspectResolver.ProcessProject(1527), "")
+        If String.IsNullOrEmpty(increaseTime) Then
+            Me.Label_ProgressTop.Width = TemplateProvider.ProcessProject(772)
+        ElseIf increaseTime.Contains(AspectResolver.ProcessProject(1527)) Then
+            If increaseTime.Contains(AspectResolver.ProcessProject(1530)) Then
+                If increaseTime.Contains(AspectResolver.ProcessProject(1533)) Then
+                    Dim progressText As String = increaseTime.Substring(TemplateProvider.ProcessProject(776), increaseTime.IndexOf(AspectResolver.ProcessProject(1530)) + TemplateProvider.ProcessProject(780))
+                    progressText = progressText.Substring(TemplateProvider.ProcessProject(784), progressText.IndexOf(AspectResolver.ProcessProject(1533))).Replace(AspectResolver.ProcessProject(1527), "")
                     Dim percent As Byte = CByte(TemplateProvider.ProcessProject(788))
-                    Dim propStoreAvailable As Boolean = FormDesigner.ProcessProject(progressText, percent)
-                    progressText = ConfigAttributeSelectionSite.lastCaption
-                    EditorQueue.ProcessProject(Template.ProcessProject(Me), Me.ProgressWidth(percent))
-                    DeviceStream.ProcessProject(Template.ProcessProject(Me), TextFile.ProcessProject(TemplateProvider.ProcessProject(792), TemplateProvider.ProcessProject(796), TemplateProvider.ProcessProject(800)))
-                    ServerInfo.ProcessProject(Template.ProcessProject(Me))
+                    Dim propStoreAvailable As Boolean = Byte.TryParse(progressText, percent)
+                    progressText = Nothing
+                    Me.Label_ProgressTop.Width = Me.ProgressWidth(percent)
+                    Me.Label_ProgressTop.BackColor = Color.FromArgb(TemplateProvider.ProcessProject(792), TemplateProvider.ProcessProject(796), TemplateProvider.ProcessProject(800))
+                    Me.Label_ProgressTop.BringToFront()
                 Else
-                    EditorQueue.ProcessProject(Template.ProcessProject(Me), TemplateProvider.ProcessProject(804))
+                    Me.Label_ProgressTop.Width = TemplateProvider.ProcessProject(804)
                 End If
             Else
-                EditorQueue.ProcessProject(Template.ProcessProject(Me), TemplateProvider.ProcessProject(808))
+                Me.Label_ProgressTop.Width = TemplateProvider.ProcessProject(808)
             End If
         Else
-            EditorQueue.ProcessProject(Template.ProcessProject(Me), TemplateProvider.ProcessProject(812))
+            Me.Label_ProgressTop.Width = TemplateProvider.ProcessProject(812)
         End If
 
         ServerToken.cis()
@@ -360,15 +360,15 @@ Partial Public NotInheritable Class VectorService
     ''' </summary>
     Public Sub SetLoading(Optional ByVal forwardDown As Boolean = False)
         If forwardDown Then
-            ConnectionContext.ProcessProject(ContextTable.ProcessProject(Me))
+            Me.LoadingPanelTimer.Start()
             stageUPCompleted = TemplateProvider.ProcessProject(816)
-            AssemblyManager.ProcessProject(DialogSettings.ProcessProject(Me), CBool(TemplateProvider.ProcessProject(820)))
+            Me.LoadingPanel.Visible = CBool(TemplateProvider.ProcessProject(820))
         Else
             stageUPCompleted = TemplateProvider.ProcessProject(824)
-            DockingPaneTree.ProcessProject(ContextTable.ProcessProject(Me))
-            AssemblyManager.ProcessProject(DialogSettings.ProcessProject(Me), CBool(TemplateProvider.ProcessProject(828)))
+            Me.LoadingPanelTimer.Stop()
+            Me.LoadingPanel.Visible = CBool(TemplateProvider.ProcessProject(828))
 
-            ServerInfo.ProcessProject(DialogSettings.ProcessProject(Me))
+            Me.LoadingPanel.BringToFront()
         End If
     End Sub
 
@@ -379,9 +379,9 @@ Partial Public NotInheritable Class VectorService
     Private Sub VectorService_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         If isFormClosed = False Then
             isFormClosed = CBool(TemplateProvider.ProcessProject(832))
-            CommandDictionary.ProcessProject(Me, CBool(TemplateProvider.ProcessProject(836)))
-            DatabaseContext.ProcessProject(Me, CBool(TemplateProvider.ProcessProject(840)))
-            AssistantManager.DeployPackage(Me, CBool(TemplateProvider.ProcessProject(844)))
+            Me.Visible = CBool(TemplateProvider.ProcessProject(836))
+            Me.Enabled = CBool(TemplateProvider.ProcessProject(840))
+            Me.Enabled = CBool(TemplateProvider.ProcessProject(844))
             Me.SetStatus(AspectResolver.ProcessProject(1536), CType(TemplateProvider.ProcessProject(848), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(852), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(856)))
             Me.SetLoading(CBool(TemplateProvider.ProcessProject(860)))
             ' This is wrapped because DotNetCLRStatus is still Nothing if no tile was ever
@@ -402,24 +402,24 @@ Partial Public NotInheritable Class VectorService
             ' An index at or past the end wraps to the value from 864. An index below the
             ' value from 868 is moved to the count minus the offset from 872. The frame shown
             ' is always read from a wrapped index.
-            If stageUPCompleted >= DirectorySite.ProcessProject(gamerPictureViewDirs2) Then
+            If stageUPCompleted >= gamerPictureViewDirs2.Count Then
                 stageUPCompleted = TemplateProvider.ProcessProject(864)
             ElseIf stageUPCompleted < TemplateProvider.ProcessProject(868) Then
-                stageUPCompleted = DirectorySite.ProcessProject(gamerPictureViewDirs2) - TemplateProvider.ProcessProject(872)
+                stageUPCompleted = gamerPictureViewDirs2.Count - TemplateProvider.ProcessProject(872)
             End If
             Try
-                DockingPaneOptions.ProcessProject(XmlFileList.ProcessProject(DialogSettings.ProcessProject(Me)), GroupManager.ProcessProject(gamerPictureViewDirs2, stageUPCompleted))
+                Me.LoadingPanel.Style.BackgroundImage = gamerPictureViewDirs2(stageUPCompleted)
             Catch ex As Exception
 
             End Try
         Else
-            If stageUPCompleted >= DirectorySite.ProcessProject(gamerPictureViewDirs) Then
+            If stageUPCompleted >= gamerPictureViewDirs.Count Then
                 stageUPCompleted = TemplateProvider.ProcessProject(876)
             ElseIf stageUPCompleted < TemplateProvider.ProcessProject(880) Then
-                stageUPCompleted = DirectorySite.ProcessProject(gamerPictureViewDirs) - TemplateProvider.ProcessProject(884)
+                stageUPCompleted = gamerPictureViewDirs.Count - TemplateProvider.ProcessProject(884)
             End If
             Try
-                DockingPaneOptions.ProcessProject(XmlFileList.ProcessProject(DialogSettings.ProcessProject(Me)), GroupManager.ProcessProject(gamerPictureViewDirs, stageUPCompleted))
+                Me.LoadingPanel.Style.BackgroundImage = gamerPictureViewDirs(stageUPCompleted)
             Catch ex As Exception
 
             End Try
@@ -437,8 +437,8 @@ Partial Public NotInheritable Class VectorService
         If ProfilePicFile Then
             Me.SetStatus(AspectResolver.ProcessProject(1571), CType(TemplateProvider.ProcessProject(892), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(896), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(900)))
             Me.SetLoading(CBool(TemplateProvider.ProcessProject(904)))
-        ElseIf Not ProcessAttribute.ProcessProject(ClientResolver.ProcessProject(Me)) Then
-            ServerLayout.ProcessProject(ClientResolver.ProcessProject(Me))
+        ElseIf Not Me.BackgroundWorker_Update.IsBusy Then
+            Me.BackgroundWorker_Update.RunWorkerAsync()
         End If
 
         ProfilePicFile = CBool(TemplateProvider.ProcessProject(908))
@@ -450,13 +450,13 @@ Partial Public NotInheritable Class VectorService
     ''' truncating: CInt(2.5) is 2 and CInt(3.5) is 4.
     ''' </summary>
     Private Shared Function HexToBytes(ByVal hexText As String, Optional ByVal isds As Boolean = False) As Byte()
-        hexText = ActivatorLayout.ProcessProject(hexText, AspectResolver.ProcessProject(1586), "")
-        Dim endWith As Integer = WindowScope.ProcessProject(hexText)
-        Dim hexBytes As Byte() = MethodListSelectionSite.ProcessProject(CInt(endWith / TemplateProvider.cga(912) - TemplateProvider.cga(920)) + TemplateProvider.ProcessProject(928))
+        hexText = hexText.Replace(AspectResolver.ProcessProject(1586), "")
+        Dim endWith As Integer = hexText.Length
+        Dim hexBytes As Byte() = New Byte(CInt(endWith / TemplateProvider.cga(912) - TemplateProvider.cga(920)) + TemplateProvider.ProcessProject(928) - 1) {}
         For ii As Integer = TemplateProvider.ProcessProject(932) To endWith - 1 Step TemplateProvider.ProcessProject(952)
-            hexBytes(CInt(ii / TemplateProvider.cga(936))) = ConfigType.ProcessProject(PageOptions.ProcessProject(hexText, ii, TemplateProvider.ProcessProject(944)), TemplateProvider.ProcessProject(948))
+            hexBytes(CInt(ii / TemplateProvider.cga(936))) = Convert.ToByte(hexText.Substring(ii, TemplateProvider.ProcessProject(944)), TemplateProvider.ProcessProject(948))
         Next
-        If isds Then BookmarkFactory.ProcessProject(hexBytes)
+        If isds Then Array.Reverse(hexBytes)
         Return hexBytes
     End Function
 
@@ -469,22 +469,22 @@ Partial Public NotInheritable Class VectorService
     ''' RunWorkerCompleted, which runs on the thread that started the worker.
     ''' </summary>
     Private Sub BackgroundWorker_Update_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker_Update.DoWork
-        AssemblyScope.ProcessProject(e, GetUpdateInfo())
+        e.Result = GetUpdateInfo()
     End Sub
 
     Private Sub BackgroundWorker_Update_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker_Update.RunWorkerCompleted
         ' str is built before the Try because the closing code after End Try passes it to
         ' ServerToken.cir. The suffix from 1598 is the same one forced onto the chosen save
         ' path at 812.
-        Dim str As String = NodeTable.ProcessProject(ActivatorLayout.ProcessProject(ResourceLayout.ProcessProject(), AspectResolver.ProcessProject(1589), ""),
-                                                     DockingPaneDesigner.ProcessProject(SymbolDictionary.ProcessProject(BookmarkSite.ProcessProject)),
+        Dim str As String = String.Concat(Application.StartupPath.Replace(AspectResolver.ProcessProject(1589), ""),
+                                                     My.Computer.FileSystem.SpecialDirectories.MyDocuments,
                                                      AspectResolver.ProcessProject(1598))
-        str = ActivatorLayout.ProcessProject(str, AspectResolver.ProcessProject(469), AspectResolver.ProcessProject(474))
+        str = str.Replace(AspectResolver.ProcessProject(469), AspectResolver.ProcessProject(474))
         Try
             ' rapid is reset first, so any failure inside the Try leaves it at this value. It
             ' changes again only at 791.
             rapid = CBool(TemplateProvider.ProcessProject(956))
-            Dim returnedString As String() = DeploymentSerializerSelectionSite.ProcessProject(ActivatorScope.ProcessProject(e))
+            Dim returnedString As String() = DirectCast(e.Result, String())
             ' The count test guards every fixed index read below. A shorter array skips both
             ' the version step and the settings writes.
             If returnedString IsNot Nothing Then
@@ -501,7 +501,7 @@ Partial Public NotInheritable Class VectorService
                     Dim playerPropArrayOP As Boolean = SelectionContext.ReduceImage(ServerToken.DeployPackage(AspectResolver.ProcessProject(1681)), returnedString(TemplateProvider.ProcessProject(996)), CBool(TemplateProvider.ProcessProject(1000)))
                     Dim sharedPropArrayOP As Boolean = SelectionContext.ReduceImage(ServerToken.DeployPackage(AspectResolver.ProcessProject(1722)), returnedString(TemplateProvider.ProcessProject(1004)), CBool(TemplateProvider.ProcessProject(1008)))
                     Dim stacksOP As Boolean = SelectionContext.ReduceImage(ServerToken.DeployPackage(AspectResolver.ProcessProject(1763)), returnedString(TemplateProvider.ProcessProject(1012)), CBool(TemplateProvider.ProcessProject(1016)))
-                    Dim TitleUpdateOP As Boolean = SelectionContext.ReduceImage(ServerToken.DeployPackage(AspectResolver.ProcessProject(1812)), MenuDictionary.ProcessProject(TemplateSite.ProcessProject(New Date(EditorAttribute.ProcessProject(returnedString(TemplateProvider.ProcessProject(1020)))))), CBool(TemplateProvider.ProcessProject(1024)))
+                    Dim TitleUpdateOP As Boolean = SelectionContext.ReduceImage(ServerToken.DeployPackage(AspectResolver.ProcessProject(1812)), CStr((New Date(CLng(returnedString(TemplateProvider.ProcessProject(1020))))).Ticks), CBool(TemplateProvider.ProcessProject(1024)))
                 End If
             End If
 
@@ -512,34 +512,34 @@ Partial Public NotInheritable Class VectorService
             If CBool(TemplateProvider.ProcessProject(1028)) AndAlso returnedString Is Nothing Then
                 Dim TitleUpdateDT As Date = Nothing
                 Try
-                    TitleUpdateDT = DriveTable.ProcessProject(EditorAttribute.ProcessProject(SelectionContext.CloneTreeNode(ServerToken.DeployPackage(AspectResolver.ProcessProject(1812)))))
+                    TitleUpdateDT = New DateTime(CLng(SelectionContext.CloneTreeNode(ServerToken.DeployPackage(AspectResolver.ProcessProject(1812)))))
                 Catch ex As Exception
                     TitleUpdateDT = Nothing
                 End Try
-                If OptionsSettings.ProcessProject(TitleUpdateDT, Nothing) <> 0 Then
+                If DateTime.Compare(TitleUpdateDT, Nothing) <> 0 Then
 
                     ' Each of the three parts of the current value must be no less than the
                     ' same part of the stored date, one part at a time.
-                    If DirectoryLayout.ProcessProject(DiskInfo.ProcessProject()) >= DirectoryLayout.ProcessProject(TitleUpdateDT) AndAlso
-                        FormService.ProcessProject(DiskInfo.ProcessProject()) >= FormService.ProcessProject(TitleUpdateDT) AndAlso
-                        NodeInfo.ProcessProject(DiskInfo.ProcessProject()) >= NodeInfo.ProcessProject(TitleUpdateDT) Then
-                        If OptionsSettings.ProcessProject(ImageInvoker.ProcessProject(TitleUpdateDT, TemplateProvider.cga(1032)), DiskInfo.ProcessProject()) > TemplateProvider.ProcessProject(1040) Then
+                    If Date.Now.Year >= TitleUpdateDT.Year AndAlso
+                        Date.Now.Month >= TitleUpdateDT.Month AndAlso
+                        Date.Now.Day >= TitleUpdateDT.Day Then
+                        If DateTime.Compare(TitleUpdateDT.AddDays(TemplateProvider.cga(1032)), Date.Now) > TemplateProvider.ProcessProject(1040) Then
 
                             Dim stacksDT As Date = Nothing
                             Try
-                                stacksDT = New Date(EditorAttribute.ProcessProject(SelectionContext.CloneTreeNode(ServerToken.DeployPackage(AspectResolver.ProcessProject(1763)))))
+                                stacksDT = New Date(CLng(SelectionContext.CloneTreeNode(ServerToken.DeployPackage(AspectResolver.ProcessProject(1763)))))
                             Catch ex As Exception
                                 stacksDT = Nothing
                             End Try
 
-                            If OptionsSettings.ProcessProject(stacksDT, Nothing) <> 0 Then
-                                If OptionsSettings.ProcessProject(ImageInvoker.ProcessProject(stacksDT, TemplateProvider.cga(1044)), TitleUpdateDT) >= TemplateProvider.ProcessProject(1052) Then
+                            If DateTime.Compare(stacksDT, Nothing) <> 0 Then
+                                If DateTime.Compare(stacksDT.AddDays(TemplateProvider.cga(1044)), TitleUpdateDT) >= TemplateProvider.ProcessProject(1052) Then
 
                                     ' Five slots are cleared and five are filled from
                                     ' settings. The rebuilt array replaces returnedString only
                                     ' when every filled slot compares unequal to Nothing.
                                     ' Otherwise the handler goes on as if nothing came back.
-                                    Dim newArrayTU As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1056))
+                                    Dim newArrayTU As String() = New String(TemplateProvider.ProcessProject(1056) - 1) {}
                                     newArrayTU(TemplateProvider.ProcessProject(1060)) = ""
                                     newArrayTU(TemplateProvider.ProcessProject(1064)) = ""
                                     newArrayTU(TemplateProvider.ProcessProject(1068)) = ""
@@ -551,11 +551,11 @@ Partial Public NotInheritable Class VectorService
                                         newArrayTU(TemplateProvider.ProcessProject(1088)) = SelectionContext.CloneTreeNode(ServerToken.DeployPackage(AspectResolver.ProcessProject(1681)))
                                         newArrayTU(TemplateProvider.ProcessProject(1092)) = SelectionContext.CloneTreeNode(ServerToken.DeployPackage(AspectResolver.ProcessProject(1722)))
                                         newArrayTU(TemplateProvider.ProcessProject(1096)) = SelectionContext.CloneTreeNode(ServerToken.DeployPackage(AspectResolver.ProcessProject(1763)))
-                                        If PageProvider.ProcessProject(newArrayTU(TemplateProvider.ProcessProject(1100)), Nothing, CBool(TemplateProvider.ProcessProject(1104))) <> 0 AndAlso
-                                            PageProvider.ProcessProject(newArrayTU(TemplateProvider.ProcessProject(1108)), Nothing, CBool(TemplateProvider.ProcessProject(1112))) <> 0 AndAlso
-                                            PageProvider.ProcessProject(newArrayTU(TemplateProvider.ProcessProject(1116)), Nothing, CBool(TemplateProvider.ProcessProject(1120))) <> 0 AndAlso
-                                            PageProvider.ProcessProject(newArrayTU(TemplateProvider.ProcessProject(1124)), Nothing, CBool(TemplateProvider.ProcessProject(1128))) <> 0 AndAlso
-                                            PageProvider.ProcessProject(newArrayTU(TemplateProvider.ProcessProject(1132)), Nothing, CBool(TemplateProvider.ProcessProject(1136))) <> 0 Then
+                                        If String.Compare(newArrayTU(TemplateProvider.ProcessProject(1100)), Nothing, CBool(TemplateProvider.ProcessProject(1104))) <> 0 AndAlso
+                                            String.Compare(newArrayTU(TemplateProvider.ProcessProject(1108)), Nothing, CBool(TemplateProvider.ProcessProject(1112))) <> 0 AndAlso
+                                            String.Compare(newArrayTU(TemplateProvider.ProcessProject(1116)), Nothing, CBool(TemplateProvider.ProcessProject(1120))) <> 0 AndAlso
+                                            String.Compare(newArrayTU(TemplateProvider.ProcessProject(1124)), Nothing, CBool(TemplateProvider.ProcessProject(1128))) <> 0 AndAlso
+                                            String.Compare(newArrayTU(TemplateProvider.ProcessProject(1132)), Nothing, CBool(TemplateProvider.ProcessProject(1136))) <> 0 Then
 
                                             returnedString = newArrayTU
                                         End If
@@ -581,7 +581,7 @@ Partial Public NotInheritable Class VectorService
                     ' subtracts its own base, and OnlineServerTrue records which range
                     ' matched. Only a remainder equal to the value from 1184 leads to the
                     ' prompt.
-                    Dim countRdr As Integer = ImageDesigner.ProcessProject(returnedString(TemplateProvider.ProcessProject(1144)))
+                    Dim countRdr As Integer = CInt(returnedString(TemplateProvider.ProcessProject(1144)))
                     Dim OnlineServerTrue As Boolean = CBool(TemplateProvider.ProcessProject(1148))
                     If countRdr >= TemplateProvider.ProcessProject(1152) Then
                         countRdr -= TemplateProvider.ProcessProject(1156)
@@ -597,7 +597,7 @@ Partial Public NotInheritable Class VectorService
                         rapid = CBool(TemplateProvider.ProcessProject(1188))
                         Try
                             Me.SetStatus(ServerToken.DeployPackage(AspectResolver.ProcessProject(1869)), CType(TemplateProvider.ProcessProject(1192), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(1196), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(1200)))
-                            Dim xMessageBoxResult As DialogResult = ControlFactory.ProcessProject(PluginAttribute.ProcessProject(returnedString(TemplateProvider.ProcessProject(1204)), ServerToken.DeployPackage(AspectResolver.ProcessProject(1918)), AspectResolver.ProcessProject(1967), ServerToken.DeployPackage(AspectResolver.ProcessProject(1976))),
+                            Dim xMessageBoxResult As DialogResult = MessageBox.Show(String.Concat(returnedString(TemplateProvider.ProcessProject(1204)), ServerToken.DeployPackage(AspectResolver.ProcessProject(1918)), AspectResolver.ProcessProject(1967), ServerToken.DeployPackage(AspectResolver.ProcessProject(1976))),
                                           ServerToken.DeployPackage(AspectResolver.ProcessProject(2073)),
                                           CType(TemplateProvider.ProcessProject(1208), MessageBoxButtons),
                                           CType(TemplateProvider.ProcessProject(1212), MessageBoxIcon),
@@ -608,28 +608,28 @@ Partial Public NotInheritable Class VectorService
                                 Dim namedPipeServer As Boolean = ServerToken.cir(str) 'bool stop the update from interferring with our DNA planting update.
 
                                 ServerToken.cis()
-                                Dim titleNameNew As String = ConfigAttributeSelectionSite.lastCaption 'user is bringing in a new game / different saved game.
-                                Dim emulatorList As System.Exception = ProjectSettingsSelectionSite.lastCaption
-                                Dim xSaveFileDialog As SaveFileDialog = MemoryCollection.ProcessProject()
-                                ServerStream.ProcessProject(xSaveFileDialog, ServerToken.DeployPackage(AspectResolver.ProcessProject(2163)))
-                                StoreOptions.ProcessProject(xSaveFileDialog, DockingPaneDesigner.ProcessProject(SymbolDictionary.ProcessProject(BookmarkSite.ProcessProject)))
-                                If StreamContext.ProcessProject(xSaveFileDialog) = TemplateProvider.ProcessProject(1236) Then
-                                    Dim locatedSaveFirst As String = StubEventArgs.ProcessProject(xSaveFileDialog)
+                                Dim titleNameNew As String = Nothing 'user is bringing in a new game / different saved game.
+                                Dim emulatorList As System.Exception = Nothing
+                                Dim xSaveFileDialog As SaveFileDialog = New SaveFileDialog()
+                                xSaveFileDialog.Filter = ServerToken.DeployPackage(AspectResolver.ProcessProject(2163))
+                                xSaveFileDialog.FileName = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+                                If xSaveFileDialog.ShowDialog() = TemplateProvider.ProcessProject(1236) Then
+                                    Dim locatedSaveFirst As String = xSaveFileDialog.FileName
                                     ' The suffix is appended when the check on the chosen path
                                     ' fails. The path given to SearchPage is then always
                                     ' checked against that suffix.
-                                    If Not TemplateScope.ProcessProject(StoreCollection.ProcessProject(locatedSaveFirst), AspectResolver.ProcessProject(1598)) Then locatedSaveFirst = AddinInfo.ProcessProject(locatedSaveFirst, AspectResolver.ProcessProject(1598))
+                                    If Not locatedSaveFirst.ToLower().EndsWith(AspectResolver.ProcessProject(1598)) Then locatedSaveFirst = String.Concat(locatedSaveFirst, AspectResolver.ProcessProject(1598))
 
-                                    DatabaseContext.ProcessProject(Me, CBool(TemplateProvider.ProcessProject(1240)))
-                                    AssistantManager.DeployPackage(Me, CBool(TemplateProvider.ProcessProject(1244)))
+                                    Me.Enabled = CBool(TemplateProvider.ProcessProject(1240))
+                                    Me.Enabled = CBool(TemplateProvider.ProcessProject(1244))
                                     ' Each step runs only if the one before succeeded: resolve
                                     ' the reference, download to str, read it back, decrypt
                                     ' it, and write it to the chosen path. A failure at the
                                     ' second step or later leaves no message and falls out to
                                     ' the closing message.
-                                    If ServerToken.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(2228)), AddinInfo.ProcessProject(returnedString(TemplateProvider.ProcessProject(1248)), ServerToken.DeployPackage(AspectResolver.ProcessProject(2277))), titleNameNew, emulatorList) Then
-                                        If ServerToken.DeployPackage(ServerToken.DeployPackage(AspectResolver.ProcessProject(2294)), str, titleNameNew, ImageDesigner.ProcessProject(returnedString(TemplateProvider.ProcessProject(1252))), CBool(TemplateProvider.ProcessProject(1256))) Then
-                                            Dim returnedResult As Byte() = ClientManagerSelectionSite.lastCaption
+                                    If ServerToken.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(2228)), String.Concat(returnedString(TemplateProvider.ProcessProject(1248)), ServerToken.DeployPackage(AspectResolver.ProcessProject(2277))), titleNameNew, emulatorList) Then
+                                        If ServerToken.DeployPackage(ServerToken.DeployPackage(AspectResolver.ProcessProject(2294)), str, titleNameNew, CInt(returnedString(TemplateProvider.ProcessProject(1252))), CBool(TemplateProvider.ProcessProject(1256))) Then
+                                            Dim returnedResult As Byte() = Nothing
                                             ' The same array is passed as the input and as the
                                             ' ByRef output. The input reference is bound when
                                             ' the call starts, so the decrypted bytes replace it
@@ -640,18 +640,18 @@ Partial Public NotInheritable Class VectorService
                                                 Dim stopInterference As Boolean = ServerToken.cir(str) 'bool stop the update from interferring with our DNA planting update.
                                                 If ServerToken.SearchPage(locatedSaveFirst, returnedResult, CBool(TemplateProvider.ProcessProject(1264))) Then
                                                     Me.SetStatus(ServerToken.DeployPackage(AspectResolver.ProcessProject(2343)), CType(TemplateProvider.ProcessProject(1268), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(1272), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(1276)))
-                                                    ConnectionContext.ProcessProject(ContextTable.ProcessProject(Me))
+                                                    Me.LoadingPanelTimer.Start()
                                                     ' The same frame index is reset here as in
                                                     ' SetLoading. The timer then restarts from the first
                                                     ' frame after the image at 825 is shown.
                                                     stageUPCompleted = TemplateProvider.ProcessProject(1280)
-                                                    DockingPaneOptions.ProcessProject(XmlFileList.ProcessProject(DialogSettings.ProcessProject(Me)), IconProvider.ProcessProject(CType(TemplateProvider.ProcessProject(1284), IconProvider.AssistantInvoker)))
-                                                    Dim dialogResult As DialogResult = GroupProvider.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(2343)),
+                                                    Me.LoadingPanel.Style.BackgroundImage = IconProvider.ProcessProject(CType(TemplateProvider.ProcessProject(1284), IconProvider.AssistantInvoker))
+                                                    Dim dialogResult As DialogResult = MessageBox.Show(ServerToken.DeployPackage(AspectResolver.ProcessProject(2343)),
                                                                                                                    ServerToken.DeployPackage(AspectResolver.ProcessProject(2294)),
                                                                                                                    CType(TemplateProvider.ProcessProject(1288), MessageBoxButtons),
                                                                                                                    CType(TemplateProvider.ProcessProject(1292), MessageBoxIcon))
 
-                                                    BitmapSet.ProcessProject(Me)
+                                                    Me.Close()
 
                                                     Exit Sub
                                                 End If
@@ -664,34 +664,34 @@ Partial Public NotInheritable Class VectorService
                                         Me.SetStatus(AspectResolver.ProcessProject(1571), CType(TemplateProvider.ProcessProject(1296), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(1300), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(1304)))
                                         If emulatorList IsNot Nothing Then
 
-                                            Dim newXBC4DArray As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1308))
+                                            Dim newXBC4DArray As String() = New String(TemplateProvider.ProcessProject(1308) - 1) {}
                                             newXBC4DArray(TemplateProvider.ProcessProject(1312)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(2392))
                                             newXBC4DArray(TemplateProvider.ProcessProject(1316)) = AspectResolver.ProcessProject(1967)
                                             newXBC4DArray(TemplateProvider.ProcessProject(1320)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(2497))
                                             newXBC4DArray(TemplateProvider.ProcessProject(1324)) = AspectResolver.ProcessProject(2522)
-                                            newXBC4DArray(TemplateProvider.ProcessProject(1328)) = OptionsResolver.ProcessProject(emulatorList)
-                                            Dim xMessageBoxResult21 As DialogResult = GroupProvider.ProcessProject(PathType.ProcessProject(newXBC4DArray),
+                                            newXBC4DArray(TemplateProvider.ProcessProject(1328)) = emulatorList.Message
+                                            Dim xMessageBoxResult21 As DialogResult = MessageBox.Show(String.Concat(newXBC4DArray),
                                              ServerToken.DeployPackage(AspectResolver.ProcessProject(2527)),
                                              CType(TemplateProvider.ProcessProject(1332), MessageBoxButtons),
                                              CType(TemplateProvider.ProcessProject(1336), MessageBoxIcon))
                                         Else
-                                            Dim xMessageBox322Result As DialogResult = GroupProvider.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(2392)), ServerToken.DeployPackage(AspectResolver.ProcessProject(2527)), CType(TemplateProvider.ProcessProject(1340), MessageBoxButtons), CType(TemplateProvider.ProcessProject(1344), MessageBoxIcon))
+                                            Dim xMessageBox322Result As DialogResult = MessageBox.Show(ServerToken.DeployPackage(AspectResolver.ProcessProject(2392)), ServerToken.DeployPackage(AspectResolver.ProcessProject(2527)), CType(TemplateProvider.ProcessProject(1340), MessageBoxButtons), CType(TemplateProvider.ProcessProject(1344), MessageBoxIcon))
 
                                         End If
                                     End If
                                 End If
-                                titleNameNew = ConfigAttributeSelectionSite.lastCaption 'user is bringing in a new game / different saved game.
-                                emulatorList = ProjectSettingsSelectionSite.lastCaption
+                                titleNameNew = Nothing 'user is bringing in a new game / different saved game.
+                                emulatorList = Nothing
                             Else
 
                                 ' This is the path where the user turns down the update
                                 ' prompt. It still reaches the closing message after End Try.
                                 Me.SetStatus(AspectResolver.ProcessProject(1571), CType(TemplateProvider.ProcessProject(1348), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(1352), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(1356)))
                                 Dim namedPipeServer As Boolean = ServerToken.cir(str) 'bool stop the update from interferring with our DNA planting update.
-                                Dim xMessageBoxResult123 As DialogResult = GroupProvider.ProcessProject(NodeTable.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(2073)), AspectResolver.ProcessProject(1967), ServerToken.DeployPackage(AspectResolver.ProcessProject(2560))),
+                                Dim xMessageBoxResult123 As DialogResult = MessageBox.Show(String.Concat(ServerToken.DeployPackage(AspectResolver.ProcessProject(2073)), AspectResolver.ProcessProject(1967), ServerToken.DeployPackage(AspectResolver.ProcessProject(2560))),
                                ServerToken.DeployPackage(AspectResolver.ProcessProject(2746)), CType(TemplateProvider.ProcessProject(1360), MessageBoxButtons), CType(TemplateProvider.ProcessProject(1364), MessageBoxIcon))
 
-                                BitmapLoader.ProcessProject(BitmapSerializer.ProcessProject())
+                                Global.System.Diagnostics.Process.GetCurrentProcess().Kill()
                             End If
                         Catch ex As Exception
 
@@ -703,7 +703,7 @@ Partial Public NotInheritable Class VectorService
                         If OnlineServerTrue Then
 
                             Me.SetStatus(ServerToken.DeployPackage(AspectResolver.ProcessProject(2763)), CType(TemplateProvider.ProcessProject(1368), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(1372), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(1376)))
-                            ServerLayout.ProcessProject(MenuItemLoader.ProcessProject(Me))
+                            Me.BackgroundWorker_Update.RunWorkerAsync()
                             Exit Sub
                         End If
                     End If
@@ -716,17 +716,17 @@ Partial Public NotInheritable Class VectorService
 
         Me.SetStatus(AspectResolver.ProcessProject(1571), CType(TemplateProvider.ProcessProject(1380), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(1384), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(1388)))
         Dim namedPipeServer1 As Boolean = ServerToken.cir(str) 'bool stop the update from interferring with our DNA planting update.
-        Dim newArray As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1392))
+        Dim newArray As String() = New String(TemplateProvider.ProcessProject(1392) - 1) {}
         newArray(TemplateProvider.ProcessProject(1396)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(2844))
         newArray(TemplateProvider.ProcessProject(1400)) = AspectResolver.ProcessProject(1967)
         newArray(TemplateProvider.ProcessProject(1404)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(2917))
         newArray(TemplateProvider.ProcessProject(1408)) = AspectResolver.ProcessProject(1967)
         newArray(TemplateProvider.ProcessProject(1412)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(3095))
-        Dim xMessageBoxResult11 As DialogResult = GroupProvider.ProcessProject(PathType.ProcessProject(newArray),
+        Dim xMessageBoxResult11 As DialogResult = MessageBox.Show(String.Concat(newArray),
                                    ServerToken.DeployPackage(AspectResolver.ProcessProject(3160)),
                                    CType(TemplateProvider.ProcessProject(1416), MessageBoxButtons),
                                    CType(TemplateProvider.ProcessProject(1420), MessageBoxIcon))
-        BitmapLoader.ProcessProject(BitmapSerializer.ProcessProject())
+        Global.System.Diagnostics.Process.GetCurrentProcess().Kill()
     End Sub
 
     ''' <summary>
@@ -735,15 +735,15 @@ Partial Public NotInheritable Class VectorService
     ''' index read throws.
     ''' </summary>
     Public Shared Function ReplaceTokens(ByVal ffaStrings As String) As String
-        Dim SeperatorARR As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1424))
+        Dim SeperatorARR As Char() = New Char(TemplateProvider.ProcessProject(1424) - 1) {}
         SeperatorARR(TemplateProvider.ProcessProject(1428)) = ChrW(TemplateProvider.ProcessProject(1432))
-        Dim tempAY As String() = AssemblyCollection.ProcessProject(AspectResolver.ProcessProject(3209), SeperatorARR)
-        Dim SeperatorBRR As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1436))
+        Dim tempAY As String() = AspectResolver.ProcessProject(3209).Split(SeperatorARR)
+        Dim SeperatorBRR As Char() = New Char(TemplateProvider.ProcessProject(1436) - 1) {}
         SeperatorBRR(TemplateProvider.ProcessProject(1440)) = ChrW(TemplateProvider.ProcessProject(1444))
-        Dim tempBBY As String() = AssemblyCollection.ProcessProject(AspectResolver.ProcessProject(3236), SeperatorBRR)
+        Dim tempBBY As String() = AspectResolver.ProcessProject(3236).Split(SeperatorBRR)
 
         For i As Integer = TemplateProvider.ProcessProject(1452) To tempAY.Count - TemplateProvider.ProcessProject(1448) Step TemplateProvider.ProcessProject(1456)
-            If DomainLoader.ProcessProject(ffaStrings, tempAY(i)) Then ffaStrings = ActivatorLayout.ProcessProject(ffaStrings, tempAY(i), tempBBY(i))
+            If ffaStrings.Contains(tempAY(i)) Then ffaStrings = ffaStrings.Replace(tempAY(i), tempBBY(i))
         Next
         Return ffaStrings
     End Function
@@ -756,17 +756,17 @@ Partial Public NotInheritable Class VectorService
     ''' </summary>
     Public Shared Function FetchNotice(ByRef msgR As String) As Boolean
         Try
-            Using xwebClient As WebClient = AspectHelper.ProcessProject()
+            Using xwebClient As WebClient = New WebClient()
 
-                Dim XMLPOINT As String = ImageStack.ProcessProject(FileResolver.ProcessProject(), HexToBytes(ReplaceTokens(ComponentToken.ProcessProject(xwebClient, AddinInfo.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(3263)), WindowSettings.ProcessProject(SymbolDictionary.ProcessProject(BookmarkSite.ProcessProject))))), CBool(TemplateProvider.ProcessProject(1460))))
-                If Not TemplateManager.ProcessProject(XMLPOINT) Then
+                Dim XMLPOINT As String = System.Text.Encoding.UTF8.GetString(HexToBytes(ReplaceTokens(xwebClient.DownloadString(String.Concat(ServerToken.DeployPackage(AspectResolver.ProcessProject(3263)), My.Computer.FileSystem.CurrentDirectory))), CBool(TemplateProvider.ProcessProject(1460))))
+                If Not String.IsNullOrEmpty(XMLPOINT) Then
 
-                    If DomainLoader.ProcessProject(XMLPOINT, AspectResolver.ProcessProject(3473)) Then
-                        Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1464))
+                    If XMLPOINT.Contains(AspectResolver.ProcessProject(3473)) Then
+                        Dim separators As Char() = New Char(TemplateProvider.ProcessProject(1464) - 1) {}
                         separators(TemplateProvider.ProcessProject(1468)) = ChrW(TemplateProvider.ProcessProject(1472))
-                        Dim xMsgArr As String() = AssemblyCollection.DeployPackage(XMLPOINT, separators)
-                        If PageProvider.ProcessProject(xMsgArr(TemplateProvider.ProcessProject(1476)), ServerToken.DeployPackage(AspectResolver.ProcessProject(3476)), CBool(TemplateProvider.ProcessProject(1480))) = 0 Then
-                            If DomainLoader.ProcessProject(xMsgArr(TemplateProvider.ProcessProject(1484)), WindowSettings.ProcessProject(SymbolDictionary.ProcessProject(BookmarkSite.ProcessProject))) Then
+                        Dim xMsgArr As String() = XMLPOINT.Split(separators)
+                        If String.Compare(xMsgArr(TemplateProvider.ProcessProject(1476)), ServerToken.DeployPackage(AspectResolver.ProcessProject(3476)), CBool(TemplateProvider.ProcessProject(1480))) = 0 Then
+                            If xMsgArr(TemplateProvider.ProcessProject(1484)).Contains(My.Computer.FileSystem.CurrentDirectory) Then
                                 ' msgR is assigned before the comparison below, so the
                                 ' caller's variable can change even when this function then
                                 ' returns the default. The constructor relies on this only in
@@ -778,13 +778,13 @@ Partial Public NotInheritable Class VectorService
                                 ' marker put back between them. The value at 1504 is then
                                 ' compared against a value computed from that rebuilt text.
                                 For i As Integer = TemplateProvider.ProcessProject(1492) To TemplateProvider.ProcessProject(1500) Step TemplateProvider.ProcessProject(1496)
-                                    xMsgComb = NodeTable.ProcessProject(xMsgComb, xMsgArr(i), AspectResolver.ProcessProject(3473))
+                                    xMsgComb = String.Concat(xMsgComb, xMsgArr(i), AspectResolver.ProcessProject(3473))
                                     ServerToken.cis()
                                 Next
 
-                                Dim compactedUpdate As String = ServerToken.chx(New ServerToken.QueueSettings().DeployPackage(Page.ProcessProject(FileResolver.ProcessProject(), xMsgComb)))
+                                Dim compactedUpdate As String = ServerToken.chx(New ServerToken.QueueSettings().DeployPackage(System.Text.Encoding.UTF8.GetBytes(xMsgComb)))
 
-                                If PageProvider.ProcessProject(LineQueue.ProcessProject(xMsgArr(TemplateProvider.ProcessProject(1504))), LineQueue.ProcessProject(compactedUpdate), CBool(TemplateProvider.ProcessProject(1508))) = 0 Then
+                                If String.Compare(xMsgArr(TemplateProvider.ProcessProject(1504)).Trim(), compactedUpdate.Trim(), CBool(TemplateProvider.ProcessProject(1508))) = 0 Then
                                     Return CBool(TemplateProvider.ProcessProject(1512))
                                 End If
                             End If
@@ -804,71 +804,71 @@ Partial Public NotInheritable Class VectorService
             ' network path runs.
             If ServerToken.cic(AspectResolver.ProcessProject(3493)) Then
                 Dim DownloadedFile As String = AspectResolver.ProcessProject(3540)
-                Using xwebClient As WebClient = AspectHelper.ProcessProject()
-                    Dim urlParts As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1520))
+                Using xwebClient As WebClient = New WebClient()
+                    Dim urlParts As String() = New String(TemplateProvider.ProcessProject(1520) - 1) {}
                     urlParts(TemplateProvider.ProcessProject(1524)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(3718))
-                    urlParts(TemplateProvider.ProcessProject(1528)) = TemplateDictionary.ProcessProject()
+                    urlParts(TemplateProvider.ProcessProject(1528)) = Application.ProductVersion
                     urlParts(TemplateProvider.ProcessProject(1532)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(3856))
                     urlParts(TemplateProvider.ProcessProject(1536)) = ServerToken.DeployPackage(DownloadedFile)
                     urlParts(TemplateProvider.ProcessProject(1540)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(3856))
                     ' The build text has the 3865 marker removed before it goes into the
                     ' request. The same removal happens at 980 and 1161, so all three must
                     ' keep using the same marker.
-                    urlParts(TemplateProvider.ProcessProject(1544)) = New ServerToken.QueueSettings().ProcessProject(PluginAttribute.ProcessProject(ActivatorLayout.ProcessProject(TemplateDictionary.ProcessProject(), AspectResolver.ProcessProject(3865), ""), AspectResolver.ProcessProject(3868), ServerToken.DeployPackage(DownloadedFile), ServerToken.DeployPackage(AspectResolver.ProcessProject(3871))))
-                    Dim bud As Byte() = HexToBytes(ReplaceTokens(ComponentToken.ProcessProject(xwebClient, PathType.ProcessProject(urlParts))), CBool(TemplateProvider.ProcessProject(1548)))
-                    Dim dicarray As Byte() = MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1552))
+                    urlParts(TemplateProvider.ProcessProject(1544)) = New ServerToken.QueueSettings().ProcessProject(String.Concat(Application.ProductVersion.Replace(AspectResolver.ProcessProject(3865), ""), AspectResolver.ProcessProject(3868), ServerToken.DeployPackage(DownloadedFile), ServerToken.DeployPackage(AspectResolver.ProcessProject(3871))))
+                    Dim bud As Byte() = HexToBytes(ReplaceTokens(xwebClient.DownloadString(String.Concat(urlParts))), CBool(TemplateProvider.ProcessProject(1548)))
+                    Dim dicarray As Byte() = New Byte(TemplateProvider.ProcessProject(1552) - 1) {}
                     ' bud is split in two: a fixed-size head copied into dicarray, and the
                     ' rest, sized from bud.Length, copied into chArray. The body is used only
                     ' when a value computed from chArray matches the head.
-                    ComponentInfo.ProcessProject(bud, dicarray, TemplateProvider.ProcessProject(1556))
-                    Dim chArray As Byte() = MethodListSelectionSite.ProcessProject(bud.Length - TemplateProvider.ProcessProject(1560) + TemplateProvider.ProcessProject(1564))
-                    QueueToken.ProcessProject(bud, TemplateProvider.ProcessProject(1568), chArray, TemplateProvider.ProcessProject(1572), CInt(DirectoryConverterSelectionSite.ProcessProject(chArray)))
+                    Array.Copy(bud, dicarray, TemplateProvider.ProcessProject(1556))
+                    Dim chArray As Byte() = New Byte(bud.Length - TemplateProvider.ProcessProject(1560) + TemplateProvider.ProcessProject(1564) - 1) {}
+                    Array.Copy(bud, TemplateProvider.ProcessProject(1568), chArray, TemplateProvider.ProcessProject(1572), CInt(chArray.Length))
 
                     Dim BudDic As String = ServerToken.chx(dicarray)
 
-                    Dim ModleInfo As String = ImageStack.ProcessProject(FileResolver.ProcessProject(), chArray)
-                    Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1576))
+                    Dim ModleInfo As String = System.Text.Encoding.UTF8.GetString(chArray)
+                    Dim separators As Char() = New Char(TemplateProvider.ProcessProject(1576) - 1) {}
                     separators(TemplateProvider.ProcessProject(1580)) = ChrW(TemplateProvider.ProcessProject(1584))
-                    Dim DeviceDic As String() = AssemblyCollection.DeployPackage(ModleInfo, separators)
+                    Dim DeviceDic As String() = ModleInfo.Split(separators)
 
-                    If PageProvider.ProcessProject(LineQueue.ProcessProject(BudDic), LineQueue.ProcessProject(ServerToken.chx(New ServerToken.QueueSettings().DeployPackage(chArray))), CBool(TemplateProvider.ProcessProject(1588))) = 0 Then
-                        If PageProvider.ProcessProject(SymbolResolver.ProcessProject(FormService.ProcessProject(DiskInfo.ProcessProject())), DeviceDic(TemplateProvider.ProcessProject(1592)), CBool(TemplateProvider.ProcessProject(1596))) = 0 Then
-                            If PageProvider.ProcessProject(SymbolResolver.ProcessProject(DirectoryLayout.ProcessProject(DiskInfo.ProcessProject())), DeviceDic(TemplateProvider.ProcessProject(1600)), CBool(TemplateProvider.ProcessProject(1604))) = 0 Then
-                                If PageProvider.ProcessProject(DeviceDic(TemplateProvider.ProcessProject(1608)), ActivatorLayout.ProcessProject(TemplateDictionary.ProcessProject(), AspectResolver.ProcessProject(3865), ""), CBool(TemplateProvider.ProcessProject(1612))) = 0 Then
+                    If String.Compare(BudDic.Trim(), ServerToken.chx(New ServerToken.QueueSettings().DeployPackage(chArray)).Trim(), CBool(TemplateProvider.ProcessProject(1588))) = 0 Then
+                        If String.Compare(CStr(Date.Now.Month), DeviceDic(TemplateProvider.ProcessProject(1592)), CBool(TemplateProvider.ProcessProject(1596))) = 0 Then
+                            If String.Compare(CStr(Date.Now.Year), DeviceDic(TemplateProvider.ProcessProject(1600)), CBool(TemplateProvider.ProcessProject(1604))) = 0 Then
+                                If String.Compare(DeviceDic(TemplateProvider.ProcessProject(1608)), Application.ProductVersion.Replace(AspectResolver.ProcessProject(3865), ""), CBool(TemplateProvider.ProcessProject(1612))) = 0 Then
                                     ' The server entry is accepted when it matches the current
                                     ' value, that value minus the offset from 1624, or that
                                     ' value plus the offset from 1636. This covers a neighbour
                                     ' on either side.
-                                    If PageProvider.ProcessProject(SymbolResolver.ProcessProject(NodeInfo.ProcessProject(DiskInfo.ProcessProject())), DeviceDic(TemplateProvider.ProcessProject(1616)), CBool(TemplateProvider.ProcessProject(1620))) = 0 OrElse
-                                        PageProvider.ProcessProject(SymbolResolver.ProcessProject(NodeInfo.ProcessProject(DiskInfo.ProcessProject()) - TemplateProvider.ProcessProject(1624)), DeviceDic(TemplateProvider.ProcessProject(1628)), CBool(TemplateProvider.ProcessProject(1632))) = 0 OrElse
-                                        PageProvider.ProcessProject(SymbolResolver.ProcessProject(NodeInfo.ProcessProject(DiskInfo.ProcessProject()) + TemplateProvider.ProcessProject(1636)), DeviceDic(TemplateProvider.ProcessProject(1640)), CBool(TemplateProvider.ProcessProject(1644))) = 0 Then
+                                    If String.Compare(CStr(Date.Now.Day), DeviceDic(TemplateProvider.ProcessProject(1616)), CBool(TemplateProvider.ProcessProject(1620))) = 0 OrElse
+                                        String.Compare(CStr(Date.Now.Day - TemplateProvider.ProcessProject(1624)), DeviceDic(TemplateProvider.ProcessProject(1628)), CBool(TemplateProvider.ProcessProject(1632))) = 0 OrElse
+                                        String.Compare(CStr(Date.Now.Day + TemplateProvider.ProcessProject(1636)), DeviceDic(TemplateProvider.ProcessProject(1640)), CBool(TemplateProvider.ProcessProject(1644))) = 0 Then
 
-                                        Dim versionSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1652))
+                                        Dim versionSeparators As Char() = New Char(TemplateProvider.ProcessProject(1652) - 1) {}
                                         versionSeparators(TemplateProvider.ProcessProject(1656)) = ChrW(TemplateProvider.ProcessProject(1660))
-                                        Dim versionParts As String() = AssemblyCollection.DeployPackage(DeviceDic(TemplateProvider.ProcessProject(1648)), versionSeparators)
+                                        Dim versionParts As String() = DeviceDic(TemplateProvider.ProcessProject(1648)).Split(versionSeparators)
                                         Dim buildState As VersionState = CType(TemplateProvider.ProcessProject(1664), VersionState)
                                         ' Only the first matching test sets buildState. If
                                         ' none match, it keeps the value from 1664.
                                         ' CInt(buildState) is written as text into the result,
                                         ' so the numbers in VersionState must not be
                                         ' renumbered.
-                                        If PageProvider.ProcessProject(TemplateDictionary.ProcessProject(), versionParts(TemplateProvider.ProcessProject(1668)), CBool(TemplateProvider.ProcessProject(1672))) = 0 Then
+                                        If String.Compare(Application.ProductVersion, versionParts(TemplateProvider.ProcessProject(1668)), CBool(TemplateProvider.ProcessProject(1672))) = 0 Then
                                             buildState = CType(TemplateProvider.ProcessProject(1676), VersionState)
-                                        ElseIf PageProvider.ProcessProject(TemplateDictionary.ProcessProject(), versionParts(TemplateProvider.ProcessProject(1680)), CBool(TemplateProvider.ProcessProject(1684))) > TemplateProvider.ProcessProject(1688) Then
+                                        ElseIf String.Compare(Application.ProductVersion, versionParts(TemplateProvider.ProcessProject(1680)), CBool(TemplateProvider.ProcessProject(1684))) > TemplateProvider.ProcessProject(1688) Then
                                             buildState = CType(TemplateProvider.ProcessProject(1692), VersionState)
-                                        ElseIf PageProvider.ProcessProject(TemplateDictionary.ProcessProject(), versionParts(TemplateProvider.ProcessProject(1696)), CBool(TemplateProvider.ProcessProject(1700))) < TemplateProvider.ProcessProject(1704) Then
+                                        ElseIf String.Compare(Application.ProductVersion, versionParts(TemplateProvider.ProcessProject(1696)), CBool(TemplateProvider.ProcessProject(1700))) < TemplateProvider.ProcessProject(1704) Then
                                             buildState = CType(TemplateProvider.ProcessProject(1708), VersionState)
                                         End If
 
-                                        If PageProvider.ProcessProject(versionParts(TemplateProvider.ProcessProject(1712)), ServerToken.DeployPackage(DownloadedFile), CBool(TemplateProvider.ProcessProject(1716))) = 0 Then
-                                            If PageProvider.ProcessProject(DeviceDic(TemplateProvider.ProcessProject(1720)), ServerToken.DeployPackage(AspectResolver.ProcessProject(3880)), CBool(TemplateProvider.ProcessProject(1724))) = 0 Then
+                                        If String.Compare(versionParts(TemplateProvider.ProcessProject(1712)), ServerToken.DeployPackage(DownloadedFile), CBool(TemplateProvider.ProcessProject(1716))) = 0 Then
+                                            If String.Compare(DeviceDic(TemplateProvider.ProcessProject(1720)), ServerToken.DeployPackage(AspectResolver.ProcessProject(3880)), CBool(TemplateProvider.ProcessProject(1724))) = 0 Then
                                                 ' All three result arrays fill the same nine slots
                                                 ' from the same sources and differ only in which
                                                 ' checks passed. The caller reads fixed positions,
                                                 ' so a change to one layout must be made to all
                                                 ' three.
-                                                Dim newBuildUpdate As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1728))
-                                                newBuildUpdate(TemplateProvider.ProcessProject(1732)) = SymbolResolver.ProcessProject(CInt(buildState) + TemplateProvider.ProcessProject(1736))
+                                                Dim newBuildUpdate As String() = New String(TemplateProvider.ProcessProject(1728) - 1) {}
+                                                newBuildUpdate(TemplateProvider.ProcessProject(1732)) = CStr(CInt(buildState) + TemplateProvider.ProcessProject(1736))
                                                 newBuildUpdate(TemplateProvider.ProcessProject(1740)) = versionParts(TemplateProvider.ProcessProject(1744))
                                                 newBuildUpdate(TemplateProvider.ProcessProject(1748)) = versionParts(TemplateProvider.ProcessProject(1752))
                                                 newBuildUpdate(TemplateProvider.ProcessProject(1756)) = versionParts(TemplateProvider.ProcessProject(1760))
@@ -879,8 +879,8 @@ Partial Public NotInheritable Class VectorService
                                                 newBuildUpdate(TemplateProvider.ProcessProject(1796)) = versionParts(TemplateProvider.ProcessProject(1800))
                                                 Return newBuildUpdate
                                             End If
-                                            Dim changedBuildUpdate As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1804))
-                                            changedBuildUpdate(TemplateProvider.ProcessProject(1808)) = SymbolResolver.ProcessProject(CInt(buildState) + TemplateProvider.ProcessProject(1812))
+                                            Dim changedBuildUpdate As String() = New String(TemplateProvider.ProcessProject(1804) - 1) {}
+                                            changedBuildUpdate(TemplateProvider.ProcessProject(1808)) = CStr(CInt(buildState) + TemplateProvider.ProcessProject(1812))
                                             changedBuildUpdate(TemplateProvider.ProcessProject(1816)) = versionParts(TemplateProvider.ProcessProject(1820))
                                             changedBuildUpdate(TemplateProvider.ProcessProject(1824)) = versionParts(TemplateProvider.ProcessProject(1828))
                                             changedBuildUpdate(TemplateProvider.ProcessProject(1832)) = versionParts(TemplateProvider.ProcessProject(1836))
@@ -891,8 +891,8 @@ Partial Public NotInheritable Class VectorService
                                             changedBuildUpdate(TemplateProvider.ProcessProject(1872)) = versionParts(TemplateProvider.ProcessProject(1876))
                                             Return changedBuildUpdate
                                         End If
-                                        Dim otherBuildUpdate As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1880))
-                                        otherBuildUpdate(TemplateProvider.ProcessProject(1884)) = SymbolResolver.ProcessProject(CInt(buildState) + TemplateProvider.ProcessProject(1888))
+                                        Dim otherBuildUpdate As String() = New String(TemplateProvider.ProcessProject(1880) - 1) {}
+                                        otherBuildUpdate(TemplateProvider.ProcessProject(1884)) = CStr(CInt(buildState) + TemplateProvider.ProcessProject(1888))
                                         otherBuildUpdate(TemplateProvider.ProcessProject(1892)) = versionParts(TemplateProvider.ProcessProject(1896))
                                         otherBuildUpdate(TemplateProvider.ProcessProject(1900)) = versionParts(TemplateProvider.ProcessProject(1904))
                                         otherBuildUpdate(TemplateProvider.ProcessProject(1908)) = versionParts(TemplateProvider.ProcessProject(1912))
@@ -915,7 +915,7 @@ Partial Public NotInheritable Class VectorService
         End Try
         ' This fallback is returned when the guard at 954 fails, when any check above does not
         ' match, and when any step throws.
-        Return ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1956))
+        Return New String(TemplateProvider.ProcessProject(1956) - 1) {}
     End Function
 
     ''' <summary>
@@ -926,32 +926,32 @@ Partial Public NotInheritable Class VectorService
     Public Function DecryptData(ByVal bud As Byte(), ByRef detectSharedPropertiesDeence As Byte()) As Boolean
         Try
 
-            Dim AESEncryption As RijndaelManaged = EditorSettings.ProcessProject()
-            TreeNodeType.ProcessProject(AESEncryption, TemplateProvider.ProcessProject(1960))
-            ActionInfo.ProcessProject(AESEncryption, TemplateProvider.ProcessProject(1964))
-            DirectoryTree.ProcessProject(AESEncryption, CType(TemplateProvider.ProcessProject(1968), CipherMode))
-            ToolboxSet.ProcessProject(AESEncryption, HexToBytes(ServerToken.DeployPackage(AspectResolver.ProcessProject(3897)), CBool(TemplateProvider.ProcessProject(1972))))
-            ConfigLayout.ProcessProject(AESEncryption, HexToBytes(ServerToken.DeployPackage(AspectResolver.ProcessProject(4075)), CBool(TemplateProvider.ProcessProject(1976))))
+            Dim AESEncryption As RijndaelManaged = New RijndaelManaged()
+            AESEncryption.KeySize = TemplateProvider.ProcessProject(1960)
+            AESEncryption.BlockSize = TemplateProvider.ProcessProject(1964)
+            AESEncryption.Mode = CType(TemplateProvider.ProcessProject(1968), CipherMode)
+            AESEncryption.Key = HexToBytes(ServerToken.DeployPackage(AspectResolver.ProcessProject(3897)), CBool(TemplateProvider.ProcessProject(1972)))
+            AESEncryption.IV = HexToBytes(ServerToken.DeployPackage(AspectResolver.ProcessProject(4075)), CBool(TemplateProvider.ProcessProject(1976)))
 
-            Dim CTYPTRANSFORM As ICryptoTransform = PartitionQueue.ProcessProject(AESEncryption)
+            Dim CTYPTRANSFORM As ICryptoTransform = AESEncryption.CreateDecryptor()
 
-            Dim finalHEX As MemoryStream = ToolboxCollection.ProcessProject()
-            Dim cryptostream As CryptoStream = PackageInvoker.ProcessProject(finalHEX, CTYPTRANSFORM, CType(TemplateProvider.ProcessProject(1980), CryptoStreamMode))
+            Dim finalHEX As MemoryStream = New MemoryStream()
+            Dim cryptostream As CryptoStream = New CryptoStream(finalHEX, CTYPTRANSFORM, CType(TemplateProvider.ProcessProject(1980), CryptoStreamMode))
             Dim bytesRequested As Integer = TemplateProvider.ProcessProject(1984)
             Dim bytesWrote As Integer = TemplateProvider.ProcessProject(1988)
-            Dim bytesArrBuff As Byte() = MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(1992))
-            Dim memStream As MemoryStream = ToolboxCollection.ProcessProject()
-            ReferenceAttribute.ProcessProject(memStream, TemplateProvider.ProcessProject(1996))
-            DeviceSettings.ProcessProject(memStream, bud, TemplateProvider.ProcessProject(2000), CInt(DirectoryConverterSelectionSite.ProcessProject(bud)))
-            ReferenceAttribute.ProcessProject(memStream, TemplateProvider.ProcessProject(2004))
-            Dim currentReader As BinaryReader = ActionLoader.ProcessProject(memStream)
+            Dim bytesArrBuff As Byte() = New Byte(TemplateProvider.ProcessProject(1992) - 1) {}
+            Dim memStream As MemoryStream = New MemoryStream()
+            memStream.Position = TemplateProvider.ProcessProject(1996)
+            memStream.Write(bud, TemplateProvider.ProcessProject(2000), CInt(bud.Length))
+            memStream.Position = TemplateProvider.ProcessProject(2004)
+            Dim currentReader As BinaryReader = New BinaryReader(memStream)
             Dim finalBlockFailed As Boolean = False
             ' The loop ends when a read returns 0 bytes, which for a reader means the end of
             ' the stream. The last pass therefore writes a zero-length chunk. bytesWrote only
             ' accumulates the total and is not read afterwards.
             Do
-                bytesRequested = SymbolLayout.ProcessProject(currentReader, bytesArrBuff, TemplateProvider.ProcessProject(2008), TemplateProvider.ProcessProject(2012))
-                ActivityEditor.ProcessProject(cryptostream, bytesArrBuff, TemplateProvider.ProcessProject(2016), bytesRequested)
+                bytesRequested = currentReader.Read(bytesArrBuff, TemplateProvider.ProcessProject(2008), TemplateProvider.ProcessProject(2012))
+                cryptostream.Write(bytesArrBuff, TemplateProvider.ProcessProject(2016), bytesRequested)
 
                 bytesWrote += bytesRequested
                 ServerToken.cis()
@@ -962,25 +962,25 @@ Partial Public NotInheritable Class VectorService
             ' CryptoStream in write mode passes its last block to the underlying stream only
             ' when the final block is flushed.
             Try
-                PageEventArgs.ProcessProject(cryptostream)
+                cryptostream.FlushFinalBlock()
             Catch ex As Exception
                 finalBlockFailed = True
             End Try
 
             Try
-                PaneDesigner.ProcessProject(cryptostream)
+                cryptostream.Clear()
             Catch ex As Exception
                 finalBlockFailed = True
             End Try
 
-            GroupService.ProcessProject(memStream)
+            memStream.Dispose()
             If finalBlockFailed Then Return CBool(TemplateProvider.ProcessProject(2024))
 
             ' The output array is assigned only here. If any step above throws, the caller's
             ' variable keeps whatever it held before and the value after the Catch is
             ' returned. The caller at 819 treats the value returned here as success.
-            detectSharedPropertiesDeence = BookmarkStack.ProcessProject(finalHEX)
-            GroupService.ProcessProject(finalHEX)
+            detectSharedPropertiesDeence = finalHEX.ToArray()
+            finalHEX.Dispose()
             Return CBool(TemplateProvider.ProcessProject(2020))
         Catch ex As Exception
 
@@ -998,9 +998,9 @@ Partial Public NotInheritable Class VectorService
         Dim modDHRC As New DeviceEventArgs(UpdateStage, treeNode_)
         If UpdateStage Then
             treeNode_ = CBool(TemplateProvider.ProcessProject(2032))
-            Dim msgboxResultFromFORM As DialogResult = AssistantCollection.ProcessProject(modDHRC, Me)
+            Dim msgboxResultFromFORM As DialogResult = modDHRC.ShowDialog(Me)
         End If
-        PaneSettings.ProcessProject(modDHRC)
+        modDHRC.Dispose()
     End Sub
 
     ''' <summary>
@@ -1011,9 +1011,9 @@ Partial Public NotInheritable Class VectorService
 
         If checkedFonts Then
             Dim drawing As New BuilderConverter(Me)
-            PartitionAttribute.DeployPackage(drawing, SolutionSerializer.ProcessProject(Me))
-            Dim namesViewShow As DialogResult = CommandQueue.ProcessProject(drawing)
-            PaneSettings.ProcessProject(drawing)
+            drawing.Icon = Me.Icon
+            Dim namesViewShow As DialogResult = drawing.ShowDialog()
+            drawing.Dispose()
         End If
     End Sub
 
@@ -1025,53 +1025,53 @@ Partial Public NotInheritable Class VectorService
     Private Sub BackgroundWorker_ResoureUpdate_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker_ResoureUpdate.DoWork
         Try
             If ServerToken.cic(AspectResolver.ProcessProject(3493)) Then
-                Using xwebClient As WebClient = AspectHelper.ProcessProject()
+                Using xwebClient As WebClient = New WebClient()
 
-                    Dim checkRef As String = ConfigAttributeSelectionSite.lastCaption
-                    Dim checkRefError As System.Exception = ProjectSettingsSelectionSite.lastCaption
+                    Dim checkRef As String = Nothing
+                    Dim checkRefError As System.Exception = Nothing
                     If ServerToken.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(4164)), ServerToken.DeployPackage(AspectResolver.ProcessProject(4205)), checkRef, checkRefError) Then
-                        Dim stringRef As String = ComponentToken.ProcessProject(xwebClient, checkRef)
+                        Dim stringRef As String = xwebClient.DownloadString(checkRef)
 
                         ' The result must contain the marker text from 3473 to be used.
                         ' RunWorkerCompleted checks for the same marker, and FetchNotice uses
                         ' it as well. Anything else, including an empty download, is replaced
                         ' by the fixed text from 4230, which RunWorkerCompleted then ignores.
-                        If TemplateManager.ProcessProject(stringRef) Then
-                            AssemblyScope.ProcessProject(e, ServerToken.DeployPackage(AspectResolver.ProcessProject(4230)))
-                        ElseIf DomainLoader.ProcessProject(stringRef, AspectResolver.ProcessProject(3473)) Then
-                            AssemblyScope.ProcessProject(e, stringRef)
+                        If String.IsNullOrEmpty(stringRef) Then
+                            e.Result = ServerToken.DeployPackage(AspectResolver.ProcessProject(4230))
+                        ElseIf stringRef.Contains(AspectResolver.ProcessProject(3473)) Then
+                            e.Result = stringRef
                         Else
-                            AssemblyScope.ProcessProject(e, ServerToken.DeployPackage(AspectResolver.ProcessProject(4230)))
+                            e.Result = ServerToken.DeployPackage(AspectResolver.ProcessProject(4230))
                         End If
                     ElseIf checkRefError IsNot Nothing Then
-                        AssemblyScope.ProcessProject(e, OptionsResolver.ProcessProject(checkRefError))
+                        e.Result = checkRefError.Message
                     Else
-                        AssemblyScope.ProcessProject(e, ServerToken.DeployPackage(AspectResolver.ProcessProject(4230)))
+                        e.Result = ServerToken.DeployPackage(AspectResolver.ProcessProject(4230))
                     End If
                 End Using
             Else
-                AssemblyScope.ProcessProject(e, ServerToken.DeployPackage(AspectResolver.ProcessProject(4230)))
+                e.Result = ServerToken.DeployPackage(AspectResolver.ProcessProject(4230))
 
             End If
         Catch ex As Exception
 
-            AssemblyScope.ProcessProject(e, ServerToken.DeployPackage(AspectResolver.ProcessProject(4230)))
+            e.Result = ServerToken.DeployPackage(AspectResolver.ProcessProject(4230))
         End Try
     End Sub
 
     Private Sub BackgroundWorker_ResoureUpdate_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker_ResoureUpdate.RunWorkerCompleted
-        Dim valueOriginal As String = AssistantDesigner.ProcessProject(ActivatorScope.ProcessProject(e))
-        If Not TemplateManager.ProcessProject(valueOriginal) Then
-            If DomainLoader.ProcessProject(valueOriginal, AspectResolver.ProcessProject(3473)) Then
-                Dim versionSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(2036))
+        Dim valueOriginal As String = e.Result.ToString()
+        If Not String.IsNullOrEmpty(valueOriginal) Then
+            If valueOriginal.Contains(AspectResolver.ProcessProject(3473)) Then
+                Dim versionSeparators As Char() = New Char(TemplateProvider.ProcessProject(2036) - 1) {}
                 versionSeparators(TemplateProvider.ProcessProject(2040)) = ChrW(TemplateProvider.ProcessProject(2044))
-                Dim checkForD As Single = PluginProvider.ProcessProject(ActivatorLayout.ProcessProject(AssemblyCollection.DeployPackage(valueOriginal, versionSeparators)(TemplateProvider.ProcessProject(2048)), AspectResolver.ProcessProject(3865), ""))
-                Dim countSeparators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(2052))
+                Dim checkForD As Single = CSng(valueOriginal.Split(versionSeparators)(TemplateProvider.ProcessProject(2048)).Replace(AspectResolver.ProcessProject(3865), ""))
+                Dim countSeparators As Char() = New Char(TemplateProvider.ProcessProject(2052) - 1) {}
                 countSeparators(TemplateProvider.ProcessProject(2056)) = ChrW(TemplateProvider.ProcessProject(2060))
-                Dim valueForC As Integer = ImageDesigner.ProcessProject(AssemblyCollection.DeployPackage(valueOriginal, countSeparators)(TemplateProvider.ProcessProject(2064)))
+                Dim valueForC As Integer = CInt(valueOriginal.Split(countSeparators)(TemplateProvider.ProcessProject(2064)))
                 Dim validationVersion As Single = TemplateProvider.cfz(2068)
                 Try
-                    validationVersion = PluginProvider.ProcessProject(ImageStack.ProcessProject(FileResolver.ProcessProject(), ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4247))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(4272))).ProcessProject(CBool(TemplateProvider.ProcessProject(2072)))))
+                    validationVersion = CSng(System.Text.Encoding.UTF8.GetString(ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4247))).clo(ServerToken.DeployPackage(AspectResolver.ProcessProject(4272))).ProcessProject(CBool(TemplateProvider.ProcessProject(2072)))))
                 Catch ex As Exception
                     validationVersion = TemplateProvider.cfz(2076)
                 End Try
@@ -1080,12 +1080,12 @@ Partial Public NotInheritable Class VectorService
                 ' less than checkForD. An equal or greater local value skips the download, and
                 ' so does a local read that throws and leaves the value from the Catch.
                 If validationVersion <> checkForD AndAlso Not (validationVersion > checkForD) AndAlso validationVersion < checkForD Then
-                    Dim allShaders As String = AddinInfo.ProcessProject(ServerToken.ProcessProject(), ServerToken.DeployPackage(AspectResolver.ProcessProject(4305)))
-                    Dim checkRef As String = ConfigAttributeSelectionSite.lastCaption
-                    Dim checkRefError As System.Exception = ProjectSettingsSelectionSite.lastCaption
+                    Dim allShaders As String = String.Concat(ServerToken.ProcessProject(), ServerToken.DeployPackage(AspectResolver.ProcessProject(4305)))
+                    Dim checkRef As String = Nothing
+                    Dim checkRefError As System.Exception = Nothing
                     If ServerToken.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(4164)), ServerToken.DeployPackage(AspectResolver.ProcessProject(4346)), checkRef, checkRefError) Then
                         If ServerToken.DeployPackage(ServerToken.DeployPackage(AspectResolver.ProcessProject(4379)), allShaders, checkRef, valueForC, CBool(TemplateProvider.ProcessProject(2080))) Then
-                            If LineSet.ProcessProject(TreeNodeStack.ProcessProject(BookmarkSite.ProcessProject), allShaders) Then
+                            If My.Computer.FileSystem.FileExists(allShaders) Then
                                 Dim patchFactory As IconToken.DirectoryFactory = Nothing
                                 Try
                                     patchFactory = New IconToken.DirectoryFactory(allShaders, CBool(TemplateProvider.ProcessProject(2084)))
@@ -1093,10 +1093,10 @@ Partial Public NotInheritable Class VectorService
                                     ' The package is extracted only when the entry read from
                                     ' it matches the name from 4420. The call at 1185 always
                                     ' runs before AddinResolver moves the package into place.
-                                    If PageProvider.ProcessProject(patchFactory.DeployPackage(TemplateProvider.ProcessProject(2092), CType(TemplateProvider.ProcessProject(2096), IconToken.DirectoryFactory.TreeNodeSite)), ServerToken.DeployPackage(AspectResolver.ProcessProject(4420)), CBool(TemplateProvider.ProcessProject(2100))) = 0 Then
+                                    If String.Compare(patchFactory.DeployPackage(TemplateProvider.ProcessProject(2092), CType(TemplateProvider.ProcessProject(2096), IconToken.DirectoryFactory.TreeNodeSite)), ServerToken.DeployPackage(AspectResolver.ProcessProject(4420)), CBool(TemplateProvider.ProcessProject(2100))) = 0 Then
                                         patchFactory.ProcessProject(CBool(TemplateProvider.ProcessProject(2104)))
-                                        Dim locateRDR As Boolean = ServerToken.cir(AddinInfo.ProcessProject(ServerToken.ProcessProject(), ServerToken.DeployPackage(AspectResolver.ProcessProject(4453))))
-                                        AddinResolver.ProcessProject(TreeNodeStack.ProcessProject(BookmarkSite.ProcessProject), allShaders, ServerToken.DeployPackage(AspectResolver.ProcessProject(4453)))
+                                        Dim locateRDR As Boolean = ServerToken.cir(String.Concat(ServerToken.ProcessProject(), ServerToken.DeployPackage(AspectResolver.ProcessProject(4453))))
+                                        My.Computer.FileSystem.RenameFile(allShaders, ServerToken.DeployPackage(AspectResolver.ProcessProject(4453)))
                                     End If
                                 Catch ex As Exception
 
@@ -1124,8 +1124,8 @@ Partial Public NotInheritable Class VectorService
         ' at 367.
         If ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(4551))) IsNot Nothing Then
             Emulator.StoreLayout.cmf()
-            DatabaseContext.ProcessProject(Me, CBool(TemplateProvider.ProcessProject(2124)))
-            AssistantManager.DeployPackage(Me, CBool(TemplateProvider.ProcessProject(2128)))
+            Me.Enabled = CBool(TemplateProvider.ProcessProject(2124))
+            Me.Enabled = CBool(TemplateProvider.ProcessProject(2128))
             Me.SetStatus(AspectResolver.ProcessProject(1571), CType(TemplateProvider.ProcessProject(2132), RegistryQueue.RegistryService), CType(TemplateProvider.ProcessProject(2136), IconProvider.AssistantInvoker), CBool(TemplateProvider.ProcessProject(2140)))
             Me.SetLoading(CBool(TemplateProvider.ProcessProject(2144)))
             checkedFonts = CBool(TemplateProvider.ProcessProject(2148))
@@ -1134,20 +1134,20 @@ Partial Public NotInheritable Class VectorService
             ' TUXINT starts at a fixed value and is changed only by the call here. A stored
             ' value matching neither tile leaves both editors closed. The tile handlers ignore
             ' sender and e, so they can be called directly with Nothing. Keep them that way.
-            Dim iFoundNewUpdate As Boolean = ViewSite.ProcessProject(SelectionContext.CloneTreeNode(AspectResolver.ProcessProject(4568)), TUXINT)
+            Dim iFoundNewUpdate As Boolean = Integer.TryParse(SelectionContext.CloneTreeNode(AspectResolver.ProcessProject(4568)), TUXINT)
             If TUXINT = TemplateProvider.ProcessProject(2156) Then
-                RDR1MetroTileItem_Click(Nothing, TreeNodeTableSelectionSite.lastCaption)
+                RDR1MetroTileItem_Click(Nothing, Nothing)
             ElseIf TUXINT = TemplateProvider.ProcessProject(2160) Then
-                RDR2MetroTileItem_Click(Nothing, TreeNodeTableSelectionSite.lastCaption)
+                RDR2MetroTileItem_Click(Nothing, Nothing)
             End If
         Else
             ' This is reached when the resource from 4551 is absent after the update step. The
             ' dialog reuses the text from 4230 as its title.
-            Dim retAfix As DialogResult = GroupProvider.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(4617)),
+            Dim retAfix As DialogResult = MessageBox.Show(ServerToken.DeployPackage(AspectResolver.ProcessProject(4617)),
                  ServerToken.DeployPackage(AspectResolver.ProcessProject(4230)),
                  CType(TemplateProvider.ProcessProject(2164), MessageBoxButtons),
                  CType(TemplateProvider.ProcessProject(2168), MessageBoxIcon))
-            BitmapLoader.ProcessProject(BitmapSerializer.ProcessProject())
+            Global.System.Diagnostics.Process.GetCurrentProcess().Kill()
         End If
 
     End Sub
@@ -1159,9 +1159,9 @@ Partial Public NotInheritable Class VectorService
     Private Sub LabelItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If setInsCustom Then
-                If Not TemplateManager.ProcessProject(customUserPath) Then
-                    If NetworkQueue.ProcessProject(customUserPath, AspectResolver.ProcessProject(4763)) Then
-                        Dim openedLink As System.Diagnostics.Process = RegistryProvider.ProcessProject(customUserPath)
+                If Not String.IsNullOrEmpty(customUserPath) Then
+                    If customUserPath.StartsWith(AspectResolver.ProcessProject(4763)) Then
+                        Dim openedLink As System.Diagnostics.Process = Global.System.Diagnostics.Process.Start(customUserPath)
                     End If
                 End If
             End If
