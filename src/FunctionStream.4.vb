@@ -40,32 +40,32 @@ Partial Public NotInheritable Class FunctionStream
                         ' First pass. Each node's kind selects which group of fields its children
                         ' fill. Within a group, each child's position decides which field it
                         ' writes.
-                        nodeEnumerator1 = FileHelper.ProcessProject(fh)
-                        While ResourceConverter.ProcessProject(nodeEnumerator1)
-                            Dim node As Node = WindowTree.ProcessProject(nodeEnumerator1)
+                        nodeEnumerator1 = fh.GetEnumerator()
+                        While nodeEnumerator1.MoveNext()
+                            Dim node As Node = nodeEnumerator1.Current
                             ' The kind is read once per node. The Select Case has no Case Else, so
                             ' a node whose kind matches no case is skipped together with all its
                             ' children. If two nodes share a kind, they write the same fields, and
                             ' the later node in the list wins.
-                            Dim kind As Integer = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ToolboxEditor.ProcessProject(node)))
+                            Dim kind As Integer = CInt(node.Tag.ToString())
                             Select Case kind
                                 Case TemplateProvider.ProcessProject(9540)
                                     ' index counts child positions, not enabled children.
                                     Dim index As Integer = TemplateProvider.ProcessProject(9544)
                                     Try
-                                        childEnumerator1 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                        While NetworkSet.ProcessProject(childEnumerator1)
-                                            Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator1))))
+                                        childEnumerator1 = node.Nodes.GetEnumerator()
+                                        While childEnumerator1.MoveNext()
+                                            Dim options As EditorOptions = TryCast(DirectCast(childEnumerator1.Current, Node).Tag, EditorOptions)
                                             If options IsNot Nothing Then
                                                 ' A child that is present but not enabled writes
                                                 ' nothing here. Its position is still counted below.
                                                 If options.ckz() Then
                                                     If index = 0 Then
-                                                        fg.ProcessProject.ProcessProject.bqo(TemplateProvider.ProcessProject(9548)) = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9552) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bqo(TemplateProvider.ProcessProject(9548)) = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9552) <> 0)))
                                                     ElseIf index = TemplateProvider.ProcessProject(9556) Then
-                                                        fg.ProcessProject.ProcessProject.bqo(TemplateProvider.ProcessProject(9560)) = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9564) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bqo(TemplateProvider.ProcessProject(9560)) = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9564) <> 0)))
                                                     ElseIf index = TemplateProvider.ProcessProject(9568) Then
-                                                        fg.ProcessProject.ProcessProject.bqo(TemplateProvider.ProcessProject(9572)) = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9576) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bqo(TemplateProvider.ProcessProject(9572)) = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9576) <> 0)))
                                                     End If
                                                 End If
                                             End If
@@ -81,8 +81,8 @@ Partial Public NotInheritable Class FunctionStream
                                         ' This Finally runs whether the child loop finishes or
                                         ' throws, so the child enumerator is released before any
                                         ' exception moves on to the outer Finally.
-                                        If DriveAttributeSelectionSite.ProcessProject(childEnumerator1) IsNot Nothing Then
-                                            SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator1))
+                                        If TryCast(childEnumerator1, IDisposable) IsNot Nothing Then
+                                            TryCast(childEnumerator1, IDisposable).Dispose()
                                         End If
                                     End Try
                                 Case TemplateProvider.ProcessProject(9584)
@@ -90,27 +90,27 @@ Partial Public NotInheritable Class FunctionStream
                                     ' bsz. They use three different converters, chosen per field.
                                     Dim index As Integer = TemplateProvider.ProcessProject(9588)
                                     Try
-                                        childEnumerator2 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                        While NetworkSet.ProcessProject(childEnumerator2)
-                                            Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator2))))
+                                        childEnumerator2 = node.Nodes.GetEnumerator()
+                                        While childEnumerator2.MoveNext()
+                                            Dim options As EditorOptions = TryCast(DirectCast(childEnumerator2.Current, Node).Tag, EditorOptions)
                                             If options IsNot Nothing Then
                                                 If options.ckz() Then
                                                     If index = 0 Then
-                                                        fg.ProcessProject.ProcessProject.bsz.idID = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9592) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.idID = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9592) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9596) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.cbg = DirectoryConverter.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9600) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.cbg = CBool(options.ProcessProject(TemplateProvider.ProcessProject(9600) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9604) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.lastCategory = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9608) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.lastCategory = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9608) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9612) Then
                                                         ' These three positions write into separate slots of
                                                         ' bsz.cbh instead of named fields.
-                                                        fg.ProcessProject.ProcessProject.bsz.cbh(TemplateProvider.ProcessProject(9616)) = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9620) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.cbh(TemplateProvider.ProcessProject(9616)) = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9620) <> 0)))
                                                     ElseIf index = TemplateProvider.ProcessProject(9624) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.cbh(TemplateProvider.ProcessProject(9628)) = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9632) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.cbh(TemplateProvider.ProcessProject(9628)) = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9632) <> 0)))
                                                     ElseIf index = TemplateProvider.ProcessProject(9636) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.cbh(TemplateProvider.ProcessProject(9640)) = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9644) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.cbh(TemplateProvider.ProcessProject(9640)) = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9644) <> 0)))
                                                     ElseIf index = TemplateProvider.ProcessProject(9648) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.cbi = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9652) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.cbi = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9652) <> 0)))
                                                     End If
                                                 End If
                                             End If
@@ -118,8 +118,8 @@ Partial Public NotInheritable Class FunctionStream
                                             ServerToken.cis()
                                         End While
                                     Finally
-                                        If DriveAttributeSelectionSite.ProcessProject(childEnumerator2) IsNot Nothing Then
-                                            SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator2))
+                                        If TryCast(childEnumerator2, IDisposable) IsNot Nothing Then
+                                            TryCast(childEnumerator2, IDisposable).Dispose()
                                         End If
                                     End Try
                                 Case TemplateProvider.ProcessProject(9660)
@@ -127,25 +127,25 @@ Partial Public NotInheritable Class FunctionStream
                                     ' different converters from the remaining four.
                                     Dim index As Integer = TemplateProvider.ProcessProject(9664)
                                     Try
-                                        childEnumerator3 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                        While NetworkSet.ProcessProject(childEnumerator3)
-                                            Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator3))))
+                                        childEnumerator3 = node.Nodes.GetEnumerator()
+                                        While childEnumerator3.MoveNext()
+                                            Dim options As EditorOptions = TryCast(DirectCast(childEnumerator3.Current, Node).Tag, EditorOptions)
                                             If options IsNot Nothing Then
                                                 If options.ckz() Then
                                                     If index = 0 Then
-                                                        fg.ProcessProject.ProcessProject.bsz.cbc = DirectoryConverter.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9668) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.cbc = CBool(options.ProcessProject(TemplateProvider.ProcessProject(9668) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9672) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.cbb = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9676) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.cbb = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9676) <> 0)))
                                                     ElseIf index = TemplateProvider.ProcessProject(9680) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.cba = DeploymentSerializer.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9684) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.cba = Single.Parse(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9684) <> 0)))
                                                     ElseIf index = TemplateProvider.ProcessProject(9688) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.currentCaption = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9692) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.currentCaption = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9692) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9696) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.timerCache = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9700) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.timerCache = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9700) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9704) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.syncObjectAvailable = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9708) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.syncObjectAvailable = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9708) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9712) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.lockInitialized = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9716) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.lockInitialized = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9716) <> 0))
                                                     End If
                                                 End If
                                             End If
@@ -153,8 +153,8 @@ Partial Public NotInheritable Class FunctionStream
                                             ServerToken.cis()
                                         End While
                                     Finally
-                                        If DriveAttributeSelectionSite.ProcessProject(childEnumerator3) IsNot Nothing Then
-                                            SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator3))
+                                        If TryCast(childEnumerator3, IDisposable) IsNot Nothing Then
+                                            TryCast(childEnumerator3, IDisposable).Dispose()
                                         End If
                                     End Try
                                 Case TemplateProvider.ProcessProject(9724)
@@ -163,17 +163,17 @@ Partial Public NotInheritable Class FunctionStream
                                     ' other groups use a single converter.
                                     Dim index As Integer = TemplateProvider.ProcessProject(9728)
                                     Try
-                                        childEnumerator4 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                        While NetworkSet.ProcessProject(childEnumerator4)
-                                            Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator4))))
+                                        childEnumerator4 = node.Nodes.GetEnumerator()
+                                        While childEnumerator4.MoveNext()
+                                            Dim options As EditorOptions = TryCast(DirectCast(childEnumerator4.Current, Node).Tag, EditorOptions)
                                             If options IsNot Nothing Then
                                                 If options.ckz() Then
                                                     If index = 0 Then
-                                                        fg.ProcessProject.ProcessProject.bsz.urlID = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ResourceStack.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9732) <> 0), TemplateProvider.ProcessProject(9736))))
+                                                        fg.ProcessProject.ProcessProject.bsz.urlID = CInt(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9732) <> 0)).Substring(TemplateProvider.ProcessProject(9736)).ToString())
                                                     ElseIf index = TemplateProvider.ProcessProject(9740) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.generatorCache = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ResourceStack.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9744) <> 0), TemplateProvider.ProcessProject(9748))))
+                                                        fg.ProcessProject.ProcessProject.bsz.generatorCache = CInt(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9744) <> 0)).Substring(TemplateProvider.ProcessProject(9748)).ToString())
                                                     ElseIf index = TemplateProvider.ProcessProject(9752) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.versionHandle = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ResourceStack.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9756) <> 0), TemplateProvider.ProcessProject(9760))))
+                                                        fg.ProcessProject.ProcessProject.bsz.versionHandle = CInt(CStr(options.ProcessProject(TemplateProvider.ProcessProject(9756) <> 0)).Substring(TemplateProvider.ProcessProject(9760)).ToString())
                                                     End If
                                                 End If
                                             End If
@@ -181,8 +181,8 @@ Partial Public NotInheritable Class FunctionStream
                                             ServerToken.cis()
                                         End While
                                     Finally
-                                        If DriveAttributeSelectionSite.ProcessProject(childEnumerator4) IsNot Nothing Then
-                                            SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator4))
+                                        If TryCast(childEnumerator4, IDisposable) IsNot Nothing Then
+                                            TryCast(childEnumerator4, IDisposable).Dispose()
                                         End If
                                     End Try
                                 Case TemplateProvider.ProcessProject(9768)
@@ -190,33 +190,33 @@ Partial Public NotInheritable Class FunctionStream
                                     ' MethodDesigner.
                                     Dim index As Integer = TemplateProvider.ProcessProject(9772)
                                     Try
-                                        childEnumerator5 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                        While NetworkSet.ProcessProject(childEnumerator5)
-                                            Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator5))))
+                                        childEnumerator5 = node.Nodes.GetEnumerator()
+                                        While childEnumerator5.MoveNext()
+                                            Dim options As EditorOptions = TryCast(DirectCast(childEnumerator5.Current, Node).Tag, EditorOptions)
                                             If options IsNot Nothing Then
                                                 If options.ckz() Then
                                                     If index = 0 Then
-                                                        fg.ProcessProject.ProcessProject.bsz.color = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9776) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.color = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9776) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9780) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.pathLength = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9784) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.pathLength = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9784) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9788) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.uriToken = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9792) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.uriToken = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9792) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9796) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.queryAvailable = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9800) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.queryAvailable = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9800) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9804) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.captionInitialized = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9808) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.captionInitialized = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9808) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9812) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.handlerList = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9816) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.handlerList = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9816) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9820) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.activeKeywords = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9824) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.activeKeywords = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9824) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9828) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.filterEnabled = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9832) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.filterEnabled = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9832) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9836) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.childUri = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9840) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.childUri = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9840) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9844) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.lineHandle = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9848) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.lineHandle = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9848) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9852) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.fontInstance = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9856) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.fontInstance = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9856) <> 0))
                                                     End If
                                                 End If
                                             End If
@@ -224,8 +224,8 @@ Partial Public NotInheritable Class FunctionStream
                                             ServerToken.cis()
                                         End While
                                     Finally
-                                        If DriveAttributeSelectionSite.ProcessProject(childEnumerator5) IsNot Nothing Then
-                                            SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator5))
+                                        If TryCast(childEnumerator5, IDisposable) IsNot Nothing Then
+                                            TryCast(childEnumerator5, IDisposable).Dispose()
                                         End If
                                     End Try
                                 Case TemplateProvider.ProcessProject(9864)
@@ -233,43 +233,43 @@ Partial Public NotInheritable Class FunctionStream
                                     ' MethodDesigner.
                                     Dim index As Integer = TemplateProvider.ProcessProject(9868)
                                     Try
-                                        childEnumerator6 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                        While NetworkSet.ProcessProject(childEnumerator6)
-                                            Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator6))))
+                                        childEnumerator6 = node.Nodes.GetEnumerator()
+                                        While childEnumerator6.MoveNext()
+                                            Dim options As EditorOptions = TryCast(DirectCast(childEnumerator6.Current, Node).Tag, EditorOptions)
                                             If options IsNot Nothing Then
                                                 If options.ckz() Then
                                                     If index = 0 Then
-                                                        fg.ProcessProject.ProcessProject.bsz.propStoreAvailable = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9872) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.propStoreAvailable = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9872) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9876) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.firstOutput = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9880) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.firstOutput = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9880) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9884) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.wrapperMap = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9888) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.wrapperMap = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9888) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9892) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.lineDisposed = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9896) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.lineDisposed = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9896) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9900) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.lastCaption = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9904) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.lastCaption = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9904) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9908) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.firstGenerator = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9912) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.firstGenerator = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9912) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9916) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.currentHandler = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9920) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.currentHandler = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9920) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9924) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.colorSet = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9928) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.colorSet = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9928) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9932) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.logID = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9936) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.logID = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9936) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9940) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.activeName = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9944) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.activeName = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9944) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9948) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.url = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9952) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.url = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9952) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9956) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.generatorHandle = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9960) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.generatorHandle = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9960) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9964) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.lock = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9968) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.lock = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9968) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9972) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.captionID = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9976) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.captionID = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9976) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9980) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.windowEnabled = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9984) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.windowEnabled = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9984) <> 0))
                                                     ElseIf index = TemplateProvider.ProcessProject(9988) Then
-                                                        fg.ProcessProject.ProcessProject.bsz.sessionInitialized = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(9992) <> 0))
+                                                        fg.ProcessProject.ProcessProject.bsz.sessionInitialized = CInt(options.ProcessProject(TemplateProvider.ProcessProject(9992) <> 0))
                                                     End If
                                                 End If
                                             End If
@@ -277,8 +277,8 @@ Partial Public NotInheritable Class FunctionStream
                                             ServerToken.cis()
                                         End While
                                     Finally
-                                        If DriveAttributeSelectionSite.ProcessProject(childEnumerator6) IsNot Nothing Then
-                                            SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator6))
+                                        If TryCast(childEnumerator6, IDisposable) IsNot Nothing Then
+                                            TryCast(childEnumerator6, IDisposable).Dispose()
                                         End If
                                     End Try
                             End Select
@@ -295,17 +295,17 @@ Partial Public NotInheritable Class FunctionStream
                         ' Second pass. Each node's kind selects an element of bsz.caw through
                         ' QueueSerializer, and the node's children fill fields of that element by
                         ' position.
-                        nodeEnumerator2 = FileHelper.ProcessProject(fi)
-                        While ResourceConverter.ProcessProject(nodeEnumerator2)
-                            Dim node As Node = WindowTree.ProcessProject(nodeEnumerator2)
-                            Dim kind As Integer = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ToolboxEditor.ProcessProject(node)))
+                        nodeEnumerator2 = fi.GetEnumerator()
+                        While nodeEnumerator2.MoveNext()
+                            Dim node As Node = nodeEnumerator2.Current
+                            Dim kind As Integer = CInt(node.Tag.ToString())
                             ' The counter restarts for every node, so positions are relative to
                             ' that node's own children.
                             Dim index As Integer = TemplateProvider.ProcessProject(10000)
                             Try
-                                childEnumerator7 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                While NetworkSet.ProcessProject(childEnumerator7)
-                                    Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator7))))
+                                childEnumerator7 = node.Nodes.GetEnumerator()
+                                While childEnumerator7.MoveNext()
+                                    Dim options As EditorOptions = TryCast(DirectCast(childEnumerator7.Current, Node).Tag, EditorOptions)
                                     If options IsNot Nothing Then
                                         If options.ckz() Then
                                             If index = 0 Then
@@ -314,15 +314,15 @@ Partial Public NotInheritable Class FunctionStream
                                                 ' over between children. A kind for which the lookup
                                                 ' fails makes the write throw, which ends the
                                                 ' method.
-                                                QueueSerializer.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caw, kind).wrapperMap = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10004) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caw(kind).wrapperMap = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10004) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10008) Then
-                                                QueueSerializer.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caw, kind).firstGenerator = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10012) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caw(kind).firstGenerator = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10012) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10016) Then
-                                                QueueSerializer.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caw, kind).firstOutput = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10020) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caw(kind).firstOutput = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10020) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10024) Then
-                                                QueueSerializer.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caw, kind).lastCaption = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10028) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caw(kind).lastCaption = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10028) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10032) Then
-                                                QueueSerializer.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caw, kind).propStoreAvailable = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10036) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caw(kind).propStoreAvailable = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10036) <> 0))
                                             End If
                                         End If
                                     End If
@@ -332,8 +332,8 @@ Partial Public NotInheritable Class FunctionStream
                                     ServerToken.cis()
                                 End While
                             Finally
-                                If DriveAttributeSelectionSite.ProcessProject(childEnumerator7) IsNot Nothing Then
-                                    SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator7))
+                                If TryCast(childEnumerator7, IDisposable) IsNot Nothing Then
+                                    TryCast(childEnumerator7, IDisposable).Dispose()
                                 End If
                             End Try
                             ServerToken.cis()
@@ -344,18 +344,18 @@ Partial Public NotInheritable Class FunctionStream
                     Try
                         ' Third pass. The node's kind selects an entry from bsz.cbf. That entry
                         ' receives both direct fields and nested records.
-                        nodeEnumerator3 = FileHelper.ProcessProject(fj)
-                        While ResourceConverter.ProcessProject(nodeEnumerator3)
-                            Dim node As Node = WindowTree.ProcessProject(nodeEnumerator3)
-                            Dim entry As Emulator.PartitionConverter.DriveDesigner.AssemblySite = TreeNodeContext.ProcessProject(fg.ProcessProject.ProcessProject.bsz.cbf, ImageDesigner.ProcessProject(ClientManager.ProcessProject(ToolboxEditor.ProcessProject(node))))
+                        nodeEnumerator3 = fj.GetEnumerator()
+                        While nodeEnumerator3.MoveNext()
+                            Dim node As Node = nodeEnumerator3.Current
+                            Dim entry As Emulator.PartitionConverter.DriveDesigner.AssemblySite = fg.ProcessProject.ProcessProject.bsz.cbf(CInt(node.Tag.ToString()))
                             ' When no entry exists for the kind, the node and all of its children
                             ' are skipped without error.
                             If entry IsNot Nothing Then
                                 Dim index As Integer = TemplateProvider.ProcessProject(10044)
                                 Try
-                                    childEnumerator8 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                    While NetworkSet.ProcessProject(childEnumerator8)
-                                        Dim childNode As Node = FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator8))
+                                    childEnumerator8 = node.Nodes.GetEnumerator()
+                                    While childEnumerator8.MoveNext()
+                                        Dim childNode As Node = DirectCast(childEnumerator8.Current, Node)
                                         ' Children before this threshold position hold the entry's
                                         ' own fields. Every child from the threshold on is a
                                         ' group: its kind selects an element of entry.cfe, and its
@@ -364,13 +364,13 @@ Partial Public NotInheritable Class FunctionStream
                                             ' Options are read only for the direct-field children.
                                             ' Group children are read only through their own
                                             ' children.
-                                            Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(childNode))
+                                            Dim options As EditorOptions = TryCast(childNode.Tag, EditorOptions)
                                             If options IsNot Nothing Then
                                                 If options.ckz() Then
                                                     If index = 0 Then
-                                                        entry.lastCaption = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ResourceStack.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10052) <> 0), TemplateProvider.ProcessProject(10056))))
+                                                        entry.lastCaption = CInt(CStr(options.ProcessProject(TemplateProvider.ProcessProject(10052) <> 0)).Substring(TemplateProvider.ProcessProject(10056)).ToString())
                                                     ElseIf index = TemplateProvider.ProcessProject(10060) Then
-                                                        entry.firstGenerator = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10064) <> 0))
+                                                        entry.firstGenerator = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10064) <> 0))
                                                     End If
                                                 End If
                                             End If
@@ -379,7 +379,7 @@ Partial Public NotInheritable Class FunctionStream
                                             ' the parent. Two group children with the same kind
                                             ' therefore write to the same element, and the later
                                             ' one wins.
-                                            Dim childKind As Integer = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ToolboxEditor.ProcessProject(childNode)))
+                                            Dim childKind As Integer = CInt(childNode.Tag.ToString())
                                             ' Restarts for each group child, so the grandchild
                                             ' positions are relative to their own group.
                                             Dim subIndex As Integer = TemplateProvider.ProcessProject(10068)
@@ -388,21 +388,21 @@ Partial Public NotInheritable Class FunctionStream
                                                 ' child. It is reassigned each time and released in
                                                 ' the Finally below before the next group is
                                                 ' visited.
-                                                grandchildEnumerator = MemoryService.ProcessProject(FileToken.ProcessProject(childNode))
-                                                While NetworkSet.ProcessProject(grandchildEnumerator)
-                                                    Dim subOptions As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(grandchildEnumerator))))
+                                                grandchildEnumerator = childNode.Nodes.GetEnumerator()
+                                                While grandchildEnumerator.MoveNext()
+                                                    Dim subOptions As EditorOptions = TryCast(DirectCast(grandchildEnumerator.Current, Node).Tag, EditorOptions)
                                                     If subOptions IsNot Nothing Then
                                                         If subOptions.ckz() Then
                                                             If subIndex = 0 Then
-                                                                ImageEditor.ProcessProject(entry.cfe, childKind).firstGenerator = MethodDesigner.ProcessProject(subOptions.ProcessProject(TemplateProvider.ProcessProject(10072) <> 0))
+                                                                entry.cfe(childKind).firstGenerator = CInt(subOptions.ProcessProject(TemplateProvider.ProcessProject(10072) <> 0))
                                                             ElseIf subIndex = TemplateProvider.ProcessProject(10076) Then
-                                                                ImageEditor.ProcessProject(entry.cfe, childKind).firstOutput = MethodDesigner.ProcessProject(subOptions.ProcessProject(TemplateProvider.ProcessProject(10080) <> 0))
+                                                                entry.cfe(childKind).firstOutput = CInt(subOptions.ProcessProject(TemplateProvider.ProcessProject(10080) <> 0))
                                                             ElseIf subIndex = TemplateProvider.ProcessProject(10084) Then
-                                                                ImageEditor.ProcessProject(entry.cfe, childKind).propStoreAvailable = MethodDesigner.ProcessProject(subOptions.ProcessProject(TemplateProvider.ProcessProject(10088) <> 0))
+                                                                entry.cfe(childKind).propStoreAvailable = CInt(subOptions.ProcessProject(TemplateProvider.ProcessProject(10088) <> 0))
                                                             ElseIf subIndex = TemplateProvider.ProcessProject(10092) Then
-                                                                ImageEditor.ProcessProject(entry.cfe, childKind).lastCaption = MethodDesigner.ProcessProject(subOptions.ProcessProject(TemplateProvider.ProcessProject(10096) <> 0))
+                                                                entry.cfe(childKind).lastCaption = CInt(subOptions.ProcessProject(TemplateProvider.ProcessProject(10096) <> 0))
                                                             ElseIf subIndex = TemplateProvider.ProcessProject(10100) Then
-                                                                ImageEditor.ProcessProject(entry.cfe, childKind).wrapperMap = MethodDesigner.ProcessProject(subOptions.ProcessProject(TemplateProvider.ProcessProject(10104) <> 0))
+                                                                entry.cfe(childKind).wrapperMap = CInt(subOptions.ProcessProject(TemplateProvider.ProcessProject(10104) <> 0))
                                                             End If
                                                         End If
                                                     End If
@@ -412,8 +412,8 @@ Partial Public NotInheritable Class FunctionStream
                                                     ServerToken.cis()
                                                 End While
                                             Finally
-                                                If DriveAttributeSelectionSite.ProcessProject(grandchildEnumerator) IsNot Nothing Then
-                                                    SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(grandchildEnumerator))
+                                                If TryCast(grandchildEnumerator, IDisposable) IsNot Nothing Then
+                                                    TryCast(grandchildEnumerator, IDisposable).Dispose()
                                                 End If
                                             End Try
                                         End If
@@ -424,8 +424,8 @@ Partial Public NotInheritable Class FunctionStream
                                         ServerToken.cis()
                                     End While
                                 Finally
-                                    If DriveAttributeSelectionSite.ProcessProject(childEnumerator8) IsNot Nothing Then
-                                        SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator8))
+                                    If TryCast(childEnumerator8, IDisposable) IsNot Nothing Then
+                                        TryCast(childEnumerator8, IDisposable).Dispose()
                                     End If
                                 End Try
                             End If
@@ -439,59 +439,59 @@ Partial Public NotInheritable Class FunctionStream
                     Try
                         ' Fourth pass. A node here is either a bit-set node whose children each
                         ' set one bit, or a node that carries a single value itself.
-                        nodeEnumerator4 = FileHelper.ProcessProject(fl)
+                        nodeEnumerator4 = fl.GetEnumerator()
                         Dim index As Integer = TemplateProvider.ProcessProject(10116)
-                        While ResourceConverter.ProcessProject(nodeEnumerator4)
-                            Dim node As Node = WindowTree.ProcessProject(nodeEnumerator4)
+                        While nodeEnumerator4.MoveNext()
+                            Dim node As Node = nodeEnumerator4.Current
                             ' This test picks the bit-set handling. Every other node is treated as
                             ' a single-value node.
-                            If ResourceInfo.ProcessProject(node) Then
+                            If node.HasChildNodes Then
                                 ' The bit set is built from the current bsz.parentQuery value. Bit
                                 ' positions that no enabled child writes therefore keep what that
                                 ' value already gives them.
-                                Dim bits As BitArray = MethodList.ProcessProject(ServerToken.cih(BuilderDesigner.ProcessProject(DriveResolver.ProcessProject(fg.ProcessProject.ProcessProject.bsz.parentQuery, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(10120), ChrW(TemplateProvider.ProcessProject(10124)))))
+                                Dim bits As BitArray = New BitArray(ServerToken.cih(fg.ProcessProject.ProcessProject.bsz.parentQuery.ToString(AspectResolver.ProcessProject(11142), Nothing).PadLeft(TemplateProvider.ProcessProject(10120), ChrW(TemplateProvider.ProcessProject(10124)))))
                                 ' Bit positions start here and advance once per child, enabled or
                                 ' not, so the nth child always maps to the same bit.
                                 Dim bitIndex As Integer = TemplateProvider.ProcessProject(10128)
                                 Dim bytes As Byte()
                                 Try
-                                    childEnumerator9 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                    While NetworkSet.ProcessProject(childEnumerator9)
-                                        Dim childNode As Node = FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator9))
-                                        Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(childNode))
+                                    childEnumerator9 = node.Nodes.GetEnumerator()
+                                    While childEnumerator9.MoveNext()
+                                        Dim childNode As Node = DirectCast(childEnumerator9.Current, Node)
+                                        Dim options As EditorOptions = TryCast(childNode.Tag, EditorOptions)
                                         If options IsNot Nothing Then
                                             If options.ckz() Then
-                                                TreeNodeTable.ProcessProject(bits, bitIndex, DirectoryConverter.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10132) <> 0)))
+                                                bits.Set(bitIndex, CBool(options.ProcessProject(TemplateProvider.ProcessProject(10132) <> 0)))
                                             End If
                                         End If
                                         bitIndex = bitIndex + TemplateProvider.ProcessProject(10136)
                                         ServerToken.cis()
                                     End While
                                 Finally
-                                    If DriveAttributeSelectionSite.ProcessProject(childEnumerator9) IsNot Nothing Then
-                                        SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator9))
+                                    If TryCast(childEnumerator9, IDisposable) IsNot Nothing Then
+                                        TryCast(childEnumerator9, IDisposable).Dispose()
                                     End If
                                 End Try
                                 ' Packing happens only after every child has been visited. If the
                                 ' child loop throws, bsz.parentQuery is never reassigned and keeps
                                 ' its loaded value.
-                                bytes = MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(10140))
-                                ProjectSettings.ProcessProject(bits, bytes, TemplateProvider.ProcessProject(10144))
+                                bytes = New Byte(TemplateProvider.ProcessProject(10140) - 1) {}
+                                bits.CopyTo(bytes, TemplateProvider.ProcessProject(10144))
                                 ' This replaces the whole stored value in one assignment, built
                                 ' from the packed bytes.
                                 fg.ProcessProject.ProcessProject.bsz.parentQuery = ServerToken.cil(ServerToken.chx(bytes))
                             Else
-                                Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(node))
+                                Dim options As EditorOptions = TryCast(node.Tag, EditorOptions)
                                 If options IsNot Nothing Then
                                     If options.ckz() Then
                                         If index = 0 Then
-                                            fg.ProcessProject.ProcessProject.bsz.syncObjectEnabled = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10148) <> 0))
+                                            fg.ProcessProject.ProcessProject.bsz.syncObjectEnabled = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10148) <> 0))
                                         ElseIf index = TemplateProvider.ProcessProject(10152) Then
-                                            fg.ProcessProject.ProcessProject.bsz.sessionCache = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ResourceStack.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10156) <> 0), TemplateProvider.ProcessProject(10160))))
+                                            fg.ProcessProject.ProcessProject.bsz.sessionCache = CInt(CStr(options.ProcessProject(TemplateProvider.ProcessProject(10156) <> 0)).Substring(TemplateProvider.ProcessProject(10160)).ToString())
                                         ElseIf index = TemplateProvider.ProcessProject(10164) Then
-                                            fg.ProcessProject.ProcessProject.bsz.dataList = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10168) <> 0))
+                                            fg.ProcessProject.ProcessProject.bsz.dataList = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10168) <> 0))
                                         ElseIf index = TemplateProvider.ProcessProject(10172) Then
-                                            fg.ProcessProject.ProcessProject.bsz.parentOutput = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10176) <> 0))
+                                            fg.ProcessProject.ProcessProject.bsz.parentOutput = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10176) <> 0))
                                         End If
                                     End If
                                 End If
@@ -506,16 +506,16 @@ Partial Public NotInheritable Class FunctionStream
                         ' Fifth pass. Each node's kind selects an element of bsz.caz through
                         ' DeviceContext, and the node's children fill four fields of that element
                         ' by position.
-                        nodeEnumerator5 = FileHelper.ProcessProject(fm)
-                        While ResourceConverter.ProcessProject(nodeEnumerator5)
-                            Dim node As Node = WindowTree.ProcessProject(nodeEnumerator5)
-                            Dim kind As Integer = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ToolboxEditor.ProcessProject(node)))
+                        nodeEnumerator5 = fm.GetEnumerator()
+                        While nodeEnumerator5.MoveNext()
+                            Dim node As Node = nodeEnumerator5.Current
+                            Dim kind As Integer = CInt(node.Tag.ToString())
                             ' The counter restarts for each node.
                             Dim index As Integer = TemplateProvider.ProcessProject(10180)
                             Try
-                                childEnumerator10 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                While NetworkSet.ProcessProject(childEnumerator10)
-                                    Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator10))))
+                                childEnumerator10 = node.Nodes.GetEnumerator()
+                                While childEnumerator10.MoveNext()
+                                    Dim options As EditorOptions = TryCast(DirectCast(childEnumerator10.Current, Node).Tag, EditorOptions)
                                     If options IsNot Nothing Then
                                         If options.ckz() Then
                                             If index = 0 Then
@@ -523,13 +523,13 @@ Partial Public NotInheritable Class FunctionStream
                                                 ' Nodes that share a kind write into the same
                                                 ' element, and the later node wins for each field it
                                                 ' sets.
-                                                DeviceContext.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caz, kind).lastCaption = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10184) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caz(kind).lastCaption = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10184) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10188) Then
-                                                DeviceContext.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caz, kind).propStoreAvailable = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10192) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caz(kind).propStoreAvailable = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10192) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10196) Then
-                                                DeviceContext.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caz, kind).firstOutput = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10200) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caz(kind).firstOutput = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10200) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10204) Then
-                                                DeviceContext.ProcessProject(fg.ProcessProject.ProcessProject.bsz.caz, kind).firstGenerator = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10208) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsz.caz(kind).firstGenerator = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10208) <> 0))
                                             End If
                                         End If
                                     End If
@@ -539,8 +539,8 @@ Partial Public NotInheritable Class FunctionStream
                                     ServerToken.cis()
                                 End While
                             Finally
-                                If DriveAttributeSelectionSite.ProcessProject(childEnumerator10) IsNot Nothing Then
-                                    SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator10))
+                                If TryCast(childEnumerator10, IDisposable) IsNot Nothing Then
+                                    TryCast(childEnumerator10, IDisposable).Dispose()
                                 End If
                             End Try
                             ServerToken.cis()
@@ -553,14 +553,14 @@ Partial Public NotInheritable Class FunctionStream
                     ' the same slot of bsz.cbd.
                     slotIndex = TemplateProvider.ProcessProject(10216)
                     Try
-                        nodeEnumerator6 = FileHelper.ProcessProject(fn)
-                        While ResourceConverter.ProcessProject(nodeEnumerator6)
+                        nodeEnumerator6 = fn.GetEnumerator()
+                        While nodeEnumerator6.MoveNext()
                             ' In this pass the top-level nodes carry the values themselves, so
                             ' there is no child loop and no child enumerator to release.
-                            Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(WindowTree.ProcessProject(nodeEnumerator6)))
+                            Dim options As EditorOptions = TryCast(nodeEnumerator6.Current.Tag, EditorOptions)
                             If options IsNot Nothing Then
                                 If options.ckz() Then
-                                    ConfigAttribute.ProcessProject(fg.ProcessProject.ProcessProject.bsz.cbd, slotIndex, MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10220) <> 0)))
+                                    fg.ProcessProject.ProcessProject.bsz.cbd(slotIndex) = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10220) <> 0))
                                 End If
                             End If
                             ' Advances even when the node is Nothing-valued or disabled, which
@@ -575,17 +575,17 @@ Partial Public NotInheritable Class FunctionStream
                         ' Last pass. Unlike the others, it writes into
                         ' fg.ProcessProject.ProcessProject.bsv rather than bsz. Each node's kind
                         ' selects an element through MenuContext.
-                        nodeEnumerator7 = FileHelper.ProcessProject(fk)
-                        While ResourceConverter.ProcessProject(nodeEnumerator7)
-                            Dim node As Node = WindowTree.ProcessProject(nodeEnumerator7)
-                            Dim kind As Integer = ImageDesigner.ProcessProject(ClientManager.ProcessProject(ToolboxEditor.ProcessProject(node)))
+                        nodeEnumerator7 = fk.GetEnumerator()
+                        While nodeEnumerator7.MoveNext()
+                            Dim node As Node = nodeEnumerator7.Current
+                            Dim kind As Integer = CInt(node.Tag.ToString())
                             ' The counter restarts for each node. It covers eight positions, and
                             ' the first of them uses a different converter from the other seven.
                             Dim index As Integer = TemplateProvider.ProcessProject(10228)
                             Try
-                                childEnumerator11 = MemoryService.ProcessProject(FileToken.ProcessProject(node))
-                                While NetworkSet.ProcessProject(childEnumerator11)
-                                    Dim options As EditorOptions = AddinConverterSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(FunctionTreeSelectionSite.ProcessProject(DiskConverter.ProcessProject(childEnumerator11))))
+                                childEnumerator11 = node.Nodes.GetEnumerator()
+                                While childEnumerator11.MoveNext()
+                                    Dim options As EditorOptions = TryCast(DirectCast(childEnumerator11.Current, Node).Tag, EditorOptions)
                                     If options IsNot Nothing Then
                                         If options.ckz() Then
                                             If index = 0 Then
@@ -593,21 +593,21 @@ Partial Public NotInheritable Class FunctionStream
                                                 ' a lookup that fails for this kind throws and stops
                                                 ' the method. All earlier passes have already been
                                                 ' applied by then.
-                                                MenuContext.ProcessProject(fg.ProcessProject.ProcessProject.bsv, kind).cat = DirectoryConverter.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10232) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsv(kind).cat = CBool(options.ProcessProject(TemplateProvider.ProcessProject(10232) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10236) Then
-                                                MenuContext.ProcessProject(fg.ProcessProject.ProcessProject.bsv, kind).lineDisposed = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10240) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsv(kind).lineDisposed = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10240) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10244) Then
-                                                MenuContext.ProcessProject(fg.ProcessProject.ProcessProject.bsv, kind).parentQuery = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10248) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsv(kind).parentQuery = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10248) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10252) Then
-                                                MenuContext.ProcessProject(fg.ProcessProject.ProcessProject.bsv, kind).lastCaption = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10256) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsv(kind).lastCaption = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10256) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10260) Then
-                                                MenuContext.ProcessProject(fg.ProcessProject.ProcessProject.bsv, kind).firstOutput = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10264) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsv(kind).firstOutput = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10264) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10268) Then
-                                                MenuContext.ProcessProject(fg.ProcessProject.ProcessProject.bsv, kind).firstGenerator = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10272) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsv(kind).firstGenerator = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10272) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10276) Then
-                                                MenuContext.ProcessProject(fg.ProcessProject.ProcessProject.bsv, kind).propStoreAvailable = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10280) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsv(kind).propStoreAvailable = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10280) <> 0))
                                             ElseIf index = TemplateProvider.ProcessProject(10284) Then
-                                                MenuContext.ProcessProject(fg.ProcessProject.ProcessProject.bsv, kind).wrapperMap = MethodDesigner.ProcessProject(options.ProcessProject(TemplateProvider.ProcessProject(10288) <> 0))
+                                                fg.ProcessProject.ProcessProject.bsv(kind).wrapperMap = CInt(options.ProcessProject(TemplateProvider.ProcessProject(10288) <> 0))
                                             End If
                                         End If
                                     End If
@@ -617,8 +617,8 @@ Partial Public NotInheritable Class FunctionStream
                                     ServerToken.cis()
                                 End While
                             Finally
-                                If DriveAttributeSelectionSite.ProcessProject(childEnumerator11) IsNot Nothing Then
-                                    SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(childEnumerator11))
+                                If TryCast(childEnumerator11, IDisposable) IsNot Nothing Then
+                                    TryCast(childEnumerator11, IDisposable).Dispose()
                                 End If
                             End Try
                             ServerToken.cis()
