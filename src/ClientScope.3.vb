@@ -14,7 +14,7 @@ Partial Public NotInheritable Class ClientScope
     ''' stored only when the whole chain is non-null. Otherwise it is dropped without notice.
     ''' </summary>
     Private Sub UpdateSelection(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not pm Is Nothing Then If Not pm.ProcessProject Is Nothing Then If Not pm.ProcessProject.Paths Is Nothing Then If Not pm.ProcessProject.Paths.bvi Is Nothing Then pm.ProcessProject.Paths.bvi.cdk = SolutionFactory.ProcessProject(CommandManager.ProcessProject(Me))
+        If Not pm Is Nothing Then If Not pm.ProcessProject Is Nothing Then If Not pm.ProcessProject.Paths Is Nothing Then If Not pm.ProcessProject.Paths.bvi Is Nothing Then pm.ProcessProject.Paths.bvi.cdk = Me.Input_PW_7.Value
     End Sub
 
     Private Sub ApplyListCellValue(ByVal sender As System.Object, ByVal cee As DevComponents.AdvTree.CellEditEventArgs)
@@ -22,7 +22,7 @@ Partial Public NotInheritable Class ClientScope
         ' discarded, so a failed edit raises no error in the tree.
         Try
             If Not pm Is Nothing Then
-                If Not pm.ProcessProject Is Nothing Then If Not pm.ProcessProject.Paths Is Nothing Then ConfigAttribute.ProcessProject(pm.ProcessProject.Paths.bvl.lastCaption, PackageStack.ProcessProject(AddinSite.ProcessProject(cee.Cell)), ImageDesigner.ProcessProject(cee.NewText))
+                If Not pm.ProcessProject Is Nothing Then If Not pm.ProcessProject.Paths Is Nothing Then pm.ProcessProject.Paths.bvl.lastCaption(cee.Cell.Parent.Index) = CInt(cee.NewText)
             End If
         Catch ex As Exception
         End Try
@@ -34,7 +34,7 @@ Partial Public NotInheritable Class ClientScope
     Private Sub ApplyItemCellValue(ByVal sender As System.Object, ByVal cee As DevComponents.AdvTree.CellEditEventArgs)
         Try
             If Not pm Is Nothing Then
-                If Not pm.ProcessProject Is Nothing Then If Not pm.ProcessProject.Paths Is Nothing Then ConfigAttribute.ProcessProject(pm.ProcessProject.Paths.bvi.lastCaption, PackageStack.ProcessProject(AddinSite.ProcessProject(cee.Cell)), ImageDesigner.ProcessProject(cee.NewText))
+                If Not pm.ProcessProject Is Nothing Then If Not pm.ProcessProject.Paths Is Nothing Then pm.ProcessProject.Paths.bvi.lastCaption(cee.Cell.Parent.Index) = CInt(cee.NewText)
             End If
         Catch ex As Exception
         End Try
