@@ -13,8 +13,8 @@ Partial Public NotInheritable Class ClientScope
     Private pv As MetroTileItem
 
     Private Function ProcessProject(lastCaption As String) As Integer
-        For i As Integer = TemplateProvider.ProcessProject(26032) To ViewScope.ProcessProject(ImageToken.ProcessProject(EmulatorTable.ProcessProject(Me))) - TemplateProvider.ProcessProject(26028) Step TemplateProvider.ProcessProject(26040)
-            If PageProvider.ProcessProject(ClientManager.ProcessProject(ControlContext.ProcessProject(ImageToken.ProcessProject(EmulatorTable.ProcessProject(Me)), i)), lastCaption, TemplateProvider.ProcessProject(26036) <> 0) = 0 Then Return i
+        For i As Integer = TemplateProvider.ProcessProject(26032) To Me.ComboBox_Items.Items.Count - TemplateProvider.ProcessProject(26028) Step TemplateProvider.ProcessProject(26040)
+            If String.Compare(Me.ComboBox_Items.Items(i).ToString(), lastCaption, TemplateProvider.ProcessProject(26036) <> 0) = 0 Then Return i
             ServerToken.cis()
         Next
         Return TemplateProvider.ProcessProject(26044)
@@ -24,35 +24,35 @@ Partial Public NotInheritable Class ClientScope
         If pr IsNot Nothing Then
             Return pr
         End If
-        pr = PartitionStream.ProcessProject()
-        RegistryStack.ProcessProject(pr, New Size(TemplateProvider.ProcessProject(26048), TemplateProvider.ProcessProject(26052)))
-        StreamTree.ProcessProject(pr, CType(TemplateProvider.ProcessProject(26056), eMetroTileColor))
-        ProcessStack.ProcessProject(QueueScope.ProcessProject(pr), ComponentList.ProcessProject())
-        FormSet.ProcessProject(QueueScope.ProcessProject(pr), ComponentList.ProcessProject())
-        IconDesigner.ProcessProject(QueueScope.ProcessProject(pr), CType(TemplateProvider.ProcessProject(26060), DevComponents.DotNetBar.eStyleBackgroundImage))
-        PageSettings.ProcessProject(pr, ServerToken.CloneTreeNode(TemplateProvider.cfz(26064)))
-        SolutionDesigner.ProcessProject(pr, CommandTree.ProcessProject())
-        DomainSite.ProcessProject(pr, CType(TemplateProvider.ProcessProject(26068), System.Drawing.ContentAlignment))
-        EditorFactory.ProcessProject(pr, AspectResolver.ProcessProject(15768))
-        ConnectionInvoker.ProcessProject(pr, New EventHandler(AddressOf CloneTreeNode))
-        ToolbarCollection.ProcessProject(pr, New EventHandler(AddressOf CloneTreeNode))
+        pr = New MetroTileItem()
+        pr.TileSize = New Size(TemplateProvider.ProcessProject(26048), TemplateProvider.ProcessProject(26052))
+        pr.TileColor = CType(TemplateProvider.ProcessProject(26056), eMetroTileColor)
+        pr.TileStyle.BackColor = Color.Transparent
+        pr.TileStyle.BackColor2 = Color.Transparent
+        pr.TileStyle.BackgroundImagePosition = CType(TemplateProvider.ProcessProject(26060), DevComponents.DotNetBar.eStyleBackgroundImage)
+        pr.TitleTextFont = ServerToken.CloneTreeNode(TemplateProvider.cfz(26064))
+        pr.TitleTextColor = Color.White
+        pr.TitleTextAlignment = CType(TemplateProvider.ProcessProject(26068), System.Drawing.ContentAlignment)
+        pr.Text = AspectResolver.ProcessProject(15768)
+        AddHandler pr.Click, New EventHandler(AddressOf CloneTreeNode)
+        AddHandler pr.Click, New EventHandler(AddressOf CloneTreeNode)
         Return pr
     End Function
 
     Private Sub DeployPackage()
         Try
             Dim tile As MetroTileItem = chb()
-            EditorFactory.ProcessProject(tile, AspectResolver.ProcessProject(15768))
-            DatabaseEventArgs.ProcessProject(tile, ConfigAttributeSelectionSite.lastCaption)
-            Dim itemName As String = AssistantDesigner.ProcessProject(SelectionFactory.ProcessProject(EmulatorTable.ProcessProject(Me)))
-            Dim selected As MetroTileItem = DatabaseLayoutSelectionSite.lastCaption
+            tile.Text = AspectResolver.ProcessProject(15768)
+            tile.TitleText = Nothing
+            Dim itemName As String = Me.ComboBox_Items.SelectedItem.ToString()
+            Dim selected As MetroTileItem = Nothing
             Dim caption As String = SymbolEventArgs.DeployPackage(itemName, ProcessProject(selected))
-            If TemplateManager.ProcessProject(caption) = False Then
-                EditorFactory.ProcessProject(tile, PluginAttribute.ProcessProject(ReferenceStream.ProcessProject(tile), AspectResolver.ProcessProject(32100), caption, AspectResolver.ProcessProject(32109)))
-                DatabaseEventArgs.ProcessProject(tile, caption)
+            If String.IsNullOrEmpty(caption) = False Then
+                tile.Text = String.Concat(tile.Text, AspectResolver.ProcessProject(32100), caption, AspectResolver.ProcessProject(32109))
+                tile.TitleText = caption
             End If
         Catch ex As Exception
-            PackageContext.ProcessProject(ex) : VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex) : Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
     End Sub
 
@@ -60,54 +60,54 @@ Partial Public NotInheritable Class ClientScope
         If lastCaption IsNot Nothing Then
             If lastCaption.ProcessProject IsNot Nothing Then
                 If lastCaption.ProcessProject.Paths IsNot Nothing Then
-                    ConnectionList.ProcessProject(NodeOptions.ProcessProject(Me), CDec(lastCaption.ProcessProject.Paths.firstGenerator))
-                    DialogManager.ProcessProject(OutlineInfo.ProcessProject(Me), lastCaption.ProcessProject.Paths.firstOutput)
-                    DialogManager.ProcessProject(FileLayout.ProcessProject(Me), lastCaption.ProcessProject.Paths.wrapperMap)
-                    DialogManager.ProcessProject(ControlSet.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.parentQuery)
-                    DialogManager.ProcessProject(PluginFactory.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.propStoreAvailable)
-                    DialogManager.ProcessProject(Vector.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.lineDisposed)
-                    DialogManager.ProcessProject(SymbolEditor.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.firstOutput)
-                    DialogManager.ProcessProject(AssemblyList.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.wrapperMap)
-                    DialogManager.ProcessProject(ImageConverter.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.firstGenerator)
-                    DialogManager.ProcessProject(MethodSet.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvl.cdk)
+                    Me.Input_More_1.Value = CDec(lastCaption.ProcessProject.Paths.firstGenerator)
+                    Me.Input_More_2.Value = lastCaption.ProcessProject.Paths.firstOutput
+                    Me.Input_More_2.Value = lastCaption.ProcessProject.Paths.wrapperMap
+                    Me.Input_PS_1.Value = lastCaption.ProcessProject.Paths.bvl.parentQuery
+                    Me.IntegerInput1.Value = lastCaption.ProcessProject.Paths.bvl.propStoreAvailable
+                    Me.Input_PW_3.Value = lastCaption.ProcessProject.Paths.bvl.lineDisposed
+                    Me.Input_PS_4.Value = lastCaption.ProcessProject.Paths.bvl.firstOutput
+                    Me.Input_Outfit_2.Value = lastCaption.ProcessProject.Paths.bvl.wrapperMap
+                    Me.Input_PS_6.Value = lastCaption.ProcessProject.Paths.bvl.firstGenerator
+                    Me.Input_PS_7.Value = lastCaption.ProcessProject.Paths.bvl.cdk
 
 
-                    Dim nodes As List(Of Node) = TreeNodeHelper.ProcessProject()
-                    For i As Integer = TemplateProvider.ProcessProject(26076) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.Paths.bvl.lastCaption) - TemplateProvider.ProcessProject(26072) Step TemplateProvider.ProcessProject(26080)
-                        Dim node As Node = ReferenceTable.ProcessProject()
-                        ConnectionOptions.ProcessProject(node, i)
-                        SolutionEditor.ProcessProject(node, PcitureCollection.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.Paths.bvl.lastCaption, i)))
-                        ToolbarEditor.ProcessProject(nodes, node)
-                        ToolbarEditor.ProcessProject(ps, node)
+                    Dim nodes As List(Of Node) = New List(Of Node)()
+                    For i As Integer = TemplateProvider.ProcessProject(26076) To lastCaption.ProcessProject.Paths.bvl.lastCaption.Count - TemplateProvider.ProcessProject(26072) Step TemplateProvider.ProcessProject(26080)
+                        Dim node As Node = New Node()
+                        node.Tag = i
+                        node.Text = lastCaption.ProcessProject.Paths.bvl.lastCaption(i).ToString()
+                        nodes.Add(node)
+                        ps.Add(node)
                         ServerToken.cis()
                     Next
 
-                    DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(NetworkFactory.ProcessProject(Me)))
-                    LineCollection.ProcessProject(SolutionConverter.ProcessProject(NetworkFactory.ProcessProject(Me)), FileSerializer.ProcessProject(nodes))
-                    DiskSettings.ProcessProject(nodes)
-                    nodes = ServerHelperSelectionSite.lastCaption
+                    Me.AdvTree_PS_PL.Nodes.Clear()
+                    Me.AdvTree_PS_PL.Nodes.AddRange(nodes.ToArray())
+                    nodes.Clear()
+                    nodes = Nothing
 
-                    nodes = TreeNodeHelper.ProcessProject()
-                    DialogManager.ProcessProject(CommandEditor.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.parentQuery)
-                    DialogManager.ProcessProject(DirectoryOptions.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.propStoreAvailable)
-                    DialogManager.ProcessProject(ContextEditor.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.lineDisposed)
-                    DialogManager.ProcessProject(ConnectionStream.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.firstOutput)
-                    DialogManager.ProcessProject(DeviceSerializer.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.wrapperMap)
-                    DialogManager.ProcessProject(ImageContext.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.firstGenerator)
-                    DialogManager.ProcessProject(CommandManager.ProcessProject(Me), lastCaption.ProcessProject.Paths.bvi.cdk)
-                    For j As Integer = TemplateProvider.ProcessProject(26088) To OptionsDesigner.ProcessProject(lastCaption.ProcessProject.Paths.bvi.lastCaption) - TemplateProvider.ProcessProject(26084) Step TemplateProvider.ProcessProject(26092)
-                        Dim node As Node = ReferenceTable.ProcessProject()
-                        ConnectionOptions.ProcessProject(node, j)
-                        SolutionEditor.ProcessProject(node, PcitureCollection.ProcessProject(PathService.ProcessProject(lastCaption.ProcessProject.Paths.bvi.lastCaption, j)))
-                        ToolbarEditor.ProcessProject(nodes, node)
-                        ToolbarEditor.ProcessProject(ps, node)
+                    nodes = New List(Of Node)()
+                    Me.Input_PW_1.Value = lastCaption.ProcessProject.Paths.bvi.parentQuery
+                    Me.Input_PS_2.Value = lastCaption.ProcessProject.Paths.bvi.propStoreAvailable
+                    Me.Input_More_2.Value = lastCaption.ProcessProject.Paths.bvi.lineDisposed
+                    Me.Input_PS_4.Value = lastCaption.ProcessProject.Paths.bvi.firstOutput
+                    Me.Input_PS_5.Value = lastCaption.ProcessProject.Paths.bvi.wrapperMap
+                    Me.Input_More_3.Value = lastCaption.ProcessProject.Paths.bvi.firstGenerator
+                    Me.Input_PW_7.Value = lastCaption.ProcessProject.Paths.bvi.cdk
+                    For j As Integer = TemplateProvider.ProcessProject(26088) To lastCaption.ProcessProject.Paths.bvi.lastCaption.Count - TemplateProvider.ProcessProject(26084) Step TemplateProvider.ProcessProject(26092)
+                        Dim node As Node = New Node()
+                        node.Tag = j
+                        node.Text = lastCaption.ProcessProject.Paths.bvi.lastCaption(j).ToString()
+                        nodes.Add(node)
+                        ps.Add(node)
                         ServerToken.cis()
                     Next
 
-                    DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(Disk.ProcessProject(Me)))
-                    LineCollection.ProcessProject(SolutionConverter.ProcessProject(Disk.ProcessProject(Me)), FileSerializer.ProcessProject(nodes))
-                    DiskSettings.ProcessProject(nodes)
-                    nodes = ServerHelperSelectionSite.lastCaption
+                    Me.AdvTree_PW_PL.Nodes.Clear()
+                    Me.AdvTree_PW_PL.Nodes.AddRange(nodes.ToArray())
+                    nodes.Clear()
+                    nodes = Nothing
                 End If
             End If
         End If
@@ -122,42 +122,42 @@ Partial Public NotInheritable Class ClientScope
     End Sub
 
     Private Sub CloneTreeNode(lastCaption As Object, firstGenerator As EventArgs)
-        Dim firstOutput As MetroTileItem = OutlineQueueSelectionSite.ProcessProject(lastCaption)
+        Dim firstOutput As MetroTileItem = DirectCast(lastCaption, MetroTileItem)
         If firstOutput IsNot Nothing Then
             If firstOutput IsNot pv Then
-                If OutlineSite.ProcessProject(firstOutput) Then CommandOptions.ProcessProject(firstOutput, TemplateProvider.ProcessProject(26096) <> 0)
+                If firstOutput.Checked Then firstOutput.Checked = TemplateProvider.ProcessProject(26096) <> 0
             Else
-                If OutlineSite.ProcessProject(firstOutput) = False Then CommandOptions.ProcessProject(firstOutput, TemplateProvider.ProcessProject(26100) <> 0)
+                If firstOutput.Checked = False Then firstOutput.Checked = TemplateProvider.ProcessProject(26100) <> 0
             End If
         End If
     End Sub
 
     Private Sub ReduceImage(lastCaption As Object, firstGenerator As EventArgs)
         If pu = True Then Return
-        Dim firstOutput As MetroTileItem = OutlineQueueSelectionSite.ProcessProject(lastCaption)
+        Dim firstOutput As MetroTileItem = DirectCast(lastCaption, MetroTileItem)
         If firstOutput Is Nothing Then Return
         pu = TemplateProvider.ProcessProject(26104) <> 0
-        If OutlineSite.ProcessProject(firstOutput) = False Then CommandOptions.ProcessProject(firstOutput, TemplateProvider.ProcessProject(26108) <> 0)
+        If firstOutput.Checked = False Then firstOutput.Checked = TemplateProvider.ProcessProject(26108) <> 0
         Dim enumerator As IEnumerator = Nothing
         Try
-            enumerator = MemoryService.ProcessProject(MenuItemType.ProcessProject(MenuItemTree.ProcessProject(Me)))
-            While NetworkSet.ProcessProject(enumerator)
-                Dim firstOutput2 As MetroTileItem = ContextStackSelectionSite.ProcessProject(DiskConverter.ProcessProject(enumerator))
-                If firstOutput2 IsNot firstOutput Then CommandOptions.ProcessProject(firstOutput2, TemplateProvider.ProcessProject(26112) <> 0)
+            enumerator = Me.MetroTilePanel_Items.Items.GetEnumerator()
+            While enumerator.MoveNext()
+                Dim firstOutput2 As MetroTileItem = DirectCast(enumerator.Current, MetroTileItem)
+                If firstOutput2 IsNot firstOutput Then firstOutput2.Checked = TemplateProvider.ProcessProject(26112) <> 0
                 ServerToken.cis()
             End While
         Finally
-            If DriveAttributeSelectionSite.ProcessProject(enumerator) IsNot Nothing Then SymbolManager.ProcessProject(DriveAttributeSelectionSite.ProcessProject(enumerator))
+            If TryCast(enumerator, IDisposable) IsNot Nothing Then TryCast(enumerator, IDisposable).Dispose()
         End Try
         pu = TemplateProvider.ProcessProject(26116) <> 0
-        If PageProvider.ProcessProject(ImageSerializer.ProcessProject(QueueScope.ProcessProject(firstOutput)), AspectResolver.ProcessProject(26723), TemplateProvider.ProcessProject(26120) <> 0) = 0 Then
-            FileManager.ProcessProject(QueueScope.ProcessProject(firstOutput), AspectResolver.ProcessProject(26734))
+        If String.Compare(firstOutput.TileStyle.Class, AspectResolver.ProcessProject(26723), TemplateProvider.ProcessProject(26120) <> 0) = 0 Then
+            firstOutput.TileStyle.Class = AspectResolver.ProcessProject(26734)
         Else
-            FileManager.ProcessProject(QueueScope.ProcessProject(firstOutput), AspectResolver.ProcessProject(26723))
+            firstOutput.TileStyle.Class = AspectResolver.ProcessProject(26723)
         End If
-        If OutlineSite.ProcessProject(firstOutput) Then
-            If PageProvider.ProcessProject(ImageSerializer.ProcessProject(QueueScope.ProcessProject(firstOutput)), AspectResolver.ProcessProject(26723), TemplateProvider.ProcessProject(26124) <> 0) = 0 Then
-                Dim updated As Boolean = ProcessProject(TextFileTokenSelectionSite.ProcessProject(ConfigTable.ProcessProject(firstOutput)))
+        If firstOutput.Checked Then
+            If String.Compare(firstOutput.TileStyle.Class, AspectResolver.ProcessProject(26723), TemplateProvider.ProcessProject(26124) <> 0) = 0 Then
+                Dim updated As Boolean = ProcessProject(CUInt(firstOutput.Tag))
             End If
         End If
 
@@ -165,39 +165,39 @@ Partial Public NotInheritable Class ClientScope
 
     Private Function ProcessProject(Optional ByRef lastCaption As MetroTileItem = Nothing) As UInt32
         Try
-            Dim lastGeneratorAction As Integer = ProcessProject(AssistantDesigner.ProcessProject(SelectionFactory.ProcessProject(EmulatorTable.ProcessProject(Me))))
+            Dim lastGeneratorAction As Integer = ProcessProject(Me.ComboBox_Items.SelectedItem.ToString())
             If lastGeneratorAction > TemplateProvider.ProcessProject(26128) Then
                 Dim firstGenerator As Emulator.PathSerializer.MethodProvider.ResourceTable = Nothing
-                If LineType.ProcessProject(ToolbarStack.ProcessProject(Me)) = TemplateProvider.ProcessProject(26132) Then
-                    firstGenerator = ViewSerializer.ProcessProject(pm.ProcessProject.Paths.bvk.cdl, lastGeneratorAction)
+                If Me.ComboBox_OutfitSelect.SelectedIndex = TemplateProvider.ProcessProject(26132) Then
+                    firstGenerator = pm.ProcessProject.Paths.bvk.cdl(lastGeneratorAction)
                 Else
-                    firstGenerator = ViewSerializer.ProcessProject(EmulatorAttribute.ProcessProject(pm.ProcessProject.Paths.bvj, LineType.ProcessProject(ToolbarStack.ProcessProject(Me))).cdl, lastGeneratorAction)
+                    firstGenerator = pm.ProcessProject.Paths.bvj(Me.ComboBox_OutfitSelect.SelectedIndex).cdl(lastGeneratorAction)
                 End If
                 If firstGenerator IsNot Nothing Then
-                    If DriveSerializer.ProcessProject(pq, AssistantDesigner.ProcessProject(SelectionFactory.ProcessProject(EmulatorTable.ProcessProject(Me)))) Then
-                        If FileInvoker.ProcessProject(po, firstGenerator.cfs) Then
-                            Dim cd2 As String = FileConverter.ProcessProject(po, firstGenerator.cfs)
-                            If Bookmark.ProcessProject(pn, cd2) Then lastCaption = DiskService.ProcessProject(pn, cd2)
+                    If pq.ContainsKey(Me.ComboBox_Items.SelectedItem.ToString()) Then
+                        If po.ContainsKey(firstGenerator.cfs) Then
+                            Dim cd2 As String = po(firstGenerator.cfs)
+                            If pn.ContainsKey(cd2) Then lastCaption = pn(cd2)
                         End If
                     End If
                     Return firstGenerator.cfs
                 End If
             End If
         Catch ex As Exception
-            PackageContext.ProcessProject(ex) : VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex) : Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
         Return CUInt(TemplateProvider.ProcessProject(26136))
     End Function
 
     Private Function ProcessProject(lastCaption As UInt32) As Boolean
         Try
-            Dim lastGeneratorAction As Integer = ProcessProject(AssistantDesigner.ProcessProject(SelectionFactory.ProcessProject(EmulatorTable.ProcessProject(Me))))
+            Dim lastGeneratorAction As Integer = ProcessProject(Me.ComboBox_Items.SelectedItem.ToString())
             If lastGeneratorAction > TemplateProvider.ProcessProject(26140) Then
                 Dim firstGenerator As Emulator.PathSerializer.MethodProvider.ResourceTable = Nothing
-                If LineType.ProcessProject(ToolbarStack.ProcessProject(Me)) = TemplateProvider.ProcessProject(26144) Then
-                    firstGenerator = ViewSerializer.ProcessProject(pm.ProcessProject.Paths.bvk.cdl, lastGeneratorAction)
+                If Me.ComboBox_OutfitSelect.SelectedIndex = TemplateProvider.ProcessProject(26144) Then
+                    firstGenerator = pm.ProcessProject.Paths.bvk.cdl(lastGeneratorAction)
                 Else
-                    firstGenerator = ViewSerializer.ProcessProject(EmulatorAttribute.ProcessProject(pm.ProcessProject.Paths.bvj, LineType.ProcessProject(ToolbarStack.ProcessProject(Me))).cdl, lastGeneratorAction)
+                    firstGenerator = pm.ProcessProject.Paths.bvj(Me.ComboBox_OutfitSelect.SelectedIndex).cdl(lastGeneratorAction)
                 End If
                 If firstGenerator IsNot Nothing Then
                     firstGenerator.cfs = lastCaption
@@ -205,7 +205,7 @@ Partial Public NotInheritable Class ClientScope
                 End If
             End If
         Catch ex As Exception
-            PackageContext.ProcessProject(ex) : VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex) : Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
         Return TemplateProvider.ProcessProject(26152) <> 0
     End Function
