@@ -28,8 +28,8 @@ Partial Public NotInheritable Class AspectType
             If _PictureStateIndex = TemplateProvider.ProcessProject(101020) Then
                 If _Load IsNot Nothing Then
                     If _Load.Account IsNot Nothing Then
-                        If DomainContextRegistryOptions.ProcessProject(_Load.Account) Then
-                            Dim PictureIndex As Byte = ReferenceResolver.ProcessProject(_Resolver(TemplateProvider.ProcessProject(101024)), PackageDictionarySelectionSite.ProcessProject(_Load.Account))
+                        If _Load.Account.IsLoggedIn Then
+                            Dim PictureIndex As Byte = ReferenceResolver.ProcessProject(_Resolver(TemplateProvider.ProcessProject(101024)), _Load.Account.UserId)
                             ' The result is cached before either branch runs. A failure in the
                             ' branches therefore does not cause the request to be repeated.
                             _PictureStateIndex = PictureIndex
@@ -37,13 +37,13 @@ Partial Public NotInheritable Class AspectType
                             If PictureIndex = TemplateProvider.ProcessProject(101028) Then
                                 ' These two branches change the same pair of controls in opposite
                                 ' roles, so only one of them is left in the active state.
-                                ResourceCollection.ProcessProject(SymbolEventArgsSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(101032) <> 0)
-                                ResourceSite.ProcessProject(SymbolEventArgsSelectionSite.ProcessProject(Me), ServerToken.DeployPackage(AspectResolver.ProcessProject(95120)))
-                                ResourceCollection.ProcessProject(MenuEditorSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(101036) <> 0)
+                                Me.LikeButton.Enabled = TemplateProvider.ProcessProject(101032) <> 0
+                                Me.LikeButton.Text = ServerToken.DeployPackage(AspectResolver.ProcessProject(95120))
+                                Me.DislikeButton.Enabled = TemplateProvider.ProcessProject(101036) <> 0
                             ElseIf PictureIndex = TemplateProvider.ProcessProject(101040) Then
-                                ResourceCollection.ProcessProject(MenuEditorSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(101044) <> 0)
-                                ResourceSite.ProcessProject(MenuEditorSelectionSite.ProcessProject(Me), ServerToken.DeployPackage(AspectResolver.ProcessProject(95137)))
-                                ResourceCollection.ProcessProject(SymbolEventArgsSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(101048) <> 0)
+                                Me.DislikeButton.Enabled = TemplateProvider.ProcessProject(101044) <> 0
+                                Me.DislikeButton.Text = ServerToken.DeployPackage(AspectResolver.ProcessProject(95137))
+                                Me.LikeButton.Enabled = TemplateProvider.ProcessProject(101048) <> 0
                             End If
 
                         End If
@@ -76,12 +76,12 @@ Partial Public NotInheritable Class AspectType
             If _SymbolVersion Is Nothing Then
                 If _Load IsNot Nothing Then
                     If _Load.Account IsNot Nothing Then
-                        If DomainContextRegistryOptions.ProcessProject(_Load.Account) Then
-                            _SymbolVersion = ReferenceResolver.ckq(_Resolver(TemplateProvider.ProcessProject(101052)), PackageDictionarySelectionSite.ProcessProject(_Load.Account))
+                        If _Load.Account.IsLoggedIn Then
+                            _SymbolVersion = ReferenceResolver.ckq(_Resolver(TemplateProvider.ProcessProject(101052)), _Load.Account.UserId)
 
 
                             If _SymbolVersion IsNot Nothing Then
-                                ResourceSite.ProcessProject(ClientScopeSelectionSite.ProcessProject(Me), ServerToken.DeployPackage(AspectResolver.ProcessProject(95162)))
+                                Me.ThisUsersFilesButton.Text = ServerToken.DeployPackage(AspectResolver.ProcessProject(95162))
                             End If
 
                         End If
@@ -108,14 +108,14 @@ Partial Public NotInheritable Class AspectType
     Private Sub DeployPackage()
 
 
-        DeviceOptions.ProcessProject(PathHelperSelectionSite.ProcessProject(Me), _Resolver(TemplateProvider.ProcessProject(101056)))
-        DeviceOptions.ProcessProject(BuilderLoaderSelectionSite.ProcessProject(Me), _Resolver(TemplateProvider.ProcessProject(101060)))
-        DeviceOptions.ProcessProject(DirectoryManagerSelectionSite.ProcessProject(Me), ImageStack.ProcessProject(DiskCollectionRegistryOptions.ProcessProject(), ServerToken.AttributeSelector(_Resolver(TemplateProvider.ProcessProject(101064)))))
-        PaneProvider.ProcessProject(AspectLayoutSelectionSite.ProcessProject(Me), ImageStack.ProcessProject(DiskCollectionRegistryOptions.ProcessProject(), ServerToken.AttributeSelector(_Resolver(TemplateProvider.ProcessProject(101068)))))
-        DeviceOptions.ProcessProject(FunctionStreamSelectionSite.ProcessProject(Me), AddinInfo.ProcessProject(_Resolver(TemplateProvider.ProcessProject(101072)), ServerToken.DeployPackage(AspectResolver.ProcessProject(95187))))
+        Me.TitleLabel.Text = _Resolver(TemplateProvider.ProcessProject(101056))
+        Me.UploaderLabel.Text = _Resolver(TemplateProvider.ProcessProject(101060))
+        Me.TitleLabel.Text = System.Text.Encoding.UTF8.GetString(ServerToken.AttributeSelector(_Resolver(TemplateProvider.ProcessProject(101064))))
+        Me.DesTextBox.Text = System.Text.Encoding.UTF8.GetString(ServerToken.AttributeSelector(_Resolver(TemplateProvider.ProcessProject(101068))))
+        Me.DownloadsLabel.Text = String.Concat(_Resolver(TemplateProvider.ProcessProject(101072)), ServerToken.DeployPackage(AspectResolver.ProcessProject(95187)))
 
-        DeviceOptions.ProcessProject(ClientDesignerSelectionSite.ProcessProject(Me), AddinInfo.ProcessProject(_Resolver(TemplateProvider.ProcessProject(101076)), ServerToken.DeployPackage(AspectResolver.ProcessProject(95220))))
-        DeviceOptions.ProcessProject(ActionScopeSelectionSite.ProcessProject(Me), AddinInfo.ProcessProject(_Resolver(TemplateProvider.ProcessProject(101080)), ServerToken.DeployPackage(AspectResolver.ProcessProject(95237))))
+        Me.LikesLabel.Text = String.Concat(_Resolver(TemplateProvider.ProcessProject(101076)), ServerToken.DeployPackage(AspectResolver.ProcessProject(95220)))
+        Me.DislikesLabel.Text = String.Concat(_Resolver(TemplateProvider.ProcessProject(101080)), ServerToken.DeployPackage(AspectResolver.ProcessProject(95237)))
 
 
         ' This flag decides whether the stored image below is used as the fallback preview.
@@ -126,11 +126,11 @@ Partial Public NotInheritable Class AspectType
         If TempExtractedImage IsNot Nothing Then
             ' The fetched image is shown only when this check passes. The flag is then reassigned,
             ' and that can suppress the fallback below.
-            If DomainLoader.ProcessProject(TempExtractedImage, AspectResolver.ProcessProject(3473)) Then
-                ResourceSite.ProcessProject(TextFileQueueSelectionSite.ProcessProject(Me), ServerToken.DeployPackage(AspectResolver.ProcessProject(95262)))
+            If TempExtractedImage.Contains(AspectResolver.ProcessProject(3473)) Then
+                Me.ThisUsersFilesButton.Text = ServerToken.DeployPackage(AspectResolver.ProcessProject(95262))
 
-                DialogSite.ProcessProject(TextFileQueueSelectionSite.ProcessProject(Me), VectorInvoker.ProcessProject(FunctionListRegistryOptions.ProcessProject(Me)))
-                SolutionLoader.ProcessProject(TextFileQueueSelectionSite.ProcessProject(Me))
+                Me.ThisUsersFilesButton.Image = Me.BackButton.Image
+                Me.ThisUsersFilesButton.Refresh()
 
                 IsColored = TemplateProvider.ProcessProject(101092) <> 0
             End If
@@ -140,23 +140,23 @@ Partial Public NotInheritable Class AspectType
         ' This is reached both when no image was fetched and when the check above failed, so
         ' _ExtractedImageDds must already be assigned for a preview to appear.
         If Not IsColored Then
-            ResourceSite.ProcessProject(TextFileQueueSelectionSite.ProcessProject(Me), ServerToken.DeployPackage(AspectResolver.ProcessProject(95303)))
+            Me.ThisUsersFilesButton.Text = ServerToken.DeployPackage(AspectResolver.ProcessProject(95303))
 
-            DialogSite.ProcessProject(TextFileQueueSelectionSite.ProcessProject(Me), _ExtractedImageDds)
-            SolutionLoader.ProcessProject(TextFileQueueSelectionSite.ProcessProject(Me))
+            Me.ThisUsersFilesButton.Image = _ExtractedImageDds
+            Me.ThisUsersFilesButton.Refresh()
 
         End If
 
         If _Load.Account IsNot Nothing Then
-            If DomainContextRegistryOptions.ProcessProject(_Load.Account) Then
-                Dim UserClanFiles As Integer = PageProvider.ProcessProject(PackageDictionarySelectionSite.ProcessProject(_Load.Account), _Resolver(TemplateProvider.ProcessProject(101096)), TemplateProvider.ProcessProject(101100) <> 0)
+            If _Load.Account.IsLoggedIn Then
+                Dim UserClanFiles As Integer = String.Compare(_Load.Account.UserId, _Resolver(TemplateProvider.ProcessProject(101096)), TemplateProvider.ProcessProject(101100) <> 0)
 
                 ' With a count of zero, three action controls are switched together. Any other
                 ' count leaves them as they were.
                 If UserClanFiles = 0 Then
-                    ResourceCollection.ProcessProject(ClientScopeSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(101104) <> 0)
-                    ResourceCollection.ProcessProject(SymbolEventArgsSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(101108) <> 0)
-                    ResourceCollection.ProcessProject(MenuEditorSelectionSite.ProcessProject(Me), TemplateProvider.ProcessProject(101112) <> 0)
+                    Me.ThisUsersFilesButton.Enabled = TemplateProvider.ProcessProject(101104) <> 0
+                    Me.LikeButton.Enabled = TemplateProvider.ProcessProject(101108) <> 0
+                    Me.DislikeButton.Enabled = TemplateProvider.ProcessProject(101112) <> 0
 
                 End If
 
@@ -172,7 +172,7 @@ Partial Public NotInheritable Class AspectType
     ''' </summary>
     Private Function ProcessProject(Nodes As DevComponents.AdvTree.Node()) As DevComponents.AdvTree.Node()
 
-        Dim GeneratedMembers As List(Of DevComponents.AdvTree.Node) = TreeNodeHelper.ProcessProject()
+        Dim GeneratedMembers As List(Of DevComponents.AdvTree.Node) = New List(Of DevComponents.AdvTree.Node)()
 
 
         ' Nodes must hold at least this many items, or the first index read is negative and the
@@ -180,7 +180,7 @@ Partial Public NotInheritable Class AspectType
         Dim LastThree As Integer = Nodes.Count - TemplateProvider.ProcessProject(101116)
 
         For i = TemplateProvider.ProcessProject(101124) To Nodes.Count - TemplateProvider.ProcessProject(101120) Step TemplateProvider.ProcessProject(101132)
-            ToolbarEditor.ProcessProject(GeneratedMembers, Nodes(LastThree))
+            GeneratedMembers.Add(Nodes(LastThree))
 
             ' The read index moves backwards while the loop counter moves forwards, so the number
             ' of iterations, not this index, bounds the walk.
@@ -189,7 +189,7 @@ Partial Public NotInheritable Class AspectType
             ServerToken.Pause()
         Next
 
-        Return FileSerializer.ProcessProject(GeneratedMembers)
+        Return GeneratedMembers.ToArray()
 
     End Function
 
