@@ -35,25 +35,25 @@ Partial Public NotInheritable Class IconContext
     ''' selected tab leaves the view as it was, after the two calls above have run.
     ''' </summary>
     Private Sub ProcessProject(sender As Object, e As DevComponents.DotNetBar.SuperTabStripSelectedTabChangedEventArgs) Handles TabStrip.SelectedTabChanged
-        DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(PcitureInfoRegistryOptions.ProcessProject(Me)))
+        Me.AdvTree_Compendium.Nodes.Clear()
         ServerToken.cis()
-        If FileSiteRegistryOptions.ProcessProject(ResourceScopeRegistryOptions.ProcessProject(Me)) Is DeviceRegistryOptions.ProcessProject(Me) Then
+        If Me.TabStrip.SelectedTab Is Me.TabItem_Animals Then
             ProcessProject(AspectResolver.ProcessProject(78753))
-        ElseIf FileSiteRegistryOptions.ProcessProject(ResourceScopeRegistryOptions.ProcessProject(Me)) Is PcitureOptionsRegistryOptions.ProcessProject(Me) Then
+        ElseIf Me.TabStrip.SelectedTab Is Me.TabItem_Fish Then
             ProcessProject(AspectResolver.ProcessProject(78756))
-        ElseIf FileSiteRegistryOptions.ProcessProject(ResourceScopeRegistryOptions.ProcessProject(Me)) Is ConfigProviderRegistryOptions.ProcessProject(Me) Then
+        ElseIf Me.TabStrip.SelectedTab Is Me.TabItem_Plants Then
             ProcessProject(AspectResolver.ProcessProject(78759))
-        ElseIf FileSiteRegistryOptions.ProcessProject(ResourceScopeRegistryOptions.ProcessProject(Me)) Is ProcessCollectionRegistryOptions.ProcessProject(Me) Then
+        ElseIf Me.TabStrip.SelectedTab Is Me.TabItem_Weapons Then
             ' This key and the one in the last branch are the two that ProcessProject(String)
             ' sends to a SolutionResolver panel instead of the tree.
             ProcessProject(AspectResolver.ProcessProject(8549))
-        ElseIf FileSiteRegistryOptions.ProcessProject(ResourceScopeRegistryOptions.ProcessProject(Me)) Is ActionStackRegistryOptions.ProcessProject(Me) Then
+        ElseIf Me.TabStrip.SelectedTab Is Me.TabItem_Gangs Then
             ProcessProject(AspectResolver.ProcessProject(78762))
-        ElseIf FileSiteRegistryOptions.ProcessProject(ResourceScopeRegistryOptions.ProcessProject(Me)) Is DatabaseStackRegistryOptions.ProcessProject(Me) Then
+        ElseIf Me.TabStrip.SelectedTab Is Me.TabItem_Equiment Then
             ProcessProject(AspectResolver.ProcessProject(78765))
-        ElseIf FileSiteRegistryOptions.ProcessProject(ResourceScopeRegistryOptions.ProcessProject(Me)) Is QueueEventArgsRegistryOptions.ProcessProject(Me) Then
+        ElseIf Me.TabStrip.SelectedTab Is Me.TabItem_Plants Then
             ProcessProject(AspectResolver.ProcessProject(78768))
-        ElseIf FileSiteRegistryOptions.ProcessProject(ResourceScopeRegistryOptions.ProcessProject(Me)) Is DeploymentLoaderRegistryOptions.ProcessProject(Me) Then
+        ElseIf Me.TabStrip.SelectedTab Is Me.TabItem_CigaretteCards Then
             ProcessProject(AspectResolver.ProcessProject(78771))
         End If
     End Sub
@@ -64,88 +64,88 @@ Partial Public NotInheritable Class IconContext
     ''' its atm loaders.
     ''' </summary>
     Private Sub ProcessProject(tabName As String)
-        DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(PcitureInfoRegistryOptions.ProcessProject(Me)))
-        DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me)))
-        AssemblyManager.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(86984) <> 0)
+        Me.AdvTree_Compendium.Nodes.Clear()
+        Me.AdvTree1.Nodes.Clear()
+        Me.AdvTree1.Visible = TemplateProvider.ProcessProject(86984) <> 0
         ServerToken.cis()
         Dim currentView As PaneLoader
         Dim sortedNodes As SortedDictionary(Of String, DevComponents.AdvTree.Node)
         Dim enumerator As List(Of PaneLoader).Enumerator = Nothing
-        If Not TemplateManager.ProcessProject(tabName) Then
-            If PageProvider.ProcessProject(tabName, AspectResolver.ProcessProject(8549), TemplateProvider.ProcessProject(86988) <> 0) = 0 Then
+        If Not String.IsNullOrEmpty(tabName) Then
+            If String.Compare(tabName, AspectResolver.ProcessProject(8549), TemplateProvider.ProcessProject(86988) <> 0) = 0 Then
                 ' The resolver is created on the first visit only and reused after that. atl and
                 ' this control go to the constructor.
                 If atr Is Nothing Then
                     atr = New SolutionResolver(atl, Me, CType(TemplateProvider.ProcessProject(86992), SolutionResolver.ListMode))
                 End If
-                DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(ProjectEventArgsRegistryOptions.ProcessProject(Me)))
+                Me.SubPanelHost.Controls.Clear()
                 If atr IsNot Nothing Then
-                    QueueList.ProcessProject(TreeNodeSettings.DeployPackage(ProjectEventArgsRegistryOptions.ProcessProject(Me)), atr)
-                    OptionsTree.ProcessProject(atr, CType(TemplateProvider.ProcessProject(86996), System.Windows.Forms.DockStyle))
+                    Me.SubPanelHost.Controls.Add(atr)
+                    atr.Dock = CType(TemplateProvider.ProcessProject(86996), System.Windows.Forms.DockStyle)
                 End If
-                AssemblyManager.ProcessProject(ProjectEventArgsRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(87000) <> 0)
-                ServerInfo.ProcessProject(ProjectEventArgsRegistryOptions.ProcessProject(Me))
+                Me.SubPanelHost.Visible = TemplateProvider.ProcessProject(87000) <> 0
+                Me.SubPanelHost.BringToFront()
                 Return
             End If
             ' Same steps as the branch above, but kept in ats, so each resolver key keeps its own
             ' panel.
-            If PageProvider.ProcessProject(tabName, AspectResolver.ProcessProject(78771), TemplateProvider.ProcessProject(87004) <> 0) = 0 Then
+            If String.Compare(tabName, AspectResolver.ProcessProject(78771), TemplateProvider.ProcessProject(87004) <> 0) = 0 Then
                 If ats Is Nothing Then
                     ats = New SolutionResolver(atl, Me, CType(TemplateProvider.ProcessProject(87008), SolutionResolver.ListMode))
                 End If
-                DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(ProjectEventArgsRegistryOptions.ProcessProject(Me)))
+                Me.SubPanelHost.Controls.Clear()
                 If ats IsNot Nothing Then
-                    QueueList.ProcessProject(TreeNodeSettings.DeployPackage(ProjectEventArgsRegistryOptions.ProcessProject(Me)), ats)
-                    OptionsTree.ProcessProject(ats, CType(TemplateProvider.ProcessProject(87012), System.Windows.Forms.DockStyle))
+                    Me.SubPanelHost.Controls.Add(ats)
+                    ats.Dock = CType(TemplateProvider.ProcessProject(87012), System.Windows.Forms.DockStyle)
                 End If
-                AssemblyManager.ProcessProject(ProjectEventArgsRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(87016) <> 0)
-                ServerInfo.ProcessProject(ProjectEventArgsRegistryOptions.ProcessProject(Me))
+                Me.SubPanelHost.Visible = TemplateProvider.ProcessProject(87016) <> 0
+                Me.SubPanelHost.BringToFront()
                 Return
             End If
             ' The lookup of ato with this tab key decides whether the upper view gets a fresh
             ' list. When it fails, only the panel steps in the Else part run.
-            If DialogServiceRegistryOptions.ProcessProject(ato, tabName) Then
-                AssemblyManager.ProcessProject(ProjectEventArgsRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(87020) <> 0)
-                PageTypeRegistryOptions.ProcessProject(ProjectEventArgsRegistryOptions.ProcessProject(Me))
-                DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me)))
-                LineCollection.ProcessProject(SolutionConverter.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me)), FileSerializer.ProcessProject(TextFileFactoryRegistryOptions.ProcessProject(ato, tabName)))
+            If ato.ContainsKey(tabName) Then
+                Me.SubPanelHost.Visible = TemplateProvider.ProcessProject(87020) <> 0
+                Me.SubPanelHost.Refresh()
+                Me.AdvTree1.Nodes.Clear()
+                Me.AdvTree1.Nodes.AddRange(ato(tabName).ToArray())
                 ' A failure while restoring the selected view is ignored, so the steps after it
                 ' still run.
                 Try
-                    currentView = PluginEditorSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(ControlConverterRegistryOptions.ProcessProject(SolutionConverter.ProcessProject(PcitureInfoRegistryOptions.ProcessProject(Me)), TemplateProvider.ProcessProject(87024))))
+                    currentView = TryCast(Me.AdvTree_Compendium.Nodes(TemplateProvider.ProcessProject(87024)).Tag, PaneLoader)
                     If currentView IsNot Nothing Then
                         currentView.ProcessProject(TemplateProvider.ProcessProject(87028) <> 0)
                     End If
                 Catch ex As Exception
                 End Try
-                AssemblyManager.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(87032) <> 0)
-                ServerInfo.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me))
-                AssemblyAttribute.ProcessProject(NodeEditorRegistryOptions.ProcessProject(Me))
+                Me.AdvTree1.Visible = TemplateProvider.ProcessProject(87032) <> 0
+                Me.AdvTree1.BringToFront()
+                Me.AdvTree1.Refresh()
                 ServerToken.cis()
             Else
-                AssemblyManager.ProcessProject(ProjectEventArgsRegistryOptions.ProcessProject(Me), TemplateProvider.ProcessProject(87036) <> 0)
-                PageTypeRegistryOptions.ProcessProject(ProjectEventArgsRegistryOptions.ProcessProject(Me))
+                Me.SubPanelHost.Visible = TemplateProvider.ProcessProject(87036) <> 0
+                Me.SubPanelHost.Refresh()
             End If
             ' With no atm the tree is left alone, and so is the selection restore below.
             If atm IsNot Nothing Then
-                If TreeNodeTreeRegistryOptions.ProcessProject(atm, tabName) Then
+                If atm.ContainsKey(tabName) Then
                     ' A tab already held in atn is shown from that cached set without touching its
                     ' loaders again.
-                    If ClientDictionaryRegistryOptions.ProcessProject(atn, tabName) Then
-                        DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(PcitureInfoRegistryOptions.ProcessProject(Me)))
-                        LineCollection.ProcessProject(SolutionConverter.ProcessProject(PcitureInfoRegistryOptions.ProcessProject(Me)), StoreInvoker.ProcessProject(ProcessQueueRegistryOptions.ProcessProject(atn, tabName)).ToArray())
+                    If atn.ContainsKey(tabName) Then
+                        Me.AdvTree_Compendium.Nodes.Clear()
+                        Me.AdvTree_Compendium.Nodes.AddRange(atn(tabName).Values.ToArray())
                     Else
                         ' Each loader adds its node to a SortedDictionary, so the tree lists
                         ' entries in key order, not in loader order.
-                        sortedNodes = RegistryTreeRegistryOptions.ProcessProject()
+                        sortedNodes = New SortedDictionary(Of String, DevComponents.AdvTree.Node)()
                         Try
-                            enumerator = DirectorySerializerRegistryOptions.ProcessProject(GroupScopeRegistryOptions.ProcessProject(atm, tabName))
-                            While EmulatorDictionaryRegistryOptions.ProcessProject(enumerator)
-                                Dim loader As PaneLoader = NodeHelperRegistryOptions.ProcessProject(enumerator)
+                            enumerator = atm(tabName).GetEnumerator()
+                            While enumerator.MoveNext()
+                                Dim loader As PaneLoader = enumerator.Current
                                 ' Handlers are attached only while the set is being built. A tab
                                 ' served from atn keeps the subscriptions from its first build.
                                 AddHandler loader.ItemSelected, AddressOf ProcessProject
-                                Solution.ProcessProject(sortedNodes, loader.ProcessProject, loader.cka())
+                                sortedNodes.Add(loader.ProcessProject, loader.cka())
                                 ServerToken.cis()
                             End While
                         Finally
@@ -156,24 +156,24 @@ Partial Public NotInheritable Class IconContext
                         ' The set is stored in atn and shown only when its count passes this
                         ' threshold. Otherwise nothing is cached, and the next visit builds it
                         ' again and attaches the handlers once more.
-                        If NetworkOptions.ProcessProject(sortedNodes) > TemplateProvider.ProcessProject(87040) Then
-                            DialogCollectionRegistryOptions.ProcessProject(atn, tabName, sortedNodes)
-                            DatabaseProvider.ProcessProject(SolutionConverter.ProcessProject(PcitureInfoRegistryOptions.ProcessProject(Me)))
-                            LineCollection.ProcessProject(SolutionConverter.ProcessProject(PcitureInfoRegistryOptions.ProcessProject(Me)), StoreInvoker.ProcessProject(ProcessQueueRegistryOptions.ProcessProject(atn, tabName)).ToArray())
+                        If sortedNodes.Count > TemplateProvider.ProcessProject(87040) Then
+                            atn.Add(tabName, sortedNodes)
+                            Me.AdvTree_Compendium.Nodes.Clear()
+                            Me.AdvTree_Compendium.Nodes.AddRange(atn(tabName).Values.ToArray())
                         End If
                     End If
                 End If
                 ' When no loader comes back, or reading it throws, the method runs again with
                 ' MenuResolverSelectionSite.lastCaption as the tab key.
                 Try
-                    Dim selectedLoader As PaneLoader = ServerSettingsSelectionSite.ProcessProject(EmulatorSettings.ProcessProject(ControlConverterRegistryOptions.ProcessProject(SolutionConverter.ProcessProject(PcitureInfoRegistryOptions.ProcessProject(Me)), TemplateProvider.ProcessProject(87044))))
+                    Dim selectedLoader As PaneLoader = DirectCast(Me.AdvTree_Compendium.Nodes(TemplateProvider.ProcessProject(87044)).Tag, PaneLoader)
                     If selectedLoader IsNot Nothing Then
                         selectedLoader.ProcessProject(TemplateProvider.ProcessProject(87048) <> 0)
                     Else
-                        ProcessProject(MenuResolverSelectionSite.lastCaption)
+                        ProcessProject(CType(Nothing, String))
                     End If
                 Catch ex As Exception
-                    ProcessProject(MenuResolverSelectionSite.lastCaption)
+                    ProcessProject(CType(Nothing, String))
                 End Try
             End If
         End If
