@@ -30,18 +30,18 @@ Partial Public NotInheritable Class QueueProvider
     ''' </summary>
     Private Sub AllocateToolbox(sender As Object, e As EventArgs)
         If Not aie Is Nothing Then
-            aie.firstOutput = SolutionFactory.ProcessProject(CommandOptionsRegistryOptions.ProcessProject(Me))
+            aie.firstOutput = Me.Input_Vignettas_Camp_1.Value
         End If
 
     End Sub
     Private Sub ShowMethod(sender As Object, e As EventArgs)
         If Not aie Is Nothing Then
-            aie.propStoreAvailable = SolutionFactory.ProcessProject(OutlineSiteRegistryOptions.ProcessProject(Me))
+            aie.propStoreAvailable = Me.Input_Beats_Track_3.Value
         End If
     End Sub
     Private Sub DisposeServer(sender As Object, e As EventArgs)
         If Not aie Is Nothing Then
-            aie.wrapperMap = SolutionFactory.ProcessProject(ConditionDictionaryRegistryOptions.ProcessProject(Me))
+            aie.wrapperMap = Me.Input_Vignettas_Camp_2.Value
         End If
     End Sub
     ''' <summary>
@@ -51,15 +51,15 @@ Partial Public NotInheritable Class QueueProvider
     Private Sub LoadIconType(ByVal projection As Integer)
         aie = Nothing
         If Not ahs Is Nothing AndAlso Not ahs.ProcessProject Is Nothing AndAlso Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
-            DialogManager.ProcessProject(CommandOptionsRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvq, projection).firstOutput)
-            DialogManager.ProcessProject(OutlineSiteRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvq, projection).propStoreAvailable)
-            DialogManager.ProcessProject(ConditionDictionaryRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvq, projection).wrapperMap)
-            aie = StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvq, projection)
+            Me.Input_Vignettas_Camp_1.Value = ahs.ProcessProject.GetDeviceLoader.bvq(projection).firstOutput
+            Me.Input_Beats_Track_3.Value = ahs.ProcessProject.GetDeviceLoader.bvq(projection).propStoreAvailable
+            Me.Input_Vignettas_Camp_2.Value = ahs.ProcessProject.GetDeviceLoader.bvq(projection).wrapperMap
+            aie = ahs.ProcessProject.GetDeviceLoader.bvq(projection)
         End If
     End Sub
 
     Private Sub IconTypeChanged(sender As Object, e As EventArgs)
-        LoadIconType(LineType.ProcessProject(IconEditorRegistryOptions.ProcessProject(Me)))
+        LoadIconType(Me.ComboBox_ReginalCharacters.SelectedIndex)
     End Sub
     ''' <summary>
     ''' Copies four values from the entry at index projection of bvr into the fields, then makes
@@ -75,13 +75,13 @@ Partial Public NotInheritable Class QueueProvider
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
                 If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
-                    DialogManager.ProcessProject(MethodSettingsRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection).lastCaption)
-                    Action.ProcessProject(ToolboxInfoRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection).cdr)
-                    Action.ProcessProject(EditorQueueRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection).firstGenerator)
-                    Action.ProcessProject(ServerInfoRegistryOptions.ProcessProject(Me), PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection).firstOutput)
+                    Me.Input_Vignettas_Camp_5.Value = ahs.ProcessProject.GetDeviceLoader.bvr(projection).lastCaption
+                    Me.Input_Vignettas_Ambient_14.Value = ahs.ProcessProject.GetDeviceLoader.bvr(projection).cdr
+                    Me.Input_Vignettas_Ambient_15.Value = ahs.ProcessProject.GetDeviceLoader.bvr(projection).firstGenerator
+                    Me.Input_Vignettas_Ambient_16.Value = ahs.ProcessProject.GetDeviceLoader.bvr(projection).firstOutput
                     ' Assigned only after all four fields hold this entry's values, so write-backs
                     ' can only reach an entry whose values are showing.
-                    aif = PartitionTreeRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvr, projection)
+                    aif = ahs.ProcessProject.GetDeviceLoader.bvr(projection)
 
 
                 End If
@@ -96,12 +96,12 @@ Partial Public NotInheritable Class QueueProvider
     ''' Runs on each selection change and reloads the fields from the newly chosen index.
     ''' </summary>
     Private Sub EditContext(sender As Object, e As EventArgs)
-        ProcessQueue(LineType.ProcessProject(WindowQueueRegistryOptions.ProcessProject(Me)))
+        ProcessQueue(Me.ComboBox_Hurb.SelectedIndex)
     End Sub
 
     Private Sub IncreaseDevice(sender As Object, e As EventArgs)
         If Not aif Is Nothing Then
-            aif.lastCaption = SolutionFactory.ProcessProject(MethodSettingsRegistryOptions.ProcessProject(Me))
+            aif.lastCaption = Me.Input_Vignettas_Camp_5.Value
         End If
     End Sub
     ''' <summary>
@@ -110,17 +110,17 @@ Partial Public NotInheritable Class QueueProvider
     ''' </summary>
     Private Sub DisposeTextFile(sender As Object, e As EventArgs)
         If Not aif Is Nothing Then
-            aif.cdr = CSng(AspectInvoker.ProcessProject(ToolboxInfoRegistryOptions.ProcessProject(Me)))
+            aif.cdr = CSng(Me.Input_Vignettas_Ambient_14.Value)
         End If
     End Sub
     Private Sub AllocateOutline(sender As Object, e As EventArgs)
         If Not aif Is Nothing Then
-            aif.firstGenerator = CSng(AspectInvoker.ProcessProject(EditorQueueRegistryOptions.ProcessProject(Me)))
+            aif.firstGenerator = CSng(Me.Input_Vignettas_Ambient_15.Value)
         End If
     End Sub
     Private Sub CopyAssistant(sender As Object, e As EventArgs)
         If Not aif Is Nothing Then
-            aif.firstOutput = CSng(AspectInvoker.ProcessProject(ServerInfoRegistryOptions.ProcessProject(Me)))
+            aif.firstOutput = CSng(Me.Input_Vignettas_Ambient_16.Value)
         End If
     End Sub
     ''' <summary>
@@ -131,7 +131,7 @@ Partial Public NotInheritable Class QueueProvider
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
                 If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
-                    ahs.ProcessProject.GetDeviceLoader.firstOutput = SolutionFactory.ProcessProject(DeviceInvokerRegistryOptions.ProcessProject(Me))
+                    ahs.ProcessProject.GetDeviceLoader.firstOutput = Me.Input_Beats_Regions_2.Value
                 End If
             End If
         End If
@@ -141,7 +141,7 @@ Partial Public NotInheritable Class QueueProvider
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
                 If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
-                    ahs.ProcessProject.GetDeviceLoader.wrapperMap = SolutionFactory.ProcessProject(BookmarkAttributeRegistryOptions.ProcessProject(Me))
+                    ahs.ProcessProject.GetDeviceLoader.wrapperMap = Me.Input_Deed_LastCompletedTime.Value
                 End If
             End If
         End If
@@ -150,7 +150,7 @@ Partial Public NotInheritable Class QueueProvider
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
                 If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
-                    ahs.ProcessProject.GetDeviceLoader.firstGenerator = SolutionFactory.ProcessProject(SolutionStreamRegistryOptions.ProcessProject(Me))
+                    ahs.ProcessProject.GetDeviceLoader.firstGenerator = Me.Input_Herb_2.Value
                 End If
             End If
         End If
@@ -160,7 +160,7 @@ Partial Public NotInheritable Class QueueProvider
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
                 If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
-                    ahs.ProcessProject.GetDeviceLoader.propStoreAvailable = SolutionFactory.ProcessProject(MemoryTableRegistryOptions.ProcessProject(Me))
+                    ahs.ProcessProject.GetDeviceLoader.propStoreAvailable = Me.Input_Deed_GenericInt1.Value
                 End If
             End If
         End If
@@ -174,12 +174,12 @@ Partial Public NotInheritable Class QueueProvider
         If Not ahs Is Nothing Then
             If Not ahs.ProcessProject Is Nothing Then
                 If Not ahs.ProcessProject.GetDeviceLoader Is Nothing Then
-                    ReferenceEventArgs.ProcessProject(AddinQueueRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection).cdp)
-                    DialogManager.ProcessProject(ActivatorInvokerRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection).firstGenerator)
-                    DialogManager.ProcessProject(FileTreeRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection).lastCaption)
-                    DialogManager.ProcessProject(DiskHelperRegistryOptions.ProcessProject(Me), StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection).firstOutput)
+                    Me.SwitchButton_Shops_Main_2.Value = ahs.ProcessProject.GetDeviceLoader.bvp(projection).cdp
+                    Me.Input_Vignettas_Ambient_1.Value = ahs.ProcessProject.GetDeviceLoader.bvp(projection).firstGenerator
+                    Me.Input_Deed_GenericInt2.Value = ahs.ProcessProject.GetDeviceLoader.bvp(projection).lastCaption
+                    Me.Input_Shops_Main_7.Value = ahs.ProcessProject.GetDeviceLoader.bvp(projection).firstOutput
                     ' Set last, once all four fields show this entry.
-                    aig = StreamServiceRegistryOptions.ProcessProject(ahs.ProcessProject.GetDeviceLoader.bvp, projection)
+                    aig = ahs.ProcessProject.GetDeviceLoader.bvp(projection)
                 End If
 
             End If
@@ -187,41 +187,41 @@ Partial Public NotInheritable Class QueueProvider
         End If
     End Sub
     Private Sub UpdatePath(sender As Object, e As EventArgs)
-        DeployDatabase(LineType.ProcessProject(BitmapEditorRegistryOptions.ProcessProject(Me)))
+        DeployDatabase(Me.ComboBox_Vignettes_Ambient_2.SelectedIndex)
     End Sub
     ''' <summary>
     ''' The aig handlers do nothing until DeployDatabase has found a complete ahs chain.
     ''' </summary>
     Private Sub ExtractOptions(sender As Object, e As EventArgs)
         If Not aig Is Nothing Then
-            aig.cdp = DockingPaneStack.ProcessProject(AddinQueueRegistryOptions.ProcessProject(Me))
+            aig.cdp = Me.SwitchButton_Shops_Main_2.Value
         End If
     End Sub
     Private Sub DisposeDatabase(sender As Object, e As EventArgs)
         If Not aig Is Nothing Then
-            aig.firstGenerator = SolutionFactory.ProcessProject(ActivatorInvokerRegistryOptions.ProcessProject(Me))
+            aig.firstGenerator = Me.Input_Vignettas_Ambient_1.Value
         End If
     End Sub
 
     Private Sub SaveAction(sender As Object, e As EventArgs)
         If Not aig Is Nothing Then
-            aig.lastCaption = SolutionFactory.ProcessProject(FileTreeRegistryOptions.ProcessProject(Me))
+            aig.lastCaption = Me.Input_Deed_GenericInt2.Value
         End If
     End Sub
 
     Private Sub PrintDrive(sender As Object, e As EventArgs)
         If Not aig Is Nothing Then
-            aig.firstOutput = SolutionFactory.ProcessProject(DiskHelperRegistryOptions.ProcessProject(Me))
+            aig.firstOutput = Me.Input_Shops_Main_7.Value
         End If
     End Sub
 
     Public Sub DeployPackage()
-        ReferenceHelperRegistryOptions.ProcessProject(ActivityOptionsRegistryOptions.ProcessProject(Me))
-        ReferenceHelperRegistryOptions.ProcessProject(DockingPaneTreeRegistryOptions.ProcessProject(Me))
-        ReferenceHelperRegistryOptions.ProcessProject(ResourceTableRegistryOptions.ProcessProject(Me))
-        ReferenceHelperRegistryOptions.ProcessProject(TreeNodeFactoryRegistryOptions.ProcessProject(Me))
-        ReferenceHelperRegistryOptions.ProcessProject(ContextManagerRegistryOptions.ProcessProject(Me))
-        PaneSettings.DeployPackage(Me)
+        Me.AdvTree_Beats_Main_CompletedLocations.Refresh()
+        Me.AdvTree_Herb.Refresh()
+        Me.AdvTree_Regions_Conv.Refresh()
+        Me.AdvTree_Regions_CampConv.Refresh()
+        Me.AdvTree_Shops_Shops.Refresh()
+        Me.Dispose()
     End Sub
 
 End Class
