@@ -1097,24 +1097,24 @@ Partial Public NotInheritable Class QueueProvider
         Me.PanelMain.Controls.Add(Me.SuperTabControl1)
         Me.Controls.Add(Me.PanelMain)
         Me.Size = New Size(760, 560)
-        AddHandler CommandOptionsRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf AllocateToolbox
-        AddHandler OutlineSiteRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf ShowMethod
-        AddHandler ConditionDictionaryRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf DisposeServer
-        AddHandler IconEditorRegistryOptions.ProcessProject(Me).SelectedIndexChanged, AddressOf IconTypeChanged
-        AddHandler WindowQueueRegistryOptions.ProcessProject(Me).SelectedIndexChanged, AddressOf EditContext
-        AddHandler MethodSettingsRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf IncreaseDevice
-        AddHandler ToolboxInfoRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf DisposeTextFile
-        AddHandler EditorQueueRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf AllocateOutline
-        AddHandler ServerInfoRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf CopyAssistant
-        AddHandler DeviceInvokerRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf LoadDatabase
-        AddHandler BookmarkAttributeRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf ListEmulator
-        AddHandler SolutionStreamRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf DisposeActivator
-        AddHandler MemoryTableRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf SearchWindow
-        AddHandler BitmapEditorRegistryOptions.ProcessProject(Me).SelectedIndexChanged, AddressOf UpdatePath
-        AddHandler AddinQueueRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf ExtractOptions
-        AddHandler ActivatorInvokerRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf DisposeDatabase
-        AddHandler FileTreeRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf SaveAction
-        AddHandler DiskHelperRegistryOptions.ProcessProject(Me).ValueChanged, AddressOf PrintDrive
+        AddHandler Me.Input_Vignettas_Camp_1.ValueChanged, AddressOf AllocateToolbox
+        AddHandler Me.Input_Beats_Track_3.ValueChanged, AddressOf ShowMethod
+        AddHandler Me.Input_Vignettas_Camp_2.ValueChanged, AddressOf DisposeServer
+        AddHandler Me.ComboBox_ReginalCharacters.SelectedIndexChanged, AddressOf IconTypeChanged
+        AddHandler Me.ComboBox_Hurb.SelectedIndexChanged, AddressOf EditContext
+        AddHandler Me.Input_Vignettas_Camp_5.ValueChanged, AddressOf IncreaseDevice
+        AddHandler Me.Input_Vignettas_Ambient_14.ValueChanged, AddressOf DisposeTextFile
+        AddHandler Me.Input_Vignettas_Ambient_15.ValueChanged, AddressOf AllocateOutline
+        AddHandler Me.Input_Vignettas_Ambient_16.ValueChanged, AddressOf CopyAssistant
+        AddHandler Me.Input_Beats_Regions_2.ValueChanged, AddressOf LoadDatabase
+        AddHandler Me.Input_Deed_LastCompletedTime.ValueChanged, AddressOf ListEmulator
+        AddHandler Me.Input_Herb_2.ValueChanged, AddressOf DisposeActivator
+        AddHandler Me.Input_Deed_GenericInt1.ValueChanged, AddressOf SearchWindow
+        AddHandler Me.ComboBox_Vignettes_Ambient_2.SelectedIndexChanged, AddressOf UpdatePath
+        AddHandler Me.SwitchButton_Shops_Main_2.ValueChanged, AddressOf ExtractOptions
+        AddHandler Me.Input_Vignettas_Ambient_1.ValueChanged, AddressOf DisposeDatabase
+        AddHandler Me.Input_Deed_GenericInt2.ValueChanged, AddressOf SaveAction
+        AddHandler Me.Input_Shops_Main_7.ValueChanged, AddressOf PrintDrive
         Me.ResumeLayout(False)
     End Sub
 
