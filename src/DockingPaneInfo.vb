@@ -2,7 +2,7 @@ Public NotInheritable Class DockingPaneInfo
 
     Dim WeaponNodeList As New List(Of DevComponents.AdvTree.Node)
 
-    Dim sg As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
+    Dim sg As RegistryQueue = Nothing
 
     Sub New(ByVal saveFile As RegistryQueue)
 
@@ -12,7 +12,7 @@ Public NotInheritable Class DockingPaneInfo
         Dim treeStyle As BuilderSettings.SymbolConverter = ServerToken.cip(ServerToken.DeployPackage("Special")).clo(ServerToken.DeployPackage("Bonesaw"))
 
         ' Add any initialization after the InitializeComponent() call.
-        NetworkAttribute.ProcessProject(AdvTree_Weapons, treeStyle.ProcessProject(New Size(), 0))
+        AdvTree_Weapons.BackgroundImage = treeStyle.ProcessProject(New Size(), 0)
 
         If saveFile IsNot Nothing AndAlso saveFile.ProcessProject IsNot Nothing AndAlso saveFile.ProcessProject.Weapons IsNot Nothing Then
             Dim totalCount As Integer = saveFile.ProcessProject.Weapons.ProcessProject().Count()
@@ -23,7 +23,7 @@ Public NotInheritable Class DockingPaneInfo
 
                 ' An entry is added only when this check on its hash is false; otherwise the hash
                 ' is kept as eight hex digits, so 255 becomes "000000FF, ".
-                If Not CBool(TemplateManager.ProcessProject(saveFile.ProcessProject.Weapons.ProcessProject(weapon.byx.ProcessProject()))) Then
+                If Not CBool(String.IsNullOrEmpty(saveFile.ProcessProject.Weapons.ProcessProject(weapon.byx.ProcessProject()))) Then
                     WeaponNodeList.Add(New NodeEventArgs(saveFile.ProcessProject, weapon).GetNode())
                 Else
                     duplicateHashes &= weapon.byx.ProcessProject().ToString("X8") & ", "
@@ -46,7 +46,7 @@ Public NotInheritable Class DockingPaneInfo
     End Sub
 
     Public Sub CommitWeapons()
-        Me.sg = ReferenceEventArgsSelectionSite.lastCaption
+        Me.sg = Nothing
 
         AdvTree_Weapons.Nodes.Clear()
 
