@@ -11,7 +11,7 @@ Public NotInheritable Class ContextDesigner
     ''' Holds no state of its own; all work is delegated to PaneSettings.
     ''' </summary>
     Public Sub DeployPackage()
-        PaneSettings.DeployPackage(Me)
+        Me.Dispose()
     End Sub
 
 End Class

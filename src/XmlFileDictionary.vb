@@ -51,7 +51,7 @@ Public NotInheritable Class XmlFileDictionary
     Public Sub CloneTreeNode()
         nodeTable = Nothing
         queueList = 0
-        PaneSettings.DeployPackage(Me)
+        Me.Dispose()
     End Sub
 
 End Class
