@@ -2,7 +2,7 @@ Imports DevComponents.DotNetBar
 
 Public NotInheritable Class DeploymentDictionary
 
-    Private editor As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
+    Private editor As RegistryQueue = Nothing
 
     ''' <summary>
     ''' Holds every listed item, whatever the search text. CloneTreeNode, Max All and GetItemIds all
@@ -53,7 +53,7 @@ Public NotInheritable Class DeploymentDictionary
         Dim treeBackground As ElementStyle = AdvTree_Inventory.BackgroundStyle
         Dim watermark As BuilderSettings.SymbolConverter = ServerToken.cip(ServerToken.DeployPackage("")).clo(ServerToken.DeployPackage(""))
         Dim watermarkSize As Size
-        ConfigListSelectionSite.ProcessProject(watermarkSize)
+        watermarkSize = New Size()
         treeBackground.BackgroundImage = watermark.GetImage(watermarkSize, 0)
         Label_Panel_Empty.BackgroundImageLayout = ImageLayout.Center
         ' The empty label shares the tree's watermark, so the empty state looks the same as the
