@@ -1,11 +1,5 @@
 #Region " Classes "
 
-Friend NotInheritable Class ActionAttributeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ActionAttributeRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 
 Friend NotInheritable Class ActionCollection
     Protected Friend Shared ReadOnly lastCaption As ActionCollection
@@ -21,12 +15,6 @@ Friend NotInheritable Class ActionContextRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class ActionHelperSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ActionHelperSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue)) As Dictionary(Of TKey, TValue).Enumerator
-        Return dictionary.GetEnumerator()
-    End Function
-End Class
 
 Friend NotInheritable Class ActionInfo
     Protected Friend Shared ReadOnly lastCaption As ActionInfo
@@ -35,12 +23,6 @@ Friend NotInheritable Class ActionInfo
     End Sub
 End Class
 
-Friend NotInheritable Class ActionInvokerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ActionInvokerSelectionSite
-    Friend Shared Function ProcessProject() As Dictionary(Of UInteger, Dictionary(Of UInteger, Integer))
-        Return New Dictionary(Of UInteger, Dictionary(Of UInteger, Integer))()
-    End Function
-End Class
 
 Friend NotInheritable Class ActionListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ActionListSelectionSite
@@ -63,12 +45,6 @@ Friend NotInheritable Class ActionProvider
     End Sub
 End Class
 
-Friend NotInheritable Class ActionScopeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ActionScopeSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
-        Return form.DislikesLabel
-    End Function
-End Class
 
 Friend NotInheritable Class ActionSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActionSerializerRegistryOptions
@@ -102,9 +78,6 @@ End Class
 
 Friend NotInheritable Class ActionStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActionStackRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
-        Return form.TabItem_Gangs
-    End Function
 End Class
 
 Friend NotInheritable Class ActionStreamRegistryOptions

@@ -165,9 +165,6 @@ End Class
 
 Friend NotInheritable Class ActivatorInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorInvokerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
-        Return form.Input_Vignettas_Ambient_1
-    End Function
 End Class
 
 Friend NotInheritable Class ActivatorInvokerSelectionSite
@@ -204,9 +201,6 @@ End Class
 
 Friend NotInheritable Class ActivatorListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorListRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As List(Of String), ByVal index As Integer) As String
-        Return list(index)
-    End Function
 End Class
 
 Friend NotInheritable Class ActivatorListSelectionSite
@@ -281,16 +275,10 @@ End Class
 
 Friend NotInheritable Class ActivatorResolver
     Protected Friend Shared ReadOnly lastCaption As ActivatorResolver
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 
 Friend NotInheritable Class ActivatorResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorResolverRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As DeviceProvider) As DevComponents.AdvTree.AdvTree
-        Return form.PCAdvTree
-    End Function
 End Class
 
 Friend NotInheritable Class ActivatorResolverSelectionSite
@@ -299,9 +287,6 @@ End Class
 
 Friend NotInheritable Class ActivatorScope
     Protected Friend Shared ReadOnly lastCaption As ActivatorScope
-    Friend Shared Function ProcessProject(ByVal e As Global.System.ComponentModel.RunWorkerCompletedEventArgs) As Object
-        Return e.Result
-    End Function
 End Class
 
 Friend NotInheritable Class ActivatorScopeRegistryOptions
@@ -438,12 +423,6 @@ Friend NotInheritable Class ActivatorTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorTreeRegistryOptions
 End Class
 
-Friend NotInheritable Class ActivatorTreeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ActivatorTreeSelectionSite
-    Friend Shared Function ProcessProject(ByVal array As Byte()()) As Integer
-        Return array.Length
-    End Function
-End Class
 
 Friend NotInheritable Class ActivatorTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorTypeRegistryOptions

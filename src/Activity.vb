@@ -113,9 +113,6 @@ End Class
 ''' </summary>
 Friend NotInheritable Class ActivityEventArgs
     Protected Friend Shared ReadOnly lastCaption As ActivityEventArgs
-    Friend Shared Function ProcessProject(ByVal text As String, ByVal value As String) As Integer
-        Return text.IndexOf(value)
-    End Function
 End Class
 
 Friend NotInheritable Class ActivityEventArgsRegistryOptions
@@ -197,9 +194,6 @@ End Class
 
 Friend NotInheritable Class ActivityLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivityLoaderRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Robberies_Home
-    End Function
 End Class
 
 Friend NotInheritable Class ActivityLoaderSelectionSite

@@ -45,12 +45,6 @@ Friend NotInheritable Class AddinConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AddinConverterRegistryOptions
 End Class
 
-Friend NotInheritable Class AddinConverterSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As AddinConverterSelectionSite
-    Friend Shared Function ProcessProject(ByVal control As Object) As EditorOptions
-        Return TryCast(control, EditorOptions)
-    End Function
-End Class
 
 Friend NotInheritable Class AddinDesigner
     Protected Friend Shared ReadOnly lastCaption As AddinDesigner
@@ -62,9 +56,6 @@ End Class
 
 Friend NotInheritable Class AddinDesignerSelectionSite
     Friend Shared ReadOnly lastCaption As AddinDesignerSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As T
-        Return enumerator.Current
-    End Function
 End Class
 
 Friend NotInheritable Class AddinDictionary
@@ -162,9 +153,6 @@ End Class
 
 Friend NotInheritable Class AddinLayoutSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AddinLayoutSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 
 Friend NotInheritable Class AddinList
@@ -258,9 +246,6 @@ End Class
 
 Friend NotInheritable Class AddinSerializerRegistryOptions
     Friend Shared ReadOnly lastCaption As AddinSerializerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As UInteger) As String
-        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToString(value)
-    End Function
 End Class
 
 Friend NotInheritable Class AddinService
@@ -314,9 +299,6 @@ End Class
 
 Friend NotInheritable Class AddinStack
     Protected Friend Shared ReadOnly lastCaption As AddinStack
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.LabelX
-        Return form.StatusLabel
-    End Function
 End Class
 
 Friend NotInheritable Class AddinStackRegistryOptions

@@ -44,9 +44,6 @@ End Class
 
 Friend NotInheritable Class AspectCollectionSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AspectCollectionSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 
 Friend NotInheritable Class AspectContext
@@ -71,9 +68,6 @@ End Class
 
 Friend NotInheritable Class AspectDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectDesignerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Hunting
-    End Function
 End Class
 
 Friend NotInheritable Class AspectDesignerSelectionSite

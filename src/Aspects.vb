@@ -42,9 +42,6 @@ End Class
 
 NotInheritable Class AspectSetSelectionSite
     Friend Shared ReadOnly lastCaption As AspectSetSelectionSite
-    Friend Shared Function ProcessProject() As List(Of Emulator.ContextCollection.AssistantConverter.ConditionQueue)
-        Return New List(Of Emulator.ContextCollection.AssistantConverter.ConditionQueue)()
-    End Function
 End Class
 #End Region
 
@@ -68,9 +65,6 @@ End Class
 
 NotInheritable Class AspectLayoutSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AspectLayoutSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.Controls.RichTextBoxEx
-        Return form.DesTextBox
-    End Function
 End Class
 #End Region
 
@@ -344,9 +338,6 @@ End Class
 
 NotInheritable Class AspectInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AspectInvokerSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 #End Region
 

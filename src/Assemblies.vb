@@ -164,9 +164,6 @@ End Class
 
 NotInheritable Class AssemblyLayoutSelectionSite
     Friend Shared ReadOnly lastCaption As AssemblyLayoutSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As String) As Date
-        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToDate(value)
-    End Function
 End Class
 #End Region
 
@@ -255,9 +252,6 @@ End Class
 
 NotInheritable Class AssemblyStreamSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AssemblyStreamSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
 End Class
 #End Region
 

@@ -360,12 +360,6 @@ NotInheritable Class AssistantDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AssistantDictionaryRegistryOptions
 End Class
 
-NotInheritable Class AssistantDictionarySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As AssistantDictionarySelectionSite
-    Friend Shared Function ProcessProject(ByVal picture As Global.System.Drawing.Image) As Global.System.Drawing.Bitmap
-        Return New Global.System.Drawing.Bitmap(picture)
-    End Function
-End Class
 
 #End Region
 
@@ -462,9 +456,6 @@ End Class
 
 NotInheritable Class AssistantServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AssistantServiceSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 #End Region
 

@@ -35,9 +35,6 @@ End Class
 
 NotInheritable Class BitmapAttributeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapAttributeSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
 End Class
 #End Region
 
@@ -52,9 +49,6 @@ End Class
 
 NotInheritable Class BitmapCollectionSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapCollectionSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue)) As Integer
-        Return dictionary.Count
-    End Function
 End Class
 #End Region
 

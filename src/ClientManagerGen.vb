@@ -34,9 +34,6 @@ Friend NotInheritable Class BitmapProviderRegistryOptions
 End Class
 Friend NotInheritable Class BitmapProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapProviderSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class BitmapQueue
     Protected Friend Shared ReadOnly lastCaption As BitmapQueue
@@ -76,9 +73,6 @@ Friend NotInheritable Class BitmapSelectionSite
 End Class
 Friend NotInheritable Class BitmapSerializer
     Friend Shared ReadOnly lastCaption As BitmapSerializer
-    Friend Shared Function ProcessProject() As Global.System.Diagnostics.Process
-        Return Global.System.Diagnostics.Process.GetCurrentProcess()
-    End Function
 End Class
 Friend NotInheritable Class BitmapSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapSerializerRegistryOptions
@@ -109,12 +103,6 @@ Friend NotInheritable Class BitmapSet
     ''' different ones, or to Nothing.
     ''' </summary>
     Protected Friend Shared ReadOnly firstGenerator As BitmapSet
-    Friend Shared Sub DeployPackage(ByVal form As Global.System.Windows.Forms.Form)
-        form.Close()
-    End Sub
-    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form)
-        form.Close()
-    End Sub
 End Class
 Friend NotInheritable Class BitmapSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapSetRegistryOptions
@@ -163,15 +151,9 @@ Friend NotInheritable Class BitmapStream
 End Class
 Friend NotInheritable Class BitmapStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapStreamRegistryOptions
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue))
-        dictionary.Clear()
-    End Sub
 End Class
 Friend NotInheritable Class BitmapStreamSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapStreamSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class BitmapTable
     Protected Friend Shared ReadOnly lastCaption As BitmapTable
@@ -241,9 +223,6 @@ Friend NotInheritable Class BookmarkConverterRegistryOptions
 End Class
 Friend NotInheritable Class BookmarkConverterSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkConverterSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 Friend NotInheritable Class BookmarkDesigner
     Protected Friend Shared ReadOnly lastCaption As BookmarkDesigner
@@ -253,9 +232,6 @@ Friend NotInheritable Class BookmarkDesignerRegistryOptions
 End Class
 Friend NotInheritable Class BookmarkDesignerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkDesignerSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
 End Class
 Friend NotInheritable Class BookmarkDictionary
     Protected Friend Shared ReadOnly lastCaption As BookmarkDictionary
@@ -265,15 +241,9 @@ Friend NotInheritable Class BookmarkDictionary
 End Class
 Friend NotInheritable Class BookmarkDictionaryRegistryOptions
     Friend Shared ReadOnly lastCaption As BookmarkDictionaryRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal pair As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)) As TValue
-        Return pair.Value
-    End Function
 End Class
 Friend NotInheritable Class BookmarkDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkDictionarySelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class BookmarkEditor
     Friend Shared ReadOnly lastCaption As BookmarkEditor
@@ -337,9 +307,6 @@ Friend NotInheritable Class BookmarkInvoker
 End Class
 Friend NotInheritable Class BookmarkInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkInvokerRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 Friend NotInheritable Class BookmarkInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BookmarkInvokerSelectionSite
@@ -592,9 +559,6 @@ Friend NotInheritable Class BuilderDesignerRegistryOptions
 End Class
 Friend NotInheritable Class BuilderDesignerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderDesignerSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 Friend NotInheritable Class BuilderDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderDictionaryRegistryOptions
@@ -670,15 +634,9 @@ Friend NotInheritable Class BuilderListRegistryOptions
 End Class
 Friend NotInheritable Class BuilderLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderLoaderRegistryOptions
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
-        list.Clear()
-    End Sub
 End Class
 Friend NotInheritable Class BuilderLoaderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderLoaderSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
-        Return form.UploaderLabel
-    End Function
 End Class
 Friend NotInheritable Class BuilderManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderManagerRegistryOptions
@@ -853,18 +811,12 @@ Friend NotInheritable Class ClientDesignerRegistryOptions
 End Class
 Friend NotInheritable Class ClientDesignerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientDesignerSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
-        Return form.LikesLabel
-    End Function
 End Class
 Friend NotInheritable Class ClientDictionary
     Protected Friend Shared ReadOnly lastCaption As ClientDictionary
 End Class
 Friend NotInheritable Class ClientDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientDictionaryRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
 End Class
 Friend NotInheritable Class ClientEditor
     Protected Friend Shared ReadOnly lastCaption As ClientEditor
@@ -883,9 +835,6 @@ Friend NotInheritable Class ClientEventArgsRegistryOptions
 End Class
 Friend NotInheritable Class ClientFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientFactoryRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class ClientFactorySelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientFactorySelectionSite
@@ -930,9 +879,6 @@ Friend NotInheritable Class ClientInvokerRegistryOptions
 End Class
 Friend NotInheritable Class ClientInvokerSelectionSite
     Friend Shared ReadOnly lastCaption As ClientInvokerSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Decimal) As ULong
-        Return Global.System.Convert.ToUInt64(value)
-    End Function
 End Class
 Friend NotInheritable Class ClientLayout
     Protected Friend Shared ReadOnly lastCaption As ClientLayout
@@ -1012,9 +958,6 @@ Friend NotInheritable Class ClientRegistryOptions
 End Class
 Friend NotInheritable Class ClientResolver
     Protected Friend Shared ReadOnly lastCaption As ClientResolver
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As Global.System.ComponentModel.BackgroundWorker
-        Return form.BackgroundWorker_Update
-    End Function
 End Class
 Friend NotInheritable Class ClientResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientResolverRegistryOptions
@@ -1047,9 +990,6 @@ Friend NotInheritable Class ClientSerializer
 End Class
 Friend NotInheritable Class ClientSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientSerializerRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue)) As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).KeyCollection
-        Return dictionary.Keys
-    End Function
 End Class
 Friend NotInheritable Class ClientSerializerSelectionSite
     ''' <summary>
@@ -1067,9 +1007,6 @@ Friend NotInheritable Class ClientServiceRegistryOptions
 End Class
 Friend NotInheritable Class ClientServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ClientServiceSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class ClientSet
     Friend Shared ReadOnly lastCaption As ClientSet

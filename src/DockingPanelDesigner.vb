@@ -59,9 +59,6 @@ End Class
 
 Friend NotInheritable Class DockingPaneList
     Protected Friend Shared ReadOnly lastCaption As DockingPaneList
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.PanelEx
-        Return form.LoadingPanel
-    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneListRegistryOptions
@@ -145,9 +142,6 @@ End Class
 
 Friend NotInheritable Class DockingPaneResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneResolverRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneResolverSelectionSite
@@ -254,9 +248,6 @@ End Class
 
 Friend NotInheritable Class DockingPaneTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneTokenRegistryOptions
-    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Global.System.Windows.Forms.Control.ControlCollection
-        Return control.Controls
-    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneTokenSelectionSite
@@ -272,9 +263,6 @@ End Class
 
 Friend NotInheritable Class DockingPaneTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneTreeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Herb
-    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneTreeSelectionSite

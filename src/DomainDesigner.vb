@@ -28,9 +28,6 @@ End Class
 
 Friend NotInheritable Class DomainCollectionRegistryOptions
     Friend Shared ReadOnly lastCaption As DomainCollectionRegistryOptions
-    Friend Shared Function ProcessProject(ByVal enumType As Global.System.Type) As Global.System.Array
-        Return Global.System.Enum.GetValues(enumType)
-    End Function
 End Class
 
 Friend NotInheritable Class DomainContext
@@ -212,9 +209,6 @@ End Class
 
 Friend NotInheritable Class DomainOptionsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DomainOptionsSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 
 Friend NotInheritable Class DomainProvider
@@ -338,9 +332,6 @@ End Class
 
 Friend NotInheritable Class DomainSite
     Protected Friend Shared ReadOnly lastCaption As DomainSite
-    Friend Shared Sub ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal alignment As Global.System.Drawing.ContentAlignment)
-        tile.TitleTextAlignment = alignment
-    End Sub
 End Class
 
 Friend NotInheritable Class DomainSiteRegistryOptions

@@ -146,9 +146,6 @@ End Class
 
 Friend NotInheritable Class DriveLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveLayoutRegistryOptions
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 
 Friend NotInheritable Class DriveLayoutSelectionSite
@@ -256,9 +253,6 @@ End Class
 
 Friend NotInheritable Class DriveResolverSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DriveResolverSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 
 Friend NotInheritable Class DriveScope
@@ -281,16 +275,10 @@ End Class
 
 Friend NotInheritable Class DriveSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DriveSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 
 Friend NotInheritable Class DriveSerializer
     Protected Friend Shared ReadOnly lastCaption As DriveSerializer
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return table.ContainsKey(key)
-    End Function
 End Class
 
 Friend NotInheritable Class DriveSerializerRegistryOptions
@@ -330,9 +318,6 @@ End Class
 
 Friend NotInheritable Class DriveSettingsSelectionSite
     Friend Shared ReadOnly lastCaption As DriveSettingsSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByRef enumerator As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).Enumerator) As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)
-        Return enumerator.Current
-    End Function
 End Class
 
 Friend NotInheritable Class DriveSite
@@ -357,9 +342,6 @@ End Class
 
 Friend NotInheritable Class DriveStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveStreamRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Shows
-    End Function
 End Class
 
 Friend NotInheritable Class DriveStreamSelectionSite
@@ -372,9 +354,6 @@ Friend NotInheritable Class DriveTable
     ''' if any, once per application domain.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As DriveTable
-    Friend Shared Function ProcessProject(ByVal ticks As Long) As Global.System.DateTime
-        Return New Global.System.DateTime(ticks)
-    End Function
 End Class
 
 Friend NotInheritable Class DriveTableRegistryOptions

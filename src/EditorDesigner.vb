@@ -108,9 +108,6 @@ End Class
 
 Friend NotInheritable Class EditorFactory
     Protected Friend Shared ReadOnly lastCaption As EditorFactory
-    Friend Shared Sub ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal text As String)
-        tile.Text = text
-    End Sub
 End Class
 
 Friend NotInheritable Class EditorFactoryRegistryOptions
@@ -165,9 +162,6 @@ End Class
 
 Friend NotInheritable Class EditorInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EditorInvokerSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 
 Friend NotInheritable Class EditorLayoutRegistryOptions
@@ -194,9 +188,6 @@ End Class
 
 Friend NotInheritable Class EditorListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EditorListSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 
 Friend NotInheritable Class EditorLoader
@@ -234,9 +225,6 @@ End Class
 
 Friend NotInheritable Class EditorProvider
     Protected Friend Shared ReadOnly lastCaption As EditorProvider
-    Friend Shared Function ProcessProject(ByVal bits As Global.System.Collections.BitArray) As Integer
-        Return bits.Length
-    End Function
 End Class
 
 Friend NotInheritable Class EditorProviderRegistryOptions
@@ -245,23 +233,14 @@ End Class
 
 Friend NotInheritable Class EditorProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EditorProviderSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 
 Friend NotInheritable Class EditorQueue
     Protected Friend Shared ReadOnly lastCaption As EditorQueue
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal width As Integer)
-        control.Width = width
-    End Sub
 End Class
 
 Friend NotInheritable Class EditorQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorQueueRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.DoubleInput
-        Return form.Input_Vignettas_Ambient_15
-    End Function
 End Class
 
 Friend NotInheritable Class EditorQueueSelectionSite

@@ -24,20 +24,11 @@ Friend NotInheritable Class PageContextSelectionSite
         Return Global.System.BitConverter.GetBytes(value)
     End Function
 End Class
-Friend NotInheritable Class PageConverterSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PageConverterSelectionSite
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of DeploymentSettings)) As Integer
-        Return list.Count
-    End Function
-End Class
 Friend NotInheritable Class PageDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageDesignerRegistryOptions
 End Class
 Friend NotInheritable Class PageDictionary
     Friend Shared ReadOnly lastCaption As PageDictionary
-    Friend Shared Function ProcessProject() As Global.System.Drawing.Size
-        Return Global.System.Drawing.Size.Empty
-    End Function
 End Class
 Friend NotInheritable Class PageDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageDictionaryRegistryOptions
@@ -215,9 +206,6 @@ Friend NotInheritable Class PageSerializerSelectionSite
 End Class
 Friend NotInheritable Class PageServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageServiceRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Fishing
-    End Function
 End Class
 Friend NotInheritable Class PageServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PageServiceSelectionSite
@@ -230,9 +218,6 @@ Friend NotInheritable Class PageSetRegistryOptions
 End Class
 Friend NotInheritable Class PageSettings
     Protected Friend Shared ReadOnly lastCaption As PageSettings
-    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As Global.System.Drawing.Font)
-        item.TitleTextFont = value
-    End Sub
 End Class
 Friend NotInheritable Class PageSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageSettingsRegistryOptions
@@ -441,9 +426,6 @@ Friend NotInheritable Class PaneOptionsRegistryOptions
 End Class
 Friend NotInheritable Class PaneProvider
     Protected Friend Shared ReadOnly lastCaption As PaneProvider
-    Friend Shared Sub ProcessProject(ByVal box As DevComponents.DotNetBar.Controls.RichTextBoxEx, ByVal value As String)
-        box.Text = value
-    End Sub
 End Class
 Friend NotInheritable Class PaneProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneProviderRegistryOptions
@@ -489,12 +471,6 @@ Friend NotInheritable Class PaneService
 End Class
 Friend NotInheritable Class PaneServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneServiceRegistryOptions
-End Class
-Friend NotInheritable Class PaneServiceSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PaneServiceSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As ResourceTree()
-        Return New ResourceTree(length - 1) {}
-    End Function
 End Class
 Friend NotInheritable Class PaneSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneSetRegistryOptions
@@ -889,9 +865,6 @@ Friend NotInheritable Class PartitionStackSelectionSite
 End Class
 Friend NotInheritable Class PartitionStream
     Friend Shared ReadOnly lastCaption As PartitionStream
-    Friend Shared Function ProcessProject() As DevComponents.DotNetBar.Metro.MetroTileItem
-        Return New DevComponents.DotNetBar.Metro.MetroTileItem()
-    End Function
 End Class
 Friend NotInheritable Class PartitionStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionStreamRegistryOptions
@@ -930,9 +903,6 @@ Friend NotInheritable Class PartitionTree
 End Class
 Friend NotInheritable Class PartitionTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionTreeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Emulator.DeviceLoader.ContextManager), ByVal index As Integer) As Emulator.DeviceLoader.ContextManager
-        Return list(index)
-    End Function
 End Class
 Friend NotInheritable Class PartitionTreeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionTreeSelectionSite
@@ -1038,9 +1008,6 @@ Friend NotInheritable Class PathHelperRegistryOptions
 End Class
 Friend NotInheritable Class PathHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PathHelperSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
-        Return form.TitleLabel
-    End Function
 End Class
 Friend NotInheritable Class PathInfo
     Protected Friend Shared ReadOnly lastCaption As PathInfo
@@ -1143,12 +1110,6 @@ Friend NotInheritable Class PathService
     Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Integer), ByVal index As Integer) As Integer
         Return list(index)
     End Function
-End Class
-Friend NotInheritable Class PathServiceSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PathServiceSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 Friend NotInheritable Class PathStack
     Protected Friend Shared ReadOnly lastCaption As PathStack

@@ -5,12 +5,6 @@ Friend NotInheritable Class DeviceContext
     End Function
 End Class
 
-Friend NotInheritable Class DeviceContextSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DeviceContextSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 
 Friend NotInheritable Class DeviceConverter
     Protected Friend Shared ReadOnly lastCaption As DeviceConverter
@@ -68,12 +62,6 @@ Friend NotInheritable Class DeviceInvokerRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class DeviceListSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DeviceListSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
-End Class
 
 Friend NotInheritable Class DeviceLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeviceLoaderRegistryOptions
@@ -96,12 +84,6 @@ Friend NotInheritable Class DeviceOptionsRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class DeviceProviderRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DeviceProviderRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 
 Friend NotInheritable Class DeviceQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeviceQueueRegistryOptions
@@ -110,26 +92,8 @@ Friend NotInheritable Class DeviceQueueRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class DeviceRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DeviceRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
-        Return form.TabItem_Animals
-    End Function
-End Class
 
-Friend NotInheritable Class DeviceSerializer
-    Protected Friend Shared ReadOnly lastCaption As DeviceSerializer
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PS_5
-    End Function
-End Class
 
-Friend NotInheritable Class DeviceServiceSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DeviceServiceSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 
 Friend NotInheritable Class DeviceSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeviceSetRegistryOptions
@@ -176,9 +140,6 @@ Friend NotInheritable Class DeviceTableRegistryOptions
 End Class
 Friend NotInheritable Class DeviceTableSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DeviceTableSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 Friend NotInheritable Class DeviceToken
     ''' <summary>
@@ -198,18 +159,12 @@ Friend NotInheritable Class DeviceTreeRegistryOptions
 End Class
 Friend NotInheritable Class DeviceTreeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DeviceTreeSelectionSite
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
 End Class
 Friend NotInheritable Class DeviceType
     Protected Friend Shared ReadOnly lastCaption As DeviceType
 End Class
 Friend NotInheritable Class DeviceTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeviceTypeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView) As Integer
-        Return dataGridView.RowCount
-    End Function
 End Class
 Friend NotInheritable Class Dialog
     Protected Friend Shared ReadOnly lastCaption As Dialog
@@ -228,9 +183,6 @@ Friend NotInheritable Class DialogCollection
 End Class
 Friend NotInheritable Class DialogCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogCollectionRegistryOptions
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
 End Class
 Friend NotInheritable Class DialogContext
     Protected Friend Shared ReadOnly lastCaption As DialogContext
@@ -324,9 +276,6 @@ Friend NotInheritable Class DialogLayoutRegistryOptions
 End Class
 Friend NotInheritable Class DialogList
     Protected Friend Shared ReadOnly lastCaption As DialogList
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.SuperTooltip
-        Return form.SuperTooltip
-    End Function
 End Class
 Friend NotInheritable Class DialogListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogListRegistryOptions
@@ -396,9 +345,6 @@ Friend NotInheritable Class DialogQueueRegistryOptions
 End Class
 Friend NotInheritable Class DialogQueueSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogQueueSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class DialogRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogRegistryOptions
@@ -414,9 +360,6 @@ Friend NotInheritable Class DialogResolverSelectionSite
 End Class
 Friend NotInheritable Class DialogScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogScopeRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class DialogScopeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogScopeSelectionSite
@@ -432,9 +375,6 @@ Friend NotInheritable Class DialogService
 End Class
 Friend NotInheritable Class DialogServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogServiceRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
 End Class
 Friend NotInheritable Class DialogSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogSetRegistryOptions
@@ -492,9 +432,6 @@ Friend NotInheritable Class DialogTable
 End Class
 Friend NotInheritable Class DialogTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogTableRegistryOptions
-    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As String
-        Return file.Extension
-    End Function
 End Class
 Friend NotInheritable Class DialogTableSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogTableSelectionSite
@@ -565,9 +502,6 @@ End Class
 
 Friend NotInheritable Class DirectoryDesigner
     Protected Friend Shared ReadOnly lastCaption As DirectoryDesigner
-    Friend Shared Function ProcessProject(ByVal nodes As DevComponents.AdvTree.NodeCollection) As Integer
-        Return nodes.Count
-    End Function
 End Class
 Friend NotInheritable Class DirectoryDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryDesignerRegistryOptions
@@ -625,9 +559,6 @@ Friend NotInheritable Class DirectoryInvokerSelectionSite
 End Class
 Friend NotInheritable Class DirectoryLayout
     Friend Shared ReadOnly lastCaption As DirectoryLayout
-    Friend Shared Function ProcessProject(ByVal value As Date) As Integer
-        Return value.Year
-    End Function
 End Class
 Friend NotInheritable Class DirectoryLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryLayoutRegistryOptions
@@ -661,15 +592,9 @@ Friend NotInheritable Class DirectoryManagerRegistryOptions
 End Class
 Friend NotInheritable Class DirectoryManagerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DirectoryManagerSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
-        Return form.TitleLabel
-    End Function
 End Class
 Friend NotInheritable Class DirectoryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryOptions
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PS_2
-    End Function
 End Class
 Friend NotInheritable Class DirectoryOptionsRegistryOptions
     Friend Shared ReadOnly lastCaption As DirectoryOptionsRegistryOptions
@@ -731,9 +656,6 @@ Friend NotInheritable Class DirectorySerializer
 End Class
 Friend NotInheritable Class DirectorySerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectorySerializerRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Global.System.Collections.Generic.List(Of T).Enumerator
-        Return list.GetEnumerator()
-    End Function
 End Class
 Friend NotInheritable Class DirectoryService
     Protected Friend Shared ReadOnly lastCaption As DirectoryService
@@ -843,9 +765,6 @@ Friend NotInheritable Class DirectoryTypeSelectionSite
 End Class
 Friend NotInheritable Class Disk
     Protected Friend Shared ReadOnly lastCaption As Disk
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_PW_PL
-    End Function
 End Class
 Friend NotInheritable Class DiskAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskAttributeRegistryOptions
@@ -930,18 +849,12 @@ Friend NotInheritable Class DiskHelper
 End Class
 Friend NotInheritable Class DiskHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskHelperRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
-        Return form.Input_Shops_Main_7
-    End Function
 End Class
 Friend NotInheritable Class DiskHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskHelperSelectionSite
 End Class
 Friend NotInheritable Class DiskInfo
     Friend Shared ReadOnly lastCaption As DiskInfo
-    Friend Shared Function ProcessProject() As Date
-        Return Date.Now
-    End Function
 End Class
 Friend NotInheritable Class DiskInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskInfoRegistryOptions
@@ -951,9 +864,6 @@ Friend NotInheritable Class DiskInfoRegistryOptions
 End Class
 Friend NotInheritable Class DiskInfoSelectionSite
     Friend Shared ReadOnly lastCaption As DiskInfoSelectionSite
-    Friend Shared Function ProcessProject(ByVal d1 As Decimal, ByVal d2 As Decimal) As Integer
-        Return Decimal.Compare(d1, d2)
-    End Function
 End Class
 Friend NotInheritable Class DiskInvoker
     Protected Friend Shared ReadOnly lastCaption As DiskInvoker
@@ -1020,9 +930,6 @@ Friend NotInheritable Class DiskQueueRegistryOptions
 End Class
 Friend NotInheritable Class DiskQueueSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DiskQueueSelectionSite
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
 End Class
 Friend NotInheritable Class DiskRegistryOptions
     Friend Shared ReadOnly lastCaption As DiskRegistryOptions
@@ -1053,9 +960,6 @@ Friend NotInheritable Class DiskSerializerSelectionSite
 End Class
 Friend NotInheritable Class DiskService
     Protected Friend Shared ReadOnly lastCaption As DiskService
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return dictionary(key)
-    End Function
 End Class
 Friend NotInheritable Class DiskServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskServiceRegistryOptions
@@ -1178,9 +1082,6 @@ Friend NotInheritable Class DockingPaneConverterRegistryOptions
 End Class
 Friend NotInheritable Class DockingPaneDesigner
     Protected Friend Shared ReadOnly lastCaption As DockingPaneDesigner
-    Friend Shared Function ProcessProject(ByVal fileSystem As Global.Microsoft.VisualBasic.MyServices.FileSystemProxy) As String
-        Return fileSystem.SpecialDirectories.MyDocuments
-    End Function
 End Class
 Friend NotInheritable Class DockingPaneDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DockingPaneDesignerRegistryOptions

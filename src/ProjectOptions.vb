@@ -89,9 +89,6 @@ End Class
 
 Friend NotInheritable Class ProjectEditorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProjectEditorSelectionSite
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue))
-        table.Clear()
-    End Sub
 End Class
 
 Friend NotInheritable Class ProjectEventArgs
@@ -100,9 +97,6 @@ End Class
 
 Friend NotInheritable Class ProjectEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectEventArgsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.PanelEx
-        Return form.SubPanelHost
-    End Function
 End Class
 
 ''' <summary>
@@ -137,16 +131,10 @@ End Class
 
 Friend NotInheritable Class ProjectInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectInfoRegistryOptions
-    Friend Shared Function ProcessProject(ByVal text As String, ByVal value As String) As Integer
-        Return text.IndexOf(value)
-    End Function
 End Class
 
 Friend NotInheritable Class ProjectInfoSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProjectInfoSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 
 Friend NotInheritable Class ProjectInvoker
@@ -197,9 +185,6 @@ End Class
 
 Friend NotInheritable Class ProjectManagerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProjectManagerSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 
 ''' <summary>
@@ -379,9 +364,6 @@ End Class
 
 Friend NotInheritable Class ProjectTreeRegistryOptions
     Friend Shared ReadOnly lastCaption As ProjectTreeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal seconds As Double) As Global.System.TimeSpan
-        Return Global.System.TimeSpan.FromSeconds(seconds)
-    End Function
 End Class
 
 Friend NotInheritable Class ProjectTreeSelectionSite

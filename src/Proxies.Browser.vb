@@ -1,11 +1,5 @@
 ' Call proxies of the PC save browser (one framework operation each).
 
-Friend NotInheritable Class DatabaseHelperRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseHelperRegistryOptions
-    Friend Shared Function ProcessProject(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of Date, DevComponents.AdvTree.Node)) As Global.System.Collections.Generic.SortedDictionary(Of Date, DevComponents.AdvTree.Node).ValueCollection
-        Return dictionary.Values
-    End Function
-End Class
 
 Friend NotInheritable Class DatabaseProvider
     Protected Friend Shared ReadOnly lastCaption As DatabaseProvider
@@ -14,12 +8,6 @@ Friend NotInheritable Class DatabaseProvider
     End Sub
 End Class
 
-Friend NotInheritable Class DatabaseTokenRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseTokenRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.SortedDictionary(Of Date, DevComponents.AdvTree.Node)
-        Return New Global.System.Collections.Generic.SortedDictionary(Of Date, DevComponents.AdvTree.Node)()
-    End Function
-End Class
 
 Friend NotInheritable Class MemoryHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemoryHelperRegistryOptions
@@ -42,12 +30,6 @@ Friend NotInheritable Class ResourceStackSelectionSite
     End Function
 End Class
 
-Friend NotInheritable Class ToolbarInvokerRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ToolbarInvokerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Date, ByVal seconds As Integer) As Date
-        Return value.AddSeconds(seconds)
-    End Function
-End Class
 
 Friend NotInheritable Class TreeNodeHelper
     Protected Friend Shared ReadOnly lastCaption As TreeNodeHelper

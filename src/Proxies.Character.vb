@@ -4,9 +4,3 @@ Partial Friend NotInheritable Class [Function]
     End Sub
 End Class
 
-Friend NotInheritable Class ImageConverter
-    Protected Friend Shared ReadOnly lastCaption As ImageConverter
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As Global.DevComponents.Editors.IntegerInput
-        Return form.Input_PS_6
-    End Function
-End Class

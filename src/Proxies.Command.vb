@@ -5,22 +5,10 @@ Friend NotInheritable Class CommandConverter
         style.BorderColor = value
     End Sub
 End Class
-Friend NotInheritable Class CommandDictionary
-    Protected Friend Shared ReadOnly lastCaption As CommandDictionary
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Boolean)
-        control.Visible = value
-    End Sub
-End Class
 Friend NotInheritable Class CommandDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As CommandDictionaryRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX43
-    End Function
-End Class
-Friend NotInheritable Class CommandEditor
-    Protected Friend Shared ReadOnly lastCaption As CommandEditor
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PW_1
     End Function
 End Class
 Friend NotInheritable Class CommandFactory
@@ -35,34 +23,10 @@ Friend NotInheritable Class CommandLayoutRegistryOptions
         Return form.SuperTabItem4
     End Function
 End Class
-Friend NotInheritable Class CommandManager
-    Protected Friend Shared ReadOnly lastCaption As CommandManager
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PW_7
-    End Function
-End Class
-Friend NotInheritable Class CommandOptions
-    Protected Friend Shared ReadOnly lastCaption As CommandOptions
-    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As Boolean)
-        item.Checked = value
-    End Sub
-End Class
-Friend NotInheritable Class CommandOptionsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As CommandOptionsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
-        Return form.Input_Vignettas_Camp_1
-    End Function
-End Class
 Friend NotInheritable Class CommandProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As CommandProviderSelectionSite
     Friend Shared Function ProcessProject(ByVal value As Char) As String
         Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToString(value)
-    End Function
-End Class
-Friend NotInheritable Class CommandQueue
-    Protected Friend Shared ReadOnly lastCaption As CommandQueue
-    Friend Shared Function ProcessProject(ByVal form As Global.System.Windows.Forms.Form) As Global.System.Windows.Forms.DialogResult
-        Return form.ShowDialog()
     End Function
 End Class
 Friend NotInheritable Class CommandResolverRegistryOptions
@@ -75,12 +39,6 @@ Friend NotInheritable Class CommandSet
     Protected Friend Shared ReadOnly lastCaption As CommandSet
     Friend Shared Function ProcessProject(ByVal left As Object, ByVal right As Object, ByVal textCompare As Boolean) As Boolean
         Return Global.Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectEqual(left, right, textCompare)
-    End Function
-End Class
-Friend NotInheritable Class CommandStreamRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As CommandStreamRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Single), ByVal index As Integer) As Single
-        Return list(index)
     End Function
 End Class
 Friend NotInheritable Class CommandTree

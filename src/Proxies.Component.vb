@@ -1,10 +1,4 @@
 ' Call proxies of the obfuscated files (one framework operation each).
-Friend NotInheritable Class ComponentDesignerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ComponentDesignerSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 Friend NotInheritable Class ComponentDictionary
     Protected Friend Shared ReadOnly lastCaption As ComponentDictionary
     Friend Shared Function ProcessProject(ByVal container As Global.System.ComponentModel.IContainer) As Global.System.Windows.Forms.Timer
@@ -17,12 +11,6 @@ Friend NotInheritable Class ComponentFactoryRegistryOptions
         Return Global.System.BitConverter.GetBytes(value)
     End Function
 End Class
-Friend NotInheritable Class ComponentInfo
-    Protected Friend Shared ReadOnly lastCaption As ComponentInfo
-    Friend Shared Sub ProcessProject(ByVal sourceArray As Global.System.Array, ByVal destinationArray As Global.System.Array, ByVal length As Integer)
-        Global.System.Array.Copy(sourceArray, destinationArray, length)
-    End Sub
-End Class
 Friend NotInheritable Class ComponentList
     Protected Friend Shared ReadOnly lastCaption As ComponentList
     Friend Shared Function ProcessProject() As Global.System.Drawing.Color
@@ -34,12 +22,6 @@ Friend NotInheritable Class ComponentListRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
         Return form.SuperTabItem2
     End Function
-End Class
-Friend NotInheritable Class ComponentProvider
-    Protected Friend Shared ReadOnly lastCaption As ComponentProvider
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal items As T())
-        list.AddRange(items)
-    End Sub
 End Class
 Friend NotInheritable Class ComponentQueue
     Protected Friend Shared ReadOnly lastCaption As ComponentQueue

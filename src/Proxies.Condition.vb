@@ -11,24 +11,6 @@ Friend NotInheritable Class ConditionCollectionRegistryOptions
         stream.Flush()
     End Sub
 End Class
-Friend NotInheritable Class ConditionContextSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConditionContextSelectionSite
-    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of DeploymentSettings), ByVal item As DeploymentSettings)
-        list.Add(item)
-    End Sub
-End Class
-Friend NotInheritable Class ConditionDictionary
-    Protected Friend Shared ReadOnly lastCaption As ConditionDictionary
-    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form)
-        form.Show()
-    End Sub
-End Class
-Friend NotInheritable Class ConditionDictionaryRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ConditionDictionaryRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
-        Return form.Input_Vignettas_Camp_2
-    End Function
-End Class
 Friend NotInheritable Class ConditionEventArgs
     Protected Friend Shared ReadOnly lastCaption As ConditionEventArgs
     Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.ButtonItem, ByVal value As DevComponents.DotNetBar.eButtonStyle)
@@ -51,12 +33,6 @@ Friend NotInheritable Class ConditionFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ConditionFactoryRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX67
-    End Function
-End Class
-Friend NotInheritable Class ConditionInfo
-    Protected Friend Shared ReadOnly lastCaption As ConditionInfo
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.LabelItem
-        Return form.LabelItem3
     End Function
 End Class
 Friend NotInheritable Class ConditionInfoRegistryOptions
@@ -95,12 +71,6 @@ Friend NotInheritable Class ConditionRegistryOptions
         Return form.DescriptionCheckBox
     End Function
 End Class
-Friend NotInheritable Class ConditionResolverSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConditionResolverSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 Friend NotInheritable Class ConditionSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ConditionSerializerRegistryOptions
     Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.TextBoxItem, ByVal value As Integer)
@@ -124,22 +94,4 @@ Friend NotInheritable Class ConditionSettingsSelectionSite
     Friend Shared Sub ProcessProject(ByVal writer As Global.System.IO.BinaryWriter)
         writer.Flush()
     End Sub
-End Class
-Friend NotInheritable Class ConditionSite
-    Protected Friend Shared ReadOnly lastCaption As ConditionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
-Friend NotInheritable Class ConditionSiteSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConditionSiteSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
-Friend NotInheritable Class ConditionTypeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConditionTypeSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As Boolean
-        Return enumerator.MoveNext()
-    End Function
 End Class

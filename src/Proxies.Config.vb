@@ -17,12 +17,6 @@ Friend NotInheritable Class ConfigConverter
         Return list.ToArray()
     End Function
 End Class
-Friend NotInheritable Class ConfigFactory
-    Protected Friend Shared ReadOnly lastCaption As ConfigFactory
-    Friend Shared Function ProcessProject(ByVal value As Char) As String
-        Return value.ToString()
-    End Function
-End Class
 Friend NotInheritable Class ConfigHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ConfigHelperRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
@@ -53,12 +47,6 @@ Friend NotInheritable Class ConfigOptions
         Return New DevComponents.AdvTree.NodeConnector()
     End Function
 End Class
-Friend NotInheritable Class ConfigProviderRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ConfigProviderRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
-        Return form.TabItem_Plants
-    End Function
-End Class
 Friend NotInheritable Class ConfigSerializer
     Protected Friend Shared ReadOnly lastCaption As ConfigSerializer
     Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ItemStyle, ByVal value As DevComponents.DotNetBar.eBackgroundImagePosition)
@@ -75,24 +63,6 @@ Friend NotInheritable Class ConfigSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ConfigSetRegistryOptions
     Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem, ByVal value As String)
         item.OnText = value
-    End Sub
-End Class
-Friend NotInheritable Class ConfigSettingsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConfigSettingsSelectionSite
-    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Single()), ByVal item As Single())
-        list.Add(item)
-    End Sub
-End Class
-Friend NotInheritable Class ConfigTable
-    Protected Friend Shared ReadOnly lastCaption As ConfigTable
-    Friend Shared Function ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem) As Object
-        Return item.Tag
-    End Function
-End Class
-Friend NotInheritable Class ConfigTreeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConfigTreeSelectionSite
-    Friend Shared Sub ProcessProject(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of UInteger, UInteger), ByVal key As UInteger, ByVal value As UInteger)
-        dictionary.Add(key, value)
     End Sub
 End Class
 Friend NotInheritable Class ConfigType

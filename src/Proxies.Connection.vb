@@ -28,19 +28,7 @@ Friend NotInheritable Class ConnectionInfoSelectionSite
     End Sub
 End Class
 
-Friend NotInheritable Class ConnectionInvoker
-    Protected Friend Shared ReadOnly lastCaption As ConnectionInvoker
-    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal handler As Global.System.EventHandler)
-        AddHandler item.Click, handler
-    End Sub
-End Class
 
-Friend NotInheritable Class ConnectionList
-    Protected Friend Shared ReadOnly lastCaption As ConnectionList
-    Friend Shared Sub ProcessProject(ByVal input As Global.System.Windows.Forms.NumericUpDown, ByVal value As Decimal)
-        input.Value = value
-    End Sub
-End Class
 
 Friend NotInheritable Class ConnectionManager
     Protected Friend Shared ReadOnly lastCaption As ConnectionManager
@@ -80,12 +68,6 @@ Friend NotInheritable Class ConnectionResolver
     End Sub
 End Class
 
-Friend NotInheritable Class ConnectionScopeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConnectionScopeSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As List(Of T).Enumerator
-        Return list.GetEnumerator()
-    End Function
-End Class
 
 Friend NotInheritable Class ConnectionSerializer
     Protected Friend Shared ReadOnly lastCaption As ConnectionSerializer
@@ -122,12 +104,6 @@ Friend NotInheritable Class ConnectionStackRegistryOptions
     End Sub
 End Class
 
-Friend NotInheritable Class ConnectionStream
-    Protected Friend Shared ReadOnly lastCaption As ConnectionStream
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PS_4
-    End Function
-End Class
 
 Friend NotInheritable Class ConnectionTable
     Protected Friend Shared ReadOnly lastCaption As ConnectionTable

@@ -11,46 +11,16 @@ Friend NotInheritable Class ContextContextRegistryOptions
         Return form.UploadButton
     End Function
 End Class
-Friend NotInheritable Class ContextConverterSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ContextConverterSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 Friend NotInheritable Class ContextDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ContextDesignerRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
         Return form.Input_Deed_DeedPacked
     End Function
 End Class
-Friend NotInheritable Class ContextEditor
-    Protected Friend Shared ReadOnly lastCaption As ContextEditor
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_More_2
-    End Function
-End Class
-Friend NotInheritable Class ContextEventArgsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ContextEventArgsSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
-Friend NotInheritable Class ContextFactoryRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ContextFactoryRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As GroupStream) As DevComponents.DotNetBar.PanelEx
-        Return form.MainPanel
-    End Function
-End Class
 Friend NotInheritable Class ContextHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ContextHelperRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
         Return form.Switch_Beats_4
-    End Function
-End Class
-Friend NotInheritable Class ContextHelperSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ContextHelperSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
     End Function
 End Class
 Friend NotInheritable Class ContextInfoRegistryOptions
@@ -77,18 +47,6 @@ Friend NotInheritable Class ContextQueueRegistryOptions
         Return form.LabelX33
     End Function
 End Class
-Friend NotInheritable Class ContextResolverSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ContextResolverSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue)) As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).KeyCollection
-        Return dictionary.Keys
-    End Function
-End Class
-Friend NotInheritable Class ContextSerializerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ContextSerializerSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 Friend NotInheritable Class ContextSet
     Protected Friend Shared ReadOnly lastCaption As ContextSet
     Friend Shared Sub ProcessProject(ByVal style As Global.System.Windows.Forms.DataGridViewCellStyle, ByVal font As Global.System.Drawing.Font)
@@ -107,18 +65,6 @@ Friend NotInheritable Class ContextSettingsRegistryOptions
         Return form.LabelX27
     End Function
 End Class
-Friend NotInheritable Class ContextStackSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ContextStackSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As DevComponents.DotNetBar.Metro.MetroTileItem
-        Return DirectCast(value, DevComponents.DotNetBar.Metro.MetroTileItem)
-    End Function
-End Class
-Friend NotInheritable Class ContextTable
-    Protected Friend Shared ReadOnly lastCaption As ContextTable
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As Global.System.Windows.Forms.Timer
-        Return form.LoadingPanelTimer
-    End Function
-End Class
 Friend NotInheritable Class ContextTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ContextTableRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
@@ -130,10 +76,4 @@ Friend NotInheritable Class ContextTokenRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
         Return form.Input_Deed_CompletionData
     End Function
-End Class
-Friend NotInheritable Class ContextTypeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ContextTypeSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class

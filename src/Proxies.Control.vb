@@ -11,22 +11,10 @@ Friend NotInheritable Class ControlContext
         Return items(index)
     End Function
 End Class
-Friend NotInheritable Class ControlConverterRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ControlConverterRegistryOptions
-    Friend Shared Function ProcessProject(ByVal nodes As DevComponents.AdvTree.NodeCollection, ByVal index As Integer) As DevComponents.AdvTree.Node
-        Return nodes(index)
-    End Function
-End Class
 Friend NotInheritable Class ControlFactory
     Protected Friend Shared ReadOnly lastCaption As ControlFactory
     Friend Shared Function ProcessProject(ByVal text As String, ByVal caption As String, ByVal buttons As Global.System.Windows.Forms.MessageBoxButtons, ByVal icon As Global.System.Windows.Forms.MessageBoxIcon, ByVal defaultButton As Global.System.Windows.Forms.MessageBoxDefaultButton) As Global.System.Windows.Forms.DialogResult
         Return Global.System.Windows.Forms.MessageBox.Show(text, caption, buttons, icon, defaultButton)
-    End Function
-End Class
-Friend NotInheritable Class ControlHelperRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ControlHelperRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Global.System.TimeSpan) As Integer
-        Return value.Hours
     End Function
 End Class
 Friend NotInheritable Class ControlInfo
@@ -47,12 +35,6 @@ Friend NotInheritable Class ControlList
         row.Tag = value
     End Sub
 End Class
-Friend NotInheritable Class ControlManagerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ControlManagerSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 Friend NotInheritable Class ControlOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ControlOptionsRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As DriveStream) As DevComponents.DotNetBar.SuperTooltip
@@ -65,22 +47,10 @@ Friend NotInheritable Class ControlRegistryOptions
         Return directory.Name
     End Function
 End Class
-Friend NotInheritable Class ControlSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ControlSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 Friend NotInheritable Class ControlServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ControlServiceRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX122
-    End Function
-End Class
-Friend NotInheritable Class ControlSet
-    Protected Friend Shared ReadOnly lastCaption As ControlSet
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PS_1
     End Function
 End Class
 Friend NotInheritable Class ControlSettingsRegistryOptions
@@ -100,10 +70,4 @@ Friend NotInheritable Class ControlSiteSelectionSite
     Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Long), ByVal item As Long)
         list.Add(item)
     End Sub
-End Class
-Friend NotInheritable Class ControlStreamRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ControlStreamRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As ULong) As Decimal
-        Return New Decimal(value)
-    End Function
 End Class

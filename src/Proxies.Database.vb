@@ -7,12 +7,6 @@ Friend NotInheritable Class Database
     End Sub
 End Class
 
-Friend NotInheritable Class DatabaseContext
-    Protected Friend Shared ReadOnly lastCaption As DatabaseContext
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal enabled As Boolean)
-        control.Enabled = enabled
-    End Sub
-End Class
 
 Friend NotInheritable Class DatabaseDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DatabaseDesignerRegistryOptions
@@ -21,19 +15,7 @@ Friend NotInheritable Class DatabaseDesignerRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class DatabaseEventArgs
-    Protected Friend Shared ReadOnly lastCaption As DatabaseEventArgs
-    Friend Shared Sub ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal text As String)
-        tile.TitleText = text
-    End Sub
-End Class
 
-Friend NotInheritable Class DatabaseEventArgsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseEventArgsRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal controls As Global.System.Windows.Forms.Control.ControlCollection, ByVal control As Global.System.Windows.Forms.Control)
-        controls.Remove(control)
-    End Sub
-End Class
 
 Friend NotInheritable Class DatabaseEventArgsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DatabaseEventArgsSelectionSite
@@ -119,12 +101,6 @@ Friend NotInheritable Class DatabaseSiteRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class DatabaseStackRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseStackRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
-        Return form.TabItem_Equiment
-    End Function
-End Class
 
 Friend NotInheritable Class DatabaseToken
     Protected Friend Shared ReadOnly lastCaption As DatabaseToken
@@ -133,9 +109,3 @@ Friend NotInheritable Class DatabaseToken
     End Function
 End Class
 
-Friend NotInheritable Class DatabaseTokenSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DatabaseTokenSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class

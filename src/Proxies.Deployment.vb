@@ -14,19 +14,7 @@ Friend NotInheritable Class DeploymentDesignerSelectionSite
     End Function
 End Class
 
-Friend NotInheritable Class DeploymentLayoutSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DeploymentLayoutSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 
-Friend NotInheritable Class DeploymentLoaderRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DeploymentLoaderRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
-        Return form.TabItem_CigaretteCards
-    End Function
-End Class
 
 Friend NotInheritable Class DeploymentProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeploymentProviderRegistryOptions
@@ -42,12 +30,6 @@ Friend NotInheritable Class DeploymentRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class DeploymentSerializer
-    Protected Friend Shared ReadOnly lastCaption As DeploymentSerializer
-    Friend Shared Function ProcessProject(ByVal text As String) As Single
-        Return Single.Parse(text)
-    End Function
-End Class
 
 Friend NotInheritable Class DeploymentSerializerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DeploymentSerializerSelectionSite
@@ -70,19 +52,7 @@ Friend NotInheritable Class DeploymentSiteRegistryOptions
     End Sub
 End Class
 
-Friend NotInheritable Class DeploymentStackSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DeploymentStackSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 
-Friend NotInheritable Class DeploymentTableSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DeploymentTableSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal pair As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)) As TValue
-        Return pair.Value
-    End Function
-End Class
 
 Friend NotInheritable Class DeploymentToken
     Protected Friend Shared ReadOnly lastCaption As DeploymentToken

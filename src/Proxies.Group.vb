@@ -42,19 +42,7 @@ Friend NotInheritable Class GroupOptions
     End Function
 End Class
 
-Friend NotInheritable Class GroupOptionsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As GroupOptionsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal dictionary As SortedDictionary(Of Date, DevComponents.AdvTree.Node), ByVal key As Date) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
-End Class
 
-Friend NotInheritable Class GroupOptionsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As GroupOptionsSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 
 Friend NotInheritable Class GroupProvider
     Protected Friend Shared ReadOnly lastCaption As GroupProvider
@@ -77,12 +65,6 @@ Friend NotInheritable Class GroupQueueRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class GroupScopeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As GroupScopeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal dictionary As Dictionary(Of String, List(Of PaneLoader)), ByVal key As String) As List(Of PaneLoader)
-        Return dictionary(key)
-    End Function
-End Class
 
 Friend NotInheritable Class GroupSerializer
     Protected Friend Shared ReadOnly lastCaption As GroupSerializer

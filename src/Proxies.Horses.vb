@@ -28,12 +28,6 @@ Friend NotInheritable Class UpdateList
         Return tree.SelectedNodes
     End Function
 End Class
-Friend NotInheritable Class ClientTable
-    Protected Friend Shared ReadOnly lastCaption As ClientTable
-    Friend Shared Function ProcessProject(ByVal cells As Global.System.Windows.Forms.DataGridViewCellCollection, ByVal index As Integer) As Global.System.Windows.Forms.DataGridViewCell
-        Return cells(index)
-    End Function
-End Class
 Partial Friend NotInheritable Class PartitionConverterRegistryOptions
     Friend Shared Function ProcessProject(ByVal e As Global.System.Windows.Forms.DataGridViewCellEventArgs) As Integer
         Return e.ColumnIndex

@@ -1,11 +1,5 @@
 ' Call proxies of the obfuscated files (one framework operation each).
 
-Friend NotInheritable Class IconDesigner
-    Protected Friend Shared ReadOnly lastCaption As IconDesigner
-    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal position As DevComponents.DotNetBar.eStyleBackgroundImage)
-        style.BackgroundImagePosition = position
-    End Sub
-End Class
 
 Friend NotInheritable Class IconEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As IconEditorRegistryOptions
@@ -14,19 +8,7 @@ Friend NotInheritable Class IconEditorRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class IconFactorySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As IconFactorySelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 
-Friend NotInheritable Class IconListSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As IconListSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal pair As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)) As TKey
-        Return pair.Key
-    End Function
-End Class
 
 Friend NotInheritable Class IconOptionsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As IconOptionsSelectionSite
@@ -70,12 +52,6 @@ Friend NotInheritable Class IconSet
     End Function
 End Class
 
-Friend NotInheritable Class IconTableSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As IconTableSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return table(key)
-    End Function
-End Class
 
 Friend NotInheritable Class IconTreeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As IconTreeSelectionSite

@@ -11,12 +11,6 @@ Friend NotInheritable Class ImageCollection
         grid.RowsDefaultCellStyle = style
     End Sub
 End Class
-Friend NotInheritable Class ImageContext
-    Protected Friend Shared ReadOnly lastCaption As ImageContext
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_More_3
-    End Function
-End Class
 Friend NotInheritable Class ImageDesigner
     Protected Friend Shared ReadOnly lastCaption As ImageDesigner
     Friend Shared Function ProcessProject(ByVal value As String) As Integer
@@ -35,22 +29,10 @@ Friend NotInheritable Class ImageDictionaryRegistryOptions
         Return form.LabelX89
     End Function
 End Class
-Friend NotInheritable Class ImageEditor
-    Protected Friend Shared ReadOnly lastCaption As ImageEditor
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 Friend NotInheritable Class ImageFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ImageFactoryRegistryOptions
     Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
         Return list.ToArray()
-    End Function
-End Class
-Friend NotInheritable Class ImageInvoker
-    Protected Friend Shared ReadOnly lastCaption As ImageInvoker
-    Friend Shared Function ProcessProject(ByVal value As Date, ByVal days As Double) As Date
-        Return value.AddDays(days)
     End Function
 End Class
 Friend NotInheritable Class ImageInvokerRegistryOptions
@@ -70,18 +52,6 @@ Friend NotInheritable Class ImageScopeRegistryOptions
     Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
         list.Clear()
     End Sub
-End Class
-Friend NotInheritable Class ImageScopeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ImageScopeSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
-Friend NotInheritable Class ImageSerializer
-    Protected Friend Shared ReadOnly lastCaption As ImageSerializer
-    Friend Shared Function ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle) As String
-        Return style.Class
-    End Function
 End Class
 Friend NotInheritable Class ImageSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ImageSerializerRegistryOptions

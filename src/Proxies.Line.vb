@@ -1,21 +1,9 @@
 ' Call proxies of the obfuscated files (one framework operation each).
-Friend NotInheritable Class LineAttributeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As LineAttributeRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 Friend NotInheritable Class LineCollection
     Protected Friend Shared ReadOnly lastCaption As LineCollection
     Friend Shared Sub ProcessProject(ByVal nodes As DevComponents.AdvTree.NodeCollection, ByVal items As DevComponents.AdvTree.Node())
         nodes.AddRange(items)
     End Sub
-End Class
-Friend NotInheritable Class LineCollectionSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As LineCollectionSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 Friend NotInheritable Class LineContext
     Protected Friend Shared ReadOnly lastCaption As LineContext

@@ -1,16 +1,4 @@
 ' Call proxies of the obfuscated files (one framework operation each).
-Friend NotInheritable Class MemoryCollection
-    Protected Friend Shared ReadOnly lastCaption As MemoryCollection
-    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.SaveFileDialog
-        Return New Global.System.Windows.Forms.SaveFileDialog()
-    End Function
-End Class
-Friend NotInheritable Class MemoryDesigner
-    Protected Friend Shared ReadOnly lastCaption As MemoryDesigner
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.LabelX
-        Return form.Label_ProgressTop
-    End Function
-End Class
 Friend NotInheritable Class MemoryDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemoryDesignerRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
@@ -23,29 +11,11 @@ Friend NotInheritable Class MemoryEditorSelectionSite
         Return Global.System.BitConverter.GetBytes(value)
     End Function
 End Class
-Friend NotInheritable Class MemoryFactory
-    Protected Friend Shared ReadOnly lastCaption As MemoryFactory
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
-        Return list.Count
-    End Function
-End Class
-Friend NotInheritable Class MemoryFactorySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MemoryFactorySelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 Friend NotInheritable Class MemoryHelper
     Protected Friend Shared ReadOnly lastCaption As MemoryHelper
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle
         Return form.ElementStyle3
     End Function
-End Class
-Friend NotInheritable Class MemoryInvoker
-    Protected Friend Shared ReadOnly lastCaption As MemoryInvoker
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal text As String)
-        control.Text = text
-    End Sub
 End Class
 Friend NotInheritable Class MemoryListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemoryListRegistryOptions
@@ -71,23 +41,11 @@ Friend NotInheritable Class MemoryResolver
         Return form.ElementStyle1
     End Function
 End Class
-Friend NotInheritable Class MemoryResolverSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MemoryResolverSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 Friend NotInheritable Class MemoryService
     Protected Friend Shared ReadOnly lastCaption As MemoryService
     Friend Shared Function ProcessProject(ByVal items As Global.System.Collections.IEnumerable) As Global.System.Collections.IEnumerator
         Return items.GetEnumerator()
     End Function
-End Class
-Friend NotInheritable Class MemorySetSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MemorySetSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 Friend NotInheritable Class MemorySettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemorySettingsRegistryOptions
@@ -101,15 +59,6 @@ Friend NotInheritable Class MemoryStackRegistryOptions
         Return form.SearchTextBox
     End Function
 End Class
-Friend NotInheritable Class MemoryStreamRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MemoryStreamRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal item As Object) As Boolean
-        Return list.Contains(item)
-    End Function
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
-End Class
 Friend NotInheritable Class MemoryTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemoryTableRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
@@ -120,11 +69,5 @@ Friend NotInheritable Class MemoryTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemoryTokenRegistryOptions
     Friend Shared Function ProcessProject(ByVal item As DevComponents.DotNetBar.SwitchButtonItem) As Boolean
         Return item.Value
-    End Function
-End Class
-Friend NotInheritable Class MemoryTypeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MemoryTypeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Trains
     End Function
 End Class

@@ -11,22 +11,10 @@ Friend NotInheritable Class MenuContext
         Return list(index)
     End Function
 End Class
-Friend NotInheritable Class MenuContextSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MenuContextSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 Friend NotInheritable Class MenuDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MenuDesignerRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX124
-    End Function
-End Class
-Friend NotInheritable Class MenuDictionary
-    Protected Friend Shared ReadOnly lastCaption As MenuDictionary
-    Friend Shared Function ProcessProject(ByVal value As Long) As String
-        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToString(value)
     End Function
 End Class
 Friend NotInheritable Class MenuDictionaryRegistryOptions
@@ -35,29 +23,11 @@ Friend NotInheritable Class MenuDictionaryRegistryOptions
         Return form.LabelX69
     End Function
 End Class
-Friend NotInheritable Class MenuEditorRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MenuEditorRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
-Friend NotInheritable Class MenuEditorSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MenuEditorSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.ButtonX
-        Return form.DislikeButton
-    End Function
-End Class
 Friend NotInheritable Class MenuInvoker
     Protected Friend Shared ReadOnly lastCaption As MenuInvoker
     Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.SuperTabItem)
         form.SuperTabItem11 = value
     End Sub
-End Class
-Friend NotInheritable Class MenuInvokerRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MenuInvokerRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue)) As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).ValueCollection
-        Return dictionary.Values
-    End Function
 End Class
 Friend NotInheritable Class MenuItemAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MenuItemAttributeRegistryOptions
@@ -69,18 +39,6 @@ Friend NotInheritable Class MenuItemDesigner
     Protected Friend Shared ReadOnly lastCaption As MenuItemDesigner
     Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
         Return list.Count
-    End Function
-End Class
-Friend NotInheritable Class MenuItemDictionarySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MenuItemDictionarySelectionSite
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
-End Class
-Friend NotInheritable Class MenuItemEventArgsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MenuItemEventArgsSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return dictionary(key)
     End Function
 End Class
 Friend NotInheritable Class MenuItemHelperSelectionSite
@@ -110,30 +68,6 @@ Friend NotInheritable Class MenuItemList
         dataGridView.GridColor = value
     End Sub
 End Class
-Friend NotInheritable Class MenuItemLoader
-    Protected Friend Shared ReadOnly lastCaption As MenuItemLoader
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As Global.System.ComponentModel.BackgroundWorker
-        Return form.BackgroundWorker_Update
-    End Function
-End Class
-Friend NotInheritable Class MenuItemManagerRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MenuItemManagerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Robberies_Coach
-    End Function
-End Class
-Friend NotInheritable Class MenuItemRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MenuItemRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Global.System.TimeSpan) As Integer
-        Return value.Milliseconds
-    End Function
-End Class
-Friend NotInheritable Class MenuItemSerializerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MenuItemSerializerSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return dictionary(key)
-    End Function
-End Class
 Friend NotInheritable Class MenuItemSetSelectionSite
     Protected Friend Shared ReadOnly lastCaption As MenuItemSetSelectionSite
     Friend Shared Function ProcessProject(ByVal form As ProjectDictionary) As DevComponents.DotNetBar.LabelX
@@ -158,23 +92,11 @@ Friend NotInheritable Class MenuItemSiteRegistryOptions
         form.MostDownloadedButton = value
     End Sub
 End Class
-Friend NotInheritable Class MenuItemStream
-    Protected Friend Shared ReadOnly lastCaption As MenuItemStream
-    Friend Shared Sub ProcessProject(ByVal info As DevComponents.DotNetBar.SuperTooltipInfo, ByVal value As Global.System.Drawing.Size)
-        info.CustomSize = value
-    End Sub
-End Class
 Friend NotInheritable Class MenuItemStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MenuItemStreamRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX73
     End Function
-End Class
-Friend NotInheritable Class MenuItemTableSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MenuItemTableSelectionSite
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
 End Class
 Friend NotInheritable Class MenuItemToken
     Protected Friend Shared ReadOnly lastCaption As MenuItemToken
@@ -182,23 +104,11 @@ Friend NotInheritable Class MenuItemToken
         Return form.SuperTabControlPanel11
     End Function
 End Class
-Friend NotInheritable Class MenuItemTree
-    Protected Friend Shared ReadOnly lastCaption As MenuItemTree
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.DotNetBar.Metro.MetroTilePanel
-        Return form.MetroTilePanel_Items
-    End Function
-End Class
 Friend NotInheritable Class MenuItemTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MenuItemTreeRegistryOptions
     Friend Shared Sub ProcessProject(ByVal strip As DevComponents.DotNetBar.SuperTabStrip, ByVal value As Global.System.Drawing.Font)
         strip.SelectedTabFont = value
     End Sub
-End Class
-Friend NotInheritable Class MenuItemType
-    Protected Friend Shared ReadOnly lastCaption As MenuItemType
-    Friend Shared Function ProcessProject(ByVal panel As DevComponents.DotNetBar.Metro.MetroTilePanel) As DevComponents.DotNetBar.SubItemsCollection
-        Return panel.Items
-    End Function
 End Class
 Friend NotInheritable Class MenuLoaderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As MenuLoaderSelectionSite
@@ -217,12 +127,6 @@ Friend NotInheritable Class MenuSerializer
     Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal value As Global.System.Drawing.Color)
         style.TextColor = value
     End Sub
-End Class
-Friend NotInheritable Class MenuServiceSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MenuServiceSelectionSite
-    Friend Shared Function ProcessProject(ByVal d1 As Decimal, ByVal d2 As Decimal) As Decimal
-        Return Decimal.Add(d1, d2)
-    End Function
 End Class
 Friend NotInheritable Class MenuSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MenuSettingsRegistryOptions

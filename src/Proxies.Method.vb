@@ -41,12 +41,6 @@ Friend NotInheritable Class MethodInfoRegistryOptions
         Return form.Input_Vignettas_Ambient_7
     End Function
 End Class
-Friend NotInheritable Class MethodList
-    Protected Friend Shared ReadOnly lastCaption As MethodList
-    Friend Shared Function ProcessProject(ByVal bytes As Byte()) As Global.System.Collections.BitArray
-        Return New Global.System.Collections.BitArray(bytes)
-    End Function
-End Class
 Friend NotInheritable Class MethodListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As MethodListSelectionSite
     Friend Shared Function ProcessProject(ByVal length As Integer) As Byte()
@@ -77,24 +71,6 @@ Friend NotInheritable Class MethodScope
         Return items.Add(item)
     End Function
 End Class
-Friend NotInheritable Class MethodSet
-    Protected Friend Shared ReadOnly lastCaption As MethodSet
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PS_7
-    End Function
-End Class
-Friend NotInheritable Class MethodSettings
-    Protected Friend Shared ReadOnly lastCaption As MethodSettings
-    Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form)
-        form.Hide()
-    End Sub
-End Class
-Friend NotInheritable Class MethodSettingsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MethodSettingsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
-        Return form.Input_Vignettas_Camp_5
-    End Function
-End Class
 Friend NotInheritable Class MethodSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MethodSiteRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
@@ -112,10 +88,4 @@ Friend NotInheritable Class MethodStreamRegistryOptions
     Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.PanelEx)
         form.RecentFilesButtonPanel = value
     End Sub
-End Class
-Friend NotInheritable Class MethodTreeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MethodTreeSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As Single()
-        Return New Single(length - 1) {}
-    End Function
 End Class

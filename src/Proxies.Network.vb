@@ -1,11 +1,5 @@
 ' Call proxies of the obfuscated files (one framework operation each).
 
-Friend NotInheritable Class NetworkAttribute
-    Protected Friend Shared ReadOnly lastCaption As NetworkAttribute
-    Friend Shared Sub ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal value As Global.System.Drawing.Image)
-        tree.BackgroundImage = value
-    End Sub
-End Class
 
 Friend NotInheritable Class NetworkDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As NetworkDesignerRegistryOptions
@@ -14,26 +8,8 @@ Friend NotInheritable Class NetworkDesignerRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class NetworkFactory
-    Protected Friend Shared ReadOnly lastCaption As NetworkFactory
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_PS_PL
-    End Function
-End Class
 
-Friend NotInheritable Class NetworkHelperRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As NetworkHelperRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal list As List(Of Single), ByVal index As Integer, ByVal value As Single)
-        list(index) = value
-    End Sub
-End Class
 
-Friend NotInheritable Class NetworkInfoRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As NetworkInfoRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As EditorOptions) As DevComponents.DotNetBar.Controls.SwitchButton
-        Return form.Control_Bool
-    End Function
-End Class
 
 Friend NotInheritable Class NetworkInvoker
     Protected Friend Shared ReadOnly lastCaption As NetworkInvoker
@@ -49,12 +25,6 @@ Friend NotInheritable Class NetworkLoader
     End Sub
 End Class
 
-Friend NotInheritable Class NetworkOptions
-    Protected Friend Shared ReadOnly lastCaption As NetworkOptions
-    Friend Shared Function ProcessProject(ByVal dictionary As SortedDictionary(Of String, DevComponents.AdvTree.Node)) As Integer
-        Return dictionary.Count
-    End Function
-End Class
 
 Friend NotInheritable Class NetworkQueue
     Protected Friend Shared ReadOnly lastCaption As NetworkQueue
@@ -125,23 +95,5 @@ Friend NotInheritable Class NetworkTable
     End Function
 End Class
 
-Friend NotInheritable Class NetworkTableRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As NetworkTableRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal list As List(Of MemoryType), ByVal item As MemoryType)
-        list.Add(item)
-    End Sub
-End Class
 
-Friend NotInheritable Class NetworkTableSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As NetworkTableSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 
-Friend NotInheritable Class NetworkTreeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As NetworkTreeSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return dictionary(key)
-    End Function
-End Class

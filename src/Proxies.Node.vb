@@ -28,12 +28,6 @@ Friend NotInheritable Class NodeConverterRegistryOptions
     End Sub
 End Class
 
-Friend NotInheritable Class NodeEditorRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As NodeEditorRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree1
-    End Function
-End Class
 
 Friend NotInheritable Class NodeEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As NodeEventArgsRegistryOptions
@@ -42,12 +36,6 @@ Friend NotInheritable Class NodeEventArgsRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class NodeEventArgsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As NodeEventArgsSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 
 Friend NotInheritable Class NodeFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As NodeFactoryRegistryOptions
@@ -56,19 +44,7 @@ Friend NotInheritable Class NodeFactoryRegistryOptions
     End Sub
 End Class
 
-Friend NotInheritable Class NodeHelperRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As NodeHelperRegistryOptions
-    Friend Shared Function ProcessProject(ByVal enumerator As List(Of PaneLoader).Enumerator) As PaneLoader
-        Return enumerator.Current
-    End Function
-End Class
 
-Friend NotInheritable Class NodeInfo
-    Protected Friend Shared ReadOnly lastCaption As NodeInfo
-    Friend Shared Function ProcessProject(ByVal value As Date) As Integer
-        Return value.Day
-    End Function
-End Class
 
 Friend NotInheritable Class NodeInvoker
     Protected Friend Shared ReadOnly lastCaption As NodeInvoker
@@ -84,12 +60,6 @@ Friend NotInheritable Class NodeInvokerRegistryOptions
     End Sub
 End Class
 
-Friend NotInheritable Class NodeLoaderRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As NodeLoaderRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.DotNetBar.Controls.DataGridViewX
-        Return form.DataGridView_Activities
-    End Function
-End Class
 
 Friend NotInheritable Class NodeManager
     Protected Friend Shared ReadOnly lastCaption As NodeManager
@@ -105,12 +75,6 @@ Friend NotInheritable Class NodeManagerRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class NodeOptions
-    Protected Friend Shared ReadOnly lastCaption As NodeOptions
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As Global.System.Windows.Forms.NumericUpDown
-        Return form.Input_More_1
-    End Function
-End Class
 
 Friend NotInheritable Class NodeSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As NodeSetRegistryOptions
@@ -161,9 +125,3 @@ Friend NotInheritable Class NodeTree
     End Function
 End Class
 
-Friend NotInheritable Class NodeType
-    Protected Friend Shared ReadOnly lastCaption As NodeType
-    Friend Shared Sub ProcessProject(ByVal switchButton As DevComponents.DotNetBar.Controls.SwitchButton, ByVal value As String)
-        switchButton.OnText = value
-    End Sub
-End Class

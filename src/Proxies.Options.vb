@@ -7,12 +7,6 @@ Friend NotInheritable Class OptionsDesigner
     End Function
 End Class
 
-Friend NotInheritable Class OptionsDesignerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As OptionsDesignerSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 
 Friend NotInheritable Class OptionsDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As OptionsDictionaryRegistryOptions
@@ -84,12 +78,6 @@ Friend NotInheritable Class OptionsService
     End Sub
 End Class
 
-Friend NotInheritable Class OptionsSettings
-    Protected Friend Shared ReadOnly lastCaption As OptionsSettings
-    Friend Shared Function ProcessProject(ByVal first As Global.System.DateTime, ByVal second As Global.System.DateTime) As Integer
-        Return Global.System.DateTime.Compare(first, second)
-    End Function
-End Class
 
 Friend NotInheritable Class OptionsSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As OptionsSettingsRegistryOptions

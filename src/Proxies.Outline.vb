@@ -29,34 +29,16 @@ Friend NotInheritable Class OutlineEventArgs
         form.SuperTabItem2 = value
     End Sub
 End Class
-Friend NotInheritable Class OutlineInfo
-    Protected Friend Shared ReadOnly lastCaption As OutlineInfo
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_More_2
-    End Function
-End Class
 Friend NotInheritable Class OutlineInvoker
     Protected Friend Shared ReadOnly lastCaption As OutlineInvoker
     Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Global.System.Drawing.Size)
         control.MinimumSize = value
     End Sub
 End Class
-Friend NotInheritable Class OutlineManagerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As OutlineManagerSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As Integer
-        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(value)
-    End Function
-End Class
 Friend NotInheritable Class OutlineProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As OutlineProviderRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX52
-    End Function
-End Class
-Friend NotInheritable Class OutlineQueueSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As OutlineQueueSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As DevComponents.DotNetBar.Metro.MetroTileItem
-        Return DirectCast(value, DevComponents.DotNetBar.Metro.MetroTileItem)
     End Function
 End Class
 Friend NotInheritable Class OutlineRegistryOptions
@@ -89,27 +71,9 @@ Friend NotInheritable Class OutlineSetSelectionSite
         Return New UInteger(length - 1)() {}
     End Function
 End Class
-Friend NotInheritable Class OutlineSite
-    Protected Friend Shared ReadOnly lastCaption As OutlineSite
-    Friend Shared Function ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem) As Boolean
-        Return tile.Checked
-    End Function
-End Class
-Friend NotInheritable Class OutlineSiteRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As OutlineSiteRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
-        Return form.Input_Beats_Track_3
-    End Function
-End Class
 Friend NotInheritable Class OutlineStream
     Protected Friend Shared ReadOnly lastCaption As OutlineStream
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabControl
         Return form.SuperTabControl2
-    End Function
-End Class
-Friend NotInheritable Class OutlineStreamRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As OutlineStreamRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue)) As Integer
-        Return dictionary.Count
     End Function
 End Class

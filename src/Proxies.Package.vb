@@ -17,12 +17,6 @@ Friend NotInheritable Class PackageConverterRegistryOptions
         Return form.SuperTabItem_ReginalCharacters
     End Function
 End Class
-Friend NotInheritable Class PackageDictionarySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PackageDictionarySelectionSite
-    Friend Shared Function ProcessProject(ByVal account As RegistryQueue.AccountInfo) As String
-        Return account.UserId
-    End Function
-End Class
 Friend NotInheritable Class PackageInvoker
     Protected Friend Shared ReadOnly lastCaption As PackageInvoker
     Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal transform As Global.System.Security.Cryptography.ICryptoTransform, ByVal mode As Global.System.Security.Cryptography.CryptoStreamMode) As Global.System.Security.Cryptography.CryptoStream
@@ -81,17 +75,5 @@ Friend NotInheritable Class PackageSite
     Protected Friend Shared ReadOnly lastCaption As PackageSite
     Friend Shared Sub ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView, ByVal value As Global.System.Windows.Forms.DataGridViewCellStyle)
         dataGridView.DefaultCellStyle = value
-    End Sub
-End Class
-Friend NotInheritable Class PackageStack
-    Protected Friend Shared ReadOnly lastCaption As PackageStack
-    Friend Shared Function ProcessProject(ByVal node As DevComponents.AdvTree.Node) As Integer
-        Return node.Index
-    End Function
-End Class
-Friend NotInheritable Class PackageTypeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As PackageTypeRegistryOptions
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
     End Sub
 End Class

@@ -42,12 +42,6 @@ Friend NotInheritable Class PcitureEventArgs
     End Function
 End Class
 
-Friend NotInheritable Class PcitureInfoRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As PcitureInfoRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Compendium
-    End Function
-End Class
 
 Friend NotInheritable Class PcitureLoader
     Protected Friend Shared ReadOnly lastCaption As PcitureLoader
@@ -56,12 +50,6 @@ Friend NotInheritable Class PcitureLoader
     End Sub
 End Class
 
-Friend NotInheritable Class PcitureOptionsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As PcitureOptionsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
-        Return form.TabItem_Fish
-    End Function
-End Class
 
 Friend NotInheritable Class PcitureQueue
     Protected Friend Shared ReadOnly lastCaption As PcitureQueue
@@ -70,19 +58,7 @@ Friend NotInheritable Class PcitureQueue
     End Function
 End Class
 
-Friend NotInheritable Class PcitureQueueRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As PcitureQueueRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As List(Of MemoryType), ByVal index As Integer) As MemoryType
-        Return list(index)
-    End Function
-End Class
 
-Friend NotInheritable Class PcitureQueueSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PcitureQueueSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 
 Friend NotInheritable Class PcitureScope
     Protected Friend Shared ReadOnly lastCaption As PcitureScope
@@ -140,9 +116,3 @@ Friend NotInheritable Class PcitureType
     End Function
 End Class
 
-Friend NotInheritable Class PcitureTypeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PcitureTypeSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class

@@ -35,26 +35,8 @@ Friend NotInheritable Class PluginEditor
     End Sub
 End Class
 
-Friend NotInheritable Class PluginEditorSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PluginEditorSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As PaneLoader
-        Return TryCast(value, PaneLoader)
-    End Function
-End Class
 
-Friend NotInheritable Class PluginEventArgsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PluginEventArgsSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return table(key)
-    End Function
-End Class
 
-Friend NotInheritable Class PluginFactory
-    Protected Friend Shared ReadOnly lastCaption As PluginFactory
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.IntegerInput1
-    End Function
-End Class
 
 Friend NotInheritable Class PluginList
     Protected Friend Shared ReadOnly lastCaption As PluginList
@@ -63,19 +45,7 @@ Friend NotInheritable Class PluginList
     End Function
 End Class
 
-Friend NotInheritable Class PluginLoaderSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PluginLoaderSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return table.ContainsKey(key)
-    End Function
-End Class
 
-Friend NotInheritable Class PluginProvider
-    Protected Friend Shared ReadOnly lastCaption As PluginProvider
-    Friend Shared Function ProcessProject(ByVal value As String) As Single
-        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToSingle(value)
-    End Function
-End Class
 
 Friend NotInheritable Class PluginSerializer
     Protected Friend Shared ReadOnly lastCaption As PluginSerializer
@@ -84,19 +54,7 @@ Friend NotInheritable Class PluginSerializer
     End Function
 End Class
 
-Friend NotInheritable Class PluginSettingsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As PluginSettingsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Robberies_Bank
-    End Function
-End Class
 
-Friend NotInheritable Class PluginSiteRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As PluginSiteRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_BountyHunting
-    End Function
-End Class
 
 Friend NotInheritable Class PluginStream
     Protected Friend Shared ReadOnly lastCaption As PluginStream

@@ -1,16 +1,4 @@
 ' Call proxies of the obfuscated files (one framework operation each).
-Friend NotInheritable Class ProcessAttribute
-    Protected Friend Shared ReadOnly lastCaption As ProcessAttribute
-    Friend Shared Function ProcessProject(ByVal worker As Global.System.ComponentModel.BackgroundWorker) As Boolean
-        Return worker.IsBusy
-    End Function
-End Class
-Friend NotInheritable Class ProcessCollectionRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ProcessCollectionRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
-        Return form.TabItem_Weapons
-    End Function
-End Class
 Friend NotInheritable Class ProcessConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProcessConverterRegistryOptions
     Friend Shared Sub ProcessProject(ByVal form As PathEditor, ByVal value As DevComponents.DotNetBar.ButtonX)
@@ -41,12 +29,6 @@ Friend NotInheritable Class ProcessListSelectionSite
         Return dictionary.ContainsKey(key)
     End Function
 End Class
-Friend NotInheritable Class ProcessLoaderRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ProcessLoaderRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 Friend NotInheritable Class ProcessOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProcessOptionsRegistryOptions
     Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer, ByVal length As Integer) As String
@@ -57,12 +39,6 @@ Friend NotInheritable Class ProcessProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProcessProviderRegistryOptions
     Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
         Return list(index)
-    End Function
-End Class
-Friend NotInheritable Class ProcessQueueRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ProcessQueueRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return dictionary(key)
     End Function
 End Class
 Friend NotInheritable Class ProcessSelectionSite

@@ -7,18 +7,6 @@ Friend NotInheritable Class ResourceCollection
     End Sub
 End Class
 
-Friend NotInheritable Class ResourceConverter
-    Protected Friend Shared ReadOnly lastCaption As ResourceConverter
-    Friend Shared Function ProcessProject(ByVal enumerator As Global.System.Collections.IEnumerator) As Boolean
-        Return enumerator.MoveNext()
-    End Function
-    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As Boolean
-        Return enumerator.MoveNext()
-    End Function
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByRef enumerator As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).Enumerator) As Boolean
-        Return enumerator.MoveNext()
-    End Function
-End Class
 
 Friend NotInheritable Class ResourceEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ResourceEditorRegistryOptions
@@ -76,12 +64,6 @@ Friend NotInheritable Class ResourceProvider
     End Sub
 End Class
 
-Friend NotInheritable Class ResourceQueueSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ResourceQueueSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 
 Friend NotInheritable Class ResourceResolverRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ResourceResolverRegistryOptions
@@ -90,12 +72,6 @@ Friend NotInheritable Class ResourceResolverRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class ResourceScopeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ResourceScopeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabStrip
-        Return form.TabStrip
-    End Function
-End Class
 
 Friend NotInheritable Class ResourceSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ResourceSerializerRegistryOptions

@@ -11,28 +11,10 @@ Friend NotInheritable Class SelectionAttributeRegistryOptions
         form.SearchButton = value
     End Sub
 End Class
-Friend NotInheritable Class SelectionContextRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As SelectionContextRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Global.System.TimeSpan) As Integer
-        Return value.Seconds
-    End Function
-End Class
-Friend NotInheritable Class SelectionDesignerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As SelectionDesignerSelectionSite
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
-End Class
 Friend NotInheritable Class SelectionFactory
     Protected Friend Shared ReadOnly lastCaption As SelectionFactory
     Friend Shared Function ProcessProject(ByVal comboBox As Global.System.Windows.Forms.ComboBox) As Object
         Return comboBox.SelectedItem
-    End Function
-End Class
-Friend NotInheritable Class SelectionHelperSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As SelectionHelperSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
     End Function
 End Class
 Friend NotInheritable Class SelectionLayout
@@ -57,12 +39,6 @@ Friend NotInheritable Class SelectionOptions
     Protected Friend Shared ReadOnly lastCaption As SelectionOptions
     Friend Shared Function ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView) As Global.System.Windows.Forms.DataGridViewRowCollection
         Return dataGridView.Rows
-    End Function
-End Class
-Friend NotInheritable Class SelectionRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As SelectionRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As DeviceProvider) As DevComponents.DotNetBar.LabelX
-        Return form.NoSavesFoundLabel
     End Function
 End Class
 Friend NotInheritable Class SelectionServiceRegistryOptions

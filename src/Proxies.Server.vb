@@ -29,30 +29,6 @@ Friend NotInheritable Class ServerInfo
         control.BringToFront()
     End Sub
 End Class
-Friend NotInheritable Class ServerInfoRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ServerInfoRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.DoubleInput
-        Return form.Input_Vignettas_Ambient_16
-    End Function
-End Class
-Friend NotInheritable Class ServerInvokerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ServerInvokerSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return dictionary(key)
-    End Function
-End Class
-Friend NotInheritable Class ServerLayout
-    Protected Friend Shared ReadOnly lastCaption As ServerLayout
-    Friend Shared Sub ProcessProject(ByVal worker As Global.System.ComponentModel.BackgroundWorker)
-        worker.RunWorkerAsync()
-    End Sub
-End Class
-Friend NotInheritable Class ServerLoaderRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ServerLoaderRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
-    End Function
-End Class
 Friend NotInheritable Class ServerManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ServerManagerRegistryOptions
     Friend Shared Function ProcessProject() As Global.System.Random
@@ -85,18 +61,6 @@ Friend NotInheritable Class ServerSerializerRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX55
     End Function
-End Class
-Friend NotInheritable Class ServerSettingsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ServerSettingsSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As PaneLoader
-        Return DirectCast(value, PaneLoader)
-    End Function
-End Class
-Friend NotInheritable Class ServerStream
-    Protected Friend Shared ReadOnly lastCaption As ServerStream
-    Friend Shared Sub ProcessProject(ByVal dialog As Global.System.Windows.Forms.SaveFileDialog, ByVal filter As String)
-        dialog.Filter = filter
-    End Sub
 End Class
 Friend NotInheritable Class ServerType
     Protected Friend Shared ReadOnly lastCaption As ServerType

@@ -5,42 +5,6 @@ Friend NotInheritable Class SymbolAttribute
         Return form.SuperTabItem12
     End Function
 End Class
-Friend NotInheritable Class SymbolAttributeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As SymbolAttributeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of MemoryType)) As Integer
-        Return list.Count
-    End Function
-End Class
-Friend NotInheritable Class SymbolAttributeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As SymbolAttributeSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
-Friend NotInheritable Class SymbolDictionary
-    Protected Friend Shared ReadOnly lastCaption As SymbolDictionary
-    Friend Shared Function ProcessProject(ByVal computer As Global.Microsoft.VisualBasic.Devices.Computer) As Global.Microsoft.VisualBasic.MyServices.FileSystemProxy
-        Return computer.FileSystem
-    End Function
-End Class
-Friend NotInheritable Class SymbolEditor
-    Protected Friend Shared ReadOnly lastCaption As SymbolEditor
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PS_4
-    End Function
-End Class
-Friend NotInheritable Class SymbolEventArgsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As SymbolEventArgsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As RegistryQueue) As DevComponents.DotNetBar.PanelEx
-        Return form.Panel_Host
-    End Function
-End Class
-Friend NotInheritable Class SymbolEventArgsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As SymbolEventArgsSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.ButtonX
-        Return form.LikeButton
-    End Function
-End Class
 Friend NotInheritable Class SymbolLayout
     Protected Friend Shared ReadOnly lastCaption As SymbolLayout
     Friend Shared Function ProcessProject(ByVal reader As Global.System.IO.BinaryReader, ByVal buffer As Byte(), ByVal index As Integer, ByVal count As Integer) As Integer

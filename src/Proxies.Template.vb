@@ -11,22 +11,10 @@ Friend NotInheritable Class TemplateAttributeSelectionSite
         dictionary.Clear()
     End Sub
 End Class
-Friend NotInheritable Class TemplateDictionary
-    Protected Friend Shared ReadOnly lastCaption As TemplateDictionary
-    Friend Shared Function ProcessProject() As String
-        Return Global.System.Windows.Forms.Application.ProductVersion
-    End Function
-End Class
 Friend NotInheritable Class TemplateDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As TemplateDictionaryRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX97
-    End Function
-End Class
-Friend NotInheritable Class TemplateEventArgsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As TemplateEventArgsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Object) As String
-        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToString(value)
     End Function
 End Class
 Friend NotInheritable Class TemplateFactorySelectionSite
@@ -39,12 +27,6 @@ Friend NotInheritable Class TemplateHelper
     Protected Friend Shared ReadOnly lastCaption As TemplateHelper
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.AdvTree
         Return form.AdvTree_Purchases
-    End Function
-End Class
-Friend NotInheritable Class TemplateHelperSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As TemplateHelperSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
     End Function
 End Class
 Friend NotInheritable Class TemplateInfoRegistryOptions
@@ -87,12 +69,6 @@ Friend NotInheritable Class TemplateScope
     Protected Friend Shared ReadOnly lastCaption As TemplateScope
     Friend Shared Function ProcessProject(ByVal value As String, ByVal suffix As String) As Boolean
         Return value.EndsWith(suffix)
-    End Function
-End Class
-Friend NotInheritable Class TemplateSite
-    Protected Friend Shared ReadOnly lastCaption As TemplateSite
-    Friend Shared Function ProcessProject(ByVal value As Date) As Long
-        Return value.Ticks
     End Function
 End Class
 Friend NotInheritable Class TemplateSiteRegistryOptions

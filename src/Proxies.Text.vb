@@ -17,22 +17,10 @@ Friend NotInheritable Class TextFileDesignerSelectionSite
         Return form.SuperTabItem_Saddlebags
     End Function
 End Class
-Friend NotInheritable Class TextFileDictionarySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As TextFileDictionarySelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 Friend NotInheritable Class TextFileEditorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As TextFileEditorSelectionSite
     Friend Shared Function ProcessProject() As Global.System.Text.Encoding
         Return Global.System.Text.Encoding.BigEndianUnicode
-    End Function
-End Class
-Friend NotInheritable Class TextFileFactoryRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As TextFileFactoryRegistryOptions
-    Friend Shared Function ProcessProject(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of String, Global.System.Collections.Generic.List(Of DevComponents.AdvTree.Node)), ByVal key As String) As Global.System.Collections.Generic.List(Of DevComponents.AdvTree.Node)
-        Return dictionary(key)
     End Function
 End Class
 Friend NotInheritable Class TextFileHelperRegistryOptions
@@ -83,12 +71,6 @@ Friend NotInheritable Class TextFileSettings
         Return form.SuperTabControlPanel4
     End Function
 End Class
-Friend NotInheritable Class TextFileSettingsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As TextFileSettingsSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 Friend NotInheritable Class TextFileSite
     Protected Friend Shared ReadOnly lastCaption As TextFileSite
     Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal value As DevComponents.DotNetBar.eCornerType)
@@ -105,11 +87,5 @@ Friend NotInheritable Class TextFileToken
     Protected Friend Shared ReadOnly lastCaption As TextFileToken
     Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Object
         Return control.Tag
-    End Function
-End Class
-Friend NotInheritable Class TextFileTokenSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As TextFileTokenSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As UInteger
-        Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToUInteger(value)
     End Function
 End Class

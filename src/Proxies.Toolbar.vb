@@ -49,12 +49,6 @@ Friend NotInheritable Class ToolbarInvoker
     End Sub
 End Class
 
-Friend NotInheritable Class ToolbarInvokerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ToolbarInvokerSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 
 Friend NotInheritable Class ToolbarLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ToolbarLayoutRegistryOptions
@@ -84,12 +78,6 @@ Friend NotInheritable Class ToolbarScope
     End Sub
 End Class
 
-Friend NotInheritable Class ToolbarStack
-    Protected Friend Shared ReadOnly lastCaption As ToolbarStack
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.DotNetBar.Controls.ComboBoxEx
-        Return form.ComboBox_OutfitSelect
-    End Function
-End Class
 
 Friend NotInheritable Class ToolbarTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ToolbarTokenRegistryOptions

@@ -5,12 +5,6 @@ Friend NotInheritable Class ToolboxCollection
         Return New Global.System.IO.MemoryStream()
     End Function
 End Class
-Friend NotInheritable Class ToolboxConverter
-    Protected Friend Shared ReadOnly lastCaption As ToolboxConverter
-    Friend Shared Sub ProcessProject(ByVal info As DevComponents.DotNetBar.SuperTooltipInfo, ByVal value As Global.System.Drawing.Image)
-        info.BodyImage = value
-    End Sub
-End Class
 Friend NotInheritable Class ToolboxConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ToolboxConverterRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
@@ -40,18 +34,6 @@ Friend NotInheritable Class ToolboxFactory
     Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal value As Global.System.Drawing.Color)
         style.BorderColor2 = value
     End Sub
-End Class
-Friend NotInheritable Class ToolboxInfo
-    Protected Friend Shared ReadOnly lastCaption As ToolboxInfo
-    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Integer
-        Return control.Width
-    End Function
-End Class
-Friend NotInheritable Class ToolboxInfoRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ToolboxInfoRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.DoubleInput
-        Return form.Input_Vignettas_Ambient_14
-    End Function
 End Class
 Friend NotInheritable Class ToolboxInvokerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ToolboxInvokerRegistryOptions

@@ -1,20 +1,8 @@
 ' Call proxies of the obfuscated files (one framework operation each).
-Friend NotInheritable Class TreeNodeContext
-    Protected Friend Shared ReadOnly lastCaption As TreeNodeContext
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 Friend NotInheritable Class TreeNodeConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As TreeNodeConverterRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As EmulatorSite) As Global.System.Windows.Forms.PictureBox
         Return form.PictureBox
-    End Function
-End Class
-Friend NotInheritable Class TreeNodeDesignerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As TreeNodeDesignerSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue)) As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).ValueCollection
-        Return dictionary.Values
     End Function
 End Class
 Friend NotInheritable Class TreeNodeFactoryRegistryOptions
@@ -39,12 +27,6 @@ Friend NotInheritable Class TreeNodeManagerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As TreeNodeManagerSelectionSite
     Friend Shared Function ProcessProject(ByVal items As Global.System.Collections.IEnumerable) As Global.System.Collections.IEnumerator
         Return items.GetEnumerator()
-    End Function
-End Class
-Friend NotInheritable Class TreeNodeQueue
-    Protected Friend Shared ReadOnly lastCaption As TreeNodeQueue
-    Friend Shared Function ProcessProject(ByVal item As ResourceTree) As DevComponents.DotNetBar.LabelX
-        Return item.NameLabel
     End Function
 End Class
 Friend NotInheritable Class TreeNodeSerializerSelectionSite
@@ -80,22 +62,10 @@ Friend NotInheritable Class TreeNodeStackRegistryOptions
         Return form.LabelX110
     End Function
 End Class
-Friend NotInheritable Class TreeNodeTable
-    Protected Friend Shared ReadOnly lastCaption As TreeNodeTable
-    Friend Shared Sub ProcessProject(ByVal bits As Global.System.Collections.BitArray, ByVal index As Integer, ByVal value As Boolean)
-        bits.Set(index, value)
-    End Sub
-End Class
 Friend NotInheritable Class TreeNodeTokenRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As TreeNodeTokenRegistryOptions
     Friend Shared Function ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.HashAlgorithm, ByVal data As Byte()) As Byte()
         Return algorithm.ComputeHash(data)
-    End Function
-End Class
-Friend NotInheritable Class TreeNodeTreeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As TreeNodeTreeRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
     End Function
 End Class
 Friend NotInheritable Class TreeNodeType

@@ -1,10 +1,4 @@
 ' Call proxies of the obfuscated files (one framework operation each).
-Friend NotInheritable Class Vector
-    Protected Friend Shared ReadOnly lastCaption As Vector
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_PW_3
-    End Function
-End Class
 Friend NotInheritable Class VectorCollection
     Protected Friend Shared ReadOnly lastCaption As VectorCollection
     Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.AdvTree)
@@ -17,12 +11,6 @@ Friend NotInheritable Class VectorDictionary
         style.WrapMode = value
     End Sub
 End Class
-Friend NotInheritable Class VectorFactorySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As VectorFactorySelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
-        list.Clear()
-    End Sub
-End Class
 Friend NotInheritable Class VectorInvoker
     Protected Friend Shared ReadOnly lastCaption As VectorInvoker
     Friend Shared Function ProcessProject(ByVal pictureBox As Global.System.Windows.Forms.PictureBox) As Global.System.Drawing.Image
@@ -33,18 +21,6 @@ Friend NotInheritable Class VectorLayout
     Protected Friend Shared ReadOnly lastCaption As VectorLayout
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.PanelEx
         Return form.PanelMain
-    End Function
-End Class
-Friend NotInheritable Class VectorLayoutRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As VectorLayoutRegistryOptions
-    Friend Shared Function ProcessProject(ByVal folder As Global.System.Environment.SpecialFolder) As String
-        Return Global.System.Environment.GetFolderPath(folder)
-    End Function
-End Class
-Friend NotInheritable Class VectorLayoutSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As VectorLayoutSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
     End Function
 End Class
 Friend NotInheritable Class VectorProvider
@@ -82,10 +58,4 @@ Friend NotInheritable Class VectorStreamRegistryOptions
     Friend Shared Sub ProcessProject(ByVal value As DevComponents.DotNetBar.eToastGlowColor)
         DevComponents.DotNetBar.ToastNotification.DefaultToastGlowColor = value
     End Sub
-End Class
-Friend NotInheritable Class VectorTypeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As VectorTypeSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
-        Return list.ToArray()
-    End Function
 End Class

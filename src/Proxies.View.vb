@@ -63,19 +63,7 @@ Friend NotInheritable Class ViewInvokerRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class ViewLoaderRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ViewLoaderRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As List(Of ResourceTree)) As Integer
-        Return list.Count
-    End Function
-End Class
 
-Friend NotInheritable Class ViewProvider
-    Protected Friend Shared ReadOnly lastCaption As ViewProvider
-    Friend Shared Sub ProcessProject(ByVal nodes As DevComponents.AdvTree.NodeCollection, ByVal node As DevComponents.AdvTree.Node)
-        nodes.Add(node)
-    End Sub
-End Class
 
 Friend NotInheritable Class ViewScope
     Protected Friend Shared ReadOnly lastCaption As ViewScope
@@ -84,12 +72,6 @@ Friend NotInheritable Class ViewScope
     End Function
 End Class
 
-Friend NotInheritable Class ViewSerializer
-    Protected Friend Shared ReadOnly lastCaption As ViewSerializer
-    Friend Shared Function ProcessProject(ByVal list As List(Of Emulator.PathSerializer.MethodProvider.ResourceTable), ByVal index As Integer) As Emulator.PathSerializer.MethodProvider.ResourceTable
-        Return list(index)
-    End Function
-End Class
 
 Friend NotInheritable Class ViewSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ViewSetRegistryOptions

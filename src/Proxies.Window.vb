@@ -11,12 +11,6 @@ Friend NotInheritable Class WindowList
         Return form.AdvTree_ActiveCampStates
     End Function
 End Class
-Friend NotInheritable Class WindowListSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As WindowListSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 Friend NotInheritable Class WindowLoader
     Protected Friend Shared ReadOnly lastCaption As WindowLoader
     Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.AdvTree.AdvTree)
@@ -27,12 +21,6 @@ Friend NotInheritable Class WindowManager
     Protected Friend Shared ReadOnly lastCaption As WindowManager
     Friend Shared Function ProcessProject(ByVal type As Global.System.Type) As Global.System.ComponentModel.ComponentResourceManager
         Return New Global.System.ComponentModel.ComponentResourceManager(type)
-    End Function
-End Class
-Friend NotInheritable Class WindowOptionsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As WindowOptionsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Decimal) As ULong
-        Return Global.System.Convert.ToUInt64(value)
     End Function
 End Class
 Friend NotInheritable Class WindowQueueRegistryOptions
@@ -47,12 +35,6 @@ Friend NotInheritable Class WindowSetSelectionSite
         Return form.Label_DLC
     End Function
 End Class
-Friend NotInheritable Class WindowSettings
-    Protected Friend Shared ReadOnly lastCaption As WindowSettings
-    Friend Shared Function ProcessProject(ByVal fileSystem As Global.Microsoft.VisualBasic.MyServices.FileSystemProxy) As String
-        Return fileSystem.CurrentDirectory
-    End Function
-End Class
 Friend NotInheritable Class WindowTable
     Protected Friend Shared ReadOnly lastCaption As WindowTable
     Friend Shared Function ProcessProject(Of TKey, TValue)(ByRef enumerator As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue).Enumerator) As Global.System.Collections.Generic.KeyValuePair(Of TKey, TValue)
@@ -63,12 +45,6 @@ Friend NotInheritable Class WindowTableRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As WindowTableRegistryOptions
     Friend Shared Function ProcessProject() As Global.System.Text.Encoding
         Return Global.System.Text.Encoding.UTF8
-    End Function
-End Class
-Friend NotInheritable Class WindowTree
-    Protected Friend Shared ReadOnly lastCaption As WindowTree
-    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As T
-        Return enumerator.Current
     End Function
 End Class
 Friend NotInheritable Class WindowType

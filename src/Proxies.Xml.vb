@@ -35,12 +35,6 @@ Friend NotInheritable Class XmlFileHelper
         box.SizeMode = value
     End Sub
 End Class
-Friend NotInheritable Class XmlFileInfoSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As XmlFileInfoSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 Friend NotInheritable Class XmlFileInvoker
     Protected Friend Shared ReadOnly lastCaption As XmlFileInvoker
     Friend Shared Sub ProcessProject(ByVal button As DevComponents.DotNetBar.ButtonX, ByVal value As Global.System.Drawing.Color)
@@ -57,12 +51,6 @@ Friend NotInheritable Class XmlFileListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As XmlFileListRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX36
-    End Function
-End Class
-Friend NotInheritable Class XmlFileManager
-    Protected Friend Shared ReadOnly lastCaption As XmlFileManager
-    Friend Shared Function ProcessProject(ByVal value As Date) As String
-        Return value.ToString()
     End Function
 End Class
 Friend NotInheritable Class XmlFileManagerRegistryOptions

@@ -65,9 +65,6 @@ End Class
 
 Friend NotInheritable Class QueueDictionary
     Protected Friend Shared ReadOnly lastCaption As QueueDictionary
-    Friend Shared Function ProcessProject(ByVal bits As Global.System.Collections.BitArray, ByVal index As Integer) As Boolean
-        Return bits.Get(index)
-    End Function
 End Class
 
 Friend NotInheritable Class QueueDictionaryRegistryOptions
@@ -76,9 +73,6 @@ End Class
 
 Friend NotInheritable Class QueueDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As QueueDictionarySelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 
 ''' <summary>
@@ -102,9 +96,6 @@ End Class
 
 Friend NotInheritable Class QueueEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueEventArgsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As IconContext) As DevComponents.DotNetBar.SuperTabItem
-        Return form.TabItem_Plants
-    End Function
 End Class
 
 Friend NotInheritable Class QueueFactory
@@ -224,9 +215,6 @@ End Class
 
 Friend NotInheritable Class QueueProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As QueueProviderRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.IList, ByVal index As Integer) As Object
-        Return list(index)
-    End Function
 End Class
 
 Friend NotInheritable Class QueueProviderSelectionSite
@@ -263,9 +251,6 @@ End Class
 
 Friend NotInheritable Class QueueScope
     Protected Friend Shared ReadOnly lastCaption As QueueScope
-    Friend Shared Function ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem) As DevComponents.DotNetBar.ElementStyle
-        Return tile.TileStyle
-    End Function
 End Class
 
 Friend NotInheritable Class QueueScopeRegistryOptions
@@ -386,9 +371,6 @@ Friend NotInheritable Class QueueToken
     ''' and Is compares them as equal.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As QueueToken
-    Friend Shared Sub ProcessProject(ByVal source As Global.System.Array, ByVal sourceIndex As Integer, ByVal destination As Global.System.Array, ByVal destinationIndex As Integer, ByVal length As Integer)
-        Global.System.Array.Copy(source, sourceIndex, destination, destinationIndex, length)
-    End Sub
 End Class
 
 Friend NotInheritable Class QueueTokenRegistryOptions

@@ -88,9 +88,6 @@ End Class
 
 Friend NotInheritable Class ReferenceHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ReferenceHelperRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control)
-        control.Refresh()
-    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceInfo
@@ -107,9 +104,6 @@ End Class
 
 Friend NotInheritable Class ReferenceInvoker
     Protected Friend Shared ReadOnly lastCaption As ReferenceInvoker
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.ICollection) As Integer
-        Return list.Count
-    End Function
 End Class
 
 Friend NotInheritable Class ReferenceInvokerRegistryOptions
@@ -260,9 +254,6 @@ End Class
 
 Friend NotInheritable Class ReferenceStream
     Protected Friend Shared ReadOnly lastCaption As ReferenceStream
-    Friend Shared Function ProcessProject(ByVal tile As DevComponents.DotNetBar.Metro.MetroTileItem) As String
-        Return tile.Text
-    End Function
 End Class
 
 Friend NotInheritable Class ReferenceStreamRegistryOptions
@@ -274,9 +265,6 @@ Friend NotInheritable Class ReferenceTable
     ''' ReferenceTable is NotInheritable, so a value stored here is never a subtype.
     ''' </summary>
     Friend Shared ReadOnly lastCaption As ReferenceTable
-    Friend Shared Function ProcessProject() As DevComponents.AdvTree.Node
-        Return New DevComponents.AdvTree.Node()
-    End Function
 End Class
 
 Friend NotInheritable Class ReferenceTableRegistryOptions

@@ -16,9 +16,6 @@ End Class
 
 Friend NotInheritable Class ReferenceContextSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ReferenceContextSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceConverter
@@ -67,9 +64,6 @@ End Class
 
 Friend NotInheritable Class ReferenceLayoutSelectionSite
     Friend Shared ReadOnly lastCaption As ReferenceLayoutSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByRef enumerator As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).Enumerator) As Boolean
-        Return enumerator.MoveNext()
-    End Function
 End Class
 
 Friend NotInheritable Class ReferenceListSelectionSite

@@ -38,9 +38,6 @@ End Class
 
 Friend NotInheritable Class EmulatorAttribute
     Protected Friend Shared ReadOnly lastCaption As EmulatorAttribute
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 
 Friend NotInheritable Class EmulatorCollection
@@ -61,9 +58,6 @@ End Class
 
 Friend NotInheritable Class EmulatorEventArgs
     Protected Friend Shared ReadOnly lastCaption As EmulatorEventArgs
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.LabelX
-        Return form.Label_ProgressBack
-    End Function
 End Class
 
 Friend NotInheritable Class EmulatorFactory
@@ -122,9 +116,6 @@ End Class
 
 Friend NotInheritable Class EmulatorSettings
     Protected Friend Shared ReadOnly lastCaption As EmulatorSettings
-    Friend Shared Function ProcessProject(ByVal node As DevComponents.AdvTree.Node) As Object
-        Return node.Tag
-    End Function
 End Class
 
 Friend NotInheritable Class EmulatorStack
@@ -136,9 +127,6 @@ End Class
 
 Friend NotInheritable Class EmulatorTable
     Protected Friend Shared ReadOnly lastCaption As EmulatorTable
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.DotNetBar.Controls.ComboBoxEx
-        Return form.ComboBox_Items
-    End Function
 End Class
 
 Friend NotInheritable Class EmulatorToken
@@ -169,9 +157,6 @@ End Class
 
 Friend NotInheritable Class FileConverter
     Protected Friend Shared ReadOnly lastCaption As FileConverter
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As TValue
-        Return table(key)
-    End Function
 End Class
 
 Friend NotInheritable Class FileDictionary
@@ -192,9 +177,6 @@ End Class
 
 Friend NotInheritable Class FileHelper
     Protected Friend Shared ReadOnly lastCaption As FileHelper
-    Friend Shared Function ProcessProject(ByVal items As Global.System.Collections.IEnumerable) As Global.System.Collections.IEnumerator
-        Return items.GetEnumerator()
-    End Function
 End Class
 
 Friend NotInheritable Class FileInfo
@@ -203,16 +185,10 @@ End Class
 
 Friend NotInheritable Class FileInvoker
     Protected Friend Shared ReadOnly lastCaption As FileInvoker
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return table.ContainsKey(key)
-    End Function
 End Class
 
 Friend NotInheritable Class FileLayout
     Protected Friend Shared ReadOnly lastCaption As FileLayout
-    Friend Shared Function ProcessProject(ByVal form As ClientScope) As DevComponents.Editors.IntegerInput
-        Return form.Input_More_2
-    End Function
 End Class
 
 Friend NotInheritable Class FileList
@@ -225,9 +201,6 @@ End Class
 
 Friend NotInheritable Class FileManager
     Protected Friend Shared ReadOnly lastCaption As FileManager
-    Friend Shared Sub ProcessProject(ByVal style As DevComponents.DotNetBar.ElementStyle, ByVal value As String)
-        style.Class = value
-    End Sub
 End Class
 
 Friend NotInheritable Class FileOptions
@@ -262,9 +235,6 @@ End Class
 
 Friend NotInheritable Class FileSet
     Protected Friend Shared ReadOnly lastCaption As FileSet
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.Metro.MetroTileItem
-        Return form.RDR2MetroTileItem
-    End Function
 End Class
 
 Friend NotInheritable Class FileSettings
@@ -295,9 +265,6 @@ End Class
 
 Friend NotInheritable Class FileToken
     Protected Friend Shared ReadOnly lastCaption As FileToken
-    Friend Shared Function ProcessProject(ByVal node As DevComponents.AdvTree.Node) As DevComponents.AdvTree.NodeCollection
-        Return node.Nodes
-    End Function
 End Class
 
 Friend NotInheritable Class FileTree
@@ -314,9 +281,6 @@ End Class
 
 Friend NotInheritable Class FormDesigner
     Friend Shared ReadOnly lastCaption As FormDesigner
-    Friend Shared Function ProcessProject(ByVal text As String, ByRef result As Byte) As Boolean
-        Return Byte.TryParse(text, result)
-    End Function
 End Class
 
 Friend NotInheritable Class FormDictionary
@@ -390,9 +354,6 @@ End Class
 
 Friend NotInheritable Class FormService
     Friend Shared ReadOnly lastCaption As FormService
-    Friend Shared Function ProcessProject(ByVal value As Global.System.DateTime) As Integer
-        Return value.Month
-    End Function
 End Class
 
 Friend NotInheritable Class FormSet
@@ -408,9 +369,6 @@ End Class
 
 Friend NotInheritable Class FormSite
     Protected Friend Shared ReadOnly lastCaption As FormSite
-    Friend Shared Function ProcessProject(ByVal form As VectorService) As DevComponents.DotNetBar.Metro.MetroTileItem
-        Return form.RDR1MetroTileItem
-    End Function
 End Class
 
 Friend NotInheritable Class FormStack
@@ -500,12 +458,6 @@ Friend NotInheritable Class FunctionProviderRegistryOptions
     End Sub
 End Class
 
-Friend NotInheritable Class FunctionQueueSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As FunctionQueueSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 
 Friend NotInheritable Class FunctionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FunctionRegistryOptions
@@ -514,26 +466,8 @@ Friend NotInheritable Class FunctionRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class FunctionScopeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As FunctionScopeRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As T()
-        Return list.ToArray()
-    End Function
-End Class
 
-Friend NotInheritable Class FunctionSetSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As FunctionSetSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As Boolean()
-        Return New Boolean(length - 1) {}
-    End Function
-End Class
 
-Friend NotInheritable Class FunctionStreamSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As FunctionStreamSelectionSite
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As DevComponents.DotNetBar.LabelX
-        Return form.DownloadsLabel
-    End Function
-End Class
 
 Friend NotInheritable Class FunctionTokenSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FunctionTokenSelectionSite

@@ -70,9 +70,6 @@ End Class
 
 Friend NotInheritable Class EmulatorDictionaryRegistryOptions
     Friend Shared ReadOnly lastCaption As EmulatorDictionaryRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByRef enumerator As Global.System.Collections.Generic.List(Of T).Enumerator) As Boolean
-        Return enumerator.MoveNext()
-    End Function
 End Class
 
 Friend NotInheritable Class EmulatorEditorRegistryOptions
@@ -155,9 +152,6 @@ End Class
 
 Friend NotInheritable Class EmulatorScopeRegistryOptions
     Friend Shared ReadOnly lastCaption As EmulatorScopeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Global.System.TimeSpan) As Integer
-        Return value.Minutes
-    End Function
 End Class
 
 Friend NotInheritable Class EmulatorSerializerRegistryOptions
@@ -186,9 +180,6 @@ End Class
 
 Friend NotInheritable Class EmulatorStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EmulatorStreamRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.AdvTree.AdvTree
-        Return form.AdvTree_Tutorials
-    End Function
 End Class
 
 Friend NotInheritable Class EmulatorTableRegistryOptions
@@ -357,9 +348,6 @@ End Class
 
 Friend NotInheritable Class FileTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileTreeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.Editors.IntegerInput
-        Return form.Input_Deed_GenericInt2
-    End Function
 End Class
 
 Friend NotInheritable Class FileTypeRegistryOptions
@@ -468,9 +456,6 @@ End Class
 
 Friend NotInheritable Class FormSerializerRegistryOptions
     Friend Shared ReadOnly lastCaption As FormSerializerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal path As String, ByVal encoding As Global.System.Text.Encoding) As String()
-        Return Global.System.IO.File.ReadAllLines(path, encoding)
-    End Function
 End Class
 
 Friend NotInheritable Class FormServiceRegistryOptions
@@ -494,9 +479,6 @@ End Class
 
 Friend NotInheritable Class FormStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FormStackRegistryOptions
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
 End Class
 
 Friend NotInheritable Class FormStreamRegistryOptions

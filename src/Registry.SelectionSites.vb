@@ -133,9 +133,6 @@ End Class
 
 Friend NotInheritable Class FileLoaderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FileLoaderSelectionSite
-    Friend Shared Function ProcessProject(ByVal dictionary As Global.System.Collections.IDictionary, ByVal key As Object) As Boolean
-        Return dictionary.Contains(key)
-    End Function
 End Class
 
 Friend NotInheritable Class FileQueueSelectionSite
@@ -152,9 +149,6 @@ End Class
 
 Friend NotInheritable Class FileSerializerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FileSerializerSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 
 Friend NotInheritable Class FileServiceSelectionSite
@@ -249,9 +243,6 @@ End Class
 
 Friend NotInheritable Class FormSerializerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FormSerializerSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 
 Friend NotInheritable Class FormServiceSelectionSite
@@ -276,9 +267,6 @@ End Class
 
 Friend NotInheritable Class FormTreeSelectionSite
     Friend Shared ReadOnly lastCaption As FormTreeSelectionSite
-    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As Date
-        Return file.LastWriteTime
-    End Function
 End Class
 
 Friend NotInheritable Class FunctionAttributeSelectionSite

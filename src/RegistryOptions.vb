@@ -77,9 +77,6 @@ End Class
 
 Friend NotInheritable Class RegistryEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryEditorRegistryOptions
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
-        list.Reverse()
-    End Sub
 End Class
 
 Friend NotInheritable Class RegistryEventArgs
@@ -148,26 +145,8 @@ Friend NotInheritable Class RegistryList
     End Sub
 End Class
 
-Friend NotInheritable Class RegistryProvider
-    Protected Friend Shared ReadOnly lastCaption As RegistryProvider
-    Friend Shared Function ProcessProject(ByVal fileName As String) As Global.System.Diagnostics.Process
-        Return Global.System.Diagnostics.Process.Start(fileName)
-    End Function
-End Class
 
-Friend NotInheritable Class RegistryQueueRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As RegistryQueueRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectDesigner) As DevComponents.DotNetBar.Controls.DataGridViewX
-        Return form.DataGridView_FiveFingerFillet
-    End Function
-End Class
 
-Friend NotInheritable Class RegistryServiceRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As RegistryServiceRegistryOptions
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
-        list.Clear()
-    End Sub
-End Class
 
 Friend NotInheritable Class RegistrySettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistrySettingsRegistryOptions
@@ -176,12 +155,6 @@ Friend NotInheritable Class RegistrySettingsRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class RegistryStack
-    Protected Friend Shared ReadOnly lastCaption As RegistryStack
-    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As Global.System.Drawing.Size)
-        item.TileSize = value
-    End Sub
-End Class
 
 Friend NotInheritable Class RegistryStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryStackRegistryOptions
@@ -197,16 +170,4 @@ Friend NotInheritable Class RegistryTokenRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class RegistryTokenSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As RegistryTokenSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
-End Class
 
-Friend NotInheritable Class RegistryTreeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As RegistryTreeRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.SortedDictionary(Of String, DevComponents.AdvTree.Node)
-        Return New Global.System.Collections.Generic.SortedDictionary(Of String, DevComponents.AdvTree.Node)()
-    End Function
-End Class

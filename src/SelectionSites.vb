@@ -27,9 +27,6 @@ Friend NotInheritable Class ServerHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As List(Of DevComponents.AdvTree.Node)
 End Class
 
-Friend NotInheritable Class LineResolverSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As TemplateEditor
-End Class
 
 Friend NotInheritable Class PcitureDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As Global.System.IO.BinaryWriter
@@ -63,17 +60,8 @@ Friend NotInheritable Class TreeNodeSetSelectionSite
     Protected Friend Shared ReadOnly lastCaption As Global.System.Security.Cryptography.ICryptoTransform
 End Class
 
-Friend NotInheritable Class DatabaseLayoutSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DevComponents.DotNetBar.Metro.MetroTileItem
-End Class
 
-Friend NotInheritable Class TreeNodeDictionarySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As AspectEventArgs
-End Class
 
-Friend NotInheritable Class LineServiceSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As LineAttribute
-End Class
 
 Friend NotInheritable Class CommandTypeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As Dictionary(Of String, WindowStack())
@@ -83,6 +71,3 @@ Friend NotInheritable Class NodeTypeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DevComponents.AdvTree.Node
 End Class
 
-Friend NotInheritable Class ViewServiceSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As IconProvider
-End Class

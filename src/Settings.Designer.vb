@@ -1,9 +1,3 @@
-Friend NotInheritable Class Solution
-    Protected Friend Shared ReadOnly lastCaption As Solution
-    Friend Shared Sub ProcessProject(ByVal dictionary As SortedDictionary(Of String, DevComponents.AdvTree.Node), ByVal key As String, ByVal value As DevComponents.AdvTree.Node)
-        dictionary.Add(key, value)
-    End Sub
-End Class
 
 Friend NotInheritable Class SolutionAttributeRegistryOptions
 
@@ -23,18 +17,12 @@ End Class
 Friend NotInheritable Class SolutionCollectionRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionCollectionRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal dictionary As SortedDictionary(Of Date, DevComponents.AdvTree.Node), ByVal key As Date, ByVal value As DevComponents.AdvTree.Node)
-        dictionary.Add(key, value)
-    End Sub
 
 End Class
 
 Friend NotInheritable Class SolutionCollectionSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionCollectionSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 
 End Class
 
@@ -68,18 +56,12 @@ End Class
 Friend NotInheritable Class SolutionConverterSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionConverterSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 
 End Class
 
 Friend NotInheritable Class SolutionDesigner
 
     Protected Friend Shared ReadOnly lastCaption As SolutionDesigner
-    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As Global.System.Drawing.Color)
-        item.TitleTextColor = value
-    End Sub
 
 End Class
 
@@ -128,9 +110,6 @@ End Class
 Friend NotInheritable Class SolutionEditorSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionEditorSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
 
 End Class
 
@@ -167,9 +146,6 @@ End Class
 Friend NotInheritable Class SolutionFactorySelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionFactorySelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 
 End Class
 
@@ -354,9 +330,6 @@ End Class
 Friend NotInheritable Class SolutionResolverRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionResolverRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As List(Of Emulator.PartitionConverter.StreamList.WindowSet), ByVal index As Integer) As Emulator.PartitionConverter.StreamList.WindowSet
-        Return list(index)
-    End Function
 
 End Class
 
@@ -455,9 +428,6 @@ End Class
 Friend NotInheritable Class SolutionSettingsRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As SolutionSettingsRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 
 End Class
 
@@ -734,9 +704,6 @@ End Class
 Friend NotInheritable Class StoreInvoker
 
     Protected Friend Shared ReadOnly lastCaption As StoreInvoker
-    Friend Shared Function ProcessProject(ByVal dictionary As SortedDictionary(Of String, DevComponents.AdvTree.Node)) As SortedDictionary(Of String, DevComponents.AdvTree.Node).ValueCollection
-        Return dictionary.Values
-    End Function
 
 End Class
 
@@ -812,9 +779,6 @@ End Class
 Friend NotInheritable Class StoreOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreOptions
-    Friend Shared Sub ProcessProject(ByVal dialog As Global.System.Windows.Forms.FileDialog, ByVal value As String)
-        dialog.FileName = value
-    End Sub
 
 End Class
 
@@ -863,9 +827,6 @@ End Class
 Friend NotInheritable Class StoreQueueRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StoreQueueRegistryOptions
-    Friend Shared Function ProcessProject(ByVal controls As Global.System.Windows.Forms.Control.ControlCollection, ByVal control As Global.System.Windows.Forms.Control) As Boolean
-        Return controls.Contains(control)
-    End Function
 
 End Class
 
@@ -1322,9 +1283,6 @@ End Class
 Friend NotInheritable Class StreamProviderRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamProviderRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
-        Return list.Count
-    End Function
 
 End Class
 
@@ -1409,9 +1367,6 @@ End Class
 Friend NotInheritable Class StreamServiceRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamServiceRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 
 End Class
 
@@ -1487,9 +1442,6 @@ End Class
 Friend NotInheritable Class StreamStackSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StreamStackSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue)) As Dictionary(Of TKey, TValue).ValueCollection
-        Return dictionary.Values
-    End Function
 
 End Class
 
@@ -1532,9 +1484,6 @@ End Class
 Friend NotInheritable Class StreamTree
 
     Protected Friend Shared ReadOnly lastCaption As StreamTree
-    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.Metro.MetroTileItem, ByVal value As DevComponents.DotNetBar.Metro.eMetroTileColor)
-        item.TileColor = value
-    End Sub
 
 End Class
 
@@ -1673,9 +1622,6 @@ End Class
 Friend NotInheritable Class StubEventArgs
 
     Protected Friend Shared ReadOnly lastCaption As StubEventArgs
-    Friend Shared Function ProcessProject(ByVal dialog As Global.System.Windows.Forms.FileDialog) As String
-        Return dialog.FileName
-    End Function
 
 End Class
 
@@ -1718,9 +1664,6 @@ End Class
 Friend NotInheritable Class StubHelperSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StubHelperSelectionSite
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
 
 End Class
 
@@ -1775,9 +1718,6 @@ End Class
 Friend NotInheritable Class StubLayoutSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As StubLayoutSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
-        Return list.Count
-    End Function
 
 End Class
 
@@ -1900,12 +1840,6 @@ Friend NotInheritable Class StubTokenRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class StubTreeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As StubTreeSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 
 Friend NotInheritable Class StubTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As StubTypeRegistryOptions
