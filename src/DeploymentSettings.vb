@@ -1,6 +1,6 @@
 ''' <summary>
 ''' One record of the settings table of ContextCollection.AssistantConverter (bwu), read and
-''' written in Emulator.2.vb.
+''' written in Emulator.Profiles.vb.
 ''' </summary>
 Public NotInheritable Class DeploymentSettings
     Public lastCaption As UInteger

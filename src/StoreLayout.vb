@@ -27,7 +27,7 @@ Partial Public NotInheritable Class Emulator
             Public bxa As Byte()
             Public bxb As Long
             Public bxc As UInteger
-            ' The partition record PartitionOptions looks up (Emulator.5.vb).
+            ' The partition record PartitionOptions looks up (Emulator.Partitions.vb).
             Public GroupId As UInteger
             Public SizeOfPartition As UInteger
             Public Prealloc As Byte()

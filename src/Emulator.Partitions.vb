@@ -442,7 +442,7 @@ Partial Public NotInheritable Class Emulator
                 For index As Integer = TemplateProvider.ProcessProject(136100) To hashValues.Count - TemplateProvider.ProcessProject(136096) Step TemplateProvider.ProcessProject(136112)
                     hashText &= hashValues(index).ToString(AspectResolver.ProcessProject(11142)).PadLeft(TemplateProvider.ProcessProject(136104), ChrW(TemplateProvider.ProcessProject(136108))) & AspectResolver.ProcessProject(1586)
                 Next
-                ' The header write (Emulator.6.vb) writes these fields under their other names.
+                ' The header write (Emulator.Weapons.vb) writes these fields under their other names.
                 byj = headerVersion : byk = headerValue : byl = headerBlock : bym = extraBlock : byn = dataValue : byo = titleBytes : byp = hashValues
 
             End Sub
