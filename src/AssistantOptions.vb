@@ -14,7 +14,7 @@ Public NotInheritable Class AssistantOptions
     ''' xt3-convert one, so cast to UInteger at the call site.
     ''' </summary>
     Public Shared Function ProcessProject(lastCaption As UInteger) As Boolean
-        Dim firstGenerator As String() = New String() {BuilderDesigner.ProcessProject(WindowType.ProcessProject(lastCaption, AspectResolver.ProcessProject(11142)), 4, "0"c)}
+        Dim firstGenerator As String() = New String() {lastCaption.ToString(AspectResolver.ProcessProject(11142)).PadLeft(4, "0"c)}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xt3-convert", firstGenerator)
     End Function
     ''' <summary>
@@ -34,15 +34,15 @@ Public NotInheritable Class AssistantOptions
     ''' ServerManagerRegistryOptions, so two calls need not pass the same text to xt3.
     ''' </summary>
     Public Shared Function ProcessProject() As Boolean
-        Dim firstGenerator As String() = New String() {SymbolResolver.ProcessProject(GroupEventArgsRegistryOptions.ProcessProject(ServerManagerRegistryOptions.ProcessProject()))}
+        Dim firstGenerator As String() = New String() {CStr(New Random().Next())}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xt3", firstGenerator)
     End Function
     Public Shared Function ProcessProject(lastCaption As Integer) As Boolean
-        Dim firstGenerator As String() = New String() {SymbolResolver.ProcessProject(lastCaption)}
+        Dim firstGenerator As String() = New String() {CStr(lastCaption)}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xzp", firstGenerator)
     End Function
     Public Shared Function DeployPackage(lastCaption As UInteger) As Boolean
-        Dim firstGenerator As String() = New String() {BuilderDesigner.ProcessProject(WindowType.ProcessProject(lastCaption, AspectResolver.ProcessProject(11142)), 4, "0"c)}
+        Dim firstGenerator As String() = New String() {lastCaption.ToString(AspectResolver.ProcessProject(11142)).PadLeft(4, "0"c)}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xtlafile2ini", firstGenerator)
     End Function
     Public Shared Function CloneTreeNode(lastCaption As Boolean) As Boolean
@@ -78,7 +78,7 @@ Public NotInheritable Class AssistantOptions
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xbrename", firstGenerator)
     End Function
     Public Shared Function DeployPackage(lastCaption As Integer) As Boolean
-        Dim firstGenerator As String() = New String() {SymbolResolver.ProcessProject(lastCaption)}
+        Dim firstGenerator As String() = New String() {CStr(lastCaption)}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xfiletime", firstGenerator)
     End Function
     Public Shared Function LoadConnection(lastCaption As Boolean) As Boolean
@@ -90,7 +90,7 @@ Public NotInheritable Class AssistantOptions
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xbmv", firstGenerator)
     End Function
     Public Shared Function DeployPackage() As Boolean
-        Dim firstGenerator As String() = New String() {SymbolResolver.ProcessProject(GroupEventArgsRegistryOptions.ProcessProject(ServerManagerRegistryOptions.ProcessProject()))}
+        Dim firstGenerator As String() = New String() {CStr(New Random().Next())}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xdecrypt", firstGenerator)
     End Function
     ''' <summary>
@@ -98,7 +98,7 @@ Public NotInheritable Class AssistantOptions
     ''' xt3-view.
     ''' </summary>
     Public Shared Function ProcessProject(lastCaption As Byte, firstGenerator As Byte, firstOutput As Byte) As Boolean
-        Dim arguments As String() = New String() {StreamScopeRegistryOptions.ProcessProject(lastCaption), StreamScopeRegistryOptions.ProcessProject(firstGenerator), StreamScopeRegistryOptions.ProcessProject(firstOutput)}
+        Dim arguments As String() = New String() {lastCaption.ToString(), firstGenerator.ToString(), firstOutput.ToString()}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xt3-view", arguments)
     End Function
     Public Shared Function ProcessQueue(lastCaption As Boolean) As Boolean
@@ -106,7 +106,7 @@ Public NotInheritable Class AssistantOptions
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xdj", firstGenerator)
     End Function
     Public Shared Function ProcessProject(lastCaption As Single) As Boolean
-        Dim firstGenerator As String() = New String() {AssistantInfo.ProcessProject(lastCaption)}
+        Dim firstGenerator As String() = New String() {CStr(lastCaption)}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("wpa", firstGenerator)
     End Function
     ''' <summary>
@@ -114,7 +114,7 @@ Public NotInheritable Class AssistantOptions
     ''' command that the flag picks.
     ''' </summary>
     Public Shared Function ProcessProject(lastCaption As UInteger, firstGenerator As Boolean) As Boolean
-        Dim arguments As String() = New String() {BuilderDesigner.ProcessProject(WindowType.ProcessProject(lastCaption, AspectResolver.ProcessProject(11142)), 4, "0"c), RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject(firstGenerator)}
+        Dim arguments As String() = New String() {lastCaption.ToString(AspectResolver.ProcessProject(11142)).PadLeft(4, "0"c), RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject(firstGenerator)}
         Return RedDeadRedemptionSaveEditor.AssistantOptions.ProcessProject("xtlafile2xip", arguments)
     End Function
     ''' <summary>
@@ -134,11 +134,11 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Public Shared Function CloneTreeNode() As Boolean
         Dim targetCreated As Boolean = RedDeadRedemptionSaveEditor.AssistantOptions.SearchPage()
-        If System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder())) AndAlso System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder())) Then
-            Dim sourceDirectory As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
+        If System.IO.Directory.Exists(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder())) AndAlso System.IO.Directory.Exists(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder())) Then
+            Dim sourceDirectory As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
             Dim sourceFiles As System.IO.FileInfo() = sourceDirectory.GetFiles()
             For Each sourceFile As System.IO.FileInfo In sourceFiles
-                sourceFile.CopyTo(PluginAttribute.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder(), AspectResolver.ProcessProject(474), sourceFile.Name))
+                sourceFile.CopyTo(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder(), AspectResolver.ProcessProject(474), sourceFile.Name))
                 ServerToken.cis()
             Next
             Return True
@@ -153,18 +153,18 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Public Shared Function ReduceImage() As Boolean
         Try
-            FileIO.FileSystem.DeleteDirectory(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()), FileIO.DeleteDirectoryOption.DeleteAllContents)
+            FileIO.FileSystem.DeleteDirectory(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()), FileIO.DeleteDirectoryOption.DeleteAllContents)
         Catch sourceError As Exception
-            PackageContext.ProcessProject(sourceError)
-            VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(sourceError)
+            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
         Try
-            FileIO.FileSystem.DeleteDirectory(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()), FileIO.DeleteDirectoryOption.DeleteAllContents)
+            FileIO.FileSystem.DeleteDirectory(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()), FileIO.DeleteDirectoryOption.DeleteAllContents)
         Catch targetError As Exception
-            PackageContext.ProcessProject(targetError)
-            VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(targetError)
+            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
-        Return System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
+        Return System.IO.Directory.Exists(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
     End Function
     ''' <summary>
     ''' This creates the target folder only when it is missing. It returns False both when the
@@ -172,13 +172,13 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Private Shared Function SearchPage() As Boolean
         Try
-            If Not System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder())) Then
-                System.IO.Directory.CreateDirectory(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()))
-                Return System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()))
+            If Not System.IO.Directory.Exists(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder())) Then
+                System.IO.Directory.CreateDirectory(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()))
+                Return System.IO.Directory.Exists(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.TargetFolder()))
             End If
         Catch createError As Exception
-            PackageContext.ProcessProject(createError)
-            VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(createError)
+            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
         Return False
     End Function
@@ -187,13 +187,13 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Private Shared Function GenerateConfig() As Boolean
         Try
-            If Not System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder())) Then
-                System.IO.Directory.CreateDirectory(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
-                Return System.IO.Directory.Exists(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
+            If Not System.IO.Directory.Exists(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder())) Then
+                System.IO.Directory.CreateDirectory(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
+                Return System.IO.Directory.Exists(String.Concat(Application.StartupPath, RedDeadRedemptionSaveEditor.AssistantOptions.SourceFolder()))
             End If
         Catch createError As Exception
-            PackageContext.ProcessProject(createError)
-            VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(createError)
+            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
         Return False
     End Function
@@ -215,7 +215,7 @@ Public NotInheritable Class AssistantOptions
                 Next
             End If
             If String.IsNullOrEmpty(command) Then Return False
-            If Not DomainLoader.ProcessProject(command, " ") Then
+            If Not command.Contains(" ") Then
                 command &= AspectResolver.ProcessProject(80867)
             End If
 
@@ -227,22 +227,22 @@ Public NotInheritable Class AssistantOptions
             ' below throws if the chosen folder is missing.
             Dim netCoreCreated As Boolean = RedDeadRedemptionSaveEditor.AssistantOptions.SearchPage()
             Dim netCoreCopied As Boolean = RedDeadRedemptionSaveEditor.AssistantOptions.GenerateConfig()
-            Dim errCode As UInteger = DockingPaneSetRegistryOptions.ProcessProject(lastCaption)
-            errCode = LineEventArgsRegistryOptions.ProcessProject(ServerToken.cih(PageOptions.ProcessProject(BuilderDesigner.ProcessProject(WindowType.ProcessProject(errCode, AspectResolver.ProcessProject(11142)), 4, "0"c), 24, 0)))
-            Dim message As String = LineQueue.ProcessProject(PageOptions.ProcessProject(BuilderDesigner.ProcessProject(WindowType.ProcessProject(errCode, AspectResolver.ProcessProject(11142)), 4, "0"c), 0, 24))
+            Dim errCode As UInteger = Convert.ToUInt32(lastCaption)
+            errCode = BitConverter.ToUInt32(ServerToken.cih(errCode.ToString(AspectResolver.ProcessProject(11142)).PadLeft(4, "0"c).Substring(24, 0)), 0)
+            Dim message As String = errCode.ToString(AspectResolver.ProcessProject(11142)).PadLeft(4, "0"c).Substring(0, 24).Trim()
 
-            Dim randomGen As Random = ServerManagerRegistryOptions.ProcessProject()
-            Dim di As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(AddinInfo.ProcessProject(ResourceLayout.ProcessProject(), model))
+            Dim randomGen As Random = New Random()
+            Dim di As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(String.Concat(Application.StartupPath, model))
             ' The script name includes the current file count of the folder plus two values
             ' from the same Random, so a new name does not repeat an earlier script's count.
             ' For example, a folder holding 3 files gives a name containing "3".
-            Dim arg As String() = New String() {ResourceLayout.ProcessProject(), model, AspectResolver.ProcessProject(474), CStr(di.GetFiles().Count), AspectResolver.ProcessProject(3868), message, AspectResolver.ProcessProject(19403), DriveResolver.ProcessProject(GroupEventArgsRegistryOptions.ProcessProject(randomGen), AspectResolver.ProcessProject(11142)), AspectResolver.ProcessProject(19403), DriveResolver.ProcessProject(GroupEventArgsRegistryOptions.ProcessProject(randomGen), AspectResolver.ProcessProject(11142)), ServerToken.DeployPackage(AspectResolver.ProcessProject(80878))}
+            Dim arg As String() = New String() {Application.StartupPath, model, AspectResolver.ProcessProject(474), CStr(di.GetFiles().Count), AspectResolver.ProcessProject(3868), message, AspectResolver.ProcessProject(19403), randomGen.Next().ToString(AspectResolver.ProcessProject(11142), Nothing), AspectResolver.ProcessProject(19403), randomGen.Next().ToString(AspectResolver.ProcessProject(11142), Nothing), ServerToken.DeployPackage(AspectResolver.ProcessProject(80878))}
             Dim text As String = String.Concat(arg)
             ' If a file whose name holds the message marker already exists, its path replaces
             ' the new name. Only the first match is used.
             For Each fileInfo As System.IO.FileInfo In di.GetFiles()
-                If DomainLoader.ProcessProject(LineQueue.ProcessProject(fileInfo.Name), AspectResolver.ProcessProject(3868) & message & AspectResolver.ProcessProject(19403)) Then
-                    text = DialogQueueRegistryOptions.ProcessProject(fileInfo)
+                If fileInfo.Name.Trim().Contains(AspectResolver.ProcessProject(3868) & message & AspectResolver.ProcessProject(19403)) Then
+                    text = fileInfo.FullName
                     Exit For
                 End If
                 ServerToken.cis()
@@ -250,10 +250,10 @@ Public NotInheritable Class AssistantOptions
             Dim removed As Boolean = ServerToken.cir(text)
             ' Another value from the same Random is appended to the command after a space, so
             ' each run passes a different trailing token.
-            Return ServerToken.SearchPage(text, Page.ProcessProject(FileResolver.ProcessProject(), DomainSetRegistryOptions.ProcessProject(Page.ProcessProject(FileResolver.ProcessProject(), command & " " & DriveResolver.ProcessProject(GroupEventArgsRegistryOptions.ProcessProject(randomGen), AspectResolver.ProcessProject(11142))))), False)
+            Return ServerToken.SearchPage(text, Global.System.Text.Encoding.UTF8.GetBytes(Convert.ToBase64String(Global.System.Text.Encoding.UTF8.GetBytes(command & " " & randomGen.Next().ToString(AspectResolver.ProcessProject(11142), Nothing)))), False)
         Catch ex As Exception
-            PackageContext.ProcessProject(ex)
-            VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
         Return False
     End Function
@@ -262,11 +262,11 @@ Public NotInheritable Class AssistantOptions
     ''' shown on the given control.
     ''' </summary>
     Public Shared Sub ProcessProject(lastCaption As Control, firstGenerator As String)
-        ClientCollection.ProcessProject(TextFile.ProcessProject(109, 36, 66))
-        VectorStreamRegistryOptions.ProcessProject(DevComponents.DotNetBar.eToastGlowColor.Blue)
-        SymbolSerializer.ProcessProject(CommandTree.ProcessProject())
-        ToolbarScope.ProcessProject(ToolboxQueue.ProcessProject())
-        Dim window As IntPtr = DatabaseSetRegistryOptions.ProcessProject(lastCaption, firstGenerator)
+        DevComponents.DotNetBar.ToastNotification.ToastBackColor = Color.FromArgb(109, 36, 66)
+        DevComponents.DotNetBar.ToastNotification.DefaultToastGlowColor = DevComponents.DotNetBar.eToastGlowColor.Blue
+        DevComponents.DotNetBar.ToastNotification.CustomGlowColor = Color.White
+        DevComponents.DotNetBar.ToastNotification.CustomGlowColor = Color.White
+        Dim window As IntPtr = DevComponents.DotNetBar.ToastNotification.Show(lastCaption, firstGenerator)
     End Sub
     ''' <summary>
     ''' This returns True as soon as one running process matches the resolved name, and False
@@ -275,13 +275,13 @@ Public NotInheritable Class AssistantOptions
     ''' </summary>
     Public Shared Function DeployPackage(lastCaption As String) As Boolean
         Try
-            For Each runningProcess As System.Diagnostics.Process In AssistantTableRegistryOptions.ProcessProject()
-                If DomainLoader.ProcessProject(DiskListRegistryOptions.ProcessProject(PageEditorRegistryOptions.ProcessProject(runningProcess)), ServerToken.DeployPackage(AspectResolver.ProcessProject(80895))) Then Return True
+            For Each runningProcess As System.Diagnostics.Process In Global.System.Diagnostics.Process.GetProcesses()
+                If runningProcess.MainModule.FileName.Contains(ServerToken.DeployPackage(AspectResolver.ProcessProject(80895))) Then Return True
                 ServerToken.cis()
             Next
         Catch searchError As Exception
-            PackageContext.ProcessProject(searchError)
-            VectorProvider.ProcessProject()
+            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(searchError)
+            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
         End Try
         Return False
     End Function
