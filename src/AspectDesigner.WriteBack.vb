@@ -25,7 +25,7 @@ Partial Public NotInheritable Class AspectDesigner
 
     ''' <summary>
     ''' Copies every set cell from the trees back into the data reached through yx. Each region
-    ''' walks one node list. Nodes for which ResourceInfo.ProcessProject is True map their children,
+    ''' walks one node list. Nodes for which HasChildNodes is True map their children,
     ''' by position, to fields of the entry picked by userIndex. Other nodes write their own cell to
     ''' one field. A missing cell, or one whose ckz() is False, leaves the stored value unchanged.
     ''' yx and all of zb through zj must be set first, because For Each over a Nothing list throws
@@ -70,7 +70,7 @@ Partial Public NotInheritable Class AspectDesigner
                 Next
             Else
 
-                ' A node for which ResourceInfo.ProcessProject is False writes its own cell into a
+                ' A node for which HasChildNodes is False writes its own cell into a
                 ' single field. Every such node in zb targets the same field, so if several are
                 ' set, the last one in list order wins.
                 Dim superNodeUserCell = TryCast(superNode.Tag, EditorOptions)
@@ -132,7 +132,7 @@ Partial Public NotInheritable Class AspectDesigner
 #End Region
 
 #Region "Wire"
-        ' This region has no branch for nodes where ResourceInfo.ProcessProject is False. Such
+        ' This region has no branch for nodes where HasChildNodes is False. Such
         ' nodes are walked but never written.
         For Each superNode As Node In zd
             If superNode.HasChildNodes = True Then
@@ -177,7 +177,7 @@ Partial Public NotInheritable Class AspectDesigner
 #End Region
 
 #Region "Action"
-        ' Same shape as Wire. Only nodes where ResourceInfo.ProcessProject is True are written,
+        ' Same shape as Wire. Only nodes where HasChildNodes is True are written,
         ' and only when an entry exists for userIndex.
         For Each superNode As Node In ze
             If superNode.HasChildNodes = True Then
@@ -241,8 +241,8 @@ Partial Public NotInheritable Class AspectDesigner
                 Dim superNodeUserCell = TryCast(superNode.Tag, EditorOptions)
                 If superNodeUserCell Is Nothing = False Then
                     If superNodeUserCell.ckz() = True Then
-                        ' Matching uses Is, so only the exact Node instance returned by
-                        ' ActivityDictionary.ProcessProject for zf is recognised. An equal but
+                        ' Matching uses Is, so only the exact Node instance held at
+                        ' that index of zf is recognised. An equal but
                         ' distinct Node matches no branch and writes nothing.
                         If superNode Is zf(TemplateProvider.ProcessProject(40336)) Then
                             yx.ProcessProject.ProcessProject.bsk.cam = CInt(superNodeUserCell.ProcessProject(TemplateProvider.ProcessProject(40340) <> 0))
@@ -324,7 +324,7 @@ Partial Public NotInheritable Class AspectDesigner
                 If superNodeUserCell Is Nothing = False Then
                     If superNodeUserCell.ckz() = True Then
                         ' Matching is by reference against the node
-                        ' ActivityDictionary.ProcessProject returns for zh, so only that exact
+                        ' held at that index of zh, so only that exact
                         ' instance selects each field.
                         If superNode Is zh(TemplateProvider.ProcessProject(40456)) Then
                             yx.ProcessProject.ProcessProject.bsg.caj = CBool(superNodeUserCell.ProcessProject(TemplateProvider.ProcessProject(40460) <> 0))
@@ -407,7 +407,7 @@ Partial Public NotInheritable Class AspectDesigner
 #End Region
 
 #Region "Projection"
-        ' Like Wire and Action, nodes where ResourceInfo.ProcessProject is False write nothing
+        ' Like Wire and Action, nodes where HasChildNodes is False write nothing
         ' here.
         For Each superNode As Node In zj
             If superNode.HasChildNodes = True Then

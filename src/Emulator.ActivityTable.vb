@@ -158,8 +158,8 @@ Partial Public NotInheritable Class Emulator
             Public lineDisposed As Int32 = TemplateProvider.ProcessProject(144916)
             Public parentQuery As Int32 = TemplateProvider.ProcessProject(144920)
             ''' <summary>
-            ''' Created empty along with the object. The constructor passes them to
-            ''' RegistryList.ProcessProject with each value it reads.
+            ''' Created empty along with the object. The constructor adds to them
+            ''' each value it reads.
             ''' </summary>
             Public cbs As New List(Of Int32)
             Public dataList As Int32 = TemplateProvider.ProcessProject(144924)

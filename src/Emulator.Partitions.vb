@@ -58,7 +58,7 @@ Partial Public NotInheritable Class Emulator
                     If partition.HashGroupId(TemplateProvider.ProcessProject(124200)) < lowestFileId Then
                         lowestFileId = partition.HashGroupId(TemplateProvider.ProcessProject(124204))
                     End If
-                    ' A 0 result from PageProvider.ProcessProject counts as a name match. The
+                    ' A 0 result from String.Compare counts as a name match. The
                     ' first match returns at once, even though the minimum is not finished yet.
                     If String.Compare(ServerToken.GetString(partition.NameData).Substring(TemplateProvider.ProcessProject(124208), TemplateProvider.ProcessProject(124212)), firstGenerator, TemplateProvider.ProcessProject(124216) <> 0) = 0 Then
                         Return partition
@@ -435,8 +435,8 @@ Partial Public NotInheritable Class Emulator
                 ' Decoded with ServerToken.GetString, the same decoder used for partition names.
                 title = ServerToken.GetString(titleBytes)
 
-                ' Each hash is formatted with a fixed format string and passed through
-                ' BuilderDesigner.ProcessProject with a fixed number and character. A separator is
+                ' Each hash is formatted with a fixed format string and padded on
+                ' the left by PadLeft with a fixed number and character. A separator is
                 ' appended after every entry, including the last, so hashText ends with a
                 ' separator.
                 For index As Integer = TemplateProvider.ProcessProject(136100) To hashValues.Count - TemplateProvider.ProcessProject(136096) Step TemplateProvider.ProcessProject(136112)

@@ -228,7 +228,7 @@ Partial Public NotInheritable Class Emulator
             End If
         End Sub
         ''' <summary>
-        ''' An unknown id returns the value held in ConfigAttributeSelectionSite.lastCaption rather
+        ''' An unknown id returns Nothing rather
         ''' than throwing.
         ''' </summary>
         Public Function ProcessProject(ByVal id As UInteger) As String
@@ -243,7 +243,7 @@ Partial Public NotInheritable Class Emulator
         End Function
         ''' <summary>
         ''' The asset library is opened on every call. A missing library, an unknown id or a missing
-        ''' asset all return the initial value taken from PcitureServiceSelectionSite.lastCaption.
+        ''' asset all return the initial value, Nothing.
         ''' </summary>
         Public Function cni(ByVal id As UInteger) As Image
             Dim library As BuilderSettings.DockingPaneEditor = ServerToken.cip(ServerToken.DeployPackage(AspectResolver.ProcessProject(25487)))

@@ -18,7 +18,7 @@ Partial Public NotInheritable Class FunctionStream
             If lastCaption.ProcessProject IsNot Nothing Then
                 If lastCaption.ProcessProject.ProcessProject IsNot Nothing Then
 
-                    ' Each list goes through DiskSettings.ProcessProject just before it is filled.
+                    ' Each list is cleared just before it is filled.
                     ' fh gets it here, before the bqo group, because both the bqo and bsz groups
                     ' add to fh. A new list should follow the same pattern.
                     fh.Clear()

@@ -164,7 +164,7 @@ Partial Public NotInheritable Class IconContext
                     End If
                 End If
                 ' When no loader comes back, or reading it throws, the method runs again with
-                ' MenuResolverSelectionSite.lastCaption as the tab key.
+                ' Nothing as the tab key.
                 Try
                     Dim selectedLoader As PaneLoader = DirectCast(Me.AdvTree_Compendium.Nodes(TemplateProvider.ProcessProject(87044)).Tag, PaneLoader)
                     If selectedLoader IsNot Nothing Then

@@ -17,7 +17,7 @@ Partial Public NotInheritable Class VectorService
     Dim DotNetCLRStatus As RegistryQueue = Nothing
     ''' <summary>
     ''' SetStatus replaces this each time the status kind or icon changes, after passing the old
-    ''' one to PaneSettings.ProcessProject.
+    ''' one to Dispose.
     ''' </summary>
     Dim ConfigManager As IconProvider = Nothing
     ''' <summary>
@@ -235,7 +235,7 @@ Partial Public NotInheritable Class VectorService
             statusSave = Status_
             save_ = always_main_
 
-            ' The 0 branch passes ConfigManager to PaneSettings.ProcessProject without
+            ' The 0 branch passes ConfigManager to Dispose without
             ' creating a replacement. The field keeps that instance until a later non-zero
             ' status replaces it, which is one reason every branch wraps the same call in Try.
             If Status_ = 0 Then
@@ -356,7 +356,7 @@ Partial Public NotInheritable Class VectorService
 
     ''' <summary>
     ''' Both branches set the frame index and the same boolean on DialogSettings. Only the
-    ''' hiding branch calls ServerInfo.ProcessProject afterwards.
+    ''' hiding branch calls BringToFront afterwards.
     ''' </summary>
     Public Sub SetLoading(Optional ByVal forwardDown As Boolean = False)
         If forwardDown Then
@@ -991,7 +991,7 @@ Partial Public NotInheritable Class VectorService
 
     ''' <summary>
     ''' The dialog is shown only when UpdateStage is set, and treeNode_ is updated before it
-    ''' shows. PaneSettings.ProcessProject is applied to modDHRC in both cases.
+    ''' shows. Dispose is applied to modDHRC in both cases.
     ''' </summary>
     Public Sub ShowInfoDialog()
         Dim UpdateStage As Boolean = CBool(TemplateProvider.ProcessProject(2028))
