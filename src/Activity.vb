@@ -83,9 +83,6 @@ End Class
 
 Friend NotInheritable Class ActivityDictionary
     Protected Friend Shared ReadOnly lastCaption As ActivityDictionary
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
 End Class
 
 Friend NotInheritable Class ActivityDictionaryRegistryOptions

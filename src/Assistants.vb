@@ -173,9 +173,6 @@ End Class
 
 NotInheritable Class AssistantTableRegistryOptions
     Friend Shared ReadOnly lastCaption As AssistantTableRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Diagnostics.Process()
-        Return Global.System.Diagnostics.Process.GetProcesses()
-    End Function
 End Class
 #End Region
 

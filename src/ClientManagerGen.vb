@@ -784,9 +784,6 @@ Friend NotInheritable Class ClientAttributeSelectionSite
 End Class
 Friend NotInheritable Class ClientCollection
     Friend Shared ReadOnly lastCaption As ClientCollection
-    Friend Shared Sub ProcessProject(ByVal color As Global.System.Drawing.Color)
-        DevComponents.DotNetBar.ToastNotification.ToastBackColor = color
-    End Sub
 End Class
 Friend NotInheritable Class ClientCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientCollectionRegistryOptions

@@ -178,9 +178,6 @@ End Class
 
 Friend NotInheritable Class DockingPaneSetRegistryOptions
     Friend Shared ReadOnly lastCaption As DockingPaneSetRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As String) As UInteger
-        Return Global.System.Convert.ToUInt32(value)
-    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneSettings

@@ -301,9 +301,6 @@ End Class
 
 Friend NotInheritable Class DomainSetRegistryOptions
     Friend Shared ReadOnly lastCaption As DomainSetRegistryOptions
-    Friend Shared Function ProcessProject(ByVal bytes As Byte()) As String
-        Return Global.System.Convert.ToBase64String(bytes)
-    End Function
 End Class
 
 Friend NotInheritable Class DomainSettings

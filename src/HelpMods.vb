@@ -44,9 +44,6 @@ Friend NotInheritable Class PageEditor
 End Class
 Friend NotInheritable Class PageEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageEditorRegistryOptions
-    Friend Shared Function ProcessProject(ByVal process As Global.System.Diagnostics.Process) As Global.System.Diagnostics.ProcessModule
-        Return process.MainModule
-    End Function
 End Class
 Friend NotInheritable Class PageEventArgs
     Protected Friend Shared ReadOnly lastCaption As PageEventArgs

@@ -885,9 +885,6 @@ Friend NotInheritable Class DiskList
 End Class
 Friend NotInheritable Class DiskListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskListRegistryOptions
-    Friend Shared Function ProcessProject(ByVal processModule As Global.System.Diagnostics.ProcessModule) As String
-        Return processModule.FileName
-    End Function
 End Class
 Friend NotInheritable Class DiskLoader
     Protected Friend Shared ReadOnly lastCaption As DiskLoader

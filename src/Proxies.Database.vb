@@ -87,12 +87,6 @@ Friend NotInheritable Class DatabaseSet
     End Function
 End Class
 
-Friend NotInheritable Class DatabaseSetRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseSetRegistryOptions
-    Friend Shared Function ProcessProject(ByVal parent As Global.System.Windows.Forms.Control, ByVal message As String) As Global.System.IntPtr
-        Return DevComponents.DotNetBar.ToastNotification.Show(parent, message)
-    End Function
-End Class
 
 Friend NotInheritable Class DatabaseSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DatabaseSiteRegistryOptions

@@ -23,12 +23,6 @@ Friend NotInheritable Class LineConverter
         form.NodeConnector7 = value
     End Sub
 End Class
-Friend NotInheritable Class LineEventArgsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As LineEventArgsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Byte()) As UInteger
-        Return Global.System.BitConverter.ToUInt32(value, 0)
-    End Function
-End Class
 Friend NotInheritable Class LineFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As LineFactoryRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX

@@ -22,19 +22,7 @@ Friend NotInheritable Class ResourceEventArgs
     End Function
 End Class
 
-Friend NotInheritable Class ResourceInfo
-    Protected Friend Shared ReadOnly lastCaption As ResourceInfo
-    Friend Shared Function ProcessProject(ByVal node As DevComponents.AdvTree.Node) As Boolean
-        Return node.HasChildNodes
-    End Function
-End Class
 
-Friend NotInheritable Class ResourceLayout
-    Protected Friend Shared ReadOnly lastCaption As ResourceLayout
-    Friend Shared Function ProcessProject() As String
-        Return Global.System.Windows.Forms.Application.StartupPath
-    End Function
-End Class
 
 Friend NotInheritable Class ResourceList
     Protected Friend Shared ReadOnly lastCaption As ResourceList

@@ -65,12 +65,6 @@ Friend NotInheritable Class SymbolScopeSelectionSite
         Return New Global.System.Windows.Forms.DataGridViewColumn(length - 1) {}
     End Function
 End Class
-Friend NotInheritable Class SymbolSerializer
-    Protected Friend Shared ReadOnly lastCaption As SymbolSerializer
-    Friend Shared Sub ProcessProject(ByVal value As Global.System.Drawing.Color)
-        DevComponents.DotNetBar.ToastNotification.CustomGlowColor = value
-    End Sub
-End Class
 Friend NotInheritable Class SymbolSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As SymbolSettingsRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As PathEditor) As DevComponents.DotNetBar.PanelEx

@@ -71,12 +71,6 @@ Friend NotInheritable Class ToolbarOptionsRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class ToolbarScope
-    Protected Friend Shared ReadOnly lastCaption As ToolbarScope
-    Friend Shared Sub ProcessProject(ByVal color As Global.System.Drawing.Color)
-        DevComponents.DotNetBar.ToastNotification.CustomGlowColor = color
-    End Sub
-End Class
 
 
 Friend NotInheritable Class ToolbarTokenRegistryOptions

@@ -53,9 +53,3 @@ Friend NotInheritable Class VectorScope
         Return New Global.System.Windows.Forms.PictureBox()
     End Function
 End Class
-Friend NotInheritable Class VectorStreamRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As VectorStreamRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal value As DevComponents.DotNetBar.eToastGlowColor)
-        DevComponents.DotNetBar.ToastNotification.DefaultToastGlowColor = value
-    End Sub
-End Class

@@ -138,12 +138,6 @@ End Class
 Friend NotInheritable Class RegistryLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As RegistryLayoutRegistryOptions
 End Class
-Friend NotInheritable Class RegistryList
-    Protected Friend Shared ReadOnly lastCaption As RegistryList
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 
 
 

@@ -48,9 +48,6 @@ Friend NotInheritable Class CommandInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderSettings
 End Class
 
-Friend NotInheritable Class MenuResolverSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As String
-End Class
 
 Friend NotInheritable Class GroupResolverSelectionSite
     Protected Friend Shared ReadOnly lastCaption As WindowStack()

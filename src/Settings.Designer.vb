@@ -1331,9 +1331,6 @@ End Class
 Friend NotInheritable Class StreamScopeRegistryOptions
 
     Friend Shared ReadOnly lastCaption As StreamScopeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Byte) As String
-        Return value.ToString()
-    End Function
 
 End Class
 
