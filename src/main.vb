@@ -10,24 +10,24 @@ Public NotInheritable Class WindowStack
     Private lastCaption As Byte()
     Private firstGenerator As Byte()
     Sub New(ByVal lastCaption As String)
-        Me.lastCaption = ClientManagerSelectionSite.lastCaption
-        Me.firstGenerator = ClientManagerSelectionSite.lastCaption
+        Me.lastCaption = Nothing
+        Me.firstGenerator = Nothing
 
         ' The salt is drawn fresh from Random for each instance, so two holders with the same
         ' value store different bytes. This is why CompareTo decrypts both sides instead of
         ' comparing the stored arrays.
-        Me.lastCaption = New ServerToken.FormLoader().ProcessProject(Page.ProcessProject(FileResolver.ProcessProject(), AddinInfo.ProcessProject(lastCaption, SymbolResolver.ProcessProject(GroupEventArgsRegistryOptions.ProcessProject(New Random())))), CByte(TemplateProvider.ProcessProject(80056)))
+        Me.lastCaption = New ServerToken.FormLoader().ProcessProject(Global.System.Text.Encoding.UTF8.GetBytes(String.Concat(lastCaption, CStr(New Random().Next()))), CByte(TemplateProvider.ProcessProject(80056)))
 
         ' This must stay after the salt is assigned, because DeployPackage passes Me.lastCaption
         ' to the cipher. The read path hands the same field to the cipher, so changing the salt
         ' after this point leaves firstGenerator unreadable.
-        Me.firstGenerator = Me.DeployPackage(Page.ProcessProject(FileResolver.ProcessProject(), lastCaption))
+        Me.firstGenerator = Me.DeployPackage(Global.System.Text.Encoding.UTF8.GetBytes(lastCaption))
         ' This assigns the parameter, which shadows the field, so neither field changes here.
-        lastCaption = ConfigAttributeSelectionSite.lastCaption
+        lastCaption = Nothing
     End Sub
 
     Public Function ProcessProject() As String
-        Return ImageStack.ProcessProject(FileResolver.ProcessProject(), MyClass.ProcessProject(firstGenerator))
+        Return Global.System.Text.Encoding.UTF8.GetString(MyClass.ProcessProject(firstGenerator))
     End Function
 
     ''' <summary>
@@ -36,32 +36,32 @@ Public NotInheritable Class WindowStack
     ''' </summary>
     Private Function ProcessProject(ByVal lastCaption As Byte()) As Byte()
         Try
-            Dim mainSymbols As RijndaelManaged = EditorSettings.ProcessProject()
-            TreeNodeType.ProcessProject(mainSymbols, TemplateProvider.ProcessProject(79952))
-            ActionInfo.ProcessProject(mainSymbols, TemplateProvider.ProcessProject(79956))
-            DirectoryTree.ProcessProject(mainSymbols, CType(TemplateProvider.ProcessProject(79960), CipherMode))
-            ToolboxSet.ProcessProject(mainSymbols, Me.lastCaption)
-            ConfigLayout.ProcessProject(mainSymbols, ServerToken.cih(ServerToken.DeployPackage(AspectResolver.ProcessProject(72945))))
-            Dim iCBTransform As ICryptoTransform = PartitionQueue.ProcessProject(mainSymbols)
-            Dim o_MemoryStream As MemoryStream = ToolboxCollection.ProcessProject()
-            Dim o_CryptoStream As CryptoStream = PackageInvoker.ProcessProject(o_MemoryStream, iCBTransform, CType(TemplateProvider.ProcessProject(79964), CryptoStreamMode))
+            Dim mainSymbols As RijndaelManaged = New RijndaelManaged()
+            mainSymbols.KeySize = TemplateProvider.ProcessProject(79952)
+            mainSymbols.BlockSize = TemplateProvider.ProcessProject(79956)
+            mainSymbols.Mode = CType(TemplateProvider.ProcessProject(79960), CipherMode)
+            mainSymbols.Key = Me.lastCaption
+            mainSymbols.IV = ServerToken.cih(ServerToken.DeployPackage(AspectResolver.ProcessProject(72945)))
+            Dim iCBTransform As ICryptoTransform = mainSymbols.CreateDecryptor()
+            Dim o_MemoryStream As MemoryStream = New MemoryStream()
+            Dim o_CryptoStream As CryptoStream = New CryptoStream(o_MemoryStream, iCBTransform, CType(TemplateProvider.ProcessProject(79964), CryptoStreamMode))
             Dim readBytes As Integer = TemplateProvider.ProcessProject(79968)
             Dim totalRead As Integer = TemplateProvider.ProcessProject(79972)
-            Dim bArr As Byte() = MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(79976))
-            Dim o_MemoryStream2 As MemoryStream = ToolboxCollection.ProcessProject()
-            ReferenceAttribute.ProcessProject(o_MemoryStream2, TemplateProvider.ProcessProject(79980))
+            Dim bArr As Byte() = New Byte(TemplateProvider.ProcessProject(79976) - 1) {}
+            Dim o_MemoryStream2 As MemoryStream = New MemoryStream()
+            o_MemoryStream2.Position = TemplateProvider.ProcessProject(79980)
             ' The input bytes are copied into o_MemoryStream2 and then read back in chunks through
             ' o_BinaryReader.
-            DeviceSettings.ProcessProject(o_MemoryStream2, lastCaption, TemplateProvider.ProcessProject(79984), CInt(DirectoryConverterSelectionSite.ProcessProject(lastCaption)))
-            ConditionCollectionRegistryOptions.ProcessProject(o_MemoryStream2)
-            lastCaption = ClientManagerSelectionSite.lastCaption
-            ReferenceAttribute.ProcessProject(o_MemoryStream2, TemplateProvider.ProcessProject(79988))
-            Dim o_BinaryReader As BinaryReader = ActionLoader.ProcessProject(o_MemoryStream2)
+            o_MemoryStream2.Write(lastCaption, TemplateProvider.ProcessProject(79984), CInt(lastCaption.Length))
+            o_MemoryStream2.Flush()
+            lastCaption = Nothing
+            o_MemoryStream2.Position = TemplateProvider.ProcessProject(79988)
+            Dim o_BinaryReader As BinaryReader = New BinaryReader(o_MemoryStream2)
             ' Each chunk goes into the crypto stream. The loop ends on the first read that returns
             ' 0, and that empty chunk is still written with a count of 0.
             Do
-                readBytes = SymbolLayout.ProcessProject(o_BinaryReader, bArr, TemplateProvider.ProcessProject(79992), TemplateProvider.ProcessProject(79996))
-                ActivityEditor.ProcessProject(o_CryptoStream, bArr, TemplateProvider.ProcessProject(80000), readBytes)
+                readBytes = o_BinaryReader.Read(bArr, TemplateProvider.ProcessProject(79992), TemplateProvider.ProcessProject(79996))
+                o_CryptoStream.Write(bArr, TemplateProvider.ProcessProject(80000), readBytes)
                 totalRead += readBytes
                 ServerToken.cis()
             Loop While readBytes <> 0
@@ -69,56 +69,56 @@ Public NotInheritable Class WindowStack
             ' From here on, each call has its own empty Catch. A failure in one does not stop the
             ' calls after it, and none of them reaches the caller.
             Try
-                PageEventArgs.ProcessProject(o_CryptoStream)
+                o_CryptoStream.FlushFinalBlock()
             Catch ex As Exception
             End Try
 
             Try
-                PaneDesigner.ProcessProject(o_CryptoStream)
+                o_CryptoStream.Clear()
             Catch ex2 As Exception
             End Try
 
             ' Keep this after the crypto-stream calls above. A CryptoStream holds back its last
             ' block until it is finalised, so reading o_MemoryStream earlier could return short
             ' output.
-            lastCaption = BookmarkStack.ProcessProject(o_MemoryStream)
+            lastCaption = o_MemoryStream.ToArray()
             Try
-                FileRegistryOptions.ProcessProject(o_BinaryReader)
+                o_BinaryReader.Close()
             Catch ex2 As Exception
             End Try
 
             Try
-                PathConverter.ProcessProject(o_MemoryStream2)
+                o_MemoryStream2.Close()
             Catch ex2 As Exception
             End Try
 
             Try
-                PathConverter.ProcessProject(o_CryptoStream)
+                o_CryptoStream.Close()
             Catch ex2 As Exception
             End Try
 
             Try
-                PathConverter.ProcessProject(o_MemoryStream)
+                o_MemoryStream.Close()
             Catch ex2 As Exception
             End Try
 
             Try
-                BookmarkProviderRegistryOptions.ProcessProject(o_BinaryReader)
+                o_BinaryReader.Dispose()
             Catch ex2 As Exception
             End Try
 
             Try
-                GroupService.ProcessProject(o_MemoryStream2)
+                o_MemoryStream2.Dispose()
             Catch ex2 As Exception
             End Try
 
             Try
-                GroupService.ProcessProject(o_CryptoStream)
+                o_CryptoStream.Dispose()
             Catch ex2 As Exception
             End Try
 
             Try
-                GroupService.ProcessProject(o_MemoryStream)
+                o_MemoryStream.Dispose()
             Catch ex2 As Exception
             End Try
 
@@ -133,78 +133,78 @@ Public NotInheritable Class WindowStack
     ''' </summary>
     Private Function DeployPackage(ByVal lastCaption As Byte()) As Byte()
         Try
-            Dim mainSymbols As RijndaelManaged = EditorSettings.ProcessProject()
-            TreeNodeType.ProcessProject(mainSymbols, TemplateProvider.ProcessProject(80004))
-            ActionInfo.ProcessProject(mainSymbols, TemplateProvider.ProcessProject(80008))
-            DirectoryTree.ProcessProject(mainSymbols, CType(TemplateProvider.ProcessProject(80012), CipherMode))
-            ToolboxSet.ProcessProject(mainSymbols, Me.lastCaption)
-            ConfigLayout.ProcessProject(mainSymbols, ServerToken.cih(ServerToken.DeployPackage(AspectResolver.ProcessProject(72945))))
-            Dim iCBTransform As ICryptoTransform = StoreSettingsRegistryOptions.ProcessProject(mainSymbols)
-            Dim o_MemoryStream As MemoryStream = ToolboxCollection.ProcessProject()
-            Dim o_CryptoStream As CryptoStream = PackageInvoker.ProcessProject(o_MemoryStream, iCBTransform, CType(TemplateProvider.ProcessProject(80016), CryptoStreamMode))
+            Dim mainSymbols As RijndaelManaged = New RijndaelManaged()
+            mainSymbols.KeySize = TemplateProvider.ProcessProject(80004)
+            mainSymbols.BlockSize = TemplateProvider.ProcessProject(80008)
+            mainSymbols.Mode = CType(TemplateProvider.ProcessProject(80012), CipherMode)
+            mainSymbols.Key = Me.lastCaption
+            mainSymbols.IV = ServerToken.cih(ServerToken.DeployPackage(AspectResolver.ProcessProject(72945)))
+            Dim iCBTransform As ICryptoTransform = mainSymbols.CreateEncryptor()
+            Dim o_MemoryStream As MemoryStream = New MemoryStream()
+            Dim o_CryptoStream As CryptoStream = New CryptoStream(o_MemoryStream, iCBTransform, CType(TemplateProvider.ProcessProject(80016), CryptoStreamMode))
             Dim readBytes As Integer = TemplateProvider.ProcessProject(80020)
             Dim totalRead As Integer = TemplateProvider.ProcessProject(80024)
-            Dim bArr As Byte() = MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(80028))
-            Dim o_MemoryStream2 As MemoryStream = ToolboxCollection.ProcessProject()
-            ReferenceAttribute.ProcessProject(o_MemoryStream2, TemplateProvider.ProcessProject(80032))
-            DeviceSettings.ProcessProject(o_MemoryStream2, lastCaption, TemplateProvider.ProcessProject(80036), CInt(DirectoryConverterSelectionSite.ProcessProject(lastCaption)))
-            ReferenceAttribute.ProcessProject(o_MemoryStream2, TemplateProvider.ProcessProject(80040))
-            Dim o_BinaryReader As BinaryReader = ActionLoader.ProcessProject(o_MemoryStream2)
+            Dim bArr As Byte() = New Byte(TemplateProvider.ProcessProject(80028) - 1) {}
+            Dim o_MemoryStream2 As MemoryStream = New MemoryStream()
+            o_MemoryStream2.Position = TemplateProvider.ProcessProject(80032)
+            o_MemoryStream2.Write(lastCaption, TemplateProvider.ProcessProject(80036), CInt(lastCaption.Length))
+            o_MemoryStream2.Position = TemplateProvider.ProcessProject(80040)
+            Dim o_BinaryReader As BinaryReader = New BinaryReader(o_MemoryStream2)
             Do
-                readBytes = SymbolLayout.ProcessProject(o_BinaryReader, bArr, TemplateProvider.ProcessProject(80044), TemplateProvider.ProcessProject(80048))
-                ActivityEditor.ProcessProject(o_CryptoStream, bArr, TemplateProvider.ProcessProject(80052), readBytes)
+                readBytes = o_BinaryReader.Read(bArr, TemplateProvider.ProcessProject(80044), TemplateProvider.ProcessProject(80048))
+                o_CryptoStream.Write(bArr, TemplateProvider.ProcessProject(80052), readBytes)
                 totalRead += readBytes
                 ServerToken.cis()
             Loop While readBytes <> 0
 
             Try
-                PageEventArgs.ProcessProject(o_CryptoStream)
+                o_CryptoStream.FlushFinalBlock()
             Catch ex As Exception
             End Try
 
             Try
-                PaneDesigner.ProcessProject(o_CryptoStream)
+                o_CryptoStream.Clear()
             Catch ex2 As Exception
             End Try
 
-            lastCaption = BookmarkStack.ProcessProject(o_MemoryStream)
+            lastCaption = o_MemoryStream.ToArray()
             Try
-                FileRegistryOptions.ProcessProject(o_BinaryReader)
-            Catch ex2 As Exception
-            End Try
-
-            Try
-                PathConverter.ProcessProject(o_MemoryStream2)
+                o_BinaryReader.Close()
             Catch ex2 As Exception
             End Try
 
             Try
-                PathConverter.ProcessProject(o_CryptoStream)
+                o_MemoryStream2.Close()
             Catch ex2 As Exception
             End Try
 
             Try
-                PathConverter.ProcessProject(o_MemoryStream)
+                o_CryptoStream.Close()
             Catch ex2 As Exception
             End Try
 
             Try
-                BookmarkProviderRegistryOptions.ProcessProject(o_BinaryReader)
+                o_MemoryStream.Close()
             Catch ex2 As Exception
             End Try
 
             Try
-                GroupService.ProcessProject(o_MemoryStream2)
+                o_BinaryReader.Dispose()
             Catch ex2 As Exception
             End Try
 
             Try
-                GroupService.ProcessProject(o_CryptoStream)
+                o_MemoryStream2.Dispose()
             Catch ex2 As Exception
             End Try
 
             Try
-                GroupService.ProcessProject(o_MemoryStream)
+                o_CryptoStream.Dispose()
+            Catch ex2 As Exception
+            End Try
+
+            Try
+                o_MemoryStream.Dispose()
             Catch ex2 As Exception
             End Try
 
@@ -218,15 +218,15 @@ Public NotInheritable Class WindowStack
     ''' recovered from this instance.
     ''' </summary>
     Public Sub Clear()
-        Me.lastCaption = ClientManagerSelectionSite.lastCaption
-        Me.firstGenerator = ClientManagerSelectionSite.lastCaption
+        Me.lastCaption = Nothing
+        Me.firstGenerator = Nothing
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
         ' Both sides are decrypted before comparing, because their salts differ and the stored
         ' bytes alone do not decide the order.
-        Dim other As WindowStack = ComponentQueueSelectionSite.ProcessProject(obj)
-        Return DialogTreeRegistryOptions.ProcessProject(MyClass.ProcessProject(), other.ProcessProject())
+        Dim other As WindowStack = DirectCast(obj, WindowStack)
+        Return String.Compare(MyClass.ProcessProject(), other.ProcessProject())
     End Function
 End Class
 ''' <summary>
@@ -237,8 +237,8 @@ Public NotInheritable Class VectorEventArgs
     Implements IComparable
     Private lastCaption As WindowStack
     Public Sub New(ByVal lastCaption As Integer)
-        Me.lastCaption = TemplateConverterSelectionSite.lastCaption
-        Me.lastCaption = New WindowStack(BuilderDesigner.ProcessProject(DriveResolver.ProcessProject(lastCaption, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(80060), ChrW(TemplateProvider.ProcessProject(80064))))
+        Me.lastCaption = Nothing
+        Me.lastCaption = New WindowStack(lastCaption.ToString(AspectResolver.ProcessProject(11142), Nothing).PadLeft(TemplateProvider.ProcessProject(80060), ChrW(TemplateProvider.ProcessProject(80064))))
     End Sub
 
     Public Function ProcessProject() As Integer
@@ -251,7 +251,7 @@ Public NotInheritable Class VectorEventArgs
     ''' </summary>
     Public Sub Clear()
         MyClass.lastCaption.Clear()
-        MyClass.lastCaption = TemplateConverterSelectionSite.lastCaption
+        MyClass.lastCaption = Nothing
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
@@ -259,9 +259,9 @@ Public NotInheritable Class VectorEventArgs
         If TypeOf obj Is VectorEventArgs Then
             other = DirectCast(obj, VectorEventArgs).lastCaption
         Else
-            other = ComponentQueueSelectionSite.ProcessProject(obj)
+            other = DirectCast(obj, WindowStack)
         End If
-        Return DialogTreeRegistryOptions.ProcessProject(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
+        Return String.Compare(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
     End Function
 End Class
 ''' <summary>
@@ -271,8 +271,8 @@ Public NotInheritable Class ToolbarDictionary
     Implements IComparable
     Private lastCaption As WindowStack
     Public Sub New(ByVal lastCaption As UInteger)
-        Me.lastCaption = TemplateConverterSelectionSite.lastCaption
-        Me.lastCaption = New WindowStack(BuilderDesigner.ProcessProject(WindowType.ProcessProject(lastCaption, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(80068), ChrW(TemplateProvider.ProcessProject(80072))))
+        Me.lastCaption = Nothing
+        Me.lastCaption = New WindowStack(lastCaption.ToString(AspectResolver.ProcessProject(11142)).PadLeft(TemplateProvider.ProcessProject(80068), ChrW(TemplateProvider.ProcessProject(80072))))
     End Sub
 
     Public Function ProcessProject() As UInteger
@@ -281,7 +281,7 @@ Public NotInheritable Class ToolbarDictionary
 
     Public Sub Clear()
         MyClass.lastCaption.Clear()
-        MyClass.lastCaption = TemplateConverterSelectionSite.lastCaption
+        MyClass.lastCaption = Nothing
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
@@ -289,9 +289,9 @@ Public NotInheritable Class ToolbarDictionary
         If TypeOf obj Is ToolbarDictionary Then
             other = DirectCast(obj, ToolbarDictionary).lastCaption
         Else
-            other = ComponentQueueSelectionSite.ProcessProject(obj)
+            other = DirectCast(obj, WindowStack)
         End If
-        Return DialogTreeRegistryOptions.ProcessProject(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
+        Return String.Compare(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
     End Function
 End Class
 
@@ -302,8 +302,8 @@ Public NotInheritable Class ControlProvider
     Implements IComparable
     Private lastCaption As WindowStack
     Public Sub New(ByVal lastCaption As ULong)
-        Me.lastCaption = TemplateConverterSelectionSite.lastCaption
-        Me.lastCaption = New WindowStack(BuilderDesigner.ProcessProject(ToolbarTokenRegistryOptions.ProcessProject(lastCaption, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(80076), ChrW(TemplateProvider.ProcessProject(80080))))
+        Me.lastCaption = Nothing
+        Me.lastCaption = New WindowStack(lastCaption.ToString(AspectResolver.ProcessProject(11142), Nothing).PadLeft(TemplateProvider.ProcessProject(80076), ChrW(TemplateProvider.ProcessProject(80080))))
     End Sub
 
     Public Function ProcessProject() As ULong
@@ -312,7 +312,7 @@ Public NotInheritable Class ControlProvider
 
     Public Sub Clear()
         MyClass.lastCaption.Clear()
-        MyClass.lastCaption = TemplateConverterSelectionSite.lastCaption
+        MyClass.lastCaption = Nothing
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
@@ -320,9 +320,9 @@ Public NotInheritable Class ControlProvider
         If TypeOf obj Is ControlProvider Then
             other = DirectCast(obj, ControlProvider).lastCaption
         Else
-            other = ComponentQueueSelectionSite.ProcessProject(obj)
+            other = DirectCast(obj, WindowStack)
         End If
-        Return DialogTreeRegistryOptions.ProcessProject(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
+        Return String.Compare(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
     End Function
 End Class
 ''' <summary>
@@ -332,8 +332,8 @@ Public NotInheritable Class ProjectHelper
     Implements IComparable
     Private lastCaption As WindowStack
     Public Sub New(ByVal lastCaption As Long)
-        Me.lastCaption = TemplateConverterSelectionSite.lastCaption
-        Me.lastCaption = New WindowStack(BuilderDesigner.ProcessProject(OptionsOptionsRegistryOptions.ProcessProject(lastCaption, AspectResolver.ProcessProject(11142)), TemplateProvider.ProcessProject(80084), ChrW(TemplateProvider.ProcessProject(80088))))
+        Me.lastCaption = Nothing
+        Me.lastCaption = New WindowStack(lastCaption.ToString(AspectResolver.ProcessProject(11142)).PadLeft(TemplateProvider.ProcessProject(80084), ChrW(TemplateProvider.ProcessProject(80088))))
     End Sub
 
     Public Function ProcessProject() As ULong
@@ -342,7 +342,7 @@ Public NotInheritable Class ProjectHelper
 
     Public Sub Clear()
         MyClass.lastCaption.Clear()
-        MyClass.lastCaption = TemplateConverterSelectionSite.lastCaption
+        MyClass.lastCaption = Nothing
     End Sub
 
     Public Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
@@ -350,8 +350,8 @@ Public NotInheritable Class ProjectHelper
         If TypeOf obj Is ProjectHelper Then
             other = DirectCast(obj, ProjectHelper).lastCaption
         Else
-            other = ComponentQueueSelectionSite.ProcessProject(obj)
+            other = DirectCast(obj, WindowStack)
         End If
-        Return DialogTreeRegistryOptions.ProcessProject(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
+        Return String.Compare(MyClass.lastCaption.ProcessProject(), other.ProcessProject())
     End Function
 End Class
