@@ -15,7 +15,7 @@ Public NotInheritable Class PackageDictionary
     ''' </summary>
     Private _dataSize As Integer = TemplateProvider.ProcessProject(80580)
     Private _items As New Dictionary(Of String, GroupAttribute)()
-    Private _exception As Exception = ProjectSettingsSelectionSite.lastCaption
+    Private _exception As Exception = Nothing
     Private _packageHash As String = AspectResolver.ProcessProject(73166)
 #End Region
 #Region "Constructors"
@@ -48,7 +48,7 @@ Public NotInheritable Class PackageDictionary
     ''' </summary>
     Public Property PackageHash As String
         Get
-            Return BuilderDesigner.ProcessProject(_packageHash, TemplateProvider.ProcessProject(80092), ChrW(TemplateProvider.ProcessProject(80096)))
+            Return _packageHash.PadLeft(TemplateProvider.ProcessProject(80092), ChrW(TemplateProvider.ProcessProject(80096)))
         End Get
         Set(value As String)
             _packageHash = value
@@ -89,9 +89,9 @@ Public NotInheritable Class PackageDictionary
     Public Sub Load(ByVal fileName As String)
         _isLoaded = TemplateProvider.ProcessProject(80112) <> 0
         _items.Clear()
-        Dim buffer As Byte() = ClientManagerSelectionSite.lastCaption
-        If Not TemplateManager.ProcessProject(fileName) Then
-            If LineSet.ProcessProject(TreeNodeStack.ProcessProject(BookmarkSite.ProcessProject), fileName) Then
+        Dim buffer As Byte() = Nothing
+        If Not String.IsNullOrEmpty(fileName) Then
+            If My.Computer.FileSystem.FileExists(fileName) Then
                 If ServerToken.ProcessProject(fileName, buffer, CLng(TemplateProvider.ProcessProject(80116))) Then _isLoaded = Load(buffer)
             End If
         End If
@@ -103,9 +103,9 @@ Public NotInheritable Class PackageDictionary
     Public Sub ImportFolder()
         _isLoaded = TemplateProvider.ProcessProject(80120) <> 0
         Try
-            Dim fbd As FolderBrowserDialog = BitmapSiteRegistryOptions.ProcessProject()
-            If StreamContext.ProcessProject(fbd) = TemplateProvider.ProcessProject(80124) Then
-                Dim group As GroupAttribute = GetGroup(MemoryHelperRegistryOptions.ProcessProject(BitmapServiceRegistryOptions.ProcessProject(fbd)))
+            Dim fbd As FolderBrowserDialog = New FolderBrowserDialog()
+            If fbd.ShowDialog() = TemplateProvider.ProcessProject(80124) Then
+                Dim group As GroupAttribute = GetGroup(New System.IO.DirectoryInfo(fbd.SelectedPath))
                 _items.Add(group.Identifier, group)
                 _isLoaded = TemplateProvider.ProcessProject(80128) <> 0
             End If
@@ -118,21 +118,21 @@ Public NotInheritable Class PackageDictionary
     ''' subfolder becomes a nested group, built by recursion with no depth limit.
     ''' </summary>
     Private Function GetGroup(ByVal folder As System.IO.DirectoryInfo) As GroupAttribute
-        Dim result As New GroupAttribute(ControlRegistryOptions.ProcessProject(folder), Labels)
-        Dim files As System.IO.FileInfo() = ToolboxTreeRegistryOptions.ProcessProject(folder)
+        Dim result As New GroupAttribute(folder.Name, Labels)
+        Dim files As System.IO.FileInfo() = folder.GetFiles()
         Dim buffer As Byte()
         For Each item As System.IO.FileInfo In files
             ' Reset for every file, so each read starts from the same initial value rather
             ' than the previous file's bytes.
-            buffer = ClientManagerSelectionSite.lastCaption
-            If ServerToken.ProcessProject(DialogQueueRegistryOptions.ProcessProject(item), buffer, CLng(TemplateProvider.ProcessProject(80136))) Then
+            buffer = Nothing
+            If ServerToken.ProcessProject(item.FullName, buffer, CLng(TemplateProvider.ProcessProject(80136))) Then
                 ' If two files give the same item name, only the first is kept and the other
                 ' is dropped without notice.
-                Dim added As Boolean = result.AddItem(ActivatorSettingsRegistryOptions.ProcessProject(item), buffer)
+                Dim added As Boolean = result.AddItem(item.Name, buffer)
             End If
             ServerToken.cis()
         Next
-        For Each subFolder As System.IO.DirectoryInfo In PartitionEventArgsRegistryOptions.ProcessProject(folder)
+        For Each subFolder As System.IO.DirectoryInfo In folder.GetDirectories()
             Dim added As Boolean = result.AddGroup(GetGroup(subFolder))
             ServerToken.cis()
         Next
@@ -210,7 +210,7 @@ Public NotInheritable Class PackageDictionary
     ''' </summary>
     Public Function Load(ByVal buffer As Byte()) As Boolean
         Dim reader As IconToken.DirectoryFactory = Nothing
-        _exception = ProjectSettingsSelectionSite.lastCaption
+        _exception = Nothing
         Dim headerName As String
         Dim payload As Byte()
         Dim hash As Single
@@ -222,9 +222,9 @@ Public NotInheritable Class PackageDictionary
             reader.DeployPackage = TemplateProvider.ProcessProject(80168)
             ' Only buffers that start with the expected header take the hash check. Any other
             ' buffer goes on to the two passes unchanged.
-            If PageProvider.ProcessProject(reader.DeployPackage(TemplateProvider.ProcessProject(80172), CType(TemplateProvider.ProcessProject(80176), IconToken.DirectoryFactory.TreeNodeSite)), ServerToken.DeployPackage(AspectResolver.ProcessProject(73034)), TemplateProvider.ProcessProject(80180) <> 0) = 0 Then
+            If String.Compare(reader.DeployPackage(TemplateProvider.ProcessProject(80172), CType(TemplateProvider.ProcessProject(80176), IconToken.DirectoryFactory.TreeNodeSite)), ServerToken.DeployPackage(AspectResolver.ProcessProject(73034)), TemplateProvider.ProcessProject(80180) <> 0) = 0 Then
                 hash = reader.clx(CType(TemplateProvider.ProcessProject(80184), IconToken.DirectoryFactory.TreeNodeSite))
-                _packageHash = BuilderDesigner.ProcessProject(AssistantInfo.ProcessProject(hash), TemplateProvider.ProcessProject(80188), ChrW(TemplateProvider.ProcessProject(80192)))
+                _packageHash = CStr(hash).PadLeft(TemplateProvider.ProcessProject(80188), ChrW(TemplateProvider.ProcessProject(80192)))
                 headerName = reader.clt(TemplateProvider.ProcessProject(80196), CType(TemplateProvider.ProcessProject(80200), IconToken.DirectoryFactory.TreeNodeSite))
                 ' Takes the rest of the buffer from the current read point as the payload. The
                 ' byte count is the difference of the two reader values.
@@ -232,10 +232,10 @@ Public NotInheritable Class PackageDictionary
                 ' The digest of the payload must match the name read from the header. If it
                 ' does not, the throw is caught below, Except holds the error and Load returns
                 ' the failure result.
-                If PageProvider.ProcessProject(ServerToken.chx(TreeNodeTokenRegistryOptions.ProcessProject(DeviceQueueRegistryOptions.ProcessProject(), payload)), headerName, TemplateProvider.ProcessProject(80208) <> 0) = 0 Then
+                If String.Compare(ServerToken.chx(New System.Security.Cryptography.SHA256CryptoServiceProvider().ComputeHash(payload)), headerName, TemplateProvider.ProcessProject(80208) <> 0) = 0 Then
                     buffer = payload
                 Else
-                    Throw OutlineSerializerRegistryOptions.ProcessProject(ServerToken.DeployPackage(AspectResolver.ProcessProject(73067)))
+                    Throw New Exception(ServerToken.DeployPackage(AspectResolver.ProcessProject(73067)))
                 End If
             End If
             ' Closes the header reader before the variable is reused for the unpacked buffer.
@@ -255,9 +255,9 @@ Public NotInheritable Class PackageDictionary
                     ' The package name chooses the version that is passed to every group
                     ' reader, and that version controls whether items carry a compression flag
                     ' byte.
-                    If PageProvider.ProcessProject(packageName, ServerToken.DeployPackage(AspectResolver.ProcessProject(73132)), TemplateProvider.ProcessProject(80260) <> 0) = 0 Then
+                    If String.Compare(packageName, ServerToken.DeployPackage(AspectResolver.ProcessProject(73132)), TemplateProvider.ProcessProject(80260) <> 0) = 0 Then
                         version = CUInt(TemplateProvider.ProcessProject(80264))
-                    ElseIf PageProvider.ProcessProject(packageName, ServerToken.DeployPackage(AspectResolver.ProcessProject(73149)), TemplateProvider.ProcessProject(80268) <> 0) = 0 Then
+                    ElseIf String.Compare(packageName, ServerToken.DeployPackage(AspectResolver.ProcessProject(73149)), TemplateProvider.ProcessProject(80268) <> 0) = 0 Then
                         version = CUInt(TemplateProvider.ProcessProject(80272))
                         buffer = reader.ProcessProject(CInt(reader.ProcessProject - reader.DeployPackage), CType(TemplateProvider.ProcessProject(80276), IconToken.DirectoryFactory.TreeNodeSite))
                         ' Unpacks the body, which matches the body step in Save. If unpacking
@@ -306,7 +306,7 @@ Public NotInheritable Class PackageDictionary
                     reader.ProcessProject(TemplateProvider.ProcessProject(80416) <> 0)
                     _isLoaded = TemplateProvider.ProcessProject(80420) <> 0
                     RaiseEvent LoadProgress(TemplateProvider.cga(80424))
-                    _exception = ProjectSettingsSelectionSite.lastCaption
+                    _exception = Nothing
                     Return TemplateProvider.ProcessProject(80432) <> 0
                 End If
             End If
@@ -333,7 +333,7 @@ Public NotInheritable Class PackageDictionary
         header.DeployPackage = TemplateProvider.ProcessProject(80456)
         ' A new value is computed for every save. It is written into the header and added to
         ' the stored count, so both places always agree.
-        _dataSize = PageManagerRegistryOptions.ProcessProject(ServerManagerRegistryOptions.ProcessProject(), TemplateProvider.ProcessProject(80460), TemplateProvider.ProcessProject(80464))
+        _dataSize = New Random().Next(TemplateProvider.ProcessProject(80460), TemplateProvider.ProcessProject(80464))
         Dim sizeWritten As Boolean = header.ProcessProject(_dataSize, CType(TemplateProvider.ProcessProject(80468), IconToken.VectorDesigner.SelectionSerializer))
         Dim nameWritten As Boolean = header.DeployPackage(ServerToken.DeployPackage(AspectResolver.ProcessProject(73149)), CType(TemplateProvider.ProcessProject(80472), IconToken.VectorDesigner.SelectionSerializer))
         Dim total As Long = _items.Count + TemplateProvider.ProcessProject(80476)
@@ -389,7 +389,7 @@ Public NotInheritable Class PackageDictionary
 #Region "GroupAttribute.Variables"
         Private _length As UInteger = CUInt(TemplateProvider.ProcessProject(120764))
         Private _loaded As Boolean = TemplateProvider.ProcessProject(120768) <> 0
-        Private _author As String = ConfigAttributeSelectionSite.lastCaption
+        Private _author As String = Nothing
         Private _items As New Dictionary(Of String, AssistantType)()
         Private _groups As New Dictionary(Of String, GroupAttribute)()
 #End Region
@@ -479,7 +479,7 @@ Public NotInheritable Class PackageDictionary
             Try
                 If designer IsNot Nothing Then
                     If _loaded Then
-                        Dim sizeOpcode As Boolean = designer.ProcessProject(WindowScope.ProcessProject(_author), CType(TemplateProvider.ProcessProject(120684), IconToken.VectorDesigner.SelectionSerializer))
+                        Dim sizeOpcode As Boolean = designer.ProcessProject(_author.Length, CType(TemplateProvider.ProcessProject(120684), IconToken.VectorDesigner.SelectionSerializer))
                         Dim sizeParameter As Boolean = designer.DeployPackage(_author, CType(TemplateProvider.ProcessProject(120688), IconToken.VectorDesigner.SelectionSerializer))
                         If _items.Count > TemplateProvider.ProcessProject(120692) Then
                             Dim lengthOpcode As Boolean = designer.ProcessProject(Items.Count(Function(entry) IsWritable(entry)), CType(TemplateProvider.ProcessProject(120696), IconToken.VectorDesigner.SelectionSerializer))
@@ -510,7 +510,7 @@ Public NotInheritable Class PackageDictionary
         End Function
         Private Shared Function IsWritable(ByVal item As AssistantType) As Boolean
             Try
-                Return item.IsLoaded AndAlso Not TemplateManager.ProcessProject(item.Identifier) AndAlso item.Length > TemplateProvider.ProcessProject(133296)
+                Return item.IsLoaded AndAlso Not String.IsNullOrEmpty(item.Identifier) AndAlso item.Length > TemplateProvider.ProcessProject(133296)
             Catch e As Exception
                 Return False
             End Try
@@ -572,7 +572,7 @@ Public NotInheritable Class PackageDictionary
         ''' </summary>
         Public Function GetAssistant(ByVal identifier As String) As AssistantType
             If ItemExists(identifier) Then Return _items(identifier)
-            Return New AssistantType(identifier, ClientManagerSelectionSite.lastCaption, _length)
+            Return New AssistantType(identifier, Nothing, _length)
         End Function
 #End Region
         ''' <summary>
@@ -581,13 +581,13 @@ Public NotInheritable Class PackageDictionary
         ''' </summary>
         Public NotInheritable Class AssistantType
 #Region "AssistantType.Variables"
-            Private _author As String = ConfigAttributeSelectionSite.lastCaption
-            Private _data As Byte() = ClientManagerSelectionSite.lastCaption
+            Private _author As String = Nothing
+            Private _data As Byte() = Nothing
             Private _asLoaded As Boolean = TemplateProvider.ProcessProject(133372) <> 0
             Private _writeLength As UInteger = CUInt(TemplateProvider.ProcessProject(133376))
-            Private _image As Image = PcitureServiceSelectionSite.lastCaption
-            Private _icon As Icon = SymbolTokenSelectionSite.lastCaption
-            Private _cache As Byte()() = DomainContextSelectionSite.lastCaption
+            Private _image As Image = Nothing
+            Private _icon As Icon = Nothing
+            Private _cache As Byte()() = Nothing
 #End Region
 #Region "AssistantType.Constructors"
             Public Sub New(ByVal identifier As String, ByVal data As Byte(), ByVal length As UInteger)
@@ -634,12 +634,12 @@ Public NotInheritable Class PackageDictionary
                 Try
                     If designer IsNot Nothing Then
                         If _asLoaded Then
-                            If Not TemplateManager.ProcessProject(_author) AndAlso _data IsNot Nothing Then
+                            If Not String.IsNullOrEmpty(_author) AndAlso _data IsNot Nothing Then
                                 If _data.Length > TemplateProvider.ProcessProject(133296) Then
-                                    Dim opcodeName As Boolean = designer.ProcessProject(WindowScope.ProcessProject(_author), CType(TemplateProvider.ProcessProject(133300), IconToken.VectorDesigner.SelectionSerializer))
+                                    Dim opcodeName As Boolean = designer.ProcessProject(_author.Length, CType(TemplateProvider.ProcessProject(133300), IconToken.VectorDesigner.SelectionSerializer))
                                     Dim nameParameter As Boolean = designer.DeployPackage(_author, CType(TemplateProvider.ProcessProject(133304), IconToken.VectorDesigner.SelectionSerializer))
                                     If firstGenerator > TemplateProvider.ProcessProject(133308) Then
-                                        Dim packed As Byte() = ClientManagerSelectionSite.lastCaption
+                                        Dim packed As Byte() = Nothing
                                         If ServerToken.DeployPackage(_data, packed) Then
                                             ' The packed form is kept only if it is strictly
                                             ' smaller. For example, 1000 bytes that pack to 1200
@@ -690,16 +690,16 @@ Public NotInheritable Class PackageDictionary
             ''' </summary>
             Public Property Data As Byte()
                 Get
-                    If TemplateScope.ProcessProject(LineQueue.ProcessProject(Identifier), AspectResolver.ProcessProject(121427)) Then
-                        Dim buffer As Byte() = ClientManagerSelectionSite.lastCaption
-                        Dim failure As Exception = ProjectSettingsSelectionSite.lastCaption
+                    If Identifier.Trim().EndsWith(AspectResolver.ProcessProject(121427)) Then
+                        Dim buffer As Byte() = Nothing
+                        Dim failure As Exception = Nothing
                         If ServerToken.ProcessProject(_data, buffer, TemplateProvider.ProcessProject(133364) <> 0, failure) Then Return buffer
                     End If
                     Return _data
                 End Get
                 Set(value As Byte())
-                    If TemplateScope.ProcessProject(LineQueue.ProcessProject(Identifier), AspectResolver.ProcessProject(121427)) Then
-                        Dim buffer As Byte() = ClientManagerSelectionSite.lastCaption
+                    If Identifier.Trim().EndsWith(AspectResolver.ProcessProject(121427)) Then
+                        Dim buffer As Byte() = Nothing
                         If ServerToken.ProcessProject(value, buffer, TemplateProvider.ProcessProject(133368) <> 0) Then _data = buffer : Return
                     End If
                     _data = value
@@ -712,8 +712,8 @@ Public NotInheritable Class PackageDictionary
             ''' </summary>
             Public Function GetImage() As Image
                 If _image IsNot Nothing Then Return _image
-                Dim failure As Exception = ProjectSettingsSelectionSite.lastCaption
-                Dim stream As MemoryStream = DatabaseTypeSelectionSite.lastCaption
+                Dim failure As Exception = Nothing
+                Dim stream As MemoryStream = Nothing
                 _image = ServerToken.ProcessProject(Data, failure, stream)
                 Return _image
             End Function
@@ -730,7 +730,7 @@ Public NotInheritable Class PackageDictionary
             ''' </summary>
             Public Function GetIcon() As Icon
                 If _icon IsNot Nothing Then Return _icon
-                Dim failure As Exception = ProjectSettingsSelectionSite.lastCaption
+                Dim failure As Exception = Nothing
                 _icon = ServerToken.ProcessProject(Data, failure)
                 Return _icon
             End Function
