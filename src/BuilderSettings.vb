@@ -8,7 +8,7 @@ Imports ICSharpCode.SharpZipLib.GZip
 ''' </summary>
 Public NotInheritable Class BuilderSettings
 
-	Private packagePath As String = ConfigAttributeSelectionSite.lastCaption
+	Private packagePath As String = Nothing
 
 	''' <summary>
 	''' Keys use the default string comparer, so top-level lookups are exact and case-sensitive.
@@ -51,31 +51,31 @@ Public NotInheritable Class BuilderSettings
 	End Sub
 
 	Public Sub ReleaseImages()
-		For index As Integer = TemplateProvider.ProcessProject(80612) To DirectorySite.ProcessProject(Me.LoadedImages) - TemplateProvider.ProcessProject(80608) Step TemplateProvider.ProcessProject(80616)
+		For index As Integer = TemplateProvider.ProcessProject(80612) To Me.LoadedImages.Count - TemplateProvider.ProcessProject(80608) Step TemplateProvider.ProcessProject(80616)
 			Try
 				' Each release has its own Try, so one failing item does not stop the rest.
-				ActivatorLoader.ProcessProject(GroupManager.ProcessProject(Me.LoadedImages, index))
+				Me.LoadedImages(index).Dispose()
 			Catch ex As Exception
 			End Try
 			ServerToken.cis()
 		Next
 		' Images are released before the streams in the loop below, and each list is cleared
 		' only after all its items are handled.
-		PartitionDesigner.ProcessProject(Me.LoadedImages)
-		For index As Integer = TemplateProvider.ProcessProject(80624) To AspectEditorRegistryOptions.ProcessProject(Me.LoadedStreams) - TemplateProvider.ProcessProject(80620) Step TemplateProvider.ProcessProject(80628)
+		Me.LoadedImages.Clear()
+		For index As Integer = TemplateProvider.ProcessProject(80624) To Me.LoadedStreams.Count - TemplateProvider.ProcessProject(80620) Step TemplateProvider.ProcessProject(80628)
 			Try
-				PathConverter.ProcessProject(DatabaseScopeRegistryOptions.ProcessProject(Me.LoadedStreams, index))
+				Me.LoadedStreams(index).Close()
 			Catch ex As Exception
 			End Try
 			' The two release calls on a stream are in separate Try blocks, so the second runs
 			' even if the first throws.
 			Try
-				GroupService.ProcessProject(DatabaseScopeRegistryOptions.ProcessProject(Me.LoadedStreams, index))
+				Me.LoadedStreams(index).Dispose()
 			Catch ex As Exception
 			End Try
 			ServerToken.cis()
 		Next
-		ContextInfoRegistryOptions.ProcessProject(Me.LoadedStreams)
+		Me.LoadedStreams.Clear()
 	End Sub
 
 	''' <summary>
@@ -85,7 +85,7 @@ Public NotInheritable Class BuilderSettings
 	Public Function GetPackageVersion() As Long
 		If Me.HasImage(AspectResolver.ProcessProject(73175)) Then
 			Dim version As Long = TemplateProvider.ProcessProject(80632)
-			If PartitionContext.ProcessProject(ImageStack.ProcessProject(WindowTableRegistryOptions.ProcessProject(), Me.GetImage(AspectResolver.ProcessProject(73175)).GetData(TemplateProvider.ProcessProject(80636) <> 0)), version) Then
+			If Long.TryParse(System.Text.Encoding.UTF8.GetString(Me.GetImage(AspectResolver.ProcessProject(73175)).GetData(TemplateProvider.ProcessProject(80636) <> 0)), version) Then
 				Return version
 			End If
 		End If
@@ -93,7 +93,7 @@ Public NotInheritable Class BuilderSettings
 	End Function
 
 	Public Function IsLoaded() As Boolean
-		If LineSet.ProcessProject(TreeNodeStack.ProcessProject(BookmarkSite.ProcessProject), Me.packagePath) Then
+		If My.Computer.FileSystem.FileExists(Me.packagePath) Then
 			Return Me.loaded
 		Else
 			Return TemplateProvider.ProcessProject(80644) <> 0
@@ -110,12 +110,12 @@ Public NotInheritable Class BuilderSettings
 		Me.loaded = TemplateProvider.ProcessProject(80652) <> 0
 		' Entries still held by callers keep this object as Owner. After this, their reads
 		' open a new reader on the reset packagePath.
-		Me.packagePath = ConfigAttributeSelectionSite.lastCaption
+		Me.packagePath = Nothing
 	End Sub
 
 	Private Sub LoadPackage()
-		NodeFactoryRegistryOptions.ProcessProject(Me.imageTable)
-		ToolbarInfoRegistryOptions.ProcessProject(Me.folderTable)
+		Me.imageTable.Clear()
+		Me.folderTable.Clear()
 
 		Dim packageReader As IconToken.DirectoryFactory = Nothing
 		Try
@@ -126,8 +126,8 @@ Public NotInheritable Class BuilderSettings
 					Dim headerLength As Integer = packageReader.ProcessProject(CType(TemplateProvider.ProcessProject(80672), IconToken.DirectoryFactory.TreeNodeSite))
 					' A header value that does not match leaves the Try without adding any
 					' entry.
-					If PageProvider.ProcessProject(packageReader.DeployPackage(TemplateProvider.ProcessProject(80676), CType(TemplateProvider.ProcessProject(80680), IconToken.DirectoryFactory.TreeNodeSite)), AspectResolver.ProcessProject(73198), TemplateProvider.ProcessProject(80684) <> 0) = 0 Then
-						Dim data As Byte() = packageReader.ProcessProject(CInt(StubTable.ProcessProject(headerLength / TemplateProvider.cga(80688))), CType(TemplateProvider.ProcessProject(80696), IconToken.DirectoryFactory.TreeNodeSite))
+					If String.Compare(packageReader.DeployPackage(TemplateProvider.ProcessProject(80676), CType(TemplateProvider.ProcessProject(80680), IconToken.DirectoryFactory.TreeNodeSite)), AspectResolver.ProcessProject(73198), TemplateProvider.ProcessProject(80684) <> 0) = 0 Then
+						Dim data As Byte() = packageReader.ProcessProject(CInt(Math.Round(headerLength / TemplateProvider.cga(80688))), CType(TemplateProvider.ProcessProject(80696), IconToken.DirectoryFactory.TreeNodeSite))
 						' The file reader is closed and cleared before decryption. The cleanup
 						' after the Try then only ever closes whichever reader is still open:
 						' the file reader, or the in-memory reader created below.
@@ -140,7 +140,7 @@ Public NotInheritable Class BuilderSettings
 						If Crypt(TemplateProvider.ProcessProject(80704) <> 0, data, data) AndAlso data IsNot Nothing Then
 							' Decompression is attempted only when the decrypted block is
 							' longer than this threshold.
-							If CInt(DirectoryConverterSelectionSite.ProcessProject(data)) > TemplateProvider.ProcessProject(80708) Then
+							If CInt(data.Length) > TemplateProvider.ProcessProject(80708) Then
 								If Me.Decompress(data, data) Then
 									packageReader = New IconToken.DirectoryFactory(data)
 									packageReader.DeployPackage = TemplateProvider.ProcessProject(80712)
@@ -153,8 +153,8 @@ Public NotInheritable Class BuilderSettings
 											' top-level images first, then the folder count,
 											' then the folders.
 											Dim img As New BuilderSettings.SymbolConverter(packageReader, Me)
-											If Not EditorScopeRegistryOptions.ProcessProject(Me.imageTable, img.Name) Then
-												PcitureConverterRegistryOptions.ProcessProject(Me.imageTable, img.Name, img)
+											If Not Me.imageTable.ContainsKey(img.Name) Then
+												Me.imageTable.Add(img.Name, img)
 											End If
 											ServerToken.cis()
 										Next
@@ -163,8 +163,8 @@ Public NotInheritable Class BuilderSettings
 									If count > TemplateProvider.ProcessProject(80740) Then
 										For index As Integer = TemplateProvider.ProcessProject(80748) To count - TemplateProvider.ProcessProject(80744) Step TemplateProvider.ProcessProject(80752)
 											Dim folder As New BuilderSettings.DockingPaneEditor(packageReader, Me)
-											If Not LineTokenRegistryOptions.ProcessProject(Me.folderTable, folder.Name) Then
-												DeploymentServiceRegistryOptions.ProcessProject(Me.folderTable, folder.Name, folder)
+											If Not Me.folderTable.ContainsKey(folder.Name) Then
+												Me.folderTable.Add(folder.Name, folder)
 											End If
 											ServerToken.cis()
 										Next
@@ -174,14 +174,14 @@ Public NotInheritable Class BuilderSettings
 									' Me.reader, using each entry's Offset.
 									packageReader.ProcessProject(TemplateProvider.ProcessProject(80756) <> 0)
 									packageReader = Nothing
-									data = ClientManagerSelectionSite.lastCaption
+									data = Nothing
 									Me.loaded = TemplateProvider.ProcessProject(80760) <> 0
 									Return
 								End If
 							End If
 						End If
 
-						data = ClientManagerSelectionSite.lastCaption
+						data = Nothing
 					End If
 				End If
 			End If
@@ -200,7 +200,7 @@ Public NotInheritable Class BuilderSettings
 	End Sub
 
 	Public Function GetChecksum() As String
-		Dim data As Byte() = ClientManagerSelectionSite.lastCaption
+		Dim data As Byte() = Nothing
 
 		Try
 			If Me.reader Is Nothing Then
@@ -208,7 +208,7 @@ Public NotInheritable Class BuilderSettings
 			End If
 			Me.reader.DeployPackage = TemplateProvider.ProcessProject(80776)
 
-			Dim length As Integer = CInt(StubTable.ProcessProject(Me.reader.ProcessProject(CType(TemplateProvider.ProcessProject(80780), IconToken.DirectoryFactory.TreeNodeSite)) / TemplateProvider.cga(80784) + TemplateProvider.cga(80792)))
+			Dim length As Integer = CInt(Math.Round(Me.reader.ProcessProject(CType(TemplateProvider.ProcessProject(80780), IconToken.DirectoryFactory.TreeNodeSite)) / TemplateProvider.cga(80784) + TemplateProvider.cga(80792)))
 			Me.reader.DeployPackage = TemplateProvider.ProcessProject(80800)
 			' The length read is derived from a header value, so the same package always
 			' hashes the same span.
@@ -220,13 +220,13 @@ Public NotInheritable Class BuilderSettings
 			' the empty string below is returned instead.
 			Dim checksum As String = BuilderSettings.ToHex(New BuilderSettings.SolutionType().ComputeHash(data))
 
-			data = ClientManagerSelectionSite.lastCaption
+			data = Nothing
 			Return checksum
 		Catch ex As Exception
 		End Try
 
-		data = ClientManagerSelectionSite.lastCaption
-		Return ConfigAttributeSelectionSite.lastCaption
+		data = Nothing
+		Return Nothing
 	End Function
 
 	Public Function GetImageData(ByVal entry As BuilderSettings.SymbolConverter) As Byte()
@@ -248,7 +248,7 @@ Public NotInheritable Class BuilderSettings
 		Catch ex As Exception
 		End Try
 
-		Return ClientManagerSelectionSite.lastCaption
+		Return Nothing
 	End Function
 
 	''' <summary>
@@ -263,29 +263,29 @@ Public NotInheritable Class BuilderSettings
 				End If
 			End If
 		End If
-		Return ClientManagerSelectionSite.lastCaption
+		Return Nothing
 	End Function
 
 	Public ReadOnly Property Images As BuilderSettings.SymbolConverter()
 		Get
 			' ToArray builds a new array on each call. Callers get a snapshot and cannot
 			' change the table through it.
-			Return Enumerable.ToArray(Of BuilderSettings.SymbolConverter)(DriveFactoryRegistryOptions.ProcessProject(Me.imageTable))
+			Return Enumerable.ToArray(Of BuilderSettings.SymbolConverter)(Me.imageTable.Values)
 		End Get
 	End Property
 
 	Public ReadOnly Property Folders As BuilderSettings.DockingPaneEditor()
 		Get
-			Return Enumerable.ToArray(Of BuilderSettings.DockingPaneEditor)(StreamSerializerRegistryOptions.ProcessProject(Me.folderTable))
+			Return Enumerable.ToArray(Of BuilderSettings.DockingPaneEditor)(Me.folderTable.Values)
 		End Get
 	End Property
 
 	Public Function HasImage(ByVal name As String) As Boolean
-		Return EditorScopeRegistryOptions.ProcessProject(Me.imageTable, name)
+		Return Me.imageTable.ContainsKey(name)
 	End Function
 
 	Public Function HasFolder(ByVal name As String) As Boolean
-		Return LineTokenRegistryOptions.ProcessProject(Me.folderTable, name)
+		Return Me.folderTable.ContainsKey(name)
 	End Function
 
 	''' <summary>
@@ -295,7 +295,7 @@ Public NotInheritable Class BuilderSettings
 		Dim item As BuilderSettings.SymbolConverter
 
 		If Me.HasImage(name) Then
-			item = StubManagerRegistryOptions.ProcessProject(Me.imageTable, name)
+			item = Me.imageTable(name)
 		Else
 			item = Nothing
 		End If
@@ -306,7 +306,7 @@ Public NotInheritable Class BuilderSettings
 		Dim item As BuilderSettings.DockingPaneEditor
 
 		If Me.HasFolder(name) Then
-			item = PageListRegistryOptions.ProcessProject(Me.folderTable, name)
+			item = Me.folderTable(name)
 		Else
 			item = Nothing
 		End If
@@ -314,21 +314,21 @@ Public NotInheritable Class BuilderSettings
 	End Function
 
 	Public Function FindImage(ByVal imagePath As String) As BuilderSettings.SymbolConverter
-		If DomainLoader.ProcessProject(imagePath, AspectResolver.ProcessProject(474)) Then
-			Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(80824))
+		If imagePath.Contains(AspectResolver.ProcessProject(474)) Then
+			Dim separators As Char() = New Char(TemplateProvider.ProcessProject(80824) - 1) {}
 			separators(TemplateProvider.ProcessProject(80828)) = ChrW(TemplateProvider.ProcessProject(80832))
-			Dim parts As String() = AssemblyCollection.DeployPackage(imagePath, separators)
+			Dim parts As String() = imagePath.Split(separators)
 			' The first segment must be a top-level folder. A path whose first part names a
 			' top-level image returns Nothing.
-			If Not LineTokenRegistryOptions.ProcessProject(Me.folderTable, parts(TemplateProvider.ProcessProject(80836))) Then
+			If Not Me.folderTable.ContainsKey(parts(TemplateProvider.ProcessProject(80836))) Then
 				Return Nothing
 			End If
-			Return Me.FindImageIn(parts, TemplateProvider.ProcessProject(80840), PageListRegistryOptions.ProcessProject(Me.folderTable, parts(TemplateProvider.ProcessProject(80844))))
+			Return Me.FindImageIn(parts, TemplateProvider.ProcessProject(80840), Me.folderTable(parts(TemplateProvider.ProcessProject(80844))))
 		End If
 		' Without a separator, only the top-level imageTable is searched. Images inside
 		' folders cannot be found by bare name.
-		If EditorScopeRegistryOptions.ProcessProject(Me.imageTable, imagePath) Then
-			Return StubManagerRegistryOptions.ProcessProject(Me.imageTable, imagePath)
+		If Me.imageTable.ContainsKey(imagePath) Then
+			Return Me.imageTable(imagePath)
 		End If
 		Return Nothing
 	End Function
@@ -343,11 +343,11 @@ Public NotInheritable Class BuilderSettings
 			' loop.
 			Dim children As BuilderSettings.DockingPaneEditor() = parent.Folders
 			Dim index As Integer = TemplateProvider.ProcessProject(80852)
-			While index < CInt(XmlFileOptionsSelectionSite.ProcessProject(children))
+			While index < CInt(children.Length)
 				Dim child As BuilderSettings.DockingPaneEditor = children(index)
 				' Only the first matching child is followed. If the image is not found under
 				' it, no other child is tried.
-				If PageProvider.ProcessProject(child.Name, parts(depth), TemplateProvider.ProcessProject(80856) <> 0) = 0 Then
+				If String.Compare(child.Name, parts(depth), TemplateProvider.ProcessProject(80856) <> 0) = 0 Then
 					item = Me.FindImageIn(parts, depth + TemplateProvider.ProcessProject(80860), child)
 					Exit While
 				End If
@@ -361,17 +361,17 @@ Public NotInheritable Class BuilderSettings
 	End Function
 
 	Public Function FindFolder(ByVal folderPath As String) As BuilderSettings.DockingPaneEditor
-		If DomainLoader.ProcessProject(folderPath, AspectResolver.ProcessProject(474)) Then
-			Dim separators As Char() = ResourceStackSelectionSite.ProcessProject(TemplateProvider.ProcessProject(80876))
+		If folderPath.Contains(AspectResolver.ProcessProject(474)) Then
+			Dim separators As Char() = New Char(TemplateProvider.ProcessProject(80876) - 1) {}
 			separators(TemplateProvider.ProcessProject(80880)) = ChrW(TemplateProvider.ProcessProject(80884))
-			Dim parts As String() = AssemblyCollection.DeployPackage(folderPath, separators)
-			If Not LineTokenRegistryOptions.ProcessProject(Me.folderTable, parts(TemplateProvider.ProcessProject(80888))) Then
+			Dim parts As String() = folderPath.Split(separators)
+			If Not Me.folderTable.ContainsKey(parts(TemplateProvider.ProcessProject(80888))) Then
 				Return Nothing
 			End If
-			Return Me.FindFolderIn(parts, TemplateProvider.ProcessProject(80892), PageListRegistryOptions.ProcessProject(Me.folderTable, parts(TemplateProvider.ProcessProject(80896))))
+			Return Me.FindFolderIn(parts, TemplateProvider.ProcessProject(80892), Me.folderTable(parts(TemplateProvider.ProcessProject(80896))))
 		End If
-		If LineTokenRegistryOptions.ProcessProject(Me.folderTable, folderPath) Then
-			Return PageListRegistryOptions.ProcessProject(Me.folderTable, folderPath)
+		If Me.folderTable.ContainsKey(folderPath) Then
+			Return Me.folderTable(folderPath)
 		End If
 		Return Nothing
 	End Function
@@ -383,9 +383,9 @@ Public NotInheritable Class BuilderSettings
 		If depth < parts.Count() Then
 			Dim children As BuilderSettings.DockingPaneEditor() = parent.Folders
 			Dim index As Integer = TemplateProvider.ProcessProject(80900)
-			While index < CInt(XmlFileOptionsSelectionSite.ProcessProject(children))
+			While index < CInt(children.Length)
 				Dim child As BuilderSettings.DockingPaneEditor = children(index)
-				If PageProvider.ProcessProject(child.Name, parts(depth), TemplateProvider.ProcessProject(80904) <> 0) = 0 Then
+				If String.Compare(child.Name, parts(depth), TemplateProvider.ProcessProject(80904) <> 0) = 0 Then
 					item = Me.FindFolderIn(parts, depth + TemplateProvider.ProcessProject(80908), child)
 					Exit While
 				End If
@@ -404,53 +404,53 @@ Public NotInheritable Class BuilderSettings
 	''' before result is assigned, so passing the same variable is fine on success.
 	''' </summary>
 	Private Function Decompress(ByVal data As Byte(), ByRef result As Byte()) As Boolean
-		Dim input As MemoryStream = ToolboxCollection.ProcessProject()
-		Dim output As MemoryStream = ToolboxCollection.ProcessProject()
+		Dim input As MemoryStream = New MemoryStream()
+		Dim output As MemoryStream = New MemoryStream()
 
 		Try
-			ReferenceAttribute.ProcessProject(input, TemplateProvider.ProcessProject(80916))
-			DeviceSettings.ProcessProject(input, data, TemplateProvider.ProcessProject(80920), CInt(DirectoryConverterSelectionSite.ProcessProject(data)))
-			ConditionCollectionRegistryOptions.ProcessProject(input)
-			ReferenceAttribute.ProcessProject(input, TemplateProvider.ProcessProject(80924))
-			Dim gzip As GZipInputStream = DatabaseResolverRegistryOptions.ProcessProject(input)
+			input.Position = TemplateProvider.ProcessProject(80916)
+			input.Write(data, TemplateProvider.ProcessProject(80920), CInt(data.Length))
+			input.Flush()
+			input.Position = TemplateProvider.ProcessProject(80924)
+			Dim gzip As GZipInputStream = New GZipInputStream(input)
 			Dim read As Integer = TemplateProvider.ProcessProject(80928)
-			ReferenceAttribute.ProcessProject(output, TemplateProvider.ProcessProject(80932))
+			output.Position = TemplateProvider.ProcessProject(80932)
 			While read > TemplateProvider.ProcessProject(80952)
-				Dim buffer As Byte() = MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(80936))
-				read = DiskEventArgsRegistryOptions.ProcessProject(gzip, buffer, TemplateProvider.ProcessProject(80940), CInt(DirectoryConverterSelectionSite.ProcessProject(buffer)))
+				Dim buffer As Byte() = New Byte(TemplateProvider.ProcessProject(80936) - 1) {}
+				read = gzip.Read(buffer, TemplateProvider.ProcessProject(80940), CInt(buffer.Length))
 				If read <= TemplateProvider.ProcessProject(80944) Then
 					Exit While
 				End If
-				DeviceSettings.ProcessProject(output, buffer, TemplateProvider.ProcessProject(80948), read)
+				output.Write(buffer, TemplateProvider.ProcessProject(80948), read)
 				ServerToken.cis()
 			End While
-			ConditionCollectionRegistryOptions.ProcessProject(output)
-			result = BookmarkStack.ProcessProject(output)
-			PathConverter.ProcessProject(input)
-			GroupService.ProcessProject(input)
-			PathConverter.ProcessProject(output)
-			GroupService.ProcessProject(output)
+			output.Flush()
+			result = output.ToArray()
+			input.Close()
+			input.Dispose()
+			output.Close()
+			output.Dispose()
 			Return TemplateProvider.ProcessProject(80956) <> 0
 		Catch ex As Exception
 		End Try
 
 		Try
-			PathConverter.ProcessProject(input)
+			input.Close()
 		Catch ex As Exception
 		End Try
 
 		Try
-			GroupService.ProcessProject(input)
+			input.Dispose()
 		Catch ex As Exception
 		End Try
 
 		Try
-			PathConverter.ProcessProject(output)
+			output.Close()
 		Catch ex As Exception
 		End Try
 
 		Try
-			GroupService.ProcessProject(output)
+			output.Dispose()
 		Catch ex As Exception
 		End Try
 
@@ -459,26 +459,26 @@ Public NotInheritable Class BuilderSettings
 	End Function
 
 	Private Shared Function Compress(ByVal data As Byte(), ByRef result As Byte()) As Boolean
-		Dim output As MemoryStream = ToolboxCollection.ProcessProject()
+		Dim output As MemoryStream = New MemoryStream()
 
 		Try
-			Dim gzip As GZipOutputStream = OutlineConverterRegistryOptions.ProcessProject(output)
-			NodeConverterRegistryOptions.ProcessProject(gzip, data, TemplateProvider.ProcessProject(80964), CInt(DirectoryConverterSelectionSite.ProcessProject(data)))
-			ActionSettingsRegistryOptions.ProcessProject(gzip)
-			result = BookmarkStack.ProcessProject(output)
-			PathConverter.ProcessProject(output)
-			GroupService.ProcessProject(output)
+			Dim gzip As GZipOutputStream = New GZipOutputStream(output)
+			gzip.Write(data, TemplateProvider.ProcessProject(80964), CInt(data.Length))
+			gzip.Close()
+			result = output.ToArray()
+			output.Close()
+			output.Dispose()
 			Return TemplateProvider.ProcessProject(80968) <> 0
 		Catch ex As Exception
 		End Try
 
 		Try
-			PathConverter.ProcessProject(output)
+			output.Close()
 		Catch ex As Exception
 		End Try
 
 		Try
-			GroupService.ProcessProject(output)
+			output.Dispose()
 		Catch ex As Exception
 		End Try
 
@@ -490,19 +490,19 @@ Public NotInheritable Class BuilderSettings
 	''' Used only to format the checksum.
 	''' </summary>
 	Private Shared Function ToHex(ByVal data As Byte()) As String
-		Return ActivatorLayout.ProcessProject(ProcessOptionsRegistryOptions.ProcessProject(data, TemplateProvider.ProcessProject(80976), CInt(DirectoryConverterSelectionSite.ProcessProject(data))), AspectResolver.ProcessProject(19403), "")
+		Return BitConverter.ToString(data, TemplateProvider.ProcessProject(80976), CInt(data.Length)).Replace(AspectResolver.ProcessProject(19403), "")
 	End Function
 
 	''' <summary>
 	''' Used only to build the values passed to the cipher in Crypt.
 	''' </summary>
 	Private Shared Function HexToBytes(ByVal hex As String) As Byte()
-		hex = ActivatorLayout.ProcessProject(hex, AspectResolver.ProcessProject(1586), "")
-		Dim length As Integer = WindowScope.ProcessProject(hex)
-		Dim item As Byte() = MethodListSelectionSite.ProcessProject(CInt(StubTable.ProcessProject(length / TemplateProvider.cga(80980) - TemplateProvider.cga(80988))) + TemplateProvider.ProcessProject(80996))
+		hex = hex.Replace(AspectResolver.ProcessProject(1586), "")
+		Dim length As Integer = hex.Length
+		Dim item As Byte() = New Byte((CInt(Math.Round(length / TemplateProvider.cga(80980) - TemplateProvider.cga(80988))) + TemplateProvider.ProcessProject(80996)) - 1) {}
 		Dim index As Integer = TemplateProvider.ProcessProject(81000)
 		While index < length
-			item(CInt(StubTable.ProcessProject(index / TemplateProvider.cga(81004)))) = ConfigType.ProcessProject(PageOptions.ProcessProject(hex, index, TemplateProvider.ProcessProject(81012)), TemplateProvider.ProcessProject(81016))
+			item(CInt(Math.Round(index / TemplateProvider.cga(81004)))) = Convert.ToByte(hex.Substring(index, TemplateProvider.ProcessProject(81012)), TemplateProvider.ProcessProject(81016))
 			index += TemplateProvider.ProcessProject(81020)
 		End While
 		Return item
@@ -514,61 +514,61 @@ Public NotInheritable Class BuilderSettings
 	''' leaves result as Nothing.
 	''' </summary>
 	Private Shared Function Crypt(ByVal encrypt As Boolean, ByVal data As Byte(), ByRef result As Byte()) As Boolean
-		Dim aes As RijndaelManaged = PartitionSetSelectionSite.lastCaption
-		Dim input As MemoryStream = DatabaseTypeSelectionSite.lastCaption
-		Dim output As MemoryStream = DatabaseTypeSelectionSite.lastCaption
-		Dim cryptStream As CryptoStream = ToolbarSelectionSite.lastCaption
+		Dim aes As RijndaelManaged = Nothing
+		Dim input As MemoryStream = Nothing
+		Dim output As MemoryStream = Nothing
+		Dim cryptStream As CryptoStream = Nothing
 
 		Try
-			aes = EditorSettings.ProcessProject()
-			TreeNodeType.ProcessProject(aes, TemplateProvider.ProcessProject(81024))
-			ActionInfo.ProcessProject(aes, TemplateProvider.ProcessProject(81028))
-			DirectoryTree.ProcessProject(aes, CType(TemplateProvider.ProcessProject(81032), CipherMode))
-			ToolboxSet.ProcessProject(aes, BuilderSettings.HexToBytes(AspectResolver.ProcessProject(73219)))
-			ConfigLayout.ProcessProject(aes, BuilderSettings.HexToBytes(AspectResolver.ProcessProject(73349)))
+			aes = New RijndaelManaged()
+			aes.KeySize = TemplateProvider.ProcessProject(81024)
+			aes.BlockSize = TemplateProvider.ProcessProject(81028)
+			aes.Mode = CType(TemplateProvider.ProcessProject(81032), CipherMode)
+			aes.Key = BuilderSettings.HexToBytes(AspectResolver.ProcessProject(73219))
+			aes.IV = BuilderSettings.HexToBytes(AspectResolver.ProcessProject(73349))
 
-			Dim transform As ICryptoTransform = TreeNodeSetSelectionSite.lastCaption
+			Dim transform As ICryptoTransform = Nothing
 			If encrypt Then
-				transform = StoreSettingsRegistryOptions.ProcessProject(aes)
+				transform = aes.CreateEncryptor()
 			Else
-				transform = PartitionQueue.ProcessProject(aes)
+				transform = aes.CreateDecryptor()
 			End If
 
 			If transform IsNot Nothing Then
-				input = ToolboxCollection.ProcessProject()
-				output = ToolboxCollection.ProcessProject()
-				cryptStream = PackageInvoker.ProcessProject(output, transform, CType(TemplateProvider.ProcessProject(81036), CryptoStreamMode))
-				ReferenceAttribute.ProcessProject(input, TemplateProvider.ProcessProject(81040))
-				DeviceSettings.ProcessProject(input, data, TemplateProvider.ProcessProject(81044), CInt(DirectoryConverterSelectionSite.ProcessProject(data)))
-				ConditionCollectionRegistryOptions.ProcessProject(input)
-				ReferenceAttribute.ProcessProject(input, TemplateProvider.ProcessProject(81048))
-				Dim buffer As Byte() = MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(81052))
+				input = New MemoryStream()
+				output = New MemoryStream()
+				cryptStream = New CryptoStream(output, transform, CType(TemplateProvider.ProcessProject(81036), CryptoStreamMode))
+				input.Position = TemplateProvider.ProcessProject(81040)
+				input.Write(data, TemplateProvider.ProcessProject(81044), CInt(data.Length))
+				input.Flush()
+				input.Position = TemplateProvider.ProcessProject(81048)
+				Dim buffer As Byte() = New Byte(TemplateProvider.ProcessProject(81052) - 1) {}
 				Dim read As Integer = TemplateProvider.ProcessProject(81056)
 				While read > TemplateProvider.ProcessProject(81072)
-					read = ProjectLayoutRegistryOptions.ProcessProject(input, buffer, TemplateProvider.ProcessProject(81060), CInt(DirectoryConverterSelectionSite.ProcessProject(buffer)))
+					read = input.Read(buffer, TemplateProvider.ProcessProject(81060), CInt(buffer.Length))
 					If read <= TemplateProvider.ProcessProject(81064) Then
 						Exit While
 					End If
-					ActivityEditor.ProcessProject(cryptStream, buffer, TemplateProvider.ProcessProject(81068), read)
+					cryptStream.Write(buffer, TemplateProvider.ProcessProject(81068), read)
 					ServerToken.cis()
 				End While
-				PageEventArgs.ProcessProject(cryptStream)
-				PaneDesigner.ProcessProject(cryptStream)
-				PathConverter.ProcessProject(input)
-				GroupService.ProcessProject(input)
+				cryptStream.FlushFinalBlock()
+				cryptStream.Clear()
+				input.Close()
+				input.Dispose()
 				' Each stream variable is overwritten right after its release, so the cleanup
 				' after the Try does not act on an object already released on this path.
-				input = DatabaseTypeSelectionSite.lastCaption
-				ConditionCollectionRegistryOptions.ProcessProject(output)
-				result = BookmarkStack.ProcessProject(output)
-				PathConverter.ProcessProject(cryptStream)
-				GroupService.ProcessProject(cryptStream)
-				cryptStream = ToolbarSelectionSite.lastCaption
-				PathConverter.ProcessProject(output)
-				GroupService.ProcessProject(output)
-				output = DatabaseTypeSelectionSite.lastCaption
-				PageHelperRegistryOptions.ProcessProject(aes)
-				aes = PartitionSetSelectionSite.lastCaption
+				input = Nothing
+				output.Flush()
+				result = output.ToArray()
+				cryptStream.Close()
+				cryptStream.Dispose()
+				cryptStream = Nothing
+				output.Close()
+				output.Dispose()
+				output = Nothing
+				aes.Clear()
+				aes = Nothing
 				' A result that is Nothing or not longer than this threshold does not return
 				' here. It falls through to the shared cleanup, where the final assignment
 				' replaces it with Nothing.
@@ -580,29 +580,29 @@ Public NotInheritable Class BuilderSettings
 		End Try
 
 		Try
-			PathConverter.ProcessProject(input)
-			GroupService.ProcessProject(input)
+			input.Close()
+			input.Dispose()
 		Catch ex As Exception
 		End Try
 
-		input = DatabaseTypeSelectionSite.lastCaption
+		input = Nothing
 
 		Try
-			PathConverter.ProcessProject(cryptStream)
-			GroupService.ProcessProject(cryptStream)
+			cryptStream.Close()
+			cryptStream.Dispose()
 		Catch ex As Exception
 		End Try
 
-		cryptStream = ToolbarSelectionSite.lastCaption
+		cryptStream = Nothing
 
 		Try
-			PathConverter.ProcessProject(output)
-			GroupService.ProcessProject(output)
+			output.Close()
+			output.Dispose()
 		Catch ex As Exception
 		End Try
 
-		output = DatabaseTypeSelectionSite.lastCaption
-		aes = PartitionSetSelectionSite.lastCaption
+		output = Nothing
+		aes = Nothing
 		result = Nothing
 		Return TemplateProvider.ProcessProject(81084) <> 0
 	End Function
@@ -612,13 +612,13 @@ Public NotInheritable Class BuilderSettings
 	''' </summary>
 	Public NotInheritable Class DockingPaneEditor
 
-		Private folderName As String = ConfigAttributeSelectionSite.lastCaption
+		Private folderName As String = Nothing
 
 		Private imageTable As New Dictionary(Of String, BuilderSettings.SymbolConverter)()
 
 		Private folderTable As New Dictionary(Of String, BuilderSettings.DockingPaneEditor)()
 
-		Private ownerSettings As BuilderSettings = CommandInvokerSelectionSite.lastCaption
+		Private ownerSettings As BuilderSettings = Nothing
 
 		''' <summary>
 		''' Constructor.
@@ -630,7 +630,7 @@ Public NotInheritable Class BuilderSettings
 			' whole subtree lies inline before the next sibling. For example, a folder with 2
 			' images and 1 subfolder reads name, 2, image, image, 1, then the subfolder's full
 			' record, and only then its sibling.
-			Me.folderName = ImageStack.ProcessProject(FileResolver.ProcessProject(), packageReader.ProcessProject(packageReader.ProcessProject(CType(TemplateProvider.ProcessProject(120860), IconToken.DirectoryFactory.TreeNodeSite)), CType(TemplateProvider.ProcessProject(120864), IconToken.DirectoryFactory.TreeNodeSite)))
+			Me.folderName = System.Text.Encoding.UTF8.GetString(packageReader.ProcessProject(packageReader.ProcessProject(CType(TemplateProvider.ProcessProject(120860), IconToken.DirectoryFactory.TreeNodeSite)), CType(TemplateProvider.ProcessProject(120864), IconToken.DirectoryFactory.TreeNodeSite)))
 			Dim imageCount As Integer = packageReader.ProcessProject(CType(TemplateProvider.ProcessProject(120868), IconToken.DirectoryFactory.TreeNodeSite))
 			Dim folderCount As Integer
 			If imageCount > TemplateProvider.ProcessProject(120872) Then
@@ -638,8 +638,8 @@ Public NotInheritable Class BuilderSettings
 					Dim img As New BuilderSettings.SymbolConverter(packageReader, builder)
 					' A repeated name keeps the first entry. The duplicate is still
 					' constructed, because that is what advances the reader past its record.
-					If Not EditorScopeRegistryOptions.ProcessProject(Me.imageTable, img.Name) Then
-						PcitureConverterRegistryOptions.ProcessProject(Me.imageTable, img.Name, img)
+					If Not Me.imageTable.ContainsKey(img.Name) Then
+						Me.imageTable.Add(img.Name, img)
 					End If
 					ServerToken.cis()
 				Next
@@ -650,8 +650,8 @@ Public NotInheritable Class BuilderSettings
 					Dim folder As New BuilderSettings.DockingPaneEditor(packageReader, builder)
 					' As with images, a duplicate folder is read through to keep the reader
 					' aligned, but is not stored.
-					If Not LineTokenRegistryOptions.ProcessProject(Me.folderTable, folder.Name) Then
-						DeploymentServiceRegistryOptions.ProcessProject(Me.folderTable, folder.Name, folder)
+					If Not Me.folderTable.ContainsKey(folder.Name) Then
+						Me.folderTable.Add(folder.Name, folder)
 					End If
 					ServerToken.cis()
 				Next
@@ -669,27 +669,27 @@ Public NotInheritable Class BuilderSettings
 
 		Public ReadOnly Property Images As BuilderSettings.SymbolConverter()
 			Get
-				Return Enumerable.ToArray(Of BuilderSettings.SymbolConverter)(DriveFactoryRegistryOptions.ProcessProject(Me.imageTable))
+				Return Enumerable.ToArray(Of BuilderSettings.SymbolConverter)(Me.imageTable.Values)
 			End Get
 		End Property
 
 		Public ReadOnly Property Folders As BuilderSettings.DockingPaneEditor()
 			Get
-				Return Enumerable.ToArray(Of BuilderSettings.DockingPaneEditor)(StreamSerializerRegistryOptions.ProcessProject(Me.folderTable))
+				Return Enumerable.ToArray(Of BuilderSettings.DockingPaneEditor)(Me.folderTable.Values)
 			End Get
 		End Property
 
 		Public Function HasImage(ByVal name As String) As Boolean
-			Return EditorScopeRegistryOptions.ProcessProject(Me.imageTable, name)
+			Return Me.imageTable.ContainsKey(name)
 		End Function
 
 		Public Function HasFolder(ByVal name As String) As Boolean
-			Return LineTokenRegistryOptions.ProcessProject(Me.folderTable, name)
+			Return Me.folderTable.ContainsKey(name)
 		End Function
 
 		Public Function GetImage(ByVal name As String) As BuilderSettings.SymbolConverter
 			If Me.HasImage(name) Then
-				Return StubManagerRegistryOptions.ProcessProject(Me.imageTable, name)
+				Return Me.imageTable(name)
 			End If
 			' Unlike BuilderSettings.GetImage, which returns Nothing, an unknown name gives a
 			' blank placeholder picture: the package that would hold it is absent.
@@ -698,7 +698,7 @@ Public NotInheritable Class BuilderSettings
 
 		Public Function GetFolder(ByVal name As String) As BuilderSettings.DockingPaneEditor
 			If Me.HasFolder(name) Then
-				Return PageListRegistryOptions.ProcessProject(Me.folderTable, name)
+				Return Me.folderTable(name)
 			End If
 			' As ServerToken.cip: an absent sub-folder reads as an empty folder, never Nothing.
 			Return New BuilderSettings.DockingPaneEditor(New IconToken.DirectoryFactory(New Byte(63) {}), Me.Owner)
@@ -741,17 +741,17 @@ Public NotInheritable Class BuilderSettings
 	''' </summary>
 	Public NotInheritable Class SymbolConverter
 
-		Private imageName As String = ConfigAttributeSelectionSite.lastCaption
+		Private imageName As String = Nothing
 
 		Private dataOffset As Long = TemplateProvider.ProcessProject(121088)
 
 		Private dataLength As Long = TemplateProvider.ProcessProject(121092)
 
-		Private ownerSettings As BuilderSettings = CommandInvokerSelectionSite.lastCaption
+		Private ownerSettings As BuilderSettings = Nothing
 
-		Private iconFrames As Byte()() = DomainContextSelectionSite.lastCaption
+		Private iconFrames As Byte()() = Nothing
 
-		Private cachedIcon As Icon = SymbolTokenSelectionSite.lastCaption
+		Private cachedIcon As Icon = Nothing
 
 		Private sizeCache As New Dictionary(Of Size, Image)()
 		Private blankData As Byte() = Nothing
@@ -774,7 +774,7 @@ Public NotInheritable Class BuilderSettings
 		''' </summary>
 		Public Sub New(ByVal packageReader As IconToken.DirectoryFactory, ByVal builder As BuilderSettings)
 			Me.ownerSettings = builder
-			Me.imageName = ImageStack.ProcessProject(FileResolver.ProcessProject(), packageReader.ProcessProject(packageReader.ProcessProject(CType(TemplateProvider.ProcessProject(121096), IconToken.DirectoryFactory.TreeNodeSite)), CType(TemplateProvider.ProcessProject(121100), IconToken.DirectoryFactory.TreeNodeSite)))
+			Me.imageName = System.Text.Encoding.UTF8.GetString(packageReader.ProcessProject(packageReader.ProcessProject(CType(TemplateProvider.ProcessProject(121096), IconToken.DirectoryFactory.TreeNodeSite)), CType(TemplateProvider.ProcessProject(121100), IconToken.DirectoryFactory.TreeNodeSite)))
 			' Offset is read before length, matching the record order. Both are positions in
 			' the package file on disk, not in the decompressed index.
 			Me.dataOffset = packageReader.cly(CType(TemplateProvider.ProcessProject(121104), IconToken.DirectoryFactory.TreeNodeSite))
@@ -853,7 +853,7 @@ Public NotInheritable Class BuilderSettings
 		End Function
 
 		Public Function GetIcon(Optional ByVal attempt As Integer = 0) As Icon
-			Dim loadError As Exception = ProjectSettingsSelectionSite.lastCaption
+			Dim loadError As Exception = Nothing
 			If Me.cachedIcon IsNot Nothing Then
 				Return Me.cachedIcon
 			End If
@@ -868,7 +868,7 @@ Public NotInheritable Class BuilderSettings
 				Return Me.GetIcon(attempt + TemplateProvider.ProcessProject(120920))
 			End If
 			If loadError IsNot Nothing AndAlso Not Me.ownerSettings.SuppressImageErrors Then
-				Dim message As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(120924))
+				Dim message As String() = New String(TemplateProvider.ProcessProject(120924) - 1) {}
 				message(TemplateProvider.ProcessProject(120928)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(111067))
 				message(TemplateProvider.ProcessProject(120932)) = AspectResolver.ProcessProject(2522)
 				message(TemplateProvider.ProcessProject(120936)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(101337))
@@ -876,45 +876,45 @@ Public NotInheritable Class BuilderSettings
 				message(TemplateProvider.ProcessProject(120944)) = AspectResolver.ProcessProject(1967)
 				message(TemplateProvider.ProcessProject(120948)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(2497))
 				message(TemplateProvider.ProcessProject(120952)) = AspectResolver.ProcessProject(2522)
-				message(TemplateProvider.ProcessProject(120956)) = OptionsResolver.ProcessProject(loadError)
+				message(TemplateProvider.ProcessProject(120956)) = loadError.Message
 				message(TemplateProvider.ProcessProject(120960)) = AspectResolver.ProcessProject(111148)
 				' One answer sets SuppressImageErrors on the owner. That silences load errors
 				' for every entry of this package, not just this one.
-				If CInt(ControlFactory.ProcessProject(PathType.ProcessProject(message), AspectResolver.ProcessProject(111239), CType(TemplateProvider.ProcessProject(120964), MessageBoxButtons), CType(TemplateProvider.ProcessProject(120968), MessageBoxIcon), CType(TemplateProvider.ProcessProject(120972), MessageBoxDefaultButton))) = TemplateProvider.ProcessProject(120976) Then
+				If CInt(MessageBox.Show(String.Concat(message), AspectResolver.ProcessProject(111239), CType(TemplateProvider.ProcessProject(120964), MessageBoxButtons), CType(TemplateProvider.ProcessProject(120968), MessageBoxIcon), CType(TemplateProvider.ProcessProject(120972), MessageBoxDefaultButton))) = TemplateProvider.ProcessProject(120976) Then
 					Me.ownerSettings.SuppressImageErrors = TemplateProvider.ProcessProject(120980) <> 0
 				End If
 			End If
-			Return SymbolTokenSelectionSite.lastCaption
+			Return Nothing
 		End Function
 
 		Public Function GetImage(Optional ByVal requestedSize As Size = Nothing, Optional ByVal attempt As Integer = 0) As Image
 			Dim emptySize As Size = Nothing
-			Dim loadError As Exception = ProjectSettingsSelectionSite.lastCaption
-			Dim imageStream As MemoryStream = DatabaseTypeSelectionSite.lastCaption
+			Dim loadError As Exception = Nothing
+			Dim imageStream As MemoryStream = Nothing
 			Dim compareSize As Size = requestedSize
-			ConfigListSelectionSite.ProcessProject(emptySize)
+			emptySize = New Size()
 			' A request equal to emptySize means the image at its own size. It is cached under
 			' the fixed key below, so a real request for that same Size shares the entry.
-			If ReferenceSelectionSite.ProcessProject(compareSize, emptySize) Then
-				If ProcessSelectionSite.ProcessProject(Me.sizeCache, New Size(TemplateProvider.ProcessProject(120984), TemplateProvider.ProcessProject(120988))) Then
-					If Me.ownerSettings.LoadedImages.Contains(PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, New Size(TemplateProvider.ProcessProject(120992), TemplateProvider.ProcessProject(120996)))) Then
-						Return PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, New Size(TemplateProvider.ProcessProject(120992), TemplateProvider.ProcessProject(120996)))
+			If compareSize = emptySize Then
+				If Me.sizeCache.ContainsKey(New Size(TemplateProvider.ProcessProject(120984), TemplateProvider.ProcessProject(120988))) Then
+					If Me.ownerSettings.LoadedImages.Contains(Me.sizeCache(New Size(TemplateProvider.ProcessProject(120992), TemplateProvider.ProcessProject(120996)))) Then
+						Return Me.sizeCache(New Size(TemplateProvider.ProcessProject(120992), TemplateProvider.ProcessProject(120996)))
 					End If
 					Me.sizeCache.Remove(New Size(TemplateProvider.ProcessProject(120984), TemplateProvider.ProcessProject(120988)))
 				End If
 				Dim picture As Image = ServerToken.ProcessProject(Me.GetData(TemplateProvider.ProcessProject(121000) <> 0), loadError, imageStream)
 				If picture IsNot Nothing Then
-					LineLayoutSelectionSite.ProcessProject(Me.sizeCache, New Size(TemplateProvider.ProcessProject(121004), TemplateProvider.ProcessProject(121008)), picture)
+					Me.sizeCache.Add(New Size(TemplateProvider.ProcessProject(121004), TemplateProvider.ProcessProject(121008)), picture)
 					' The image and its stream are handed to the owner's lists. They stay
 					' alive until ReleaseImages, not for the lifetime of this entry.
-					ConditionFactory.ProcessProject(Me.ownerSettings.LoadedImages, picture)
-					IconResolverSelectionSite.ProcessProject(Me.ownerSettings.LoadedStreams, imageStream)
+					Me.ownerSettings.LoadedImages.Add(picture)
+					Me.ownerSettings.LoadedStreams.Add(imageStream)
 					Return picture
 				End If
 			Else
-				If ProcessSelectionSite.ProcessProject(Me.sizeCache, requestedSize) Then
-					If Me.ownerSettings.LoadedImages.Contains(PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, requestedSize)) Then
-						Return PathEventArgsSelectionSite.ProcessProject(Me.sizeCache, requestedSize)
+				If Me.sizeCache.ContainsKey(requestedSize) Then
+					If Me.ownerSettings.LoadedImages.Contains(Me.sizeCache(requestedSize)) Then
+						Return Me.sizeCache(requestedSize)
 					End If
 					Me.sizeCache.Remove(requestedSize)
 				End If
@@ -923,12 +923,12 @@ Public NotInheritable Class BuilderSettings
 					' The full-size image is added to LoadedImages before resizing.
 					' ReleaseImages then disposes it too, although only the resized copy is
 					' cached.
-					ConditionFactory.ProcessProject(Me.ownerSettings.LoadedImages, resized)
+					Me.ownerSettings.LoadedImages.Add(resized)
 					resized = ServerToken.ProcessProject(resized, requestedSize, TemplateProvider.ProcessProject(121016) <> 0)
 					If resized IsNot Nothing Then
-						LineLayoutSelectionSite.ProcessProject(Me.sizeCache, requestedSize, resized)
-						ConditionFactory.ProcessProject(Me.ownerSettings.LoadedImages, resized)
-						IconResolverSelectionSite.ProcessProject(Me.ownerSettings.LoadedStreams, imageStream)
+						Me.sizeCache.Add(requestedSize, resized)
+						Me.ownerSettings.LoadedImages.Add(resized)
+						Me.ownerSettings.LoadedStreams.Add(imageStream)
 						Return resized
 					End If
 				End If
@@ -941,7 +941,7 @@ Public NotInheritable Class BuilderSettings
 				Return Me.GetImage(requestedSize, attempt + TemplateProvider.ProcessProject(121024))
 			End If
 			If loadError IsNot Nothing AndAlso Not Me.ownerSettings.SuppressImageErrors Then
-				Dim message As String() = ResourceInfoSelectionSite.ProcessProject(TemplateProvider.ProcessProject(121028))
+				Dim message As String() = New String(TemplateProvider.ProcessProject(121028) - 1) {}
 				message(TemplateProvider.ProcessProject(121032)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(111067))
 				message(TemplateProvider.ProcessProject(121036)) = AspectResolver.ProcessProject(2522)
 				message(TemplateProvider.ProcessProject(121040)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(101337))
@@ -949,13 +949,13 @@ Public NotInheritable Class BuilderSettings
 				message(TemplateProvider.ProcessProject(121048)) = AspectResolver.ProcessProject(1967)
 				message(TemplateProvider.ProcessProject(121052)) = ServerToken.DeployPackage(AspectResolver.ProcessProject(2497))
 				message(TemplateProvider.ProcessProject(121056)) = AspectResolver.ProcessProject(2522)
-				message(TemplateProvider.ProcessProject(121060)) = OptionsResolver.ProcessProject(loadError)
+				message(TemplateProvider.ProcessProject(121060)) = loadError.Message
 				message(TemplateProvider.ProcessProject(121064)) = AspectResolver.ProcessProject(111148)
-				If CInt(ControlFactory.ProcessProject(PathType.ProcessProject(message), AspectResolver.ProcessProject(111239), CType(TemplateProvider.ProcessProject(121068), MessageBoxButtons), CType(TemplateProvider.ProcessProject(121072), MessageBoxIcon), CType(TemplateProvider.ProcessProject(121076), MessageBoxDefaultButton))) = TemplateProvider.ProcessProject(121080) Then
+				If CInt(MessageBox.Show(String.Concat(message), AspectResolver.ProcessProject(111239), CType(TemplateProvider.ProcessProject(121068), MessageBoxButtons), CType(TemplateProvider.ProcessProject(121072), MessageBoxIcon), CType(TemplateProvider.ProcessProject(121076), MessageBoxDefaultButton))) = TemplateProvider.ProcessProject(121080) Then
 					Me.ownerSettings.SuppressImageErrors = TemplateProvider.ProcessProject(121084) <> 0
 				End If
 			End If
-			Return PcitureServiceSelectionSite.lastCaption
+			Return Nothing
 		End Function
 	End Class
 
@@ -967,7 +967,7 @@ Public NotInheritable Class BuilderSettings
 		Private hashAlgorithm As New SHA256CryptoServiceProvider()
 
 		Public Function ComputeHash(ByVal data As Byte()) As Byte()
-			Return TreeNodeTokenRegistryOptions.ProcessProject(Me.hashAlgorithm, data)
+			Return Me.hashAlgorithm.ComputeHash(data)
 		End Function
 	End Class
 End Class
