@@ -16,12 +16,6 @@ Friend NotInheritable Class ActionContextRegistryOptions
 End Class
 
 
-Friend NotInheritable Class ActionInfo
-    Protected Friend Shared ReadOnly lastCaption As ActionInfo
-    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.SymmetricAlgorithm, ByVal value As Integer)
-        algorithm.BlockSize = value
-    End Sub
-End Class
 
 
 Friend NotInheritable Class ActionListSelectionSite
@@ -31,12 +25,6 @@ Friend NotInheritable Class ActionListSelectionSite
     End Sub
 End Class
 
-Friend NotInheritable Class ActionLoader
-    Protected Friend Shared ReadOnly lastCaption As ActionLoader
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Global.System.IO.BinaryReader
-        Return New Global.System.IO.BinaryReader(stream)
-    End Function
-End Class
 
 Friend NotInheritable Class ActionProvider
     Protected Friend Shared ReadOnly lastCaption As ActionProvider
@@ -60,12 +48,6 @@ Friend NotInheritable Class ActionSet
     End Sub
 End Class
 
-Friend NotInheritable Class ActionSettingsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ActionSettingsRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream)
-        stream.Close()
-    End Sub
-End Class
 
 ''' <summary>
 ''' Every class in this file is NotInheritable and holds one Shared ReadOnly field typed as the

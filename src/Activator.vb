@@ -209,9 +209,6 @@ End Class
 
 Friend NotInheritable Class ActivatorLoader
     Protected Friend Shared ReadOnly lastCaption As ActivatorLoader
-    Friend Shared Sub ProcessProject(ByVal image As Global.System.Drawing.Image)
-        image.Dispose()
-    End Sub
 End Class
 
 Friend NotInheritable Class ActivatorLoaderRegistryOptions
@@ -345,9 +342,6 @@ End Class
 
 Friend NotInheritable Class ActivatorSettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorSettingsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As String
-        Return file.Name
-    End Function
 End Class
 
 Friend NotInheritable Class ActivatorSettingsSelectionSite

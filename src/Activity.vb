@@ -91,9 +91,6 @@ End Class
 
 Friend NotInheritable Class ActivityEditor
     Protected Friend Shared ReadOnly lastCaption As ActivityEditor
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer)
-        stream.Write(buffer, offset, count)
-    End Sub
 End Class
 
 Friend NotInheritable Class ActivityEditorRegistryOptions

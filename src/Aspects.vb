@@ -258,9 +258,6 @@ End Class
 
 NotInheritable Class AspectEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As AspectEditorRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 #End Region
 

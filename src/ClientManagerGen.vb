@@ -85,9 +85,6 @@ Friend NotInheritable Class BitmapService
 End Class
 Friend NotInheritable Class BitmapServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BitmapServiceRegistryOptions
-    Friend Shared Function ProcessProject(ByVal dialog As Global.System.Windows.Forms.FolderBrowserDialog) As String
-        Return dialog.SelectedPath
-    End Function
 End Class
 Friend NotInheritable Class BitmapServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BitmapServiceSelectionSite
@@ -124,9 +121,6 @@ Friend NotInheritable Class BitmapSite
 End Class
 Friend NotInheritable Class BitmapSiteRegistryOptions
     Friend Shared ReadOnly lastCaption As BitmapSiteRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.FolderBrowserDialog
-        Return New Global.System.Windows.Forms.FolderBrowserDialog()
-    End Function
 End Class
 Friend NotInheritable Class BitmapSiteSelectionSite
     ''' <summary>
@@ -364,9 +358,6 @@ Friend NotInheritable Class BookmarkProvider
 End Class
 Friend NotInheritable Class BookmarkProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkProviderRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal reader As Global.System.IO.BinaryReader)
-        reader.Dispose()
-    End Sub
 End Class
 Friend NotInheritable Class BookmarkQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkQueueRegistryOptions
@@ -451,9 +442,6 @@ Friend NotInheritable Class BookmarkSiteSelectionSite
 End Class
 Friend NotInheritable Class BookmarkStack
     Protected Friend Shared ReadOnly lastCaption As BookmarkStack
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.MemoryStream) As Byte()
-        Return stream.ToArray()
-    End Function
 End Class
 Friend NotInheritable Class BookmarkStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BookmarkStackRegistryOptions

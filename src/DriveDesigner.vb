@@ -96,9 +96,6 @@ End Class
 
 Friend NotInheritable Class DriveFactoryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DriveFactoryRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue)) As Global.System.Collections.Generic.Dictionary(Of TKey, TValue).ValueCollection
-        Return table.Values
-    End Function
 End Class
 
 Friend NotInheritable Class DriveHelper

@@ -272,9 +272,6 @@ End Class
 
 Friend NotInheritable Class EditorScopeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As EditorScopeRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return table.ContainsKey(key)
-    End Function
 End Class
 
 ''' <summary>

@@ -47,9 +47,6 @@ Friend NotInheritable Class PageEditorRegistryOptions
 End Class
 Friend NotInheritable Class PageEventArgs
     Protected Friend Shared ReadOnly lastCaption As PageEventArgs
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.Security.Cryptography.CryptoStream)
-        stream.FlushFinalBlock()
-    End Sub
 End Class
 Friend NotInheritable Class PageEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageEventArgsRegistryOptions
@@ -74,9 +71,6 @@ Friend NotInheritable Class PageHelper
 End Class
 Friend NotInheritable Class PageHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageHelperRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.RijndaelManaged)
-        algorithm.Clear()
-    End Sub
 End Class
 Friend NotInheritable Class PageInfoRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageInfoRegistryOptions
@@ -104,9 +98,6 @@ Friend NotInheritable Class PageList
 End Class
 Friend NotInheritable Class PageListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageListRegistryOptions
-    Friend Shared Function ProcessProject(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of String, BuilderSettings.DockingPaneEditor), ByVal key As String) As BuilderSettings.DockingPaneEditor
-        Return dictionary(key)
-    End Function
 End Class
 Friend NotInheritable Class PageLoader
     Protected Friend Shared ReadOnly lastCaption As PageLoader
@@ -128,9 +119,6 @@ Friend NotInheritable Class PageManager
 End Class
 Friend NotInheritable Class PageManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageManagerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal random As Global.System.Random, ByVal minValue As Integer, ByVal maxValue As Integer) As Integer
-        Return random.Next(minValue, maxValue)
-    End Function
 End Class
 Friend NotInheritable Class PageOptions
     Protected Friend Shared ReadOnly lastCaption As PageOptions
@@ -317,9 +305,6 @@ Friend NotInheritable Class PaneConverterRegistryOptions
 End Class
 Friend NotInheritable Class PaneDesigner
     Protected Friend Shared ReadOnly lastCaption As PaneDesigner
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.Security.Cryptography.CryptoStream)
-        stream.Clear()
-    End Sub
 End Class
 Friend NotInheritable Class PaneDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneDesignerRegistryOptions
@@ -592,9 +577,6 @@ Friend NotInheritable Class PartitionCollectionSelectionSite
 End Class
 Friend NotInheritable Class PartitionContext
     Friend Shared ReadOnly lastCaption As PartitionContext
-    Friend Shared Function ProcessProject(ByVal value As String, ByRef result As Long) As Boolean
-        Return Long.TryParse(value, result)
-    End Function
 End Class
 Friend NotInheritable Class PartitionContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionContextRegistryOptions
@@ -659,12 +641,6 @@ Friend NotInheritable Class PartitionEventArgsRegistryOptions
     ''' initialization, and it otherwise reads as Nothing.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As PartitionEventArgsRegistryOptions
-    Friend Shared Function DeployPackage(ByVal directory As Global.System.IO.DirectoryInfo) As Global.System.IO.DirectoryInfo()
-        Return directory.GetDirectories()
-    End Function
-    Friend Shared Function ProcessProject(ByVal directory As Global.System.IO.DirectoryInfo) As Global.System.IO.DirectoryInfo()
-        Return directory.GetDirectories()
-    End Function
 End Class
 Friend NotInheritable Class PartitionEventArgsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PartitionEventArgsSelectionSite
@@ -762,9 +738,6 @@ Friend NotInheritable Class PartitionProviderRegistryOptions
 End Class
 Friend NotInheritable Class PartitionQueue
     Protected Friend Shared ReadOnly lastCaption As PartitionQueue
-    Friend Shared Function ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.RijndaelManaged) As Global.System.Security.Cryptography.ICryptoTransform
-        Return algorithm.CreateDecryptor()
-    End Function
 End Class
 Friend NotInheritable Class PartitionQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionQueueRegistryOptions
@@ -990,9 +963,6 @@ Friend NotInheritable Class PathEventArgsRegistryOptions
 End Class
 Friend NotInheritable Class PathEventArgsSelectionSite
     Protected Friend Shared ReadOnly lastCaption As PathEventArgsSelectionSite
-    Friend Shared Function ProcessProject(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of Global.System.Drawing.Size, Global.System.Drawing.Image), ByVal key As Global.System.Drawing.Size) As Global.System.Drawing.Image
-        Return dictionary(key)
-    End Function
 End Class
 Friend NotInheritable Class PathFactory
     Protected Friend Shared ReadOnly lastCaption As PathFactory

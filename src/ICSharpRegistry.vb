@@ -85,12 +85,6 @@ Friend NotInheritable Class DeviceOptionsRegistryOptions
 End Class
 
 
-Friend NotInheritable Class DeviceQueueRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DeviceQueueRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Security.Cryptography.HashAlgorithm
-        Return New Global.System.Security.Cryptography.SHA256CryptoServiceProvider()
-    End Function
-End Class
 
 
 
@@ -339,9 +333,6 @@ Friend NotInheritable Class DialogQueue
 End Class
 Friend NotInheritable Class DialogQueueRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogQueueRegistryOptions
-    Friend Shared Function ProcessProject(ByVal file As Global.System.IO.FileInfo) As String
-        Return file.FullName
-    End Function
 End Class
 Friend NotInheritable Class DialogQueueSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DialogQueueSelectionSite
@@ -447,9 +438,6 @@ Friend NotInheritable Class DialogTree
 End Class
 Friend NotInheritable Class DialogTreeRegistryOptions
     Friend Shared ReadOnly lastCaption As DialogTreeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal strA As String, ByVal strB As String) As Integer
-        Return String.Compare(strA, strB)
-    End Function
 End Class
 Friend NotInheritable Class DialogTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogTypeRegistryOptions
@@ -738,9 +726,6 @@ Friend NotInheritable Class DirectoryTokenRegistryOptions
 End Class
 Friend NotInheritable Class DirectoryTree
     Protected Friend Shared ReadOnly lastCaption As DirectoryTree
-    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.SymmetricAlgorithm, ByVal mode As Global.System.Security.Cryptography.CipherMode)
-        algorithm.Mode = mode
-    End Sub
 End Class
 Friend NotInheritable Class DirectoryTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryTreeRegistryOptions
@@ -834,9 +819,6 @@ Friend NotInheritable Class DiskEventArgs
 End Class
 Friend NotInheritable Class DiskEventArgsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DiskEventArgsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer) As Integer
-        Return stream.Read(buffer, offset, count)
-    End Function
 End Class
 Friend NotInheritable Class DiskFactory
     Protected Friend Shared ReadOnly lastCaption As DiskFactory

@@ -151,9 +151,6 @@ End Class
 
 Friend NotInheritable Class ProjectLayoutRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProjectLayoutRegistryOptions
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer) As Integer
-        Return stream.Read(buffer, offset, count)
-    End Function
 End Class
 
 Friend NotInheritable Class ProjectList

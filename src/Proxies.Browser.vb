@@ -9,12 +9,6 @@ Friend NotInheritable Class DatabaseProvider
 End Class
 
 
-Friend NotInheritable Class MemoryHelperRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MemoryHelperRegistryOptions
-    Friend Shared Function ProcessProject(ByVal path As String) As Global.System.IO.DirectoryInfo
-        Return New Global.System.IO.DirectoryInfo(path)
-    End Function
-End Class
 
 Friend NotInheritable Class ResourceInfoSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ResourceInfoSelectionSite

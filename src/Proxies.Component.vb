@@ -29,12 +29,6 @@ Friend NotInheritable Class ComponentQueue
         rows.Clear()
     End Sub
 End Class
-Friend NotInheritable Class ComponentQueueSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ComponentQueueSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As WindowStack
-        Return DirectCast(value, WindowStack)
-    End Function
-End Class
 Friend NotInheritable Class ComponentResolver
     Protected Friend Shared ReadOnly lastCaption As ComponentResolver
     Friend Shared Sub ProcessProject(ByVal tree As DevComponents.AdvTree.AdvTree, ByVal node As DevComponents.AdvTree.Node, ByVal action As DevComponents.AdvTree.eTreeAction)

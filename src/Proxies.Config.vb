@@ -29,12 +29,6 @@ Friend NotInheritable Class ConfigInvokerRegistryOptions
         Return form.ComboBox_Vignettes_Camp
     End Function
 End Class
-Friend NotInheritable Class ConfigLayout
-    Protected Friend Shared ReadOnly lastCaption As ConfigLayout
-    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.RijndaelManaged, ByVal value As Byte())
-        algorithm.IV = value
-    End Sub
-End Class
 Friend NotInheritable Class ConfigListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ConfigListSelectionSite
     Friend Shared Sub ProcessProject(ByRef size As Global.System.Drawing.Size)

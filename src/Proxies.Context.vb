@@ -23,12 +23,6 @@ Friend NotInheritable Class ContextHelperRegistryOptions
         Return form.Switch_Beats_4
     End Function
 End Class
-Friend NotInheritable Class ContextInfoRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ContextInfoRegistryOptions
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
-        list.Clear()
-    End Sub
-End Class
 Friend NotInheritable Class ContextManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ContextManagerRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.AdvTree.AdvTree

@@ -11,12 +11,6 @@ Friend NotInheritable Class ControlContext
         Return items(index)
     End Function
 End Class
-Friend NotInheritable Class ControlFactory
-    Protected Friend Shared ReadOnly lastCaption As ControlFactory
-    Friend Shared Function ProcessProject(ByVal text As String, ByVal caption As String, ByVal buttons As Global.System.Windows.Forms.MessageBoxButtons, ByVal icon As Global.System.Windows.Forms.MessageBoxIcon, ByVal defaultButton As Global.System.Windows.Forms.MessageBoxDefaultButton) As Global.System.Windows.Forms.DialogResult
-        Return Global.System.Windows.Forms.MessageBox.Show(text, caption, buttons, icon, defaultButton)
-    End Function
-End Class
 Friend NotInheritable Class ControlInfo
     Protected Friend Shared ReadOnly lastCaption As ControlInfo
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabItem
@@ -39,12 +33,6 @@ Friend NotInheritable Class ControlOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ControlOptionsRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As DriveStream) As DevComponents.DotNetBar.SuperTooltip
         Return form.SuperTooltip
-    End Function
-End Class
-Friend NotInheritable Class ControlRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ControlRegistryOptions
-    Friend Shared Function ProcessProject(ByVal directory As Global.System.IO.DirectoryInfo) As String
-        Return directory.Name
     End Function
 End Class
 Friend NotInheritable Class ControlServiceRegistryOptions

@@ -59,19 +59,7 @@ Friend NotInheritable Class DatabaseQueueSelectionSite
     End Function
 End Class
 
-Friend NotInheritable Class DatabaseResolverRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseResolverRegistryOptions
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Global.ICSharpCode.SharpZipLib.GZip.GZipInputStream
-        Return New Global.ICSharpCode.SharpZipLib.GZip.GZipInputStream(stream)
-    End Function
-End Class
 
-Friend NotInheritable Class DatabaseScopeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DatabaseScopeRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
-        Return list(index)
-    End Function
-End Class
 
 Friend NotInheritable Class DatabaseServiceRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DatabaseServiceRegistryOptions

@@ -38,12 +38,6 @@ Friend NotInheritable Class DeploymentSerializerSelectionSite
     End Function
 End Class
 
-Friend NotInheritable Class DeploymentServiceRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As DeploymentServiceRegistryOptions
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        table.Add(key, value)
-    End Sub
-End Class
 
 Friend NotInheritable Class DeploymentSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeploymentSiteRegistryOptions

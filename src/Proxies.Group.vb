@@ -7,12 +7,6 @@ Friend NotInheritable Class GroupDictionarySelectionSite
     End Function
 End Class
 
-Friend NotInheritable Class GroupEventArgsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As GroupEventArgsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal random As Global.System.Random) As Integer
-        Return random.Next()
-    End Function
-End Class
 
 Friend NotInheritable Class GroupInfo
     Protected Friend Shared ReadOnly lastCaption As GroupInfo

@@ -31,12 +31,6 @@ Friend NotInheritable Class IconResolver
     End Sub
 End Class
 
-Friend NotInheritable Class IconResolverSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As IconResolverSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T)
-        list.Add(item)
-    End Sub
-End Class
 
 Friend NotInheritable Class IconScope
     Protected Friend Shared ReadOnly lastCaption As IconScope

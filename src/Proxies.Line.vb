@@ -50,12 +50,6 @@ Friend NotInheritable Class LineLayout
         control.Cursor = value
     End Sub
 End Class
-Friend NotInheritable Class LineLayoutSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As LineLayoutSelectionSite
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey, ByVal value As TValue)
-        dictionary.Add(key, value)
-    End Sub
-End Class
 Friend NotInheritable Class LineListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As LineListRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
@@ -72,12 +66,6 @@ Friend NotInheritable Class LineOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As LineOptionsRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.SuperTabItem
         Return form.SuperTabItem_Shops
-    End Function
-End Class
-Friend NotInheritable Class LineQueue
-    Protected Friend Shared ReadOnly lastCaption As LineQueue
-    Friend Shared Function ProcessProject(ByVal str As String) As String
-        Return str.Trim()
     End Function
 End Class
 Friend NotInheritable Class LineRegistryOptions
@@ -102,12 +90,6 @@ Friend NotInheritable Class LineSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As LineSiteRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As EmulatorSite) As DevComponents.DotNetBar.ButtonItem
         Return form.Honor_ButtonItem
-    End Function
-End Class
-Friend NotInheritable Class LineTokenRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As LineTokenRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
     End Function
 End Class
 Friend NotInheritable Class LineTreeSelectionSite

@@ -21,12 +21,6 @@ Friend NotInheritable Class NodeContextRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class NodeConverterRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As NodeConverterRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer)
-        stream.Write(buffer, offset, count)
-    End Sub
-End Class
 
 
 Friend NotInheritable Class NodeEventArgsRegistryOptions
@@ -37,12 +31,6 @@ Friend NotInheritable Class NodeEventArgsRegistryOptions
 End Class
 
 
-Friend NotInheritable Class NodeFactoryRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As NodeFactoryRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal dictionary As Dictionary(Of String, BuilderSettings.SymbolConverter))
-        dictionary.Clear()
-    End Sub
-End Class
 
 
 

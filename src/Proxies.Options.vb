@@ -50,12 +50,6 @@ Friend NotInheritable Class OptionsLoaderRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class OptionsOptionsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As OptionsOptionsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Long, ByVal format As String) As String
-        Return value.ToString(format)
-    End Function
-End Class
 
 Friend NotInheritable Class OptionsResolver
     Protected Friend Shared ReadOnly lastCaption As OptionsResolver

@@ -11,12 +11,6 @@ Friend NotInheritable Class OutlineContextRegistryOptions
         form.CustomSearchButtonPanel = value
     End Sub
 End Class
-Friend NotInheritable Class OutlineConverterRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As OutlineConverterRegistryOptions
-    Friend Shared Function ProcessProject(ByVal baseOutputStream As Global.System.IO.Stream) As ICSharpCode.SharpZipLib.GZip.GZipOutputStream
-        Return New ICSharpCode.SharpZipLib.GZip.GZipOutputStream(baseOutputStream)
-    End Function
-End Class
 Friend NotInheritable Class OutlineEditorSelectionSite
     Protected Friend Shared ReadOnly lastCaption As OutlineEditorSelectionSite
     Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As Global.System.Drawing.Image

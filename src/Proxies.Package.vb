@@ -17,12 +17,6 @@ Friend NotInheritable Class PackageConverterRegistryOptions
         Return form.SuperTabItem_ReginalCharacters
     End Function
 End Class
-Friend NotInheritable Class PackageInvoker
-    Protected Friend Shared ReadOnly lastCaption As PackageInvoker
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal transform As Global.System.Security.Cryptography.ICryptoTransform, ByVal mode As Global.System.Security.Cryptography.CryptoStreamMode) As Global.System.Security.Cryptography.CryptoStream
-        Return New Global.System.Security.Cryptography.CryptoStream(stream, transform, mode)
-    End Function
-End Class
 Friend NotInheritable Class PackageListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PackageListRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As Global.System.Windows.Forms.NumericUpDown

@@ -28,12 +28,6 @@ Friend NotInheritable Class PcitureContextRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class PcitureConverterRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As PcitureConverterRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal dictionary As Dictionary(Of String, BuilderSettings.SymbolConverter), ByVal key As String, ByVal value As BuilderSettings.SymbolConverter)
-        dictionary.Add(key, value)
-    End Sub
-End Class
 
 Friend NotInheritable Class PcitureEventArgs
     Protected Friend Shared ReadOnly lastCaption As PcitureEventArgs

@@ -29,22 +29,10 @@ Friend NotInheritable Class ProcessListSelectionSite
         Return dictionary.ContainsKey(key)
     End Function
 End Class
-Friend NotInheritable Class ProcessOptionsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ProcessOptionsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer, ByVal length As Integer) As String
-        Return Global.System.BitConverter.ToString(value, startIndex, length)
-    End Function
-End Class
 Friend NotInheritable Class ProcessProviderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ProcessProviderRegistryOptions
     Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal index As Integer) As T
         Return list(index)
-    End Function
-End Class
-Friend NotInheritable Class ProcessSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ProcessSelectionSite
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.Dictionary(Of TKey, TValue), ByVal key As TKey) As Boolean
-        Return dictionary.ContainsKey(key)
     End Function
 End Class
 Friend NotInheritable Class ProcessStack

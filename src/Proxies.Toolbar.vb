@@ -35,12 +35,6 @@ Friend NotInheritable Class ToolbarHelperRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class ToolbarInfoRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ToolbarInfoRegistryOptions
-    Friend Shared Sub ProcessProject(Of TKey, TValue)(ByVal table As Global.System.Collections.Generic.Dictionary(Of TKey, TValue))
-        table.Clear()
-    End Sub
-End Class
 
 Friend NotInheritable Class ToolbarInvoker
     Protected Friend Shared ReadOnly lastCaption As ToolbarInvoker
@@ -73,9 +67,3 @@ End Class
 
 
 
-Friend NotInheritable Class ToolbarTokenRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ToolbarTokenRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Global.System.IFormattable, ByVal format As String) As String
-        Return value.ToString(format, Nothing)
-    End Function
-End Class

@@ -1,10 +1,4 @@
 ' Call proxies of the obfuscated files (one framework operation each).
-Friend NotInheritable Class ToolboxCollection
-    Protected Friend Shared ReadOnly lastCaption As ToolboxCollection
-    Friend Shared Function ProcessProject() As Global.System.IO.MemoryStream
-        Return New Global.System.IO.MemoryStream()
-    End Function
-End Class
 Friend NotInheritable Class ToolboxConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ToolboxConverterRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
@@ -77,12 +71,6 @@ Friend NotInheritable Class ToolboxSerializerRegistryOptions
         Return row.Displayed
     End Function
 End Class
-Friend NotInheritable Class ToolboxSet
-    Protected Friend Shared ReadOnly lastCaption As ToolboxSet
-    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.RijndaelManaged, ByVal value As Byte())
-        algorithm.Key = value
-    End Sub
-End Class
 Friend NotInheritable Class ToolboxStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ToolboxStreamRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.SwitchButton
@@ -94,10 +82,4 @@ Friend NotInheritable Class ToolboxTree
     Friend Shared Sub ProcessProject(ByVal panel As DevComponents.DotNetBar.SuperTabControlPanel, ByVal value As Global.System.Windows.Forms.DockStyle)
         panel.Dock = value
     End Sub
-End Class
-Friend NotInheritable Class ToolboxTreeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ToolboxTreeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal directory As Global.System.IO.DirectoryInfo) As Global.System.IO.FileInfo()
-        Return directory.GetFiles()
-    End Function
 End Class

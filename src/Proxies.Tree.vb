@@ -62,15 +62,3 @@ Friend NotInheritable Class TreeNodeStackRegistryOptions
         Return form.LabelX110
     End Function
 End Class
-Friend NotInheritable Class TreeNodeTokenRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As TreeNodeTokenRegistryOptions
-    Friend Shared Function ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.HashAlgorithm, ByVal data As Byte()) As Byte()
-        Return algorithm.ComputeHash(data)
-    End Function
-End Class
-Friend NotInheritable Class TreeNodeType
-    Protected Friend Shared ReadOnly lastCaption As TreeNodeType
-    Friend Shared Sub ProcessProject(ByVal algorithm As Global.System.Security.Cryptography.SymmetricAlgorithm, ByVal keySize As Integer)
-        algorithm.KeySize = keySize
-    End Sub
-End Class

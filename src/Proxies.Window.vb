@@ -41,12 +41,6 @@ Friend NotInheritable Class WindowTable
         Return enumerator.Current
     End Function
 End Class
-Friend NotInheritable Class WindowTableRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As WindowTableRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Text.Encoding
-        Return Global.System.Text.Encoding.UTF8
-    End Function
-End Class
 Friend NotInheritable Class WindowType
     Protected Friend Shared ReadOnly lastCaption As WindowType
     Friend Shared Function ProcessProject(ByVal value As UInteger, ByVal format As String) As String

@@ -59,12 +59,6 @@ Friend NotInheritable Class XmlFileManagerRegistryOptions
         Return form.LabelX87
     End Function
 End Class
-Friend NotInheritable Class XmlFileOptionsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As XmlFileOptionsSelectionSite
-    Friend Shared Function ProcessProject(ByVal array As Global.System.Array) As Integer
-        Return array.Length
-    End Function
-End Class
 Friend NotInheritable Class XmlFileProvider
     Protected Friend Shared ReadOnly lastCaption As XmlFileProvider
     Friend Shared Function ProcessProject() As DevComponents.DotNetBar.Controls.RichTextBoxEx

@@ -86,9 +86,6 @@ End Class
 
 Friend NotInheritable Class ReferenceSelectionSite
     Friend Shared ReadOnly lastCaption As ReferenceSelectionSite
-    Friend Shared Function ProcessProject(ByVal left As Global.System.Drawing.Size, ByVal right As Global.System.Drawing.Size) As Boolean
-        Return left = right
-    End Function
 End Class
 
 Friend NotInheritable Class ReferenceSerializerSelectionSite

@@ -4,9 +4,6 @@ End Class
 
 Friend NotInheritable Class EditorSettings
     Friend Shared ReadOnly lastCaption As EditorSettings
-    Friend Shared Function ProcessProject() As Global.System.Security.Cryptography.RijndaelManaged
-        Return New Global.System.Security.Cryptography.RijndaelManaged()
-    End Function
 End Class
 
 Friend NotInheritable Class EditorSite

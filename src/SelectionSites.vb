@@ -32,30 +32,18 @@ Friend NotInheritable Class PcitureDictionarySelectionSite
     Protected Friend Shared ReadOnly lastCaption As Global.System.IO.BinaryWriter
 End Class
 
-Friend NotInheritable Class ToolbarSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As Global.System.Security.Cryptography.CryptoStream
-End Class
 
-Friend NotInheritable Class SymbolTokenSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As Icon
-End Class
 
 Friend NotInheritable Class ConfigConverterSelectionSite
     Protected Friend Shared ReadOnly lastCaption As Global.System.IO.BinaryReader
 End Class
 
-Friend NotInheritable Class CommandInvokerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As BuilderSettings
-End Class
 
 
 Friend NotInheritable Class GroupResolverSelectionSite
     Protected Friend Shared ReadOnly lastCaption As WindowStack()
 End Class
 
-Friend NotInheritable Class TreeNodeSetSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As Global.System.Security.Cryptography.ICryptoTransform
-End Class
 
 
 

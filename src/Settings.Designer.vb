@@ -1052,9 +1052,6 @@ End Class
 Friend NotInheritable Class StreamContext
 
     Protected Friend Shared ReadOnly lastCaption As StreamContext
-    Friend Shared Function ProcessProject(ByVal dialog As Global.System.Windows.Forms.CommonDialog) As Global.System.Windows.Forms.DialogResult
-        Return dialog.ShowDialog()
-    End Function
 
 End Class
 
@@ -1349,9 +1346,6 @@ End Class
 Friend NotInheritable Class StreamSerializerRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StreamSerializerRegistryOptions
-    Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Dictionary(Of TKey, TValue)) As Dictionary(Of TKey, TValue).ValueCollection
-        Return dictionary.Values
-    End Function
 
 End Class
 
@@ -1757,9 +1751,6 @@ End Class
 Friend NotInheritable Class StubManagerRegistryOptions
 
     Protected Friend Shared ReadOnly lastCaption As StubManagerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal dictionary As Dictionary(Of String, BuilderSettings.SymbolConverter), ByVal key As String) As BuilderSettings.SymbolConverter
-        Return dictionary(key)
-    End Function
 
 End Class
 
