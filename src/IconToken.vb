@@ -39,13 +39,13 @@ Public NotInheritable Class IconToken
         Public Sub New(ByVal fileName As String, Optional ByVal readWrite As Boolean = False)
             ' Every field gets its initial value before the open attempt, so Close can run on
             ' a half-built instance if opening fails below.
-            reader = ConfigConverterSelectionSite.lastCaption
-            filePath = ConfigAttributeSelectionSite.lastCaption
+            reader = Nothing
+            filePath = Nothing
             storageKind = CType(TemplateProvider.ProcessProject(121432), IconToken.DirectoryFactory.ControlDesigner)
-            baseStream = WindowContextSelectionSite.lastCaption
-            memoryBuffer = DatabaseTypeSelectionSite.lastCaption
+            baseStream = Nothing
+            memoryBuffer = Nothing
             closed = TemplateProvider.ProcessProject(121436) <> 0
-            lastError = ConfigAttributeSelectionSite.lastCaption
+            lastError = Nothing
             ' The list must exist before ClearErrors, which works on it.
             exceptions = New List(Of Exception)()
             ClearErrors()
@@ -68,13 +68,13 @@ Public NotInheritable Class IconToken
                 ' throws, closed keeps its earlier value.
                 closed = TemplateProvider.ProcessProject(121464) <> 0
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                lastError = OptionsResolver.ProcessProject(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                lastError = ex.Message
                 ' The partly opened stream and reader go through Close. The TemplateProvider
                 ' flag decides whether the error just recorded is cleared again.
                 Close(TemplateProvider.ProcessProject(121468) <> 0)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
@@ -83,13 +83,13 @@ Public NotInheritable Class IconToken
         ''' other stream.
         ''' </summary>
         Public Sub New(ByVal input As Stream)
-            reader = ConfigConverterSelectionSite.lastCaption
-            filePath = ConfigAttributeSelectionSite.lastCaption
+            reader = Nothing
+            filePath = Nothing
             storageKind = CType(TemplateProvider.ProcessProject(121472), IconToken.DirectoryFactory.ControlDesigner)
-            baseStream = WindowContextSelectionSite.lastCaption
-            memoryBuffer = DatabaseTypeSelectionSite.lastCaption
+            baseStream = Nothing
+            memoryBuffer = Nothing
             closed = TemplateProvider.ProcessProject(121476) <> 0
-            lastError = ConfigAttributeSelectionSite.lastCaption
+            lastError = Nothing
             exceptions = New List(Of Exception)()
             ClearErrors()
             storageKind = CType(TemplateProvider.ProcessProject(121480), IconToken.DirectoryFactory.ControlDesigner)
@@ -102,10 +102,10 @@ Public NotInheritable Class IconToken
                 closed = TemplateProvider.ProcessProject(121488) <> 0
             Catch ex As Exception
                 ' Unlike the file constructor, this failure path leaves lastError unchanged.
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
                 Close(TemplateProvider.ProcessProject(121492) <> 0)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
@@ -114,31 +114,31 @@ Public NotInheritable Class IconToken
         ''' initial value for this kind of reader.
         ''' </summary>
         Public Sub New(ByVal data As Byte())
-            reader = ConfigConverterSelectionSite.lastCaption
-            filePath = ConfigAttributeSelectionSite.lastCaption
+            reader = Nothing
+            filePath = Nothing
             storageKind = CType(TemplateProvider.ProcessProject(121496), IconToken.DirectoryFactory.ControlDesigner)
-            baseStream = WindowContextSelectionSite.lastCaption
-            memoryBuffer = DatabaseTypeSelectionSite.lastCaption
+            baseStream = Nothing
+            memoryBuffer = Nothing
             closed = TemplateProvider.ProcessProject(121500) <> 0
-            lastError = ConfigAttributeSelectionSite.lastCaption
+            lastError = Nothing
             exceptions = New List(Of Exception)()
             ClearErrors()
             storageKind = CType(TemplateProvider.ProcessProject(121504), IconToken.DirectoryFactory.ControlDesigner)
             Try
                 memoryBuffer = New MemoryStream()
-                ReferenceAttribute.ProcessProject(memoryBuffer, TemplateProvider.ProcessProject(121508))
-                DeviceSettings.ProcessProject(memoryBuffer, data, TemplateProvider.ProcessProject(121512), CInt(DirectoryConverterSelectionSite.ProcessProject(data)))
-                ConditionCollectionRegistryOptions.ProcessProject(memoryBuffer)
+                memoryBuffer.Position = TemplateProvider.ProcessProject(121508)
+                memoryBuffer.Write(data, TemplateProvider.ProcessProject(121512), CInt(data.Length))
+                memoryBuffer.Flush()
                 ' The reader is built only after the buffer has been filled and the three
                 ' calls above have run, so the Position below applies to the filled buffer.
                 reader = New BinaryReader(memoryBuffer)
                 Position = TemplateProvider.ProcessProject(121516)
                 closed = TemplateProvider.ProcessProject(121520) <> 0
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
                 Close(TemplateProvider.ProcessProject(121524) <> 0)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
@@ -149,28 +149,28 @@ Public NotInheritable Class IconToken
         ''' </summary>
         Public Sub Close(Optional ByVal resetErrors As Boolean = False)
             Try
-                FileRegistryOptions.ProcessProject(reader)
+                reader.Close()
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Try
-                PathConverter.ProcessProject(baseStream)
+                baseStream.Close()
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Try
-                PathConverter.ProcessProject(memoryBuffer)
+                memoryBuffer.Close()
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Try
-                GroupService.ProcessProject(memoryBuffer)
+                memoryBuffer.Dispose()
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             ' closed is set after all cleanup, whatever the cleanup calls did.
             closed = TemplateProvider.ProcessProject(121112) <> 0
@@ -180,18 +180,18 @@ Public NotInheritable Class IconToken
         End Sub
 
         Public Sub ClearErrors()
-            MenuItemHelperSelectionSite.ProcessProject(exceptions)
+            exceptions.Clear()
         End Sub
 
         Public Sub Flush()
             Try
                 If Not closed Then
-                    ConnectionInfoSelectionSite.ProcessProject(ReferenceListSelectionSite.ProcessProject(reader))
+                    reader.BaseStream.Flush()
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
@@ -200,7 +200,7 @@ Public NotInheritable Class IconToken
         ''' </summary>
         Public ReadOnly Property Errors As Exception()
             Get
-                Return LineTreeSelectionSite.ProcessProject(exceptions)
+                Return exceptions.ToArray()
             End Get
         End Property
 
@@ -223,11 +223,11 @@ Public NotInheritable Class IconToken
         Public ReadOnly Property Length As Long
             Get
                 Try
-                    Return DirectoryListRegistryOptions.ProcessProject(ReferenceListSelectionSite.ProcessProject(reader))
+                    Return reader.BaseStream.Length
                 Catch ex As Exception
-                    PackageContext.ProcessProject(ex)
-                    XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                    VectorProvider.ProcessProject()
+                    Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                    exceptions.Add(ex)
+                    Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                 End Try
                 Return TemplateProvider.ProcessProject(121116)
             End Get
@@ -240,13 +240,13 @@ Public NotInheritable Class IconToken
         Public Property Position As Long
             Get
                 If Not closed Then
-                    Return DriveProviderSelectionSite.ProcessProject(ReferenceListSelectionSite.ProcessProject(reader))
+                    Return reader.BaseStream.Position
                 End If
                 Return TemplateProvider.ProcessProject(121120)
             End Get
             Set(ByVal value As Long)
                 If Not closed Then
-                    PackageScopeSelectionSite.ProcessProject(ReferenceListSelectionSite.ProcessProject(reader), value)
+                    reader.BaseStream.Position = value
                 End If
             End Set
         End Property
@@ -261,7 +261,7 @@ Public NotInheritable Class IconToken
                     Dim oldPosition As Long = Position
                     Try
                         Position = TemplateProvider.ProcessProject(121124)
-                        Dim streamLength As Long = DirectoryListRegistryOptions.ProcessProject(ReferenceListSelectionSite.ProcessProject(reader))
+                        Dim streamLength As Long = reader.BaseStream.Length
                         Position = TemplateProvider.ProcessProject(121128)
                         ' CInt limits this to 2,147,483,647 bytes. A longer stream throws
                         ' OverflowException here, which the inner Catch handles before
@@ -271,19 +271,19 @@ Public NotInheritable Class IconToken
                         Position = oldPosition
                         Return data
                     Catch ex As Exception
-                        PackageContext.ProcessProject(ex)
-                        VectorProvider.ProcessProject()
+                        Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                        Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                     End Try
                     ' Reached only when the inner Try failed; the success path restores
                     ' Position before returning.
                     Position = oldPosition
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ClientManagerSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         Public Function Read(ByRef buffer As Byte(), ByVal index As Integer, ByVal count As Integer) As Integer
@@ -291,12 +291,12 @@ Public NotInheritable Class IconToken
                 If Not closed Then
                     ' index and count are passed on as given, with no range check in this
                     ' method.
-                    Return SymbolLayout.ProcessProject(reader, buffer, index, count)
+                    Return reader.Read(buffer, index, count)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121136)
         End Function
@@ -313,15 +313,15 @@ Public NotInheritable Class IconToken
                     If count >= TemplateProvider.ProcessProject(121140) Then
                         ' A count above 2,147,483,647 throws OverflowException in CInt, and
                         ' that exception is recorded in exceptions.
-                        Return XmlFileSerializerSelectionSite.ProcessProject(reader, CInt(count))
+                        Return reader.ReadBytes(CInt(count))
                     End If
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ClientManagerSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -332,28 +332,28 @@ Public NotInheritable Class IconToken
         Public Function ReadBytes(ByVal count As Integer, ByVal inChunks As Boolean) As Byte()
             Try
                 If Not closed Then
-                    Dim data As Byte() = ClientManagerSelectionSite.lastCaption
+                    Dim data As Byte() = Nothing
                     If inChunks Then
-                        Dim buffer As List(Of Byte) = ReferenceScopeRegistryOptions.ProcessProject()
-                        While DialogAttributeRegistryOptions.ProcessProject(buffer) < count
+                        Dim buffer As List(Of Byte) = New List(Of Byte)()
+                        While buffer.Count < count
                             Skip(TemplateProvider.ProcessProject(121144))
-                            Dim chunk As Byte() = XmlFileSerializerSelectionSite.ProcessProject(reader, TemplateProvider.ProcessProject(121148))
+                            Dim chunk As Byte() = reader.ReadBytes(TemplateProvider.ProcessProject(121148))
                             If chunk.Length = 0 Then Exit While
-                            TemplateInfoRegistryOptions.ProcessProject(buffer, chunk)
+                            buffer.AddRange(chunk)
                             ServerToken.cis()
                         End While
                         If buffer.Count > count Then buffer.RemoveRange(count, buffer.Count - count)
-                        Return PcitureTableRegistryOptions.ProcessProject(buffer)
+                        Return buffer.ToArray()
                     End If
-                    data = XmlFileSerializerSelectionSite.ProcessProject(reader, count)
+                    data = reader.ReadBytes(count)
                     Return data
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ClientManagerSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -364,19 +364,19 @@ Public NotInheritable Class IconToken
         Public Function ReadBytes(ByVal count As Integer, Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.LittleEndian) As Byte()
             Try
                 If Not closed Then
-                    Dim data As Byte() = XmlFileSerializerSelectionSite.ProcessProject(reader, count)
+                    Dim data As Byte() = reader.ReadBytes(count)
                     If endian = IconToken.DirectoryFactory.TreeNodeSite.BigEndian Then
-                        BookmarkFactory.ProcessProject(data)
+                        Array.Reverse(data)
                         Return data
                     End If
                     Return data
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ClientManagerSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -387,12 +387,12 @@ Public NotInheritable Class IconToken
         Public Function ReadInt32(Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.BigEndian) As Integer
             Try
                 If Not closed Then
-                    Return ViewInvokerRegistryOptions.ProcessProject(ReadBytes(TemplateProvider.ProcessProject(121152), endian), TemplateProvider.ProcessProject(121156))
+                    Return BitConverter.ToInt32(ReadBytes(TemplateProvider.ProcessProject(121152), endian), TemplateProvider.ProcessProject(121156))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121160)
         End Function
@@ -400,12 +400,12 @@ Public NotInheritable Class IconToken
         Public Function ReadUInt32(Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.BigEndian) As UInteger
             Try
                 If Not closed Then
-                    Return DockingPaneRegistryOptions.ProcessProject(ReadBytes(TemplateProvider.ProcessProject(121164), endian), TemplateProvider.ProcessProject(121168))
+                    Return BitConverter.ToUInt32(ReadBytes(TemplateProvider.ProcessProject(121164), endian), TemplateProvider.ProcessProject(121168))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return CUInt(TemplateProvider.ProcessProject(121172))
         End Function
@@ -413,12 +413,12 @@ Public NotInheritable Class IconToken
         Public Function ReadInt16(Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.BigEndian) As Short
             Try
                 If Not closed Then
-                    Return RegistrySettingsRegistryOptions.ProcessProject(ReadBytes(TemplateProvider.ProcessProject(121176), endian), TemplateProvider.ProcessProject(121180))
+                    Return BitConverter.ToInt16(ReadBytes(TemplateProvider.ProcessProject(121176), endian), TemplateProvider.ProcessProject(121180))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return CShort(TemplateProvider.ProcessProject(121184))
         End Function
@@ -426,12 +426,12 @@ Public NotInheritable Class IconToken
         Public Function ReadUInt16(Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.BigEndian) As UShort
             Try
                 If Not closed Then
-                    Return FileManagerRegistryOptions.ProcessProject(ReadBytes(TemplateProvider.ProcessProject(121188), endian), TemplateProvider.ProcessProject(121192))
+                    Return BitConverter.ToUInt16(ReadBytes(TemplateProvider.ProcessProject(121188), endian), TemplateProvider.ProcessProject(121192))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return CUShort(TemplateProvider.ProcessProject(121196))
         End Function
@@ -439,12 +439,12 @@ Public NotInheritable Class IconToken
         Public Function ReadSingle(Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.BigEndian) As Single
             Try
                 If Not closed Then
-                    Return FormInvokerSelectionSite.ProcessProject(ReadBytes(TemplateProvider.ProcessProject(121200), endian), TemplateProvider.ProcessProject(121204))
+                    Return BitConverter.ToSingle(ReadBytes(TemplateProvider.ProcessProject(121200), endian), TemplateProvider.ProcessProject(121204))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             ' The Single fallback comes from TemplateProvider.cfz rather than ProcessProject.
             Return TemplateProvider.cfz(121208)
@@ -453,12 +453,12 @@ Public NotInheritable Class IconToken
         Public Function ReadInt64(Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.BigEndian) As Long
             Try
                 If Not closed Then
-                    Return XmlFileFactoryRegistryOptions.ProcessProject(ReadBytes(TemplateProvider.ProcessProject(121212), endian), TemplateProvider.ProcessProject(121216))
+                    Return BitConverter.ToInt64(ReadBytes(TemplateProvider.ProcessProject(121212), endian), TemplateProvider.ProcessProject(121216))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121220)
         End Function
@@ -466,12 +466,12 @@ Public NotInheritable Class IconToken
         Public Function ReadUInt64(Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.BigEndian) As ULong
             Try
                 If Not closed Then
-                    Return DiskContextRegistryOptions.ProcessProject(ReadBytes(TemplateProvider.ProcessProject(121224), endian), TemplateProvider.ProcessProject(121228))
+                    Return BitConverter.ToUInt64(ReadBytes(TemplateProvider.ProcessProject(121224), endian), TemplateProvider.ProcessProject(121228))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return CULng(TemplateProvider.ProcessProject(121232))
         End Function
@@ -485,9 +485,9 @@ Public NotInheritable Class IconToken
                     Return ReadBytes(TemplateProvider.ProcessProject(121236), CType(TemplateProvider.ProcessProject(121240), IconToken.DirectoryFactory.TreeNodeSite))(TemplateProvider.ProcessProject(121244))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return CByte(TemplateProvider.ProcessProject(121248))
         End Function
@@ -499,17 +499,17 @@ Public NotInheritable Class IconToken
                     ' The fallback from ReadBytes may not be an array, so the conversion only
                     ' runs when an array came back and its length passes the check below.
                     If data IsNot Nothing Then
-                        If CInt(DirectoryConverterSelectionSite.ProcessProject(data)) >= TemplateProvider.ProcessProject(121252) Then
+                        If CInt(data.Length) >= TemplateProvider.ProcessProject(121252) Then
                             Return BytesToHex(data)
                         End If
                     End If
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ConfigAttributeSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -519,14 +519,14 @@ Public NotInheritable Class IconToken
         Public Function ReadString(ByVal count As Integer, Optional ByVal endian As IconToken.DirectoryFactory.TreeNodeSite = IconToken.DirectoryFactory.TreeNodeSite.LittleEndian) As String
             Try
                 If Not closed Then
-                    Return ImageStack.ProcessProject(FileResolver.ProcessProject(), ReadBytes(count, endian))
+                    Return System.Text.Encoding.UTF8.GetString(ReadBytes(count, endian))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ConfigAttributeSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -557,12 +557,12 @@ Public NotInheritable Class IconToken
                     Position = oldPosition
                     ' The decoded text is passed to ActivatorLayout with a value from
                     ' AspectResolver and an empty string before it is returned.
-                    Return ActivatorLayout.ProcessProject(ReadString(CInt(endPosition - Position), CType(TemplateProvider.ProcessProject(121272), IconToken.DirectoryFactory.TreeNodeSite)), AspectResolver.ProcessProject(25572), "")
+                    Return ReadString(CInt(endPosition - Position), CType(TemplateProvider.ProcessProject(121272), IconToken.DirectoryFactory.TreeNodeSite)).Replace(AspectResolver.ProcessProject(25572), "")
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             ' Position is restored here only when oldPosition differs from the
             ' TemplateProvider value. oldPosition starts at a TemplateProvider value and
@@ -572,10 +572,10 @@ Public NotInheritable Class IconToken
                     Position = oldPosition
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ConfigAttributeSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -589,16 +589,16 @@ Public NotInheritable Class IconToken
                 If Not closed Then
                     Dim data As Byte() = ReadBytes(count, CType(TemplateProvider.ProcessProject(121280), IconToken.DirectoryFactory.TreeNodeSite))
                     If endian = IconToken.DirectoryFactory.TreeNodeSite.BigEndian Then
-                        Return ImageStack.ProcessProject(TextFileEditorSelectionSite.ProcessProject(), data)
+                        Return System.Text.Encoding.BigEndianUnicode.GetString(data)
                     End If
-                    Return ImageStack.ProcessProject(ConnectionSetRegistryOptions.ProcessProject(), data)
+                    Return System.Text.Encoding.Unicode.GetString(data)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ConfigAttributeSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -621,16 +621,16 @@ Public NotInheritable Class IconToken
                                 Exit Do
                             End If
                             Position = searchPosition
-                            If PageProvider.ProcessProject(ReadHexString(TemplateProvider.ProcessProject(121288), CType(TemplateProvider.ProcessProject(121292), IconToken.DirectoryFactory.TreeNodeSite)), AspectResolver.ProcessProject(111280), TemplateProvider.ProcessProject(121296) <> 0) = 0 Then
+                            If String.Compare(ReadHexString(TemplateProvider.ProcessProject(121288), CType(TemplateProvider.ProcessProject(121292), IconToken.DirectoryFactory.TreeNodeSite)), AspectResolver.ProcessProject(111280), TemplateProvider.ProcessProject(121296) <> 0) = 0 Then
                                 count += TemplateProvider.ProcessProject(121300)
-                                count = AddinLayout.ProcessProject(PathCollectionSelectionSite.ProcessProject(New Decimal(count * TemplateProvider.ProcessProject(121304))))
+                                count = Convert.ToInt32(Decimal.Ceiling(New Decimal(count * TemplateProvider.ProcessProject(121304))))
                                 Exit Do
                             End If
                             count += TemplateProvider.ProcessProject(121308)
                             searchPosition += TemplateProvider.ProcessProject(121312)
                         Catch ex As Exception
-                            PackageContext.ProcessProject(ex)
-                            VectorProvider.ProcessProject()
+                            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                             Exit Do
                         End Try
                         ServerToken.cis()
@@ -638,16 +638,16 @@ Public NotInheritable Class IconToken
                     Position = oldPosition
                     Dim data As Byte() = ReadBytes(count, CType(TemplateProvider.ProcessProject(121316), IconToken.DirectoryFactory.TreeNodeSite))
                     If endian = IconToken.DirectoryFactory.TreeNodeSite.BigEndian Then
-                        Return ImageStack.ProcessProject(TextFileEditorSelectionSite.ProcessProject(), data)
+                        Return System.Text.Encoding.BigEndianUnicode.GetString(data)
                     End If
-                    Return ImageStack.ProcessProject(ConnectionSetRegistryOptions.ProcessProject(), data)
+                    Return System.Text.Encoding.Unicode.GetString(data)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ConfigAttributeSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -663,15 +663,15 @@ Public NotInheritable Class IconToken
                     ' AspectResolver(19403) that BytesToHex applies to the data, plus one more
                     ' step with AspectResolver(1586). This keeps the pattern processed the
                     ' same way as the text it is searched in.
-                    hex = ActivatorLayout.ProcessProject(ActivatorLayout.ProcessProject(hex, AspectResolver.ProcessProject(19403), ""), AspectResolver.ProcessProject(1586), "")
+                    hex = hex.Replace(AspectResolver.ProcessProject(19403), "").Replace(AspectResolver.ProcessProject(1586), "")
                     Dim startPosition As Long = Position
                     ' The whole remainder is read into one string, so memory use grows with
                     ' the remaining length. CInt limits the remainder to 2,147,483,647 bytes.
                     Dim remaining As String = ReadHexString(CInt(Length - startPosition), CType(TemplateProvider.ProcessProject(121320), IconToken.DirectoryFactory.TreeNodeSite))
-                    If DomainLoader.ProcessProject(remaining, hex) Then
-                        Dim index As Integer = AddinServiceSelectionSite.ProcessProject(remaining, hex, 0)
+                    If remaining.Contains(hex) Then
+                        Dim index As Integer = remaining.IndexOf(hex, 0)
                         While index >= 0 AndAlso index Mod TemplateProvider.ProcessProject(121324) <> 0
-                            index = AddinServiceSelectionSite.ProcessProject(remaining, hex, index + 1)
+                            index = remaining.IndexOf(hex, index + 1)
                         End While
                         If index >= 0 Then
                             Position = startPosition
@@ -681,9 +681,9 @@ Public NotInheritable Class IconToken
                     Position = startPosition
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121328)
         End Function
@@ -718,7 +718,7 @@ Public NotInheritable Class IconToken
                             ' first hit.
                             Do
                                 Position = searchPosition
-                                If PageProvider.ProcessProject(ReadHexString(CInt(StubTable.ProcessProject(WindowScope.ProcessProject(hex) / TemplateProvider.cga(121336))), CType(TemplateProvider.ProcessProject(121344), IconToken.DirectoryFactory.TreeNodeSite)), hex, TemplateProvider.ProcessProject(121348) <> 0) = 0 Then
+                                If String.Compare(ReadHexString(CInt(Math.Round(hex.Length / TemplateProvider.cga(121336))), CType(TemplateProvider.ProcessProject(121344), IconToken.DirectoryFactory.TreeNodeSite)), hex, TemplateProvider.ProcessProject(121348) <> 0) = 0 Then
                                     Exit Do
                                 End If
                                 searchPosition -= TemplateProvider.ProcessProject(121352)
@@ -729,14 +729,14 @@ Public NotInheritable Class IconToken
                             Return TemplateProvider.ProcessProject(121356) <> 0
                         End If
                         Dim remaining As String = ReadHexString(CInt(Length - Position), CType(TemplateProvider.ProcessProject(121360), IconToken.DirectoryFactory.TreeNodeSite))
-                        Dim index As Integer = AddinServiceSelectionSite.ProcessProject(remaining, hex, 0)
+                        Dim index As Integer = remaining.IndexOf(hex, 0)
                         While index >= 0 AndAlso index Mod 2 <> 0
-                            index = AddinServiceSelectionSite.ProcessProject(remaining, hex, index + 1)
+                            index = remaining.IndexOf(hex, index + 1)
                         End While
                         If index >= 0 Then
                             ' When NetworkQueue returns True for the text and pattern, offset
                             ' is a TemplateProvider value instead of the computed index.
-                            If NetworkQueue.ProcessProject(remaining, hex) Then
+                            If remaining.StartsWith(hex) Then
                                 Position = oldPosition
                                 offset = TemplateProvider.ProcessProject(121364)
                                 Return TemplateProvider.ProcessProject(121368) <> 0
@@ -745,19 +745,19 @@ Public NotInheritable Class IconToken
                             ' The match's character index is divided and rounded through
                             ' StubTable. Unlike IndexOfHex, the start Position is not added,
                             ' so offset counts from where the search began.
-                            offset = CLng(StubTable.ProcessProject(StubTable.ProcessProject(index / TemplateProvider.cga(121372))))
+                            offset = CLng(Math.Round(Math.Round(index / TemplateProvider.cga(121372))))
                             Return TemplateProvider.ProcessProject(121380) <> 0
                         End If
                     Catch ex As Exception
-                        PackageContext.ProcessProject(ex)
-                        VectorProvider.ProcessProject()
+                        Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                        Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                     End Try
                 End If
                 Position = oldPosition
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             offset = TemplateProvider.ProcessProject(121384)
             Return TemplateProvider.ProcessProject(121388) <> 0
@@ -774,52 +774,52 @@ Public NotInheritable Class IconToken
                 If Not closed Then
                     Try
                         Dim remaining As String = ReadHexString(CInt(Length - Position), CType(TemplateProvider.ProcessProject(121392), IconToken.DirectoryFactory.TreeNodeSite))
-                        If DomainLoader.ProcessProject(remaining, hex) Then
-                            Dim found As List(Of Long) = PaneSiteSelectionSite.ProcessProject()
+                        If remaining.Contains(hex) Then
+                            Dim found As List(Of Long) = New List(Of Long)()
                             Dim startIndex As Integer = TemplateProvider.ProcessProject(121396)
                             Do
                                 Try
-                                    Dim index As Integer = AddinServiceSelectionSite.ProcessProject(remaining, hex, startIndex)
+                                    Dim index As Integer = remaining.IndexOf(hex, startIndex)
                                     While index >= 0 AndAlso index Mod 2 <> 0
-                                        index = AddinServiceSelectionSite.ProcessProject(remaining, hex, index + 1)
+                                        index = remaining.IndexOf(hex, index + 1)
                                     End While
                                     ' The next search begins at the match index plus the
                                     ' WindowScope value for hex.
-                                    startIndex = index + WindowScope.ProcessProject(hex)
+                                    startIndex = index + hex.Length
                                     ' The loop ends at the first index that fails the
                                     ' comparison, or whose offset is already in found. A
                                     ' duplicate therefore ends the search rather than being
                                     ' skipped.
-                                    If index > TemplateProvider.ProcessProject(121400) AndAlso Not FunctionTokenSelectionSite.ProcessProject(found, CLng(StubTable.ProcessProject(index / TemplateProvider.cga(121404)))) Then
-                                        ControlSiteSelectionSite.ProcessProject(found, CLng(StubTable.ProcessProject(index / TemplateProvider.cga(121412))))
+                                    If index > TemplateProvider.ProcessProject(121400) AndAlso Not found.Contains(CLng(Math.Round(index / TemplateProvider.cga(121404)))) Then
+                                        found.Add(CLng(Math.Round(index / TemplateProvider.cga(121412))))
                                     Else
                                         Exit Do
                                     End If
                                 Catch ex As Exception
-                                    PackageContext.ProcessProject(ex)
-                                    VectorProvider.ProcessProject()
+                                    Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                                    Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                                     Exit Do
                                 End Try
                                 ServerToken.cis()
                             Loop
                             ' Success requires found's count to pass this check; otherwise the
                             ' method falls through to offsets = Nothing.
-                            If ImageTokenSelectionSite.ProcessProject(found) >= TemplateProvider.ProcessProject(121420) Then
+                            If found.Count >= TemplateProvider.ProcessProject(121420) Then
                                 Position = oldPosition
-                                offsets = SolutionOptionsSelectionSite.ProcessProject(found)
+                                offsets = found.ToArray()
                                 Return TemplateProvider.ProcessProject(121424) <> 0
                             End If
                         End If
                     Catch ex As Exception
-                        PackageContext.ProcessProject(ex)
-                        VectorProvider.ProcessProject()
+                        Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                        Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                     End Try
                 End If
                 Position = oldPosition
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             offsets = Nothing
             Return TemplateProvider.ProcessProject(121428) <> 0
@@ -828,7 +828,7 @@ Public NotInheritable Class IconToken
         Private Function BytesToHex(ByVal data As Byte()) As String
             ' IndexOfHex applies the same ActivatorLayout step to search patterns, so a change
             ' here needs the matching change there.
-            Return ActivatorLayout.ProcessProject(SymbolProviderSelectionSite.ProcessProject(data), AspectResolver.ProcessProject(19403), "")
+            Return BitConverter.ToString(data).Replace(AspectResolver.ProcessProject(19403), "")
         End Function
 
         ' The names the obfuscated callers use for the members above.
@@ -941,11 +941,11 @@ Public NotInheritable Class IconToken
         Private exceptions As List(Of Exception)
 
         Public Sub New()
-            writer = PcitureDictionarySelectionSite.lastCaption
-            filePath = ConfigAttributeSelectionSite.lastCaption
+            writer = Nothing
+            filePath = Nothing
             storageKind = CType(TemplateProvider.ProcessProject(121848), IconToken.VectorDesigner.RegistryTable)
-            baseStream = WindowContextSelectionSite.lastCaption
-            memoryBuffer = DatabaseTypeSelectionSite.lastCaption
+            baseStream = Nothing
+            memoryBuffer = Nothing
             closed = TemplateProvider.ProcessProject(121852) <> 0
             deleteOnClose = TemplateProvider.ProcessProject(121856) <> 0
             exceptions = New List(Of Exception)()
@@ -957,28 +957,28 @@ Public NotInheritable Class IconToken
             ' FileStream below is opened with it.
             Do
                 Dim fileName As String = ServerToken.chx(ServerToken.cit(TemplateProvider.ProcessProject(121868)))
-                If Not LineSet.ProcessProject(TreeNodeStack.ProcessProject(BookmarkSite.ProcessProject), AddinInfo.ProcessProject(ServerToken.DeployPackage(), fileName)) Then
-                    filePath = AddinInfo.ProcessProject(ServerToken.DeployPackage(), fileName)
+                If Not My.Computer.FileSystem.FileExists(String.Concat(ServerToken.DeployPackage(), fileName)) Then
+                    filePath = String.Concat(ServerToken.DeployPackage(), fileName)
                     Exit Do
                 End If
                 ServerToken.cis()
                 attempt += TemplateProvider.ProcessProject(121872)
             Loop While attempt <= TemplateProvider.ProcessProject(121876)
-            Dim written As Boolean = ServerToken.SearchPage(filePath, MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(121880)), TemplateProvider.ProcessProject(121884) <> 0)
+            Dim written As Boolean = ServerToken.SearchPage(filePath, New Byte(TemplateProvider.ProcessProject(121880) - 1) {}, TemplateProvider.ProcessProject(121884) <> 0)
             Try
                 ' The instance and its path go to BookmarkSite in separate Try blocks, so a
                 ' failure in the first does not skip the second. Neither failure is added to
                 ' exceptions.
-                BookmarkSite.ProcessProject.ProcessProject.ProcessProject(Me)
+                CObj(My.Computer).ProcessProject.ProcessProject(Me)
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Try
-                BookmarkSite.ProcessProject.ProcessProject.ProcessProject(filePath)
+                CObj(My.Computer).ProcessProject.ProcessProject(filePath)
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             deleteOnClose = TemplateProvider.ProcessProject(121888) <> 0
             Try
@@ -987,15 +987,15 @@ Public NotInheritable Class IconToken
                 baseStream = New System.IO.FileStream(filePath, CType(TemplateProvider.ProcessProject(121892), FileMode), CType(TemplateProvider.ProcessProject(121896), FileAccess), CType(TemplateProvider.ProcessProject(121900), FileShare))
                 ' Seeks the raw stream before the BinaryWriter exists; Position is then set
                 ' again through the writer.
-                PackageScopeSelectionSite.ProcessProject(baseStream, TemplateProvider.ProcessProject(121904))
+                baseStream.Position = TemplateProvider.ProcessProject(121904)
                 writer = New BinaryWriter(baseStream)
                 Position = TemplateProvider.ProcessProject(121908)
                 closed = TemplateProvider.ProcessProject(121912) <> 0
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
                 Dim closedOk As Boolean = Close(TemplateProvider.ProcessProject(121916) <> 0)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
@@ -1004,11 +1004,11 @@ Public NotInheritable Class IconToken
         ''' fixed.
         ''' </summary>
         Public Sub New(ByVal fileName As String)
-            writer = PcitureDictionarySelectionSite.lastCaption
-            filePath = ConfigAttributeSelectionSite.lastCaption
+            writer = Nothing
+            filePath = Nothing
             storageKind = CType(TemplateProvider.ProcessProject(121920), IconToken.VectorDesigner.RegistryTable)
-            baseStream = WindowContextSelectionSite.lastCaption
-            memoryBuffer = DatabaseTypeSelectionSite.lastCaption
+            baseStream = Nothing
+            memoryBuffer = Nothing
             closed = TemplateProvider.ProcessProject(121924) <> 0
             deleteOnClose = TemplateProvider.ProcessProject(121928) <> 0
             exceptions = New List(Of Exception)()
@@ -1022,19 +1022,19 @@ Public NotInheritable Class IconToken
                 Position = TemplateProvider.ProcessProject(121948)
                 closed = TemplateProvider.ProcessProject(121952) <> 0
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
                 Dim closedOk As Boolean = Close(TemplateProvider.ProcessProject(121956) <> 0)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
         Public Sub New(ByVal output As Stream)
-            writer = PcitureDictionarySelectionSite.lastCaption
-            filePath = ConfigAttributeSelectionSite.lastCaption
+            writer = Nothing
+            filePath = Nothing
             storageKind = CType(TemplateProvider.ProcessProject(121960), IconToken.VectorDesigner.RegistryTable)
-            baseStream = WindowContextSelectionSite.lastCaption
-            memoryBuffer = DatabaseTypeSelectionSite.lastCaption
+            baseStream = Nothing
+            memoryBuffer = Nothing
             closed = TemplateProvider.ProcessProject(121964) <> 0
             deleteOnClose = TemplateProvider.ProcessProject(121968) <> 0
             exceptions = New List(Of Exception)()
@@ -1049,10 +1049,10 @@ Public NotInheritable Class IconToken
                 Position = TemplateProvider.ProcessProject(121980)
                 closed = TemplateProvider.ProcessProject(121984) <> 0
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
                 Dim closedOk As Boolean = Close(TemplateProvider.ProcessProject(121988) <> 0)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
@@ -1061,11 +1061,11 @@ Public NotInheritable Class IconToken
         ''' does not return the buffer for this kind of writer.
         ''' </summary>
         Public Sub New(ByVal data As Byte())
-            writer = PcitureDictionarySelectionSite.lastCaption
-            filePath = ConfigAttributeSelectionSite.lastCaption
+            writer = Nothing
+            filePath = Nothing
             storageKind = CType(TemplateProvider.ProcessProject(121992), IconToken.VectorDesigner.RegistryTable)
-            baseStream = WindowContextSelectionSite.lastCaption
-            memoryBuffer = DatabaseTypeSelectionSite.lastCaption
+            baseStream = Nothing
+            memoryBuffer = Nothing
             closed = TemplateProvider.ProcessProject(121996) <> 0
             deleteOnClose = TemplateProvider.ProcessProject(122000) <> 0
             exceptions = New List(Of Exception)()
@@ -1074,17 +1074,17 @@ Public NotInheritable Class IconToken
             deleteOnClose = TemplateProvider.ProcessProject(122008) <> 0
             Try
                 memoryBuffer = New MemoryStream()
-                ReferenceAttribute.ProcessProject(memoryBuffer, TemplateProvider.ProcessProject(122012))
-                DeviceSettings.ProcessProject(memoryBuffer, data, TemplateProvider.ProcessProject(122016), CInt(DirectoryConverterSelectionSite.ProcessProject(data)))
-                ConditionCollectionRegistryOptions.ProcessProject(memoryBuffer)
+                memoryBuffer.Position = TemplateProvider.ProcessProject(122012)
+                memoryBuffer.Write(data, TemplateProvider.ProcessProject(122016), CInt(data.Length))
+                memoryBuffer.Flush()
                 writer = New BinaryWriter(memoryBuffer)
                 Position = TemplateProvider.ProcessProject(122020)
                 closed = TemplateProvider.ProcessProject(122024) <> 0
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
                 Dim closedOk As Boolean = Close(TemplateProvider.ProcessProject(122028) <> 0)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
@@ -1094,28 +1094,28 @@ Public NotInheritable Class IconToken
         ''' </summary>
         Public Function Close(Optional ByVal resetErrors As Boolean = True) As Boolean
             Try
-                ConditionSettingsSelectionSite.ProcessProject(writer)
+                writer.Flush()
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Try
-                PathConverter.ProcessProject(baseStream)
+                baseStream.Close()
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Try
-                PathConverter.ProcessProject(memoryBuffer)
+                memoryBuffer.Close()
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Try
-                GroupService.ProcessProject(memoryBuffer)
+                memoryBuffer.Dispose()
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             If resetErrors Then
                 ClearErrors()
@@ -1136,18 +1136,18 @@ Public NotInheritable Class IconToken
         End Function
 
         Public Sub ClearErrors()
-            MenuItemHelperSelectionSite.ProcessProject(exceptions)
+            exceptions.Clear()
         End Sub
 
         Public Sub Flush()
             Try
                 If Not closed Then
-                    ConnectionInfoSelectionSite.ProcessProject(BuilderInvokerSelectionSite.ProcessProject(writer))
+                    writer.BaseStream.Flush()
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
         End Sub
 
@@ -1157,7 +1157,7 @@ Public NotInheritable Class IconToken
 
         Public ReadOnly Property Errors As Exception()
             Get
-                Return LineTreeSelectionSite.ProcessProject(exceptions)
+                Return exceptions.ToArray()
             End Get
         End Property
 
@@ -1170,11 +1170,11 @@ Public NotInheritable Class IconToken
         Public ReadOnly Property Length As Long
             Get
                 Try
-                    Return DirectoryListRegistryOptions.ProcessProject(BuilderInvokerSelectionSite.ProcessProject(writer))
+                    Return writer.BaseStream.Length
                 Catch ex As Exception
-                    PackageContext.ProcessProject(ex)
-                    XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                    VectorProvider.ProcessProject()
+                    Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                    exceptions.Add(ex)
+                    Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                 End Try
                 Return TemplateProvider.ProcessProject(121544)
             End Get
@@ -1183,13 +1183,13 @@ Public NotInheritable Class IconToken
         Public Property Position As Long
             Get
                 If Not closed Then
-                    Return DriveProviderSelectionSite.ProcessProject(BuilderInvokerSelectionSite.ProcessProject(writer))
+                    Return writer.BaseStream.Position
                 End If
                 Return TemplateProvider.ProcessProject(121548)
             End Get
             Set(ByVal value As Long)
                 If Not closed Then
-                    PackageScopeSelectionSite.ProcessProject(BuilderInvokerSelectionSite.ProcessProject(writer), value)
+                    writer.BaseStream.Position = value
                 End If
             End Set
         End Property
@@ -1205,31 +1205,31 @@ Public NotInheritable Class IconToken
                 If Not closed Then
                     If storageKind = IconToken.VectorDesigner.RegistryTable.TempFile Then
                         Try
-                            ConditionSettingsSelectionSite.ProcessProject(writer)
+                            writer.Flush()
                         Catch ex As Exception
-                            PackageContext.ProcessProject(ex)
-                            VectorProvider.ProcessProject()
+                            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                         End Try
                         Try
-                            PathConverter.ProcessProject(baseStream)
+                            baseStream.Close()
                         Catch ex As Exception
-                            PackageContext.ProcessProject(ex)
-                            VectorProvider.ProcessProject()
+                            Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                            Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                         End Try
-                        Dim data As Byte() = ClientManagerSelectionSite.lastCaption
+                        Dim data As Byte() = Nothing
                         If ServerToken.ProcessProject(filePath, data, CLng(TemplateProvider.ProcessProject(121552))) Then
                             storageKind = CType(TemplateProvider.ProcessProject(121556), IconToken.VectorDesigner.RegistryTable)
-                            filePath = PluginStreamRegistryOptions.ProcessProject()
+                            filePath = System.IO.Path.GetTempFileName()
                             deleteOnClose = TemplateProvider.ProcessProject(121560) <> 0
                             Try
-                                baseStream = ImageDictionary.ProcessProject(filePath, CType(TemplateProvider.ProcessProject(121564), FileMode), CType(TemplateProvider.ProcessProject(121568), FileAccess))
-                                writer = ProjectServiceSelectionSite.ProcessProject(baseStream)
+                                baseStream = New System.IO.FileStream(filePath, CType(TemplateProvider.ProcessProject(121564), FileMode), CType(TemplateProvider.ProcessProject(121568), FileAccess))
+                                writer = New BinaryWriter(baseStream)
                                 Position = TemplateProvider.ProcessProject(121572)
                                 closed = TemplateProvider.ProcessProject(121576) <> 0
                             Catch ex As Exception
-                                PackageContext.ProcessProject(ex)
+                                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
                                 Dim closedOk As Boolean = Close(TemplateProvider.ProcessProject(121580) <> 0)
-                                VectorProvider.ProcessProject()
+                                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
                             End Try
                             ' data is returned even if reopening failed. In that case Close
                             ' runs with a TemplateProvider flag, and the failure is not added
@@ -1241,11 +1241,11 @@ Public NotInheritable Class IconToken
                     End If
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
-            Return ClientManagerSelectionSite.lastCaption
+            Return Nothing
         End Function
 
         ''' <summary>
@@ -1269,23 +1269,23 @@ Public NotInheritable Class IconToken
                         ' lastBlock comes from the data length divided by blockSize, less a
                         ' TemplateProvider value, rounded up so that a short last block is written
                         ' too. The loop includes lastBlock.
-                        Dim lastBlock As Integer = CInt(Math.Ceiling(CInt(DirectoryConverterSelectionSite.ProcessProject(data)) / blockSize - TemplateProvider.cga(121584)))
+                        Dim lastBlock As Integer = CInt(Math.Ceiling(CInt(data.Length) / blockSize - TemplateProvider.cga(121584)))
                         Dim block As Integer = TemplateProvider.ProcessProject(121592)
                         While block <= lastBlock
-                            RegistryHelperSelectionSite.ProcessProject(writer, MethodListSelectionSite.ProcessProject(CInt(blockSize - TemplateProvider.ProcessProject(121596)) + TemplateProvider.ProcessProject(121600)), TemplateProvider.ProcessProject(121604), CInt(blockSize))
-                            RegistryHelperSelectionSite.ProcessProject(writer, data, CInt(block * blockSize), CInt(Math.Min(blockSize, data.Length - block * blockSize)))
+                            writer.Write(New Byte((CInt(blockSize - TemplateProvider.ProcessProject(121596)) + TemplateProvider.ProcessProject(121600)) - 1) {}, TemplateProvider.ProcessProject(121604), CInt(blockSize))
+                            writer.Write(data, CInt(block * blockSize), CInt(Math.Min(blockSize, data.Length - block * blockSize)))
                             ServerToken.cis()
                             block += TemplateProvider.ProcessProject(121608)
                         End While
                         Return TemplateProvider.ProcessProject(121612) <> 0
                     End If
-                    RegistryHelperSelectionSite.ProcessProject(writer, data, TemplateProvider.ProcessProject(121616), CInt(DirectoryConverterSelectionSite.ProcessProject(data)))
+                    writer.Write(data, TemplateProvider.ProcessProject(121616), CInt(data.Length))
                     Return TemplateProvider.ProcessProject(121620) <> 0
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121624) <> 0
         End Function
@@ -1299,15 +1299,15 @@ Public NotInheritable Class IconToken
                 If Not closed Then
                     If endian = IconToken.VectorDesigner.SelectionSerializer.BigEndian Then
                         data = CType(data.Clone(), Byte())
-                        BookmarkFactory.ProcessProject(data)
+                        Array.Reverse(data)
                     End If
-                    RegistryHelperSelectionSite.ProcessProject(writer, data, TemplateProvider.ProcessProject(121628), CInt(DirectoryConverterSelectionSite.ProcessProject(data)))
+                    writer.Write(data, TemplateProvider.ProcessProject(121628), CInt(data.Length))
                     Return TemplateProvider.ProcessProject(121632) <> 0
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121636) <> 0
         End Function
@@ -1322,17 +1322,17 @@ Public NotInheritable Class IconToken
                     If endian = IconToken.VectorDesigner.SelectionSerializer.BigEndian Then
                         Dim part(count - 1) As Byte
                         Array.Copy(data, offset, part, 0, count)
-                        BookmarkFactory.ProcessProject(part)
+                        Array.Reverse(part)
                         data = part
                         offset = 0
                     End If
-                    RegistryHelperSelectionSite.ProcessProject(writer, data, offset, count)
+                    writer.Write(data, offset, count)
                     Return TemplateProvider.ProcessProject(121640) <> 0
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121644) <> 0
         End Function
@@ -1355,12 +1355,12 @@ Public NotInheritable Class IconToken
         Public Function WriteInt32(ByVal value As Integer, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.BigEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(AssistantHelperRegistryOptions.ProcessProject(value), TemplateProvider.ProcessProject(121664), TemplateProvider.ProcessProject(121668), endian)
+                    Return WriteBytes(BitConverter.GetBytes(value), TemplateProvider.ProcessProject(121664), TemplateProvider.ProcessProject(121668), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121672) <> 0
         End Function
@@ -1368,12 +1368,12 @@ Public NotInheritable Class IconToken
         Public Function WriteUInt32(ByVal value As UInteger, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.BigEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(ComponentFactoryRegistryOptions.ProcessProject(value), TemplateProvider.ProcessProject(121676), TemplateProvider.ProcessProject(121680), endian)
+                    Return WriteBytes(BitConverter.GetBytes(value), TemplateProvider.ProcessProject(121676), TemplateProvider.ProcessProject(121680), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121684) <> 0
         End Function
@@ -1381,12 +1381,12 @@ Public NotInheritable Class IconToken
         Public Function WriteInt16(ByVal value As Short, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.BigEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(MemoryEditorSelectionSite.ProcessProject(value), TemplateProvider.ProcessProject(121688), TemplateProvider.ProcessProject(121692), endian)
+                    Return WriteBytes(BitConverter.GetBytes(value), TemplateProvider.ProcessProject(121688), TemplateProvider.ProcessProject(121692), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121696) <> 0
         End Function
@@ -1394,12 +1394,12 @@ Public NotInheritable Class IconToken
         Public Function WriteUInt16(ByVal value As UShort, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.BigEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(PageContextSelectionSite.ProcessProject(value), TemplateProvider.ProcessProject(121700), TemplateProvider.ProcessProject(121704), endian)
+                    Return WriteBytes(BitConverter.GetBytes(value), TemplateProvider.ProcessProject(121700), TemplateProvider.ProcessProject(121704), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121708) <> 0
         End Function
@@ -1407,12 +1407,12 @@ Public NotInheritable Class IconToken
         Public Function WriteSingle(ByVal value As Single, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.BigEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(LineInfoSelectionSite.ProcessProject(value), TemplateProvider.ProcessProject(121712), TemplateProvider.ProcessProject(121716), endian)
+                    Return WriteBytes(BitConverter.GetBytes(value), TemplateProvider.ProcessProject(121712), TemplateProvider.ProcessProject(121716), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121720) <> 0
         End Function
@@ -1420,12 +1420,12 @@ Public NotInheritable Class IconToken
         Public Function WriteInt64(ByVal value As Long, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.BigEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(ControlInvokerSelectionSite.ProcessProject(value), TemplateProvider.ProcessProject(121724), TemplateProvider.ProcessProject(121728), endian)
+                    Return WriteBytes(BitConverter.GetBytes(value), TemplateProvider.ProcessProject(121724), TemplateProvider.ProcessProject(121728), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121732) <> 0
         End Function
@@ -1433,12 +1433,12 @@ Public NotInheritable Class IconToken
         Public Function WriteUInt64(ByVal value As ULong, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.BigEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(ImageSerializerRegistryOptions.ProcessProject(value), TemplateProvider.ProcessProject(121736), TemplateProvider.ProcessProject(121740), endian)
+                    Return WriteBytes(BitConverter.GetBytes(value), TemplateProvider.ProcessProject(121736), TemplateProvider.ProcessProject(121740), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121744) <> 0
         End Function
@@ -1448,14 +1448,14 @@ Public NotInheritable Class IconToken
                 If Not closed Then
                     ' One buffer is built, value is stored at a single index, and the whole
                     ' buffer is written with a fixed endian.
-                    Dim buffer As Byte() = MethodListSelectionSite.ProcessProject(TemplateProvider.ProcessProject(121748))
+                    Dim buffer As Byte() = New Byte(TemplateProvider.ProcessProject(121748) - 1) {}
                     buffer(TemplateProvider.ProcessProject(121752)) = value
                     Return WriteBytes(buffer, CType(TemplateProvider.ProcessProject(121756), IconToken.VectorDesigner.SelectionSerializer))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121760) <> 0
         End Function
@@ -1470,9 +1470,9 @@ Public NotInheritable Class IconToken
                     Return WriteBytes(HexToBytes(hex), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121764) <> 0
         End Function
@@ -1483,12 +1483,12 @@ Public NotInheritable Class IconToken
         Public Function WriteString(ByVal text As String, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.LittleEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(Page.ProcessProject(FileResolver.ProcessProject(), text), endian)
+                    Return WriteBytes(System.Text.Encoding.UTF8.GetBytes(text), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121768) <> 0
         End Function
@@ -1500,12 +1500,12 @@ Public NotInheritable Class IconToken
         Public Function WriteFixedString(ByVal text As String, ByVal length As Integer, Optional ByVal endian As IconToken.VectorDesigner.SelectionSerializer = IconToken.VectorDesigner.SelectionSerializer.LittleEndian) As Boolean
             Try
                 If Not closed Then
-                    Return WriteBytes(Page.ProcessProject(FileResolver.ProcessProject(), PageOptions.ProcessProject(ActionSerializerRegistryOptions.ProcessProject(text, length, ChrW(TemplateProvider.ProcessProject(121772))), TemplateProvider.ProcessProject(121776), length)), endian)
+                    Return WriteBytes(System.Text.Encoding.UTF8.GetBytes(text.PadRight(length, ChrW(TemplateProvider.ProcessProject(121772))).Substring(TemplateProvider.ProcessProject(121776), length)), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121780) <> 0
         End Function
@@ -1519,14 +1519,14 @@ Public NotInheritable Class IconToken
             Try
                 If Not closed Then
                     If endian = IconToken.VectorDesigner.SelectionSerializer.BigEndian Then
-                        Return WriteBytes(Page.ProcessProject(TextFileEditorSelectionSite.ProcessProject(), text), endian)
+                        Return WriteBytes(System.Text.Encoding.BigEndianUnicode.GetBytes(text), endian)
                     End If
-                    Return WriteBytes(Page.ProcessProject(ConnectionSetRegistryOptions.ProcessProject(), text), endian)
+                    Return WriteBytes(System.Text.Encoding.Unicode.GetBytes(text), endian)
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121784) <> 0
         End Function
@@ -1536,12 +1536,12 @@ Public NotInheritable Class IconToken
                 If Not closed Then
                     ' The buffer size is count adjusted by two TemplateProvider values, and it
                     ' is written with a fixed endian.
-                    Return WriteBytes(MethodListSelectionSite.ProcessProject(count - TemplateProvider.ProcessProject(121788) + TemplateProvider.ProcessProject(121792)), CType(TemplateProvider.ProcessProject(121796), IconToken.VectorDesigner.SelectionSerializer))
+                    Return WriteBytes(New Byte((count - TemplateProvider.ProcessProject(121788) + TemplateProvider.ProcessProject(121792)) - 1) {}, CType(TemplateProvider.ProcessProject(121796), IconToken.VectorDesigner.SelectionSerializer))
                 End If
             Catch ex As Exception
-                PackageContext.ProcessProject(ex)
-                XmlFileProviderSelectionSite.ProcessProject(exceptions, ex)
-                VectorProvider.ProcessProject()
+                Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex)
+                exceptions.Add(ex)
+                Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError()
             End Try
             Return TemplateProvider.ProcessProject(121800) <> 0
         End Function
@@ -1552,11 +1552,11 @@ Public NotInheritable Class IconToken
         ''' base from TemplateProvider.
         ''' </summary>
         Private Function HexToBytes(ByVal hex As String) As Byte()
-            Dim hexLength As Integer = WindowScope.ProcessProject(hex)
-            Dim data As Byte() = MethodListSelectionSite.ProcessProject(CInt(StubTable.ProcessProject(hexLength / TemplateProvider.cga(121804) - TemplateProvider.cga(121812))) + TemplateProvider.ProcessProject(121820))
+            Dim hexLength As Integer = hex.Length
+            Dim data As Byte() = New Byte((CInt(Math.Round(hexLength / TemplateProvider.cga(121804) - TemplateProvider.cga(121812))) + TemplateProvider.ProcessProject(121820)) - 1) {}
             Dim index As Integer = TemplateProvider.ProcessProject(121824)
             While index < hexLength
-                data(CInt(StubTable.ProcessProject(index / TemplateProvider.cga(121828)))) = ConfigType.ProcessProject(PageOptions.ProcessProject(hex, index, TemplateProvider.ProcessProject(121836)), TemplateProvider.ProcessProject(121840))
+                data(CInt(Math.Round(index / TemplateProvider.cga(121828)))) = Convert.ToByte(hex.Substring(index, TemplateProvider.ProcessProject(121836)), TemplateProvider.ProcessProject(121840))
                 index += TemplateProvider.ProcessProject(121844)
             End While
             Return data
