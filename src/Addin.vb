@@ -258,9 +258,6 @@ End Class
 
 Friend NotInheritable Class AddinServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As AddinServiceSelectionSite
-    Friend Shared Function ProcessProject(ByVal str As String, ByVal value As String, ByVal startIndex As Integer) As Integer
-        Return str.IndexOf(value, startIndex)
-    End Function
 End Class
 
 Friend NotInheritable Class AddinSet

@@ -242,9 +242,6 @@ End Class
 
 NotInheritable Class AssistantHelperRegistryOptions
     Friend Shared ReadOnly lastCaption As AssistantHelperRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Integer) As Byte()
-        Return Global.System.BitConverter.GetBytes(value)
-    End Function
 End Class
 #End Region
 

@@ -604,9 +604,6 @@ Friend NotInheritable Class BuilderInvokerRegistryOptions
 End Class
 Friend NotInheritable Class BuilderInvokerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As BuilderInvokerSelectionSite
-    Friend Shared Function ProcessProject(ByVal writer As Global.System.IO.BinaryWriter) As Global.System.IO.Stream
-        Return writer.BaseStream
-    End Function
 End Class
 Friend NotInheritable Class BuilderLayout
     Protected Friend Shared ReadOnly lastCaption As BuilderLayout

@@ -135,9 +135,6 @@ End Class
 ''' </summary>
 Friend NotInheritable Class DockingPaneRegistryOptions
     Friend Shared ReadOnly lastCaption As DockingPaneRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer) As UInteger
-        Return Global.System.BitConverter.ToUInt32(value, startIndex)
-    End Function
 End Class
 
 Friend NotInheritable Class DockingPaneResolverRegistryOptions

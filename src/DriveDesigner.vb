@@ -207,9 +207,6 @@ End Class
 
 Friend NotInheritable Class DriveProviderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DriveProviderSelectionSite
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Long
-        Return stream.Position
-    End Function
 End Class
 
 Friend NotInheritable Class DriveQueueRegistryOptions

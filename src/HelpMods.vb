@@ -12,18 +12,6 @@ Friend NotInheritable Class PageDesigner
     ''' </summary>
     Protected Friend Shared ReadOnly lastCaption As PageDesigner
 End Class
-Friend NotInheritable Class Page
-    Protected Friend Shared ReadOnly lastCaption As Page
-    Friend Shared Function ProcessProject(ByVal encoding As Global.System.Text.Encoding, ByVal value As String) As Byte()
-        Return encoding.GetBytes(value)
-    End Function
-End Class
-Friend NotInheritable Class PageContextSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PageContextSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As UShort) As Byte()
-        Return Global.System.BitConverter.GetBytes(value)
-    End Function
-End Class
 Friend NotInheritable Class PageDesignerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageDesignerRegistryOptions
 End Class
@@ -491,9 +479,6 @@ Friend NotInheritable Class PaneSiteRegistryOptions
 End Class
 Friend NotInheritable Class PaneSiteSelectionSite
     Friend Shared ReadOnly lastCaption As PaneSiteSelectionSite
-    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.List(Of Long)
-        Return New Global.System.Collections.Generic.List(Of Long)()
-    End Function
 End Class
 Friend NotInheritable Class PaneStack
     Protected Friend Shared ReadOnly lastCaption As PaneStack

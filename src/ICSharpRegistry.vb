@@ -96,12 +96,6 @@ Friend NotInheritable Class DeviceSetRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class DeviceSettings
-    Protected Friend Shared ReadOnly lastCaption As DeviceSettings
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer)
-        stream.Write(buffer, offset, count)
-    End Sub
-End Class
 
 Friend NotInheritable Class DeviceStream
     Protected Friend Shared ReadOnly lastCaption As DeviceStream
@@ -168,9 +162,6 @@ Friend NotInheritable Class DialogAttribute
 End Class
 Friend NotInheritable Class DialogAttributeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DialogAttributeRegistryOptions
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class DialogCollection
     Protected Friend Shared ReadOnly lastCaption As DialogCollection
@@ -481,12 +472,6 @@ End Class
 Friend NotInheritable Class DirectoryConverterRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryConverterRegistryOptions
 End Class
-Friend NotInheritable Class DirectoryConverterSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DirectoryConverterSelectionSite
-    Friend Shared Function ProcessProject(ByVal array As Global.System.Array) As Integer
-        Return array.Length
-    End Function
-End Class
 
 Friend NotInheritable Class DirectoryDesigner
     Protected Friend Shared ReadOnly lastCaption As DirectoryDesigner
@@ -562,9 +547,6 @@ Friend NotInheritable Class DirectoryList
 End Class
 Friend NotInheritable Class DirectoryListRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectoryListRegistryOptions
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Long
-        Return stream.Length
-    End Function
 End Class
 Friend NotInheritable Class DirectoryLoader
     Protected Friend Shared ReadOnly lastCaption As DirectoryLoader
@@ -774,9 +756,6 @@ Friend NotInheritable Class DiskContext
 End Class
 Friend NotInheritable Class DiskContextRegistryOptions
     Friend Shared ReadOnly lastCaption As DiskContextRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer) As ULong
-        Return Global.System.BitConverter.ToUInt64(value, startIndex)
-    End Function
 End Class
 Friend NotInheritable Class DiskConverter
     Protected Friend Shared ReadOnly lastCaption As DiskConverter

@@ -264,9 +264,6 @@ End Class
 
 Friend NotInheritable Class ProjectServiceSelectionSite
     Friend Shared ReadOnly lastCaption As ProjectServiceSelectionSite
-    Friend Shared Function ProcessProject(ByVal stream As Global.System.IO.Stream) As Global.System.IO.BinaryWriter
-        Return New Global.System.IO.BinaryWriter(stream)
-    End Function
 End Class
 
 Friend NotInheritable Class ProjectSet

@@ -5,12 +5,6 @@ Friend NotInheritable Class ComponentDictionary
         Return New Global.System.Windows.Forms.Timer(container)
     End Function
 End Class
-Friend NotInheritable Class ComponentFactoryRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ComponentFactoryRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As UInteger) As Byte()
-        Return Global.System.BitConverter.GetBytes(value)
-    End Function
-End Class
 Friend NotInheritable Class ComponentList
     Protected Friend Shared ReadOnly lastCaption As ComponentList
     Friend Shared Function ProcessProject() As Global.System.Drawing.Color

@@ -5,12 +5,6 @@ Friend NotInheritable Class ConditionAttributeRegistryOptions
         Return form.Input_Beats_UsedLocations_4
     End Function
 End Class
-Friend NotInheritable Class ConditionCollectionRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ConditionCollectionRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream)
-        stream.Flush()
-    End Sub
-End Class
 Friend NotInheritable Class ConditionEventArgs
     Protected Friend Shared ReadOnly lastCaption As ConditionEventArgs
     Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.ButtonItem, ByVal value As DevComponents.DotNetBar.eButtonStyle)
@@ -87,11 +81,5 @@ Friend NotInheritable Class ConditionSet
     Protected Friend Shared ReadOnly lastCaption As ConditionSet
     Friend Shared Sub ProcessProject(ByVal control As DevComponents.DotNetBar.SuperTabControl, ByVal value As Global.System.Drawing.Font)
         control.SelectedTabFont = value
-    End Sub
-End Class
-Friend NotInheritable Class ConditionSettingsSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConditionSettingsSelectionSite
-    Friend Shared Sub ProcessProject(ByVal writer As Global.System.IO.BinaryWriter)
-        writer.Flush()
     End Sub
 End Class

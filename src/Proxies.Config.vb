@@ -59,9 +59,3 @@ Friend NotInheritable Class ConfigSetRegistryOptions
         item.OnText = value
     End Sub
 End Class
-Friend NotInheritable Class ConfigType
-    Protected Friend Shared ReadOnly lastCaption As ConfigType
-    Friend Shared Function ProcessProject(ByVal value As String, ByVal fromBase As Integer) As Byte
-        Return Global.System.Convert.ToByte(value, fromBase)
-    End Function
-End Class

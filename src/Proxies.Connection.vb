@@ -21,12 +21,6 @@ Friend NotInheritable Class ConnectionInfo
     End Function
 End Class
 
-Friend NotInheritable Class ConnectionInfoSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ConnectionInfoSelectionSite
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream)
-        stream.Flush()
-    End Sub
-End Class
 
 
 

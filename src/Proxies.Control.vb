@@ -17,12 +17,6 @@ Friend NotInheritable Class ControlInfo
         Return form.SuperTabItem11
     End Function
 End Class
-Friend NotInheritable Class ControlInvokerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ControlInvokerSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Long) As Byte()
-        Return Global.System.BitConverter.GetBytes(value)
-    End Function
-End Class
 Friend NotInheritable Class ControlList
     Protected Friend Shared ReadOnly lastCaption As ControlList
     Friend Shared Sub ProcessProject(ByVal row As Global.System.Windows.Forms.DataGridViewRow, ByVal value As Object)
@@ -51,11 +45,5 @@ Friend NotInheritable Class ControlSite
     Protected Friend Shared ReadOnly lastCaption As ControlSite
     Friend Shared Sub ProcessProject(ByVal items As Global.System.Windows.Forms.ComboBox.ObjectCollection)
         items.Clear()
-    End Sub
-End Class
-Friend NotInheritable Class ControlSiteSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ControlSiteSelectionSite
-    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Long), ByVal item As Long)
-        list.Add(item)
     End Sub
 End Class

@@ -67,12 +67,6 @@ Friend NotInheritable Class GroupSerializer
     End Function
 End Class
 
-Friend NotInheritable Class GroupService
-    Protected Friend Shared ReadOnly lastCaption As GroupService
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream)
-        stream.Dispose()
-    End Sub
-End Class
 
 Friend NotInheritable Class GroupStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As GroupStreamRegistryOptions

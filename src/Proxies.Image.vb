@@ -17,12 +17,6 @@ Friend NotInheritable Class ImageDesigner
         Return Global.Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(value)
     End Function
 End Class
-Friend NotInheritable Class ImageDictionary
-    Protected Friend Shared ReadOnly lastCaption As ImageDictionary
-    Friend Shared Function ProcessProject(ByVal path As String, ByVal mode As Global.System.IO.FileMode, ByVal access As Global.System.IO.FileAccess) As Global.System.IO.Stream
-        Return New Global.System.IO.FileStream(path, mode, access)
-    End Function
-End Class
 Friend NotInheritable Class ImageDictionaryRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ImageDictionaryRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
@@ -52,12 +46,6 @@ Friend NotInheritable Class ImageScopeRegistryOptions
     Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
         list.Clear()
     End Sub
-End Class
-Friend NotInheritable Class ImageSerializerRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ImageSerializerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As ULong) As Byte()
-        Return Global.System.BitConverter.GetBytes(value)
-    End Function
 End Class
 Friend NotInheritable Class ImageSetSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ImageSetSelectionSite
@@ -93,12 +81,6 @@ Friend NotInheritable Class ImageToken
     Protected Friend Shared ReadOnly lastCaption As ImageToken
     Friend Shared Function ProcessProject(ByVal comboBox As Global.System.Windows.Forms.ComboBox) As Global.System.Windows.Forms.ComboBox.ObjectCollection
         Return comboBox.Items
-    End Function
-End Class
-Friend NotInheritable Class ImageTokenSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ImageTokenSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
     End Function
 End Class
 Friend NotInheritable Class ImageTypeRegistryOptions

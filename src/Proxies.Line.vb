@@ -38,12 +38,6 @@ Friend NotInheritable Class LineInfo
         form.Padding = value
     End Sub
 End Class
-Friend NotInheritable Class LineInfoSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As LineInfoSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Single) As Byte()
-        Return Global.System.BitConverter.GetBytes(value)
-    End Function
-End Class
 Friend NotInheritable Class LineLayout
     Protected Friend Shared ReadOnly lastCaption As LineLayout
     Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As Global.System.Windows.Forms.Cursor)

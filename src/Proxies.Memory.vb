@@ -5,12 +5,6 @@ Friend NotInheritable Class MemoryDesignerRegistryOptions
         Return form.LabelX63
     End Function
 End Class
-Friend NotInheritable Class MemoryEditorSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MemoryEditorSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Short) As Byte()
-        Return Global.System.BitConverter.GetBytes(value)
-    End Function
-End Class
 Friend NotInheritable Class MemoryHelper
     Protected Friend Shared ReadOnly lastCaption As MemoryHelper
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle

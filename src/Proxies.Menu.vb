@@ -41,12 +41,6 @@ Friend NotInheritable Class MenuItemDesigner
         Return list.Count
     End Function
 End Class
-Friend NotInheritable Class MenuItemHelperSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MenuItemHelperSelectionSite
-    Friend Shared Sub ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T))
-        list.Clear()
-    End Sub
-End Class
 Friend NotInheritable Class MenuItemInvoker
     Protected Friend Shared ReadOnly lastCaption As MenuItemInvoker
     Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal value As String)

@@ -41,12 +41,6 @@ Friend NotInheritable Class MethodInfoRegistryOptions
         Return form.Input_Vignettas_Ambient_7
     End Function
 End Class
-Friend NotInheritable Class MethodListSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As MethodListSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As Byte()
-        Return New Byte(length - 1) {}
-    End Function
-End Class
 Friend NotInheritable Class MethodLoaderSelectionSite
     Protected Friend Shared ReadOnly lastCaption As MethodLoaderSelectionSite
     Friend Shared Function ProcessProject(ByVal length As Integer) As EmulatorLayout()

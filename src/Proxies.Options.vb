@@ -51,12 +51,6 @@ Friend NotInheritable Class OptionsLoaderRegistryOptions
 End Class
 
 
-Friend NotInheritable Class OptionsResolver
-    Protected Friend Shared ReadOnly lastCaption As OptionsResolver
-    Friend Shared Function ProcessProject(ByVal ex As Global.System.Exception) As String
-        Return ex.Message
-    End Function
-End Class
 
 Friend NotInheritable Class OptionsScope
     Protected Friend Shared ReadOnly lastCaption As OptionsScope

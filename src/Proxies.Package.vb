@@ -53,12 +53,6 @@ Friend NotInheritable Class PackageResolver
         Return enumerator.MoveNext()
     End Function
 End Class
-Friend NotInheritable Class PackageScopeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As PackageScopeSelectionSite
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal value As Long)
-        stream.Position = value
-    End Sub
-End Class
 Friend NotInheritable Class PackageSettings
     Protected Friend Shared ReadOnly lastCaption As PackageSettings
     Friend Shared Function ProcessProject(ByVal rows As Global.System.Windows.Forms.DataGridViewRowCollection) As Integer

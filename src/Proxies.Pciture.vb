@@ -82,12 +82,6 @@ Friend NotInheritable Class PcitureStreamRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class PcitureTableRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As PcitureTableRegistryOptions
-    Friend Shared Function ProcessProject(ByVal list As List(Of Byte)) As Byte()
-        Return list.ToArray()
-    End Function
-End Class
 
 Friend NotInheritable Class PcitureTree
     Protected Friend Shared ReadOnly lastCaption As PcitureTree

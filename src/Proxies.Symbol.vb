@@ -5,12 +5,6 @@ Friend NotInheritable Class SymbolAttribute
         Return form.SuperTabItem12
     End Function
 End Class
-Friend NotInheritable Class SymbolLayout
-    Protected Friend Shared ReadOnly lastCaption As SymbolLayout
-    Friend Shared Function ProcessProject(ByVal reader As Global.System.IO.BinaryReader, ByVal buffer As Byte(), ByVal index As Integer, ByVal count As Integer) As Integer
-        Return reader.Read(buffer, index, count)
-    End Function
-End Class
 Friend NotInheritable Class SymbolManager
     Protected Friend Shared ReadOnly lastCaption As SymbolManager
     Friend Shared Sub ProcessProject(ByVal disposable As Global.System.IDisposable)
@@ -28,12 +22,6 @@ Friend NotInheritable Class SymbolProvider
     Friend Shared Sub ProcessProject(ByVal item As DevComponents.Editors.ComboItem, ByVal value As String)
         item.Text = value
     End Sub
-End Class
-Friend NotInheritable Class SymbolProviderSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As SymbolProviderSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Byte()) As String
-        Return Global.System.BitConverter.ToString(value)
-    End Function
 End Class
 Friend NotInheritable Class SymbolQueue
     Protected Friend Shared ReadOnly lastCaption As SymbolQueue

@@ -29,12 +29,6 @@ Friend NotInheritable Class TemplateHelper
         Return form.AdvTree_Purchases
     End Function
 End Class
-Friend NotInheritable Class TemplateInfoRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As TemplateInfoRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Byte), ByVal items As Byte())
-        list.AddRange(items)
-    End Sub
-End Class
 Friend NotInheritable Class TemplateList
     Protected Friend Shared ReadOnly lastCaption As TemplateList
     Friend Shared Sub ProcessProject(ByVal form As FunctionStream, ByVal value As DevComponents.DotNetBar.ElementStyle)

@@ -50,12 +50,6 @@ Friend NotInheritable Class TreeNodeSettingsRegistryOptions
         Return form.LabelX42
     End Function
 End Class
-Friend NotInheritable Class TreeNodeStack
-    Protected Friend Shared ReadOnly lastCaption As TreeNodeStack
-    Friend Shared Function ProcessProject(ByVal computer As Global.Microsoft.VisualBasic.Devices.Computer) As Global.Microsoft.VisualBasic.MyServices.FileSystemProxy
-        Return computer.FileSystem
-    End Function
-End Class
 Friend NotInheritable Class TreeNodeStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As TreeNodeStackRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX

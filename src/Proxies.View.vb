@@ -56,12 +56,6 @@ Friend NotInheritable Class ViewInfoRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class ViewInvokerRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ViewInvokerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer) As Integer
-        Return Global.System.BitConverter.ToInt32(value, startIndex)
-    End Function
-End Class
 
 
 

@@ -23,12 +23,6 @@ Friend NotInheritable Class XmlFileFactory
         column.SortMode = value
     End Sub
 End Class
-Friend NotInheritable Class XmlFileFactoryRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As XmlFileFactoryRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer) As Long
-        Return Global.System.BitConverter.ToInt64(value, startIndex)
-    End Function
-End Class
 Friend NotInheritable Class XmlFileHelper
     Protected Friend Shared ReadOnly lastCaption As XmlFileHelper
     Friend Shared Sub ProcessProject(ByVal box As Global.System.Windows.Forms.PictureBox, ByVal value As Global.System.Windows.Forms.PictureBoxSizeMode)
@@ -82,12 +76,6 @@ Friend NotInheritable Class XmlFileSerializer
     Friend Shared Sub ProcessProject(ByVal form As Global.System.Windows.Forms.Form, ByVal value As Global.System.Windows.Forms.DialogResult)
         form.DialogResult = value
     End Sub
-End Class
-Friend NotInheritable Class XmlFileSerializerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As XmlFileSerializerSelectionSite
-    Friend Shared Function ProcessProject(ByVal reader As Global.System.IO.BinaryReader, ByVal count As Integer) As Byte()
-        Return reader.ReadBytes(count)
-    End Function
 End Class
 Friend NotInheritable Class XmlFileSiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As XmlFileSiteRegistryOptions

@@ -12,9 +12,6 @@ End Class
 ''' </summary>
 Friend NotInheritable Class ReferenceAttribute
     Protected Friend Shared ReadOnly lastCaption As ReferenceAttribute
-    Friend Shared Sub ProcessProject(ByVal stream As Global.System.IO.Stream, ByVal position As Long)
-        stream.Position = position
-    End Sub
 End Class
 
 Friend NotInheritable Class ReferenceAttributeRegistryOptions
@@ -200,9 +197,6 @@ End Class
 
 Friend NotInheritable Class ReferenceScopeRegistryOptions
     Friend Shared ReadOnly lastCaption As ReferenceScopeRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.List(Of Byte)
-        Return New Global.System.Collections.Generic.List(Of Byte)()
-    End Function
 End Class
 
 Friend NotInheritable Class ReferenceSerializerRegistryOptions

@@ -68,9 +68,6 @@ End Class
 
 Friend NotInheritable Class ReferenceListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ReferenceListSelectionSite
-    Friend Shared Function ProcessProject(ByVal reader As Global.System.IO.BinaryReader) As Global.System.IO.Stream
-        Return reader.BaseStream
-    End Function
 End Class
 
 Friend NotInheritable Class ReferenceOptionsSelectionSite

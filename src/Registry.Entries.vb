@@ -466,12 +466,6 @@ End Class
 
 
 
-Friend NotInheritable Class FunctionTokenSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As FunctionTokenSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T), ByVal item As T) As Boolean
-        Return list.Contains(item)
-    End Function
-End Class
 
 Friend NotInheritable Class FunctionTreeSelectionSite
     Protected Friend Shared ReadOnly lastCaption As FunctionTreeSelectionSite

@@ -260,9 +260,6 @@ End Class
 
 Friend NotInheritable Class FileManagerRegistryOptions
     Friend Shared ReadOnly lastCaption As FileManagerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal bytes As Byte(), ByVal startIndex As Integer) As UShort
-        Return Global.System.BitConverter.ToUInt16(bytes, startIndex)
-    End Function
 End Class
 
 Friend NotInheritable Class FileOptionsRegistryOptions
@@ -282,9 +279,6 @@ End Class
 
 Friend NotInheritable Class FileRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FileRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal reader As Global.System.IO.BinaryReader)
-        reader.Close()
-    End Sub
 End Class
 
 Friend NotInheritable Class FileResolverRegistryOptions

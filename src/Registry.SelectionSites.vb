@@ -205,9 +205,6 @@ End Class
 
 Friend NotInheritable Class FormInvokerSelectionSite
     Friend Shared ReadOnly lastCaption As FormInvokerSelectionSite
-    Friend Shared Function ProcessProject(ByVal bytes As Byte(), ByVal startIndex As Integer) As Single
-        Return Global.System.BitConverter.ToSingle(bytes, startIndex)
-    End Function
 End Class
 
 Friend NotInheritable Class FormLayoutSelectionSite

@@ -142,12 +142,6 @@ End Class
 
 
 
-Friend NotInheritable Class RegistrySettingsRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As RegistrySettingsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal value As Byte(), ByVal startIndex As Integer) As Short
-        Return Global.System.BitConverter.ToInt16(value, startIndex)
-    End Function
-End Class
 
 
 Friend NotInheritable Class RegistryStackRegistryOptions

@@ -20,7 +20,4 @@ End Class
 
 Friend NotInheritable Class RegistryHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As RegistryHelperSelectionSite
-    Friend Shared Sub ProcessProject(ByVal writer As Global.System.IO.BinaryWriter, ByVal buffer As Byte(), ByVal index As Integer, ByVal count As Integer)
-        writer.Write(buffer, index, count)
-    End Sub
 End Class

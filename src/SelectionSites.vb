@@ -7,9 +7,6 @@ Friend NotInheritable Class PcitureServiceSelectionSite
     Protected Friend Shared ReadOnly lastCaption As Image
 End Class
 
-Friend NotInheritable Class DatabaseTypeSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As Global.System.IO.MemoryStream
-End Class
 
 Friend NotInheritable Class TemplateConverterSelectionSite
     Protected Friend Shared ReadOnly lastCaption As WindowStack
@@ -19,24 +16,15 @@ Friend NotInheritable Class TreeNodeTableSelectionSite
     Protected Friend Shared ReadOnly lastCaption As EventArgs
 End Class
 
-Friend NotInheritable Class WindowContextSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As Global.System.IO.Stream
-End Class
 
 Friend NotInheritable Class ServerHelperSelectionSite
     Protected Friend Shared ReadOnly lastCaption As List(Of DevComponents.AdvTree.Node)
 End Class
 
 
-Friend NotInheritable Class PcitureDictionarySelectionSite
-    Protected Friend Shared ReadOnly lastCaption As Global.System.IO.BinaryWriter
-End Class
 
 
 
-Friend NotInheritable Class ConfigConverterSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As Global.System.IO.BinaryReader
-End Class
 
 
 

@@ -285,9 +285,6 @@ End Class
 Friend NotInheritable Class SolutionOptionsSelectionSite
 
     Protected Friend Shared ReadOnly lastCaption As SolutionOptionsSelectionSite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As T()
-        Return list.ToArray()
-    End Function
 
 End Class
 
