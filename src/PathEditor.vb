@@ -8,12 +8,12 @@ Imports System.Drawing.Drawing2D
 ''' </summary>
 Public NotInheritable Class PathEditor
 
-    Private currentDirectory As RegistryQueue = ReferenceEventArgsSelectionSite.lastCaption
+    Private currentDirectory As RegistryQueue = Nothing
     Private DayCount As Integer = TemplateProvider.ProcessProject(98676)
     Private IsSearchQuery As Boolean = CBool(TemplateProvider.ProcessProject(98680))
     Private IsCustomQuery As Boolean = CBool(TemplateProvider.ProcessProject(98684))
-    Private firstDirectory As String = ConfigAttributeSelectionSite.lastCaption
-    Private lastDirectory As String = ConfigAttributeSelectionSite.lastCaption
+    Private firstDirectory As String = Nothing
+    Private lastDirectory As String = Nothing
     ''' <summary>
     ''' Filled once in the constructor. The timer reads it only through LastIndex, and every lookup
     ''' is wrapped in Try.
@@ -33,8 +33,8 @@ Public NotInheritable Class PathEditor
         Dim ShellThumbnail As Image = IconProvider.ProcessProject(TemplateProvider.ProcessProject(98696))
         ' The upper bound is computed from a value taken from ShellThumbnail, so the number of
         ' images in Filters depends on that image, not on a fixed count.
-        For I As Integer = TemplateProvider.ProcessProject(98716) To CInt(StubTable.ProcessProject(PathStack.ProcessProject(ShellThumbnail) / TemplateProvider.cga(98700) - TemplateProvider.cga(98708))) Step TemplateProvider.ProcessProject(98736)
-            ConditionFactory.ProcessProject(Filters, ServerToken.PrintForm(ShellThumbnail, I * TemplateProvider.ProcessProject(98720), TemplateProvider.ProcessProject(98724), TemplateProvider.ProcessProject(98728), TemplateProvider.ProcessProject(98732)))
+        For I As Integer = TemplateProvider.ProcessProject(98716) To CInt(Math.Round(ShellThumbnail.Width / TemplateProvider.cga(98700) - TemplateProvider.cga(98708))) Step TemplateProvider.ProcessProject(98736)
+            Filters.Add(ServerToken.PrintForm(ShellThumbnail, I * TemplateProvider.ProcessProject(98720), TemplateProvider.ProcessProject(98724), TemplateProvider.ProcessProject(98728), TemplateProvider.ProcessProject(98732)))
             ServerToken.cis()
         Next
         LoadRecentFiles()
@@ -45,22 +45,22 @@ Public NotInheritable Class PathEditor
     ''' works the same whichever page raised it.
     ''' </summary>
     Private Sub CloseHostPage(sender As Object, e As EventArgs)
-        DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(StubTokenRegistryOptions.ProcessProject(Me)))
-        PageTypeRegistryOptions.ProcessProject(StubTokenRegistryOptions.ProcessProject(Me))
-        AssemblyManager.ProcessProject(StubTokenRegistryOptions.ProcessProject(Me), CBool(TemplateProvider.ProcessProject(98380)))
+        Me.Panel_Host.Controls.Clear()
+        Me.Panel_Host.Refresh()
+        Me.Panel_Host.Visible = CBool(TemplateProvider.ProcessProject(98380))
     End Sub
 
     Private Sub UploadButton_Click(sender As Object, e As EventArgs) Handles UploadButton.Click
-        Dim CurrentDrive As ActivityOptions = New ActivityOptions(currentDirectory, ConfigAttributeSelectionSite.lastCaption)
+        Dim CurrentDrive As ActivityOptions = New ActivityOptions(currentDirectory, Nothing)
         ' The close handler is attached before the page is placed in the host, so the page can
         ' close as soon as it is shown.
-        DriveProvider.ProcessProject(SelectionListRegistryOptions.ProcessProject(CurrentDrive), New EventHandler(AddressOf CloseHostPage))
-        DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(StubTokenRegistryOptions.ProcessProject(Me)))
-        QueueList.ProcessProject(TreeNodeSettings.DeployPackage(StubTokenRegistryOptions.ProcessProject(Me)), CurrentDrive)
-        OptionsTree.ProcessProject(CurrentDrive, TemplateProvider.ProcessProject(98384))
-        ServerInfo.ProcessProject(CurrentDrive)
-        AssemblyManager.ProcessProject(StubTokenRegistryOptions.ProcessProject(Me), CBool(TemplateProvider.ProcessProject(98388)))
-        ServerInfo.ProcessProject(StubTokenRegistryOptions.ProcessProject(Me))
+        AddHandler CurrentDrive.Button_Cancel.Click, New EventHandler(AddressOf CloseHostPage)
+        Me.Panel_Host.Controls.Clear()
+        Me.Panel_Host.Controls.Add(CurrentDrive)
+        CurrentDrive.Dock = TemplateProvider.ProcessProject(98384)
+        CurrentDrive.BringToFront()
+        Me.Panel_Host.Visible = CBool(TemplateProvider.ProcessProject(98388))
+        Me.Panel_Host.BringToFront()
     End Sub
 
     ''' <summary>
@@ -71,8 +71,8 @@ Public NotInheritable Class PathEditor
         Dim IsTreeNode As Boolean = ServerToken.ProcessProject(currentDirectory)
         If currentDirectory IsNot Nothing Then
             If currentDirectory.Account IsNot Nothing Then
-                If DomainContextRegistryOptions.ProcessProject(currentDirectory.Account) Then
-                    ReduceImage(ContextScopeRegistryOptions.ProcessProject(currentDirectory.Account), ServerToken.DeployPackage(AspectResolver.ProcessProject(90841)))
+                If currentDirectory.Account.IsLoggedIn Then
+                    ReduceImage(currentDirectory.Account.UserId, ServerToken.DeployPackage(AspectResolver.ProcessProject(90841)))
                 End If
             End If
         End If
@@ -91,9 +91,9 @@ Public NotInheritable Class PathEditor
                 DeployPackage(CBool(TemplateProvider.ProcessProject(98408)), CBool(TemplateProvider.ProcessProject(98412)))
                 DayCount = TemplateProvider.ProcessProject(98416)
                 IsCustomQuery = CBool(TemplateProvider.ProcessProject(98420))
-                lastDirectory = ConfigAttributeSelectionSite.lastCaption
-                firstDirectory = ConfigAttributeSelectionSite.lastCaption
-                ComponentQueue.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me)))
+                lastDirectory = Nothing
+                firstDirectory = Nothing
+                Me.DataGridView.Rows.Clear()
                 PopulateResults(CustomSearchResults, ServerToken.DeployPackage(AspectResolver.ProcessProject(90866)))
                 currentDirectory.ProcessProject(AspectResolver.ProcessProject(1571), TemplateProvider.ProcessProject(98424), TemplateProvider.ProcessProject(98428))
                 DeployPackage(CBool(TemplateProvider.ProcessProject(98432)), CBool(TemplateProvider.ProcessProject(98436)))
@@ -109,33 +109,33 @@ Public NotInheritable Class PathEditor
         Dim SearchDialog As DeploymentType = New DeploymentType()
         ' The search runs only for this dialog result and when the search text passes the test
         ' below.
-        If AssistantCollection.ProcessProject(SearchDialog, currentDirectory) = TemplateProvider.ProcessProject(98440) Then
-            If Not (TemplateManager.ProcessProject(XmlFileType.ProcessProject(MemoryStackRegistryOptions.ProcessProject(SearchDialog)))) Then
-                Dim CustomQueryParameter As String = ConfigAttributeSelectionSite.lastCaption
+        If SearchDialog.ShowDialog(currentDirectory) = TemplateProvider.ProcessProject(98440) Then
+            If Not (String.IsNullOrEmpty(SearchDialog.SearchTextBox.Text)) Then
+                Dim CustomQueryParameter As String = Nothing
 
                 ' Only the first option that matches is used. If several are set, the earlier
                 ' branch decides the query type.
-                If AspectRegistryOptions.ProcessProject(ConditionRegistryOptions.ProcessProject(SearchDialog)) Then
+                If SearchDialog.DescriptionCheckBox.Checked Then
                     CustomQueryParameter = ServerToken.DeployPackage(AspectResolver.ProcessProject(90841))
-                ElseIf AspectRegistryOptions.ProcessProject(PaneManagerRegistryOptions.ProcessProject(SearchDialog)) Then
+                ElseIf SearchDialog.TitleCheckBox.Checked Then
                     CustomQueryParameter = ServerToken.DeployPackage(AspectResolver.ProcessProject(90915))
-                ElseIf AspectRegistryOptions.ProcessProject(ToolboxResolverRegistryOptions.ProcessProject(SearchDialog)) Then
+                ElseIf SearchDialog.UsernameCheckBox.Checked Then
                     CustomQueryParameter = ServerToken.DeployPackage(AspectResolver.ProcessProject(90940))
-                ElseIf AspectRegistryOptions.ProcessProject(BuilderOptionsRegistryOptions.ProcessProject(SearchDialog)) Then
+                ElseIf SearchDialog.PlatformCheckBox.Checked Then
                     CustomQueryParameter = ServerToken.DeployPackage(AspectResolver.ProcessProject(90973))
-                ElseIf AspectRegistryOptions.ProcessProject(ClientEditorRegistryOptions.ProcessProject(SearchDialog)) Then
+                ElseIf SearchDialog.ShareKeyCheckBox.Checked Then
                     CustomQueryParameter = ServerToken.DeployPackage(AspectResolver.ProcessProject(90998))
                 End If
                 ' If no option matched, CustomQueryParameter keeps its initial value and gets the
                 ' same test as the search text.
-                If Not (TemplateManager.ProcessProject(CustomQueryParameter)) Then
-                    ReduceImage(XmlFileType.ProcessProject(MemoryStackRegistryOptions.ProcessProject(SearchDialog)), CustomQueryParameter)
+                If Not (String.IsNullOrEmpty(CustomQueryParameter)) Then
+                    ReduceImage(SearchDialog.SearchTextBox.Text, CustomQueryParameter)
                 End If
             End If
         End If
         ' Runs whether or not a search was made. Any exception it throws is discarded.
         Try
-            PaneSettings.ProcessProject(SearchDialog)
+            SearchDialog.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -163,28 +163,28 @@ Public NotInheritable Class PathEditor
     Public Sub DeployPackage(Optional Loading As Boolean = False, Optional Reverse As Boolean = False)
         IsForwardDirection = Reverse
         If Loading Then
-            ConnectionContext.ProcessProject(SelectionSetRegistryOptions.ProcessProject(Me))
+            Me.LoadingPanelTimer.Start()
             LastIndex = TemplateProvider.ProcessProject(98444)
-            ServerInfo.ProcessProject(SymbolSettingsRegistryOptions.ProcessProject(Me))
+            Me.MainPanel.BringToFront()
         Else
             LastIndex = TemplateProvider.ProcessProject(98448)
-            DockingPaneTree.ProcessProject(SelectionSetRegistryOptions.ProcessProject(Me))
-            ServerInfo.ProcessProject(ProjectFactoryRegistryOptions.ProcessProject(Me))
+            Me.LoadingPanelTimer.Stop()
+            Me.LoadingPanel.BringToFront()
         End If
     End Sub
 
     Private Sub LoadingPanelTimer_Tick(sender As Object, e As EventArgs) Handles LoadingPanelTimer.Tick
         ' LastIndex is brought back into range before use, so stepping in either direction wraps
         ' around instead of running off the end of Filters.
-        If LastIndex >= DirectorySite.ProcessProject(Filters) Then
+        If LastIndex >= Filters.Count Then
             LastIndex = TemplateProvider.ProcessProject(98452)
         ElseIf LastIndex < TemplateProvider.ProcessProject(98456) Then
-            LastIndex = DirectorySite.ProcessProject(Filters) - TemplateProvider.ProcessProject(98460)
+            LastIndex = Filters.Count - TemplateProvider.ProcessProject(98460)
         End If
         ' An image lookup that fails, for example when Filters is empty, is caught. The tick then
         ' goes on to step the index.
         Try
-            DockingPaneOptions.ProcessProject(XmlFileList.ProcessProject(ProjectFactoryRegistryOptions.ProcessProject(Me)), GroupManager.ProcessProject(Filters, LastIndex))
+            Me.LoadingPanel.Style.BackgroundImage = Filters(LastIndex)
         Catch ex As Exception
         End Try
         If IsForwardDirection Then
@@ -205,9 +205,9 @@ Public NotInheritable Class PathEditor
         DayCount = TemplateProvider.ProcessProject(98488)
         IsSearchQuery = CBool(TemplateProvider.ProcessProject(98492))
         IsCustomQuery = CBool(TemplateProvider.ProcessProject(98496))
-        lastDirectory = ConfigAttributeSelectionSite.lastCaption
-        firstDirectory = ConfigAttributeSelectionSite.lastCaption
-        ComponentQueue.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me)))
+        lastDirectory = Nothing
+        firstDirectory = Nothing
+        Me.DataGridView.Rows.Clear()
         ' Passes DayCount as reset just above. The Source name passed here matches the one
         ' LoadNextPage uses in its non-custom branch.
         PopulateResults(ReferenceResolver.ProcessProject(TemplateProvider.ProcessProject(98500), TemplateProvider.ProcessProject(98504), DayCount), ServerToken.DeployPackage(AspectResolver.ProcessProject(91098)))
@@ -227,7 +227,7 @@ Public NotInheritable Class PathEditor
         IsCustomQuery = CBool(TemplateProvider.ProcessProject(98548))
         firstDirectory = SearchText
         lastDirectory = SearchType
-        ComponentQueue.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me)))
+        Me.DataGridView.Rows.Clear()
         PopulateResults(ReferenceResolver.DeployPackage(TemplateProvider.ProcessProject(98552), TemplateProvider.ProcessProject(98556), firstDirectory, lastDirectory, DayCount), ServerToken.DeployPackage(AspectResolver.ProcessProject(91139)))
         currentDirectory.ProcessProject(AspectResolver.ProcessProject(1571), TemplateProvider.ProcessProject(98560), TemplateProvider.ProcessProject(98564))
         DeployPackage(CBool(TemplateProvider.ProcessProject(98568)), CBool(TemplateProvider.ProcessProject(98572)))
@@ -242,9 +242,9 @@ Public NotInheritable Class PathEditor
         DayCount = TemplateProvider.ProcessProject(98576)
         If Not (IsSearchQuery) Then
             If IsCustomQuery Then
-                PopulateResults(ReferenceResolver.DeployPackage(PackageSettings.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me))), TemplateProvider.ProcessProject(98580), firstDirectory, lastDirectory, DayCount), ServerToken.DeployPackage(AspectResolver.ProcessProject(91139)))
+                PopulateResults(ReferenceResolver.DeployPackage(Me.DataGridView.Rows.Count, TemplateProvider.ProcessProject(98580), firstDirectory, lastDirectory, DayCount), ServerToken.DeployPackage(AspectResolver.ProcessProject(91139)))
             Else
-                PopulateResults(ReferenceResolver.ProcessProject(PackageSettings.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me))), TemplateProvider.ProcessProject(98584), DayCount), ServerToken.DeployPackage(AspectResolver.ProcessProject(91098)))
+                PopulateResults(ReferenceResolver.ProcessProject(Me.DataGridView.Rows.Count, TemplateProvider.ProcessProject(98584), DayCount), ServerToken.DeployPackage(AspectResolver.ProcessProject(91098)))
             End If
         End If
     End Sub
@@ -254,34 +254,34 @@ Public NotInheritable Class PathEditor
     ''' TemplateManager test. Skipped entries still count in Results.Count.
     ''' </summary>
     Private Sub PopulateResults(Results As String()(), Source As String)
-        Dim fileList As List(Of DataGridViewRow) = FormQueue.ProcessProject()
+        Dim fileList As List(Of DataGridViewRow) = New List(Of DataGridViewRow)()
         If Results IsNot Nothing Then
             For Each K As String() In Results
                 If K IsNot Nothing Then
                     If K.Count > TemplateProvider.ProcessProject(98592) Then
-                        If Not (TemplateManager.ProcessProject(K(TemplateProvider.ProcessProject(98596)))) Then
-                            Dim NewDataRow As DataGridViewRow = WindowLayout.ProcessProject()
-                            ControlList.ProcessProject(NewDataRow, K)
-                            Dim FirstCell As DataGridViewTextBoxCell = ProcessHelper.ProcessProject()
-                            Dim SecondCell As DataGridViewTextBoxCell = ProcessHelper.ProcessProject()
-                            Dim ThirdCell As DataGridViewTextBoxCell = ProcessHelper.ProcessProject()
-                            Dim FourthCell As DataGridViewTextBoxCell = ProcessHelper.ProcessProject()
-                            NetworkResolver.ProcessProject(FirstCell, ActivatorLayout.ProcessProject(ImageStack.ProcessProject(DiskCollectionRegistryOptions.ProcessProject(), ServerToken.cih(K(TemplateProvider.ProcessProject(98600)))), AspectResolver.ProcessProject(25572), ""))
-                            NetworkResolver.ProcessProject(SecondCell, ActivatorLayout.ProcessProject(ImageStack.ProcessProject(DiskCollectionRegistryOptions.ProcessProject(), ServerToken.cih(PageOptions.ProcessProject(K(TemplateProvider.ProcessProject(98604)), TemplateProvider.ProcessProject(98608), TemplateProvider.ProcessProject(98612)))), AspectResolver.ProcessProject(25572), ""))
-                            NetworkResolver.ProcessProject(ThirdCell, K(TemplateProvider.ProcessProject(98616)))
-                            NetworkResolver.ProcessProject(FourthCell, K(TemplateProvider.ProcessProject(98620)))
-                            Dim RowCells As DataGridViewCellCollection = TextFileSet.ProcessProject(NewDataRow)
-                            Dim RowCellArray As DataGridViewCell() = ActivatorLoaderSelectionSite.ProcessProject(TemplateProvider.ProcessProject(98624))
+                        If Not (String.IsNullOrEmpty(K(TemplateProvider.ProcessProject(98596)))) Then
+                            Dim NewDataRow As DataGridViewRow = New DataGridViewRow()
+                            NewDataRow.Tag = K
+                            Dim FirstCell As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
+                            Dim SecondCell As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
+                            Dim ThirdCell As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
+                            Dim FourthCell As DataGridViewTextBoxCell = New DataGridViewTextBoxCell()
+                            FirstCell.Value = Global.System.Text.Encoding.UTF8.GetString(ServerToken.cih(K(TemplateProvider.ProcessProject(98600)))).Replace(AspectResolver.ProcessProject(25572), "")
+                            SecondCell.Value = Global.System.Text.Encoding.UTF8.GetString(ServerToken.cih(K(TemplateProvider.ProcessProject(98604)).Substring(TemplateProvider.ProcessProject(98608), TemplateProvider.ProcessProject(98612)))).Replace(AspectResolver.ProcessProject(25572), "")
+                            ThirdCell.Value = K(TemplateProvider.ProcessProject(98616))
+                            FourthCell.Value = K(TemplateProvider.ProcessProject(98620))
+                            Dim RowCells As DataGridViewCellCollection = NewDataRow.Cells
+                            Dim RowCellArray As DataGridViewCell() = New DataGridViewCell(TemplateProvider.ProcessProject(98624) - 1) {}
                             RowCellArray(TemplateProvider.ProcessProject(98628)) = FirstCell
                             RowCellArray(TemplateProvider.ProcessProject(98632)) = SecondCell
                             RowCellArray(TemplateProvider.ProcessProject(98636)) = ThirdCell
                             RowCellArray(TemplateProvider.ProcessProject(98640)) = FourthCell
-                            SymbolStack.ProcessProject(RowCells, RowCellArray)
-                            PartitionSet.ProcessProject(fileList, NewDataRow)
+                            RowCells.AddRange(RowCellArray)
+                            fileList.Add(NewDataRow)
                             ' Runs once for each row kept. It passes the number of rows built so
                             ' far alongside Results.Count, which includes skipped entries, so the
                             ' first figure can end below the second.
-                            currentDirectory.ProcessProject(NodeTable.ProcessProject(Source, AspectResolver.ProcessProject(91180), ServerToken.GenerateConfig(SolutionSettings.ProcessProject(fileList), CLng(Results.Count))), TemplateProvider.ProcessProject(98644), TemplateProvider.ProcessProject(98648))
+                            currentDirectory.ProcessProject(String.Concat(Source, AspectResolver.ProcessProject(91180), ServerToken.GenerateConfig(fileList.Count, CLng(Results.Count))), TemplateProvider.ProcessProject(98644), TemplateProvider.ProcessProject(98648))
                         End If
                     End If
                 End If
@@ -290,10 +290,10 @@ Public NotInheritable Class PathEditor
         End If
         ' Rows are handed to the grid in one batch after the loop, and only when the count check
         ' passes. When nothing was kept, the grid calls below are skipped.
-        If SolutionSettings.ProcessProject(fileList) > TemplateProvider.ProcessProject(98656) Then
-            Toolbar.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me)), ConfigConverter.ProcessProject(fileList))
-            ActivityManagerRegistryOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me))
-            SolutionLoader.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me))
+        If fileList.Count > TemplateProvider.ProcessProject(98656) Then
+            Me.DataGridView.Rows.AddRange(fileList.ToArray())
+            Me.DataGridView.ClearSelection()
+            Me.DataGridView.Refresh()
         End If
     End Sub
 
@@ -301,7 +301,7 @@ Public NotInheritable Class PathEditor
         Try
             ' Loads more rows when the row read at a fixed distance from the grid's end passes the
             ' check. An exception from that lookup is caught, so no page is loaded.
-            If ToolboxSerializerRegistryOptions.ProcessProject(MemoryProvider.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me)), PackageSettings.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me))) - TemplateProvider.ProcessProject(98660))) Then
+            If Me.DataGridView.Rows(Me.DataGridView.Rows.Count - TemplateProvider.ProcessProject(98660)).Displayed Then
                 LoadNextPage()
             End If
         Catch ex As Exception
@@ -313,22 +313,22 @@ Public NotInheritable Class PathEditor
         Try
             ' The row is found from the event's index. If the lookup throws, the catch below ends
             ' the handler without opening a page.
-            Dim _index As DataGridViewRow = MemoryProvider.ProcessProject(SelectionOptions.ProcessProject(MenuQueueRegistryOptions.ProcessProject(Me)), QueueEditor.ProcessProject(e))
+            Dim _index As DataGridViewRow = Me.DataGridView.Rows(e.RowIndex)
             If _index IsNot Nothing Then
-                Dim fileString As String() = DeploymentSerializerSelectionSite.ProcessProject(NodeTree.ProcessProject(_index))
+                Dim fileString As String() = DirectCast(_index.Tag, String())
                 If fileString IsNot Nothing Then
                     If fileString.Count > TemplateProvider.ProcessProject(98664) Then
                         ' The detail page gets this panel and the row's string array. It is hosted
                         ' in the same order as the upload page, with the close handler attached
                         ' first.
                         Dim BrowseGameBox As AspectType = New AspectType(currentDirectory, Me, fileString)
-                        DriveProvider.ProcessProject(FunctionListRegistryOptions.ProcessProject(BrowseGameBox), New EventHandler(AddressOf CloseHostPage))
-                        DeviceConverter.ProcessProject(TreeNodeSettings.DeployPackage(StubTokenRegistryOptions.ProcessProject(Me)))
-                        QueueList.ProcessProject(TreeNodeSettings.DeployPackage(StubTokenRegistryOptions.ProcessProject(Me)), BrowseGameBox)
-                        OptionsTree.ProcessProject(BrowseGameBox, TemplateProvider.ProcessProject(98668))
-                        ServerInfo.ProcessProject(BrowseGameBox)
-                        AssemblyManager.ProcessProject(StubTokenRegistryOptions.ProcessProject(Me), CBool(TemplateProvider.ProcessProject(98672)))
-                        ServerInfo.ProcessProject(StubTokenRegistryOptions.ProcessProject(Me))
+                        AddHandler BrowseGameBox.BackButton.Click, New EventHandler(AddressOf CloseHostPage)
+                        Me.Panel_Host.Controls.Clear()
+                        Me.Panel_Host.Controls.Add(BrowseGameBox)
+                        BrowseGameBox.Dock = TemplateProvider.ProcessProject(98668)
+                        BrowseGameBox.BringToFront()
+                        Me.Panel_Host.Visible = CBool(TemplateProvider.ProcessProject(98672))
+                        Me.Panel_Host.BringToFront()
                     End If
                 End If
             End If
@@ -341,10 +341,10 @@ Public NotInheritable Class PathEditor
     ''' passing a control as sender.
     ''' </summary>
     Public Sub GenerateConfig()
-        ClosePictureBox_Click(ResourceResolverRegistryOptions.ProcessProject(Me), TreeNodeTableSelectionSite.lastCaption)
+        ClosePictureBox_Click(Me.ClosePictureBox, Nothing)
     End Sub
 
     Private Sub ClosePictureBox_Click(sender As Object, e As EventArgs) Handles ClosePictureBox.Click
-        PaneSettings.DeployPackage(Me)
+        Me.Dispose()
     End Sub
 End Class
