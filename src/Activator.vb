@@ -215,12 +215,6 @@ Friend NotInheritable Class ActivatorLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivatorLoaderRegistryOptions
 End Class
 
-Friend NotInheritable Class ActivatorLoaderSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As ActivatorLoaderSelectionSite
-    Friend Shared Function ProcessProject(ByVal length As Integer) As Global.System.Windows.Forms.DataGridViewCell()
-        Return New Global.System.Windows.Forms.DataGridViewCell(length - 1) {}
-    End Function
-End Class
 
 Friend NotInheritable Class ActivatorManager
     Protected Friend Shared ReadOnly lastCaption As ActivatorManager

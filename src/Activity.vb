@@ -200,9 +200,6 @@ End Class
 
 Friend NotInheritable Class ActivityManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ActivityManagerRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal grid As Global.System.Windows.Forms.DataGridView)
-        grid.ClearSelection()
-    End Sub
 End Class
 
 Friend NotInheritable Class ActivityOptionsRegistryOptions

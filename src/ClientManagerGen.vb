@@ -634,9 +634,6 @@ Friend NotInheritable Class BuilderOptions
 End Class
 Friend NotInheritable Class BuilderOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As BuilderOptionsRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
-        Return form.PlatformCheckBox
-    End Function
 End Class
 Friend NotInheritable Class BuilderProvider
     Protected Friend Shared ReadOnly lastCaption As BuilderProvider
@@ -805,9 +802,6 @@ Friend NotInheritable Class ClientEditor
 End Class
 Friend NotInheritable Class ClientEditorRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ClientEditorRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
-        Return form.ShareKeyCheckBox
-    End Function
 End Class
 Friend NotInheritable Class ClientEventArgs
     Protected Friend Shared ReadOnly lastCaption As ClientEventArgs

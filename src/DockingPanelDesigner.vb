@@ -250,9 +250,6 @@ End Class
 
 Friend NotInheritable Class DockingPaneTree
     Protected Friend Shared ReadOnly lastCaption As DockingPaneTree
-    Friend Shared Sub ProcessProject(ByVal timer As Global.System.Windows.Forms.Timer)
-        timer.Stop()
-    End Sub
 End Class
 
 Friend NotInheritable Class DockingPaneTreeRegistryOptions

@@ -36,9 +36,6 @@ End Class
 
 Friend NotInheritable Class DomainContextRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DomainContextRegistryOptions
-    Friend Shared Function ProcessProject(ByVal account As RegistryQueue.AccountInfo) As Boolean
-        Return account.IsLoggedIn
-    End Function
 End Class
 
 ''' <summary>

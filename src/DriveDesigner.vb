@@ -193,12 +193,6 @@ Friend NotInheritable Class DriveProvider
     ''' the two with Is.
     ''' </summary>
     Friend Shared ReadOnly firstGenerator As DriveProvider
-    Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.BaseItem, ByVal handler As Global.System.EventHandler)
-        AddHandler item.Click, handler
-    End Sub
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control, ByVal handler As Global.System.EventHandler)
-        AddHandler control.Click, handler
-    End Sub
 End Class
 
 Friend NotInheritable Class DriveProviderRegistryOptions

@@ -248,9 +248,6 @@ Friend NotInheritable Class PageType
 End Class
 Friend NotInheritable Class PageTypeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PageTypeRegistryOptions
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control)
-        control.Refresh()
-    End Sub
 End Class
 Friend NotInheritable Class Pane
     Protected Friend Shared ReadOnly lastCaption As Pane
@@ -384,9 +381,6 @@ Friend NotInheritable Class PaneManager
 End Class
 Friend NotInheritable Class PaneManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PaneManagerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
-        Return form.TitleCheckBox
-    End Function
 End Class
 Friend NotInheritable Class PaneOptions
     Protected Friend Shared ReadOnly lastCaption As PaneOptions
@@ -767,9 +761,6 @@ Friend NotInheritable Class PartitionServiceRegistryOptions
 End Class
 Friend NotInheritable Class PartitionSet
     Protected Friend Shared ReadOnly lastCaption As PartitionSet
-    Friend Shared Sub ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.DataGridViewRow), ByVal item As Global.System.Windows.Forms.DataGridViewRow)
-        list.Add(item)
-    End Sub
 End Class
 Friend NotInheritable Class PartitionSetRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As PartitionSetRegistryOptions
@@ -1061,12 +1052,6 @@ Friend NotInheritable Class PathService
     Protected Friend Shared ReadOnly lastCaption As PathService
     Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Integer), ByVal index As Integer) As Integer
         Return list(index)
-    End Function
-End Class
-Friend NotInheritable Class PathStack
-    Protected Friend Shared ReadOnly lastCaption As PathStack
-    Friend Shared Function ProcessProject(ByVal image As Global.System.Drawing.Image) As Integer
-        Return image.Width
     End Function
 End Class
 Friend NotInheritable Class PathStackRegistryOptions

@@ -6,12 +6,6 @@ Friend NotInheritable Class DeviceContext
 End Class
 
 
-Friend NotInheritable Class DeviceConverter
-    Protected Friend Shared ReadOnly lastCaption As DeviceConverter
-    Friend Shared Sub ProcessProject(ByVal controls As Global.System.Windows.Forms.Control.ControlCollection)
-        controls.Clear()
-    End Sub
-End Class
 
 Friend NotInheritable Class DeviceDesignerSelectionSite
     Protected Friend Shared ReadOnly lastCaption As DeviceDesignerSelectionSite
@@ -653,9 +647,6 @@ Friend NotInheritable Class DirectorySettingsSelectionSite
 End Class
 Friend NotInheritable Class DirectorySite
     Protected Friend Shared ReadOnly lastCaption As DirectorySite
-    Friend Shared Function ProcessProject(Of T)(ByVal list As Global.System.Collections.Generic.List(Of T)) As Integer
-        Return list.Count
-    End Function
 End Class
 Friend NotInheritable Class DirectorySiteRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DirectorySiteRegistryOptions
@@ -747,9 +738,6 @@ Friend NotInheritable Class DiskCollection
 End Class
 Friend NotInheritable Class DiskCollectionRegistryOptions
     Friend Shared ReadOnly lastCaption As DiskCollectionRegistryOptions
-    Friend Shared Function ProcessProject() As Global.System.Text.Encoding
-        Return Global.System.Text.Encoding.UTF8
-    End Function
 End Class
 Friend NotInheritable Class DiskContext
     Protected Friend Shared ReadOnly lastCaption As DiskContext

@@ -59,12 +59,6 @@ Friend NotInheritable Class ConditionOptions
         form.SuperTabControlPanel1 = value
     End Sub
 End Class
-Friend NotInheritable Class ConditionRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ConditionRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
-        Return form.DescriptionCheckBox
-    End Function
-End Class
 Friend NotInheritable Class ConditionSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ConditionSerializerRegistryOptions
     Friend Shared Sub ProcessProject(ByVal item As DevComponents.DotNetBar.TextBoxItem, ByVal value As Integer)

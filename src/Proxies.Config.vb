@@ -11,12 +11,6 @@ Friend NotInheritable Class ConfigCollectionSelectionSite
         Return form.PanelEx1
     End Function
 End Class
-Friend NotInheritable Class ConfigConverter
-    Protected Friend Shared ReadOnly lastCaption As ConfigConverter
-    Friend Shared Function ProcessProject(ByVal list As Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.DataGridViewRow)) As Global.System.Windows.Forms.DataGridViewRow()
-        Return list.ToArray()
-    End Function
-End Class
 Friend NotInheritable Class ConfigHelperRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ConfigHelperRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX

@@ -7,12 +7,6 @@ Friend NotInheritable Class ConnectionCollectionSelectionSite
     End Function
 End Class
 
-Friend NotInheritable Class ConnectionContext
-    Protected Friend Shared ReadOnly lastCaption As ConnectionContext
-    Friend Shared Sub ProcessProject(ByVal timer As Global.System.Windows.Forms.Timer)
-        timer.Start()
-    End Sub
-End Class
 
 Friend NotInheritable Class ConnectionInfo
     Protected Friend Shared ReadOnly lastCaption As ConnectionInfo

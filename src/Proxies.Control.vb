@@ -17,12 +17,6 @@ Friend NotInheritable Class ControlInfo
         Return form.SuperTabItem11
     End Function
 End Class
-Friend NotInheritable Class ControlList
-    Protected Friend Shared ReadOnly lastCaption As ControlList
-    Friend Shared Sub ProcessProject(ByVal row As Global.System.Windows.Forms.DataGridViewRow, ByVal value As Object)
-        row.Tag = value
-    End Sub
-End Class
 Friend NotInheritable Class ControlOptionsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ControlOptionsRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As DriveStream) As DevComponents.DotNetBar.SuperTooltip

@@ -31,12 +31,6 @@ Friend NotInheritable Class DeploymentRegistryOptions
 End Class
 
 
-Friend NotInheritable Class DeploymentSerializerSelectionSite
-    Protected Friend Shared ReadOnly lastCaption As DeploymentSerializerSelectionSite
-    Friend Shared Function ProcessProject(ByVal value As Object) As String()
-        Return DirectCast(value, String())
-    End Function
-End Class
 
 
 Friend NotInheritable Class DeploymentSiteRegistryOptions

@@ -21,9 +21,3 @@ Friend NotInheritable Class ControlEventArgs
     End Function
 End Class
 
-Friend NotInheritable Class Toolbar
-    Protected Friend Shared ReadOnly lastCaption As Toolbar
-    Friend Shared Sub ProcessProject(ByVal rows As Global.System.Windows.Forms.DataGridViewRowCollection, ByVal added As Global.System.Windows.Forms.DataGridViewRow())
-        rows.AddRange(added)
-    End Sub
-End Class

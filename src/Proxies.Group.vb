@@ -22,12 +22,6 @@ Friend NotInheritable Class GroupInfoRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class GroupManager
-    Protected Friend Shared ReadOnly lastCaption As GroupManager
-    Friend Shared Function ProcessProject(ByVal list As List(Of Global.System.Drawing.Image), ByVal index As Integer) As Global.System.Drawing.Image
-        Return list(index)
-    End Function
-End Class
 
 Friend NotInheritable Class GroupOptions
     Protected Friend Shared ReadOnly lastCaption As GroupOptions

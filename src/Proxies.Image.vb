@@ -53,12 +53,6 @@ Friend NotInheritable Class ImageSetSelectionSite
         Return form.Label_Courage
     End Function
 End Class
-Friend NotInheritable Class ImageStack
-    Protected Friend Shared ReadOnly lastCaption As ImageStack
-    Friend Shared Function ProcessProject(ByVal encoding As Global.System.Text.Encoding, ByVal bytes As Byte()) As String
-        Return encoding.GetString(bytes)
-    End Function
-End Class
 Friend NotInheritable Class ImageStackRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ImageStackRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX

@@ -23,12 +23,6 @@ Friend NotInheritable Class MemoryManager
         Return New DevComponents.DotNetBar.SuperTabItem()
     End Function
 End Class
-Friend NotInheritable Class MemoryProvider
-    Protected Friend Shared ReadOnly lastCaption As MemoryProvider
-    Friend Shared Function ProcessProject(ByVal rows As Global.System.Windows.Forms.DataGridViewRowCollection, ByVal index As Integer) As Global.System.Windows.Forms.DataGridViewRow
-        Return rows(index)
-    End Function
-End Class
 Friend NotInheritable Class MemoryResolver
     Protected Friend Shared ReadOnly lastCaption As MemoryResolver
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.ElementStyle
@@ -45,12 +39,6 @@ Friend NotInheritable Class MemorySettingsRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As MemorySettingsRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.LabelX
         Return form.LabelX124
-    End Function
-End Class
-Friend NotInheritable Class MemoryStackRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As MemoryStackRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.TextBoxX
-        Return form.SearchTextBox
     End Function
 End Class
 Friend NotInheritable Class MemoryTableRegistryOptions

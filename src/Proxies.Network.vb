@@ -40,12 +40,6 @@ Friend NotInheritable Class NetworkQueueRegistryOptions
     End Function
 End Class
 
-Friend NotInheritable Class NetworkResolver
-    Protected Friend Shared ReadOnly lastCaption As NetworkResolver
-    Friend Shared Sub ProcessProject(ByVal cell As Global.System.Windows.Forms.DataGridViewCell, ByVal value As Object)
-        cell.Value = value
-    End Sub
-End Class
 
 Friend NotInheritable Class NetworkSerializerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As NetworkSerializerRegistryOptions

@@ -106,10 +106,4 @@ Friend NotInheritable Class NodeToken
     End Function
 End Class
 
-Friend NotInheritable Class NodeTree
-    Protected Friend Shared ReadOnly lastCaption As NodeTree
-    Friend Shared Function ProcessProject(ByVal row As Global.System.Windows.Forms.DataGridViewRow) As Object
-        Return row.Tag
-    End Function
-End Class
 

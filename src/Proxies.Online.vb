@@ -1,11 +1,5 @@
 ' Call proxies of the obfuscated files (one framework operation each).
 
-Friend NotInheritable Class ContextScopeRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ContextScopeRegistryOptions
-    Friend Shared Function ProcessProject(ByVal account As RegistryQueue.AccountInfo) As String
-        Return account.UserId
-    End Function
-End Class
 
 Friend NotInheritable Class DeviceCollectionRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As DeviceCollectionRegistryOptions

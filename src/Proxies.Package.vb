@@ -53,12 +53,6 @@ Friend NotInheritable Class PackageResolver
         Return enumerator.MoveNext()
     End Function
 End Class
-Friend NotInheritable Class PackageSettings
-    Protected Friend Shared ReadOnly lastCaption As PackageSettings
-    Friend Shared Function ProcessProject(ByVal rows As Global.System.Windows.Forms.DataGridViewRowCollection) As Integer
-        Return rows.Count
-    End Function
-End Class
 Friend NotInheritable Class PackageSite
     Protected Friend Shared ReadOnly lastCaption As PackageSite
     Friend Shared Sub ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView, ByVal value As Global.System.Windows.Forms.DataGridViewCellStyle)

@@ -17,12 +17,6 @@ Friend NotInheritable Class ProcessEventArgs
         style.BackColor = value
     End Sub
 End Class
-Friend NotInheritable Class ProcessHelper
-    Protected Friend Shared ReadOnly lastCaption As ProcessHelper
-    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.DataGridViewTextBoxCell
-        Return New Global.System.Windows.Forms.DataGridViewTextBoxCell()
-    End Function
-End Class
 Friend NotInheritable Class ProcessListSelectionSite
     Protected Friend Shared ReadOnly lastCaption As ProcessListSelectionSite
     Friend Shared Function ProcessProject(Of TKey, TValue)(ByVal dictionary As Global.System.Collections.Generic.SortedDictionary(Of TKey, TValue), ByVal key As TKey) As Boolean

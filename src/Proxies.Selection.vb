@@ -23,22 +23,10 @@ Friend NotInheritable Class SelectionLayout
         Return New DevComponents.DotNetBar.SuperTabControl()
     End Function
 End Class
-Friend NotInheritable Class SelectionListRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As SelectionListRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As ActivityOptions) As DevComponents.DotNetBar.ButtonX
-        Return form.Button_Cancel
-    End Function
-End Class
 Friend NotInheritable Class SelectionLoaderRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As SelectionLoaderRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return form.ComboBox_Regions
-    End Function
-End Class
-Friend NotInheritable Class SelectionOptions
-    Protected Friend Shared ReadOnly lastCaption As SelectionOptions
-    Friend Shared Function ProcessProject(ByVal dataGridView As Global.System.Windows.Forms.DataGridView) As Global.System.Windows.Forms.DataGridViewRowCollection
-        Return dataGridView.Rows
     End Function
 End Class
 Friend NotInheritable Class SelectionServiceRegistryOptions

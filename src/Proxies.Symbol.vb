@@ -65,12 +65,6 @@ Friend NotInheritable Class SymbolSite
         box.Rtf = value
     End Sub
 End Class
-Friend NotInheritable Class SymbolStack
-    Protected Friend Shared ReadOnly lastCaption As SymbolStack
-    Friend Shared Sub ProcessProject(ByVal cells As Global.System.Windows.Forms.DataGridViewCellCollection, ByVal values As Global.System.Windows.Forms.DataGridViewCell())
-        cells.AddRange(values)
-    End Sub
-End Class
 Friend NotInheritable Class SymbolTreeRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As SymbolTreeRegistryOptions
     Friend Shared Function ProcessProject(ByVal form As QueueProvider) As DevComponents.DotNetBar.Controls.ComboBoxEx

@@ -59,12 +59,6 @@ Friend NotInheritable Class TextFileScopeRegistryOptions
         Return form.OptionsPanel
     End Function
 End Class
-Friend NotInheritable Class TextFileSet
-    Protected Friend Shared ReadOnly lastCaption As TextFileSet
-    Friend Shared Function ProcessProject(ByVal row As Global.System.Windows.Forms.DataGridViewRow) As Global.System.Windows.Forms.DataGridViewCellCollection
-        Return row.Cells
-    End Function
-End Class
 Friend NotInheritable Class TextFileSettings
     Protected Friend Shared ReadOnly lastCaption As TextFileSettings
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.DotNetBar.SuperTabControlPanel

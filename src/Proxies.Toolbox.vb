@@ -53,23 +53,11 @@ Friend NotInheritable Class ToolboxRegistryOptions
         form.TextBox_Message = value
     End Sub
 End Class
-Friend NotInheritable Class ToolboxResolverRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ToolboxResolverRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As DeploymentType) As DevComponents.DotNetBar.Controls.CheckBoxX
-        Return form.UsernameCheckBox
-    End Function
-End Class
 Friend NotInheritable Class ToolboxScope
     Protected Friend Shared ReadOnly lastCaption As ToolboxScope
     Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.NumericUpDown, ByVal value As Decimal)
         control.Maximum = value
     End Sub
-End Class
-Friend NotInheritable Class ToolboxSerializerRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As ToolboxSerializerRegistryOptions
-    Friend Shared Function ProcessProject(ByVal row As Global.System.Windows.Forms.DataGridViewRow) As Boolean
-        Return row.Displayed
-    End Function
 End Class
 Friend NotInheritable Class ToolboxStreamRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As ToolboxStreamRegistryOptions

@@ -1,10 +1,4 @@
 ' Call proxies of the obfuscated files (one framework operation each).
-Friend NotInheritable Class WindowLayout
-    Protected Friend Shared ReadOnly lastCaption As WindowLayout
-    Friend Shared Function ProcessProject() As Global.System.Windows.Forms.DataGridViewRow
-        Return New Global.System.Windows.Forms.DataGridViewRow()
-    End Function
-End Class
 Friend NotInheritable Class WindowList
     Protected Friend Shared ReadOnly lastCaption As WindowList
     Friend Shared Function ProcessProject(ByVal form As FunctionStream) As DevComponents.AdvTree.AdvTree

@@ -89,9 +89,3 @@ Friend NotInheritable Class XmlFileStackSelectionSite
         dictionary.Add(key, value)
     End Sub
 End Class
-Friend NotInheritable Class XmlFileType
-    Protected Friend Shared ReadOnly lastCaption As XmlFileType
-    Friend Shared Function ProcessProject(ByVal control As Global.System.Windows.Forms.Control) As String
-        Return control.Text
-    End Function
-End Class

@@ -329,9 +329,6 @@ End Class
 
 Friend NotInheritable Class FormQueue
     Friend Shared ReadOnly lastCaption As FormQueue
-    Friend Shared Function ProcessProject() As Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.DataGridViewRow)
-        Return New Global.System.Collections.Generic.List(Of Global.System.Windows.Forms.DataGridViewRow)()
-    End Function
 End Class
 
 Friend NotInheritable Class FormResolver
@@ -434,12 +431,6 @@ Friend NotInheritable Class FunctionLayout
     End Sub
 End Class
 
-Friend NotInheritable Class FunctionListRegistryOptions
-    Protected Friend Shared ReadOnly lastCaption As FunctionListRegistryOptions
-    Friend Shared Function ProcessProject(ByVal form As AspectType) As Global.System.Windows.Forms.PictureBox
-        Return form.BackButton
-    End Function
-End Class
 
 Friend NotInheritable Class FunctionManagerRegistryOptions
     Protected Friend Shared ReadOnly lastCaption As FunctionManagerRegistryOptions

@@ -237,9 +237,6 @@ End Class
 Friend NotInheritable Class SolutionLoader
 
     Protected Friend Shared ReadOnly lastCaption As SolutionLoader
-    Friend Shared Sub ProcessProject(ByVal control As Global.System.Windows.Forms.Control)
-        control.Refresh()
-    End Sub
 
 End Class
 
@@ -416,9 +413,6 @@ End Class
 Friend NotInheritable Class SolutionSettings
 
     Protected Friend Shared ReadOnly lastCaption As SolutionSettings
-    Friend Shared Function ProcessProject(Of T)(ByVal list As List(Of T)) As Integer
-        Return list.Count
-    End Function
 
 End Class
 
