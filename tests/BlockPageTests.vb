@@ -287,6 +287,11 @@ Public Class BlockPageTests
         Assert.False(IO.File.Exists(dataFile))
     End Sub
 
+    ' The saved-locations list's rows, without the grid's row for a new entry.
+    Private Shared Function LocationRows(ByVal scope As MenuItemScope) As DataGridViewRow()
+        Return scope.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToArray()
+    End Function
+
     ' A pasted location short of fields is added with zeros for the rest after a warning; one with a field that is not
     ' a number is not added.
     <Fact>
@@ -299,7 +304,7 @@ Public Class BlockPageTests
                 Assert.Single(Answering(DialogResult.OK, Sub() Click(scope, "ButtonItem1_Click")))
                 Clipboard.SetText("Bad,x,1,2,3")
                 Assert.Empty(Answering(DialogResult.OK, Sub() Click(scope, "ButtonItem1_Click")))
-                Dim rows As DataGridViewRow() = scope.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToArray()
+                Dim rows As DataGridViewRow() = LocationRows(scope)
                 Assert.Equal({"Short"}, rows.Select(Function(r) CStr(r.Cells(0).Value)))
                 Assert.Equal({7.0, 0.0, 0.0, 0.0}, Enumerable.Range(1, 4).Select(Function(i) CDbl(rows(0).Cells(i).Value)))
             End Using
@@ -336,7 +341,7 @@ Public Class BlockPageTests
             window.Close()
             Assert.True(scope.IsDisposed)
             Using reloaded As New MenuItemScope(0, 0, 0, 0)
-                Dim names As String() = reloaded.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+                Dim names As String() = LocationRows(reloaded).Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
                 Assert.Contains("Camp", names)
                 Assert.DoesNotContain("Fort", names)
                 Dim camp As DataGridViewRow = reloaded.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "Camp")
@@ -355,7 +360,7 @@ Public Class BlockPageTests
         Try
             SelectionContext.ReduceImage(Hidden(17921), "Camp,10,20,30,40", True)
             Dim scope As New MenuItemScope(0, 0, 0, 0)
-            Assert.Equal({"Camp"}, scope.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            Assert.Equal({"Camp"}, LocationRows(scope).Select(Function(r) CStr(r.Cells(0).Value)))
             Dim window As Form = scope.ProcessProject()
             window.Show()
             window.Close()
@@ -373,7 +378,7 @@ Public Class BlockPageTests
         Try
             SelectionContext.ReduceImage(Hidden(17921), "Camp,x,20|", True)
             Using scope As New MenuItemScope(0, 0, 0, 0)
-                Assert.Equal({"Camp"}, scope.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+                Assert.Equal({"Camp"}, LocationRows(scope).Select(Function(r) CStr(r.Cells(0).Value)))
             End Using
         Finally
             SelectionContext.FilePath = settings
@@ -392,7 +397,7 @@ Public Class BlockPageTests
             window.Show()
             window.Close()
             Using reloaded As New MenuItemScope(0, 0, 0, 0)
-                Dim rows As DataGridViewRow() = reloaded.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToArray()
+                Dim rows As DataGridViewRow() = LocationRows(reloaded)
                 Assert.Equal({1.5, 2.5, 3.5, 4.5}, Enumerable.Range(1, 4).Select(Function(i) CDbl(rows.Single().Cells(i).Value)))
             End Using
         Finally
