@@ -283,8 +283,8 @@ Public NotInheritable Class DeploymentDictionary
     End Function
 
     Private Sub Button_Add_Click(sender As Object, e As EventArgs) Handles Button_Add.Click
-        ' The picker gets the ids already listed. LoadedIcons.Add throws if a name is already a
-        ' key.
+        ' The picker gets the ids already listed. An added item whose name already has a tile
+        ' gets none, as in LoadInventory; its count is in the save already.
         Dim dialog As New ProcessLoader(editor, GetItemIds())
         dialog.Icon = Icon.FromHandle(CType(Button_Add.Image, System.Drawing.Bitmap).GetHicon())
         If dialog.ShowDialog(editor) = DialogResult.OK Then
@@ -300,7 +300,7 @@ Public NotInheritable Class DeploymentDictionary
                     Dim item As New StoreType(row(0), name, row(1), editor.Save.Inventory.GetImage(row(0), False), False, editor.Save.Inventory.GetMaxCount(row(0)))
                     AddHandler item.ItemSelected, AddressOf Item_ValueChanged
                     filteredNodes.Add(item)
-                    LoadedIcons.Add(name, item.GetNode(False))
+                    If Not LoadedIcons.ContainsKey(name) Then LoadedIcons.Add(name, item.GetNode(False))
                     addedCount += 1
                 End If
                 Application.DoEvents()

@@ -207,6 +207,28 @@ Public Class InventoryPageTests
     End Sub
 
     <Fact>
+    Public Sub InventoryAPickedItemNamedAsAListedOneIsAddedAndSaved()
+        Dim file As String = Nothing
+        Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
+            Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
+            editor.Save.Editor.GetItems()(&H3333UI) = editor.Save.Inventory.GetName(&H1111UI)
+            Dim message As String = Nothing
+            Dim pick As Global.System.Action(Of Form) = Sub(window)
+                                                            Dim picker As ProcessLoader = CType(window, ProcessLoader)
+                                                            picker.Grid_Items.Rows(0).Cells(0).Value = True
+                                                            Raise(picker, "Button_Add_Click")
+                                                        End Sub
+            Dim added As Global.System.Action(Of Form) = Sub(window)
+                                                             message = CStr(window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window))
+                                                             window.DialogResult = DialogResult.OK
+                                                         End Sub
+            Answering({pick, added}, Sub() Raise(page, "Button_Add_Click"))
+            Assert.Equal("1 of 1 item(s) added.", message)
+            Assert.Equal(1, SaveAndReload(editor, file).Inventory.GetCount(&H3333UI))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub InventoryACountStaysBetweenZeroAndItsMaximum()
         Dim file As String = Nothing
         Using launcher As New VectorService(), editor As RegistryQueue = OpenEditor(launcher, InventorySave(), file)
