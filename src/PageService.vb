@@ -123,12 +123,12 @@ Public NotInheritable Class PageService
                     ServerToken.DoEvents()
                 Next
                 For Each pair As KeyValuePair(Of String, SaveData.DataNode) In CurrentSave.Nodes
-                    If pair.Value.Name = "ImageWidth" Then
+                    If pair.Value.Name = "ImageWidth" AndAlso PictureBox_Main.BackgroundImage IsNot Nothing Then
                         ' Each of these settings keeps its value in its first child. Width and
                         ' height come from the displayed image, so they follow an imported
-                        ' thumbnail.
+                        ' thumbnail; with no picture shown they keep their values.
                         pair.Value.GetChildren()(0).Value = PictureBox_Main.BackgroundImage.Width.ToString()
-                    ElseIf pair.Value.Name = "ImageHeight" Then
+                    ElseIf pair.Value.Name = "ImageHeight" AndAlso PictureBox_Main.BackgroundImage IsNot Nothing Then
                         pair.Value.GetChildren()(0).Value = PictureBox_Main.BackgroundImage.Height.ToString()
                     ElseIf pair.Value.Name = "ImageSize" Then
                         ' This is the thumbnail's byte count. For example, a 10485760-byte import

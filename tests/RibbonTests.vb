@@ -91,6 +91,17 @@ Public Class RibbonTests
     End Sub
 
     <Fact>
+    Public Sub SaveOfAContainerWhoseThumbnailIsNoPictureKeepsItsWidth()
+        Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer()
+            Dim file As String = StubTests.BuildContainer("<ImageWidth>5</ImageWidth>", "Hi", "Desc", &H5337404EUI)
+            editor.DeployPackage(file)
+            ClickTab(editor, 0)
+            Assert.Equal({"Save completed"}, answers.Messages)
+            Assert.Equal("5", Reload(file).Nodes("ImageWidth").GetChildren()(0).Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SaveAsWritesANewFileAndLeavesTheOpenOne()
         Dim target As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2), answers As New Answerer(target)
