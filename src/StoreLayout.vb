@@ -12,7 +12,7 @@ Partial Public NotInheritable Class Emulator
 
         ''' <summary>
         ''' One save slot record. Byte-array fields are assigned by reference when copied, so
-        ''' records built from the same source or template share those arrays.
+        ''' records built from the same source or template share those arrays (a cloned slot copies bxa).
         ''' </summary>
         Public NotInheritable Class SolutionScope
             Public lastCaption As UShort
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class Emulator
                     clone.bxb = 0
                     clone.lastCaption = source.lastCaption
                     clone.firstGenerator = source.firstGenerator
-                    ' The clone's arrays are the source's arrays, not copies.
+                    ' The clone's arrays are the source's arrays, not copies, but for bxa.
                     clone.bwv = source.bwv
 
                     clone.firstOutput = source.firstOutput
@@ -204,9 +204,9 @@ Partial Public NotInheritable Class Emulator
                     ' the source.
                     clone.bwy = steamId
                     clone.bwz = source.bwz
-                    clone.bxa = source.bxa
-                    ' Because bxa is shared with the source, this also writes index 6 of the
-                    ' source slot. bxa must hold at least 7 bytes.
+                    clone.bxa = CType(source.bxa.Clone(), Byte())
+                    ' bxa is the clone's own copy, so the source slot keeps its index 6. bxa must
+                    ' hold at least 7 bytes.
                     clone.bxa(6) = slotIndex
 
                     If flagged Then

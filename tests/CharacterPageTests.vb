@@ -220,6 +220,16 @@ Public Class CharacterPageTests
     End Sub
 
     <Fact>
+    Public Sub ASlotCopiedToANewAccountLeavesItsSourceAsItWas()
+        Dim save As Emulator = SaveModelTests.Open(SaveModelTests.BuildSave())
+        Dim source As Emulator.StoreLayout.SolutionScope = AddSlot(save, 99UI, 1234UI, 0UI)
+        source.bxa = New Byte(7) {}
+        Assert.True(save.Editor.ProcessProject(1234UI, 5UI, CByte(2), False))
+        Assert.Equal(0, source.bxa(6))
+        Assert.Equal(2, save.Editor.bpm(5UI).Values.Single().bxa(6))
+    End Sub
+
+    <Fact>
     Public Sub AnOptionThatCannotBeAppliedStaysOffAndTheLastOptionNeedsAllSixOthers()
         SetOptionAccounts()
         Using launcher As New VectorService(), editor As New RegistryQueue(launcher, RegistryQueue.EditorLayout.RDR2)
