@@ -336,8 +336,8 @@ Public NotInheritable Class ProjectHelper
         Me.lastCaption = New WindowStack(lastCaption.ToString(AspectResolver.ProcessProject(11142)).PadLeft(TemplateProvider.ProcessProject(80084), ChrW(TemplateProvider.ProcessProject(80088))))
     End Sub
 
-    Public Function ProcessProject() As ULong
-        Return ServerToken.cin(MyClass.lastCaption.ProcessProject())
+    Public Function ProcessProject() As Long
+        Return Convert.ToInt64(MyClass.lastCaption.ProcessProject(), 16)
     End Function
 
     Public Sub Clear()

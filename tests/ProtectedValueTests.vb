@@ -16,6 +16,7 @@ Public Class ProtectedValueTests
         Assert.Equal(-5, New VectorEventArgs(-5).ProcessProject())
         Assert.Equal(&HDEADBEEFUI, New ToolbarDictionary(&HDEADBEEFUI).ProcessProject())
         Assert.Equal(&H123456789ABCDEFUL, New ControlProvider(&H123456789ABCDEFUL).ProcessProject())
+        Assert.Equal(-5L, New ProjectHelper(-5L).ProcessProject())
         Assert.True(New VectorEventArgs(3).CompareTo(New WindowStack("00000007")) < 0)
     End Sub
 
