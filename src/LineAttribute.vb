@@ -255,8 +255,9 @@ Public NotInheritable Class LineAttribute
                     folderDialog.Description = ServerToken.DeployPackage("Select the folder to export the line attributes to.")
                     If folderDialog.ShowDialog() = DialogResult.OK Then
                         ' Ensures exactly one trailing backslash. A drive root such as "C:\"
-                        ' already ends in one, and the doubled separator collapses back.
-                        Dim folder As String = (folderDialog.SelectedPath & "\").Replace("\\", "\")
+                        ' already ends in one, which is trimmed first; a share path keeps its
+                        ' leading two.
+                        Dim folder As String = folderDialog.SelectedPath.TrimEnd("\"c) & "\"
                         Dim exported As Integer = 0
                         For Each selectedNode As Node In AdvTree1.SelectedNodes
                             Dim targetPath As String = folder & GetFileName(selectedNode)
