@@ -287,6 +287,17 @@ Public Class BlockPageTests
         Assert.False(IO.File.Exists(dataFile))
     End Sub
 
+    ' Runs the body with the settings in a new file of their own, then gives the settings file back.
+    Private Shared Sub WithNewSettings(ByVal body As Global.System.Action)
+        Dim settings As String = SelectionContext.FilePath
+        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
+        Try
+            body()
+        Finally
+            SelectionContext.FilePath = settings
+        End Try
+    End Sub
+
     ' The saved-locations list's rows, without the grid's row for a new entry.
     Private Shared Function LocationRows(ByVal scope As MenuItemScope) As DataGridViewRow()
         Return scope.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).ToArray()
@@ -296,9 +307,7 @@ Public Class BlockPageTests
     ' a number is not added.
     <Fact>
     Public Sub APastedLocationShortOfFieldsIsAddedAfterAWarningAndOneNotANumberIsNot()
-        Dim settings As String = SelectionContext.FilePath
-        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
-        Try
+        WithNewSettings(Sub()
             Using scope As New MenuItemScope(0, 0, 0, 0)
                 Clipboard.SetText("Short,7")
                 Assert.Single(Answering(DialogResult.OK, Sub() Click(scope, "ButtonItem1_Click")))
@@ -308,32 +317,28 @@ Public Class BlockPageTests
                 Assert.Equal({"Short"}, rows.Select(Function(r) CStr(r.Cells(0).Value)))
                 Assert.Equal({7.0, 0.0, 0.0, 0.0}, Enumerable.Range(1, 4).Select(Function(i) CDbl(rows(0).Cells(i).Value)))
             End Using
-        Finally
-            SelectionContext.FilePath = settings
-        End Try
+        End Sub)
     End Sub
 
     ' Pasted locations are listed, a confirmed delete removes the selected one, the current location is added with
     ' the values the list was made with, and closing the list's window stores the locations: a new list shows them.
     <Fact>
     Public Sub SavedLocationsArePastedDeletedAddedAndStoredWhenTheWindowCloses()
-        Dim settings As String = SelectionContext.FilePath
-        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
-        Try
+        WithNewSettings(Sub()
             Dim scope As New MenuItemScope(1.5F, 2.5F, 3.5F, 4.5F)
             Clipboard.SetText("Camp,10,20,30,40")
             Click(scope, "ButtonItem1_Click")
             Clipboard.SetText("Fort" & vbTab & "5" & vbTab & "6" & vbTab & "7" & vbTab & "8")
             Click(scope, "ButtonItem1_Click")
             Dim rows As DataGridViewRowCollection = scope.LocationsDataGridView.Rows
-            Assert.Equal({"Camp", "Fort"}, rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            Assert.Equal({"Camp", "Fort"}, LocationRows(scope).Select(Function(r) CStr(r.Cells(0).Value)))
             Assert.Equal({10.0, 20.0, 30.0, 40.0}, Enumerable.Range(1, 4).Select(Function(i) CDbl(rows(0).Cells(i).Value)))
             Dim handle As IntPtr = scope.LocationsDataGridView.Handle
             scope.LocationsDataGridView.ClearSelection()
             rows(1).Selected = True
             Assert.Single(Answering(DialogResult.Yes, Sub() Click(scope, "DeleteButton_Click")))
             Click(scope, "AddCurrentLocationButton_Click")
-            Dim added As DataGridViewRow = rows.Cast(Of DataGridViewRow)().Last(Function(r) Not r.IsNewRow)
+            Dim added As DataGridViewRow = LocationRows(scope).Last()
             Assert.Equal({1.5, 2.5, 3.5, 4.5}, Enumerable.Range(1, 4).Select(Function(i) CDbl(added.Cells(i).Value)))
             Assert.DoesNotContain("Fort", rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
             Dim window As Form = scope.ProcessProject()
@@ -347,17 +352,13 @@ Public Class BlockPageTests
                 Dim camp As DataGridViewRow = reloaded.LocationsDataGridView.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "Camp")
                 Assert.Equal({10.0, 20.0, 30.0, 40.0}, Enumerable.Range(1, 4).Select(Function(i) CDbl(camp.Cells(i).Value)))
             End Using
-        Finally
-            SelectionContext.FilePath = settings
-        End Try
+        End Sub)
     End Sub
 
     ' A stored list of one location with no record separator after it is listed, and closing the window keeps it.
     <Fact>
     Public Sub ASingleStoredLocationIsListedAndKeptWhenTheWindowCloses()
-        Dim settings As String = SelectionContext.FilePath
-        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
-        Try
+        WithNewSettings(Sub()
             SelectionContext.ReduceImage(Hidden(17921), "Camp,10,20,30,40", True)
             Dim scope As New MenuItemScope(0, 0, 0, 0)
             Assert.Equal({"Camp"}, LocationRows(scope).Select(Function(r) CStr(r.Cells(0).Value)))
@@ -365,32 +366,24 @@ Public Class BlockPageTests
             window.Show()
             window.Close()
             Assert.StartsWith("Camp,10,20,30,40", SelectionContext.CloneTreeNode(Hidden(17921)))
-        Finally
-            SelectionContext.FilePath = settings
-        End Try
+        End Sub)
     End Sub
 
     ' A stored location whose X is not a number still lets the list open, with the location listed.
     <Fact>
     Public Sub AStoredLocationWithAnXThatIsNotANumberStillOpensTheList()
-        Dim settings As String = SelectionContext.FilePath
-        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
-        Try
+        WithNewSettings(Sub()
             SelectionContext.ReduceImage(Hidden(17921), "Camp,x,20|", True)
             Using scope As New MenuItemScope(0, 0, 0, 0)
                 Assert.Equal({"Camp"}, LocationRows(scope).Select(Function(r) CStr(r.Cells(0).Value)))
             End Using
-        Finally
-            SelectionContext.FilePath = settings
-        End Try
+        End Sub)
     End Sub
 
     ' The current location added to the list is stored when the window closes.
     <Fact>
     Public Sub TheAddedCurrentLocationIsStoredWhenTheWindowCloses()
-        Dim settings As String = SelectionContext.FilePath
-        SelectionContext.FilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"), "settings.txt")
-        Try
+        WithNewSettings(Sub()
             Dim scope As New MenuItemScope(1.5F, 2.5F, 3.5F, 4.5F)
             Click(scope, "AddCurrentLocationButton_Click")
             Dim window As Form = scope.ProcessProject()
@@ -400,9 +393,7 @@ Public Class BlockPageTests
                 Dim rows As DataGridViewRow() = LocationRows(reloaded)
                 Assert.Equal({1.5, 2.5, 3.5, 4.5}, Enumerable.Range(1, 4).Select(Function(i) CDbl(rows.Single().Cells(i).Value)))
             End Using
-        Finally
-            SelectionContext.FilePath = settings
-        End Try
+        End Sub)
     End Sub
 
     ' A profile entry tile switched on adds its entry to the save's profile entries, a value applied through it is the
