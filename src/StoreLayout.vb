@@ -12,7 +12,8 @@ Partial Public NotInheritable Class Emulator
 
         ''' <summary>
         ''' One save slot record. Byte-array fields are assigned by reference when copied, so
-        ''' records built from the same source or template share those arrays (a cloned slot copies bxa).
+        ''' records built from the same source or template share those arrays (a cloned slot
+        ''' copies bxa).
         ''' </summary>
         Public NotInheritable Class SolutionScope
             Public lastCaption As UShort
