@@ -110,6 +110,17 @@ Public Class InventoryPageTests
     End Function
 
     ''' <summary>
+    ''' The add dialog's answer: ticks its first row and runs its Add button.
+    ''' </summary>
+    Private Shared Function PickFirstRow() As Global.System.Action(Of Form)
+        Return Sub(window)
+                   Dim picker As ProcessLoader = CType(window, ProcessLoader)
+                   picker.Grid_Items.Rows(0).Cells(0).Value = True
+                   Raise(picker, "Button_Add_Click")
+               End Sub
+    End Function
+
+    ''' <summary>
     ''' Lets the page's timers run until the condition holds (the search waits for the typing to stop).
     ''' </summary>
     Private Shared Function WaitUntil(ByVal condition As Func(Of Boolean)) As Boolean
@@ -213,16 +224,11 @@ Public Class InventoryPageTests
             Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
             editor.Save.Editor.GetItems()(&H3333UI) = editor.Save.Inventory.GetName(&H1111UI)
             Dim message As String = Nothing
-            Dim pick As Global.System.Action(Of Form) = Sub(window)
-                                                            Dim picker As ProcessLoader = CType(window, ProcessLoader)
-                                                            picker.Grid_Items.Rows(0).Cells(0).Value = True
-                                                            Raise(picker, "Button_Add_Click")
-                                                        End Sub
             Dim added As Global.System.Action(Of Form) = Sub(window)
                                                              message = CStr(window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window))
                                                              window.DialogResult = DialogResult.OK
                                                          End Sub
-            Answering({pick, added}, Sub() Raise(page, "Button_Add_Click"))
+            Answering({PickFirstRow(), added}, Sub() Raise(page, "Button_Add_Click"))
             Assert.Equal("1 of 1 item(s) added.", message)
             Assert.Equal(1, SaveAndReload(editor, file).Inventory.GetCount(&H3333UI))
         End Using
@@ -501,16 +507,11 @@ Public Class InventoryPageTests
             Dim page As DeploymentDictionary = EditorTests.FindPage(Of DeploymentDictionary)(editor)
             editor.Save.Editor.GetItems()(&H3333UI) = "Lasso"
             Dim message As String = Nothing
-            Dim pick As Global.System.Action(Of Form) = Sub(window)
-                                                            Dim picker As ProcessLoader = CType(window, ProcessLoader)
-                                                            picker.Grid_Items.Rows(0).Cells(0).Value = True
-                                                            Raise(picker, "Button_Add_Click")
-                                                        End Sub
             Dim warning As Global.System.Action(Of Form) = Sub(window)
                                                                message = window.Text
                                                                window.DialogResult = DialogResult.OK
                                                            End Sub
-            Answering({pick, warning}, Sub() Raise(page, "Button_Add_Click"))
+            Answering({PickFirstRow(), warning}, Sub() Raise(page, "Button_Add_Click"))
             Assert.Equal("Add Items", message)
             Assert.DoesNotContain(Tiles(page), Function(tile) tile.ID = &H3333UI)
             Assert.Equal(0, SaveAndReload(editor, file).Inventory.GetCount(&H3333UI))
